@@ -1,0 +1,2 @@
+Partial Class DataSetAnalisisDetalleArticulo
+End Class

@@ -1,0 +1,6 @@
+Partial Class DataSetAnalisisDetallesVenta
+    Partial Class ANALISISDataTable
+
+    End Class
+
+End Class

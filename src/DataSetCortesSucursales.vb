@@ -1,0 +1,6 @@
+Partial Class DataSetCortesSucursales
+    Partial Public Class CAJADataTable
+
+    End Class
+
+End Class

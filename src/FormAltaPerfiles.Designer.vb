@@ -1,0 +1,54 @@
+Partial Class FormAltaPerfiles
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents TSInsertar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSGuardar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSEliminar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSReplica As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSSalir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TabPermisos As System.Windows.Forms.TabControl
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtNombre As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtID As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btnNuevo As System.Windows.Forms.Button
+    Friend WithEvents btnBuscar As System.Windows.Forms.Button
+    Friend WithEvents T1 As System.Windows.Forms.TabPage
+    Friend WithEvents T2 As System.Windows.Forms.TabPage
+    Friend WithEvents T3 As System.Windows.Forms.TabPage
+    Friend WithEvents T4 As System.Windows.Forms.TabPage
+    Friend WithEvents T5 As System.Windows.Forms.TabPage
+    Friend WithEvents T6 As System.Windows.Forms.TabPage
+    Friend WithEvents T7 As System.Windows.Forms.TabPage
+    Friend WithEvents T10 As System.Windows.Forms.TabPage
+    Friend WithEvents DataGridConfiguracion As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridCatalogos As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridCompras As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridInventario As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridVentas As System.Windows.Forms.DataGridView
+    Friend WithEvents txtDetalles As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents T9 As System.Windows.Forms.TabPage
+    Friend WithEvents DataGridUtilerias As System.Windows.Forms.DataGridView
+    Friend WithEvents CheckSeleccionarTodos As System.Windows.Forms.CheckBox
+    Friend WithEvents T11 As System.Windows.Forms.TabPage
+    Friend WithEvents T12 As System.Windows.Forms.TabPage
+    Friend WithEvents T13 As System.Windows.Forms.TabPage
+    Friend WithEvents T14 As System.Windows.Forms.TabPage
+    Friend WithEvents T15 As System.Windows.Forms.TabPage
+    Friend WithEvents T16 As System.Windows.Forms.TabPage
+    Friend WithEvents T17 As System.Windows.Forms.TabPage
+    Friend WithEvents DataGridTraspasoPV As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridInventarioPV As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridCatalogosPV As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridComprasPV As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridVentasPV As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridCajaPV As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridPrincipalPV As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridConfiguracionPV As System.Windows.Forms.DataGridView
+    Friend WithEvents comboTipoUsuario As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class FormPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tFormPedidosDeSucursal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaClientesAdministrativo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormReporteGastoDiario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormReporteCuentasPagadas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormConsultaAjustes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormRepartidoresSucursalAdmin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormCompraGastosProveedor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormReporteCxP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAbonosProveedor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormSupervisionCallCenter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormElegirArea As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormReporteAnual As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CallCenterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormCallCenterConfiguracion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormFaltanteInventario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormReporteFaltantes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormVentasDiarias As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaQuejas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormOrdenServicio As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormRevisionCompras As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormCorteSucursalDetalles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormMisComprasProveedor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormClientesEncuestas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormReporteFaltantesInventario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAdministracionSync As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormRevisionComprasCXP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormRuta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormConsultaRuta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormReporteReparto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormRegresoRuta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormCodigosVenta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblSaludo As System.Windows.Forms.Label
+    Friend WithEvents DataGridPagos As System.Windows.Forms.DataGridView
+    Friend WithEvents ID_GASTODETALLE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GASTO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SUCURSAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DIAPAGO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents INICIA As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PASO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CuentasDeBancosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormDepositoCuentas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormCancelacionMovimientoCuenta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CatalogosToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormBancos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormCuentasCatalogo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportesToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,51 @@
+Partial Class FormPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ReportePanColchonToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AumentoPedidoPanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CambioDiaDescansoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SupervisorDeHorneadosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReporteDePunteroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSHorneados As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PnlProyeccionSucursales As System.Windows.Forms.Panel
+    Friend WithEvents dgvProyeccionSucursales As System.Windows.Forms.DataGridView
+    Friend WithEvents btnBuscarProySuc As System.Windows.Forms.PictureBox
+    Friend WithEvents btnCerrarProySuc As System.Windows.Forms.PictureBox
+    Friend WithEvents lblProySuc As System.Windows.Forms.Label
+    Friend WithEvents PresupuestoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PeriodosPresupuestoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreadorDeEventosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProyecciónToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AjusteInventarioArticulosSucursalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CodigosDeBarraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DefiniciónDeCostosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlCronometro As System.Windows.Forms.Panel
+    Friend WithEvents lblMilisegundos As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents lblSegundos As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblMinutos As System.Windows.Forms.Label
+    Friend WithEvents pcbStop As System.Windows.Forms.PictureBox
+    Friend WithEvents pcbPause As System.Windows.Forms.PictureBox
+    Friend WithEvents pcbPlay As System.Windows.Forms.PictureBox
+    Friend WithEvents pcbImagenCronometro As System.Windows.Forms.PictureBox
+    Friend WithEvents pcbCerrarCronometro As System.Windows.Forms.PictureBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TimerCronometro As System.Windows.Forms.Timer
+    Friend WithEvents nudMilisegundos As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudSegundos As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudMinutos As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnAlarma As System.Windows.Forms.Button
+    Friend WithEvents TSCronometro As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lblAlarmaMili As System.Windows.Forms.Label
+    Friend WithEvents lblAlarmaSeg As System.Windows.Forms.Label
+    Friend WithEvents lblAlarmaMin As System.Windows.Forms.Label
+    Friend WithEvents ReporteChecadorDeEncargadosOperativosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConversiónPorCompuestoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReporteDeAjustesDeInventarioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CancelarVentaSucursalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReporteDeSucursalesConcentradoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormCompraPrecioProveedor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImpresiónDeCódigosDeBarrasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnalisisDeProyectosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,52 @@
+Partial Class FormPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuPrincipal As System.Windows.Forms.MenuStrip
+    Friend WithEvents CatalogosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaProveedores As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArticulosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaAreas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaFamilia As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaLineas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaArticulos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DireccionesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaColonias As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaCP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MovimientosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComprasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UtileriasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AcercaDeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripFecha As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tFormProduccion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormConversion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaUsuarios As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaPerfiles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AyudaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AcercaDeToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripNombreUsuario As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ReportesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaInventario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents TSVentasInternas As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSContrarecibos As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSGastos As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSCompras As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSSalir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents InventarioToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaUnidades As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaTipoInventario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaTipoMovimientoInventario As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CompraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaTipoCompra As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VentaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaTipoPagoVenta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaTipoPlazoCompra As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaSucursales As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaSucursalFactura As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tFormAltaCiudad As System.Windows.Forms.ToolStripMenuItem
+End Class
