@@ -411,7 +411,7 @@ Public Class ClassConexion
         Dim dr As MySqlDataReader
         Try
 
-            dr = consulta(Consulta)
+            dr = Me.consulta(Consulta)
             dr.Read() ' que siempre se vaya al primer registro
             ' HasRows reflects the result set whether or not Read advanced.
             If dr.HasRows Then
@@ -438,7 +438,7 @@ Public Class ClassConexion
 
             campo = ""
             Dim dr As MySqlDataReader
-            dr = consulta(Consulta)
+            dr = Me.consulta(Consulta)
             dr.Read() ' que siempre se vaya al primer registro
 
             If dr.HasRows Then
@@ -456,6 +456,14 @@ Public Class ClassConexion
             MsgBox("No se puede realizar la busqueda del Campo especificado. 'DevolverCAMPO' : " & se.Message, MsgBoxStyle.Critical, "Puro Pollo")
             Return ""
         End Try
+    End Function
+    ''' <summary>
+    ''' First column of the first row, read on a connection of its own, so that it can run while a reader of this
+    ''' instance is open. Returns valorDefault when there is no row, the value is NULL, or the query fails.
+    ''' </summary>
+    Public Function DLookup(ByVal sentenciaSql As String, ByVal valorDefault As Object) As Object
+        Dim valor As String = New ClassConexion().DevolverCAMPO("DLookup", sentenciaSql)
+        Return If(valor = "", valorDefault, valor)
     End Function
     Public Function DevolverCAMPO2(ByVal form As String, ByVal Consulta As String) As String
         Dim campo As String

@@ -2071,5 +2071,37 @@ Public Class ClassFunciones
         Printer.Command.PrintImageByName(DisplayName, PosX, PosY)
     End Sub
 #End Region
+    ''' <summary>
+    ''' Subtracts dias days from a date written year, month and day joined by sep, and returns it written the same way.
+    ''' </summary>
+    Public Function RestarFechas(ByVal fecha As String, ByVal dias As Integer, ByVal sep As String) As String
+        Dim formato As String = "yyyy" & sep & "MM" & sep & "dd"
+        Return Date.ParseExact(fecha, formato, Globalization.CultureInfo.InvariantCulture).AddDays(-dias).ToString(formato)
+    End Function
+    ''' <summary>
+    ''' Shows in the panel, one after another every three seconds, the pictures of the folder Imagenes beside the program.
+    ''' </summary>
+    Public Sub desplegarSliderImagenes(ByVal panel As Control)
+        Dim archivos() As String = If(Directory.Exists("Imagenes"), Directory.GetFiles("Imagenes"), New String() {})
+        If archivos.Length = 0 Then Exit Sub
+        Dim imagen As New PictureBox With {.Dock = DockStyle.Fill, .SizeMode = PictureBoxSizeMode.Zoom, .ImageLocation = archivos(0)}
+        Dim reloj As New Windows.Forms.Timer With {.Interval = 3000, .Enabled = True}
+        Dim indice As Integer = 0
+        AddHandler reloj.Tick, Sub()
+                                   indice = (indice + 1) Mod archivos.Length
+                                   imagen.ImageLocation = archivos(indice)
+                               End Sub
+        panel.Controls.Clear()
+        panel.Controls.Add(imagen)
+    End Sub
+    ''' <summary>
+    ''' Shows the Code 128 barcode of codigo in a window of its own. An empty code shows nothing.
+    ''' </summary>
+    Public Sub MostrarCodigosBarras(ByVal codigo As String)
+        If Trim(codigo) = "" Then Exit Sub
+        Dim ventana As New Form With {.Text = codigo, .Size = New Size(440, 160), .BackgroundImageLayout = ImageLayout.Center}
+        ventana.BackgroundImage = New BarcodeLib.Barcode().Encode(BarcodeLib.TYPE.CODE128, codigo, 400, 100)
+        ventana.Show()
+    End Sub
     Public Delegate Sub MyDelegate()
 End Class

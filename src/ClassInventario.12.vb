@@ -36,7 +36,7 @@ Partial Public Class ClassInventario
                 End If
 
                 If bandera And mostrarMsj Then
-                    ShowMessage.ShowMsg("TIENE COMPRAS PENDIENTES POR ACEPTAR", ShowMessage.ShowMsgImage.Alert)
+                    ShowMessage.ShowMsg("TIENE COMPRAS PENDIENTES POR ACEPTAR", ShowMsgImage.Alert)
                 End If
                 Return bandera
             Else
@@ -203,7 +203,7 @@ Partial Public Class ClassInventario
                 End If
 
                 If bandera And mostrarMsj Then
-                    ShowMessage.ShowMsg("TIENE COMPRAS PENDIENTES POR REVISAR", ShowMessage.ShowMsgImage.Alert)
+                    ShowMessage.ShowMsg("TIENE COMPRAS PENDIENTES POR REVISAR", ShowMsgImage.Alert)
                 End If
             End If
 
@@ -235,7 +235,7 @@ Partial Public Class ClassInventario
                 End If
 
                 If bandera And mostrarMsj Then
-                    ShowMessage.ShowMsg("TIENE COMPRAS PENDIENTES POR AUTORIZAR", ShowMessage.ShowMsgImage.Alert)
+                    ShowMessage.ShowMsg("TIENE COMPRAS PENDIENTES POR AUTORIZAR", ShowMsgImage.Alert)
                 End If
             End If
 
@@ -444,7 +444,7 @@ Partial Public Class ClassInventario
             End If
 
             If bandera And mostrarMsj Then
-                ShowMessage.ShowMsg("TIENE COMPRAS PENDIENTES POR AUTORIZAR EN ALMACEN", ShowMessage.ShowMsgImage.Alert)
+                ShowMessage.ShowMsg("TIENE COMPRAS PENDIENTES POR AUTORIZAR EN ALMACEN", ShowMsgImage.Alert)
             End If
             Return bandera
         Catch ex As Exception

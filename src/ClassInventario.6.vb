@@ -213,7 +213,6 @@ GROUP BY ac.ID_ARTICULO;")
     Public Sub ConsultaInventarioNuevo(grid As DataGridView, grid2 As DataGridView, fechainicio As String, fechaFin As String, sucursal As Integer, Optional condicion As String = "")
         Dim tablaInvenConsulta As New DataTable("Inventarios")
         Dim fechaInicioMysql As String = ""
-        Dim fechaInicio As String = ""
 
         Dim contColumnas As Integer = 5
         Dim reader As MySqlDataReader

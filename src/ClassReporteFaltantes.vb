@@ -12,6 +12,7 @@ Public Class ClassReporteFaltantes
             Dim fechaFiltro As String = ""
             Dim fechaFiltroDocs As String = ""
             Dim fInicio As String = ""
+            Dim areaComboValor As Integer = Val(area)
             Dim fFin As String = ""
 
             ' The picker text is converted to MySQL date format first. When
@@ -111,7 +112,7 @@ inner join articulonomina on (articulonomina.id_articulo = nomina.id_articulo an
                 ' fechafin on the 30th and cantidad 2 give 60.
                 tmpCosto = "Select if(nomina.cantidad is null,0,sum(day(nomina.fechafin) * nomina.cantidad)) From articulonominamovimiento nomina 
 inner join articulonomina on (articulonomina.id_articulo = nomina.id_articulo and articulonomina.periodicidad = 31) Where nomina.status = 1 And nomina.fechafin >= CurDate()
-      And nomina.fechainicio <= CurDate()  And nomina.centrocostos = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(centroCostos) & "' And articulonomina.id_articulo = a.id_articulo group by nomina.id_articulo"
+      And nomina.fechainicio <= CurDate()  And nomina.centrocostos = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(centroCostos) & "' And articulonomina.id_articulo = '{0}' group by nomina.id_articulo"
             Else
                 If areaComboValor = 2 Then
                     'AREA PARA LOS PRODUCTOS QUE SE SOLICITAN POR LA OTRAS AREAS
@@ -126,7 +127,7 @@ inner join articulonomina on (articulonomina.id_articulo = nomina.id_articulo an
                           inner join proveedor p on (p.id_proveedor = co1.id_proveedor)
                           Where o.costo >= 0.01 and f.id_Articulo = a.id_articulo
                           order by co1.fechacreada desc Limit 1)) as costounitario
-                      from articulo a where a.id_articulo = '" & Convert.ToString(a.Cells("id_Articulo").Value) & "';"
+                      from articulo a where a.id_articulo = '{0}';"
                 Else
                     If areaComboValor = 3 Then
                         'AREA PARA PRODUCTOS SOLICITADOS POR COCINA
@@ -154,7 +155,7 @@ inner join articulonomina on (articulonomina.id_articulo = nomina.id_articulo an
                             tmpNombreArticulo += ObtenerRecetasArticulo(sucursal, Convert.ToString(reader.GetValue(1)), fechaFiltro)
                         End If
 
-                        grid.Rows.Add(reader.GetValue(0), reader.GetValue(2), tmpNombreArticulo, "", reader.GetValue(7), cnx.DLookup(tmpCosto, "0"))
+                        grid.Rows.Add(reader.GetValue(0), reader.GetValue(2), tmpNombreArticulo, "", reader.GetValue(7), cnx.DLookup(String.Format(tmpCosto, reader.GetValue(3)), "0"))
                     End If
                 Loop
 

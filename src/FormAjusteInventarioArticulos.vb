@@ -31,7 +31,7 @@ Public Class FormAjusteInventarioArticulos
             .ColumnaDefault = 2
             .ShowToolTip = False
             .ShowDialog = True
-            .Forma = Forma.AjusteInventarioArticulos
+            .Forma = 39
         End With
 
     End Sub

@@ -25,7 +25,7 @@ Public Class FormAjusteInventarioArticulosSucursal
             .ColumnaDefault = 2
             .ShowToolTip = False
             .ShowDialog = True
-            .Forma = frm.FormAjusteInventarioArticulosSucursal
+            .Forma = 84
         End With
     End Sub
     Private Sub FormAjusteInventarioArticulosSucursal_Shown(sender As Object, e As EventArgs) Handles Me.Shown

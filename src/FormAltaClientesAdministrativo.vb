@@ -67,7 +67,7 @@ Public Class FormAltaClientesAdministrativo
                 .ColumnaDefault = 2
                 .ShowToolTip = False
                 .ShowDialog = True
-                .Forma = ModuloVariablesGlobales.Form.Colonia
+                .Forma = 47
             End With
 
             With mClassBuscaTel
@@ -76,7 +76,7 @@ Public Class FormAltaClientesAdministrativo
                 .ColumnaDefault = 6
                 .ShowToolTip = False
                 .ShowDialog = True
-                .Forma = ModuloVariablesGlobales.Form.Clientes
+                .Forma = 19
             End With
             txtTelefono.Focus()
         Catch ex As Exception

@@ -86,7 +86,7 @@ Public Class FormAltaColonias
     Public Function BajaColonia() As Boolean
         Try
             cnx.manipuladorDatos("update colonia set status = 0, " &
-                                 " id_sucursalactualiza = " & IDSucursal & ", " &
+                                 " id_sucursalactualiza = " & ModuloVariablesGlobales.IDSucursal & ", " &
                                  " actualizacion = now() " &
                                  " where id_colonia= '" & txtID.Text & "' and " &
                                  " id_sucursal='" & lblIDColoniaSucursal.Text & "' ; ", False)
@@ -106,7 +106,7 @@ Public Class FormAltaColonias
     Public Function ActivaColonia() As Boolean
         Try
             cnx.manipuladorDatos("update colonia set status = 1, " &
-                                 " id_sucursalactualiza = " & IDSucursal & ", " &
+                                 " id_sucursalactualiza = " & ModuloVariablesGlobales.IDSucursal & ", " &
                                  " actualizacion = now() " &
                                  " where id_colonia= '" & txtID.Text & "' and " &
                                  " id_sucursal='" & lblIDColoniaSucursal.Text & "' ; ", False)

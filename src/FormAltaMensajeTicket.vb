@@ -46,7 +46,7 @@ Public Class FormAltaMensajeTicket
     Private Function altaMensaje() As String
         Dim lastId As String = ""
         Try
-            lastId = cnx.manipuladorDatos("insert into mensajeticket set mensaje='" & MySqlHelper.EscapeString(Trim(txtMensaje.Text)) & "', id_sucursal='" & IDSucursal & "', fechaalta=now(), status=1;", True)
+            lastId = cnx.manipuladorDatos("insert into mensajeticket set mensaje='" & MySqlHelper.EscapeString(Trim(txtMensaje.Text)) & "', id_sucursal='" & ModuloVariablesGlobales.IDSucursal & "', fechaalta=now(), status=1;", True)
         Catch ex As Exception
             Return lastId
         End Try
@@ -54,7 +54,7 @@ Public Class FormAltaMensajeTicket
     End Function
     Private Function modificarMensaje() As Boolean
         Try
-            cnx.manipuladorDatos("update mensajeticket set mensaje='" & MySqlHelper.EscapeString(Trim(txtMensaje.Text)) & "', id_sucursal='" & IDSucursal & "', actualizacion=now(), status=1 where id_mensajeticket='" & Trim(lblIDMensaje.Text) & "';", False)
+            cnx.manipuladorDatos("update mensajeticket set mensaje='" & MySqlHelper.EscapeString(Trim(txtMensaje.Text)) & "', id_sucursal='" & ModuloVariablesGlobales.IDSucursal & "', actualizacion=now(), status=1 where id_mensajeticket='" & Trim(lblIDMensaje.Text) & "';", False)
         Catch ex As Exception
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "modificarMensaje()")

@@ -52,7 +52,7 @@ Public Class FormAltaSucursales
     Private Sub limpiar()
         txtID.AccessibleName = 0
         txtNumInt.AccessibleName = 0
-        Funciones.RecorrerControles(Me)
+        Funciones.RecorrerControles(Me, False)
         txtID.AccessibleName = 1
         txtNumInt.AccessibleName = 1
         lblIDColonia.Text = ""
@@ -405,7 +405,7 @@ Public Class FormAltaSucursales
     Private Sub btnNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuevo.Click
         txtID.Enabled = False
         txtID.AccessibleName = 0
-        Funciones.RecorrerControles(Me)
+        Funciones.RecorrerControles(Me, False)
         txtID.AccessibleName = 1
         MostrarId()
         insertar = False

@@ -173,7 +173,7 @@ Public Class FormAltaUsuarios
                 txtLimiteCaja.Text = "0"
             End If
             idUsuario = cnx.manipuladorDatos(" insert into usuario set nombre ='" & MySqlHelper.EscapeString(txtNombre.Text) & "', " &
-                                " id_sucursal = " & IDSucursal & ", " &
+                                " id_sucursal = " & ModuloVariablesGlobales.IDSucursal & ", " &
                                 " apellido='" & MySqlHelper.EscapeString(txtApellido.Text) & "', " &
                                 " usuario = '" & MySqlHelper.EscapeString(txtUsuario.Text) & "' , " &
                                 " password = md5('" & MySqlHelper.EscapeString(Trim(txtPassword.Text)) & "') , " &
@@ -262,7 +262,7 @@ Public Class FormAltaUsuarios
                 End If
                 If Row.Cells(3).Value = 1 And Row.Cells(4).Value = 1 Then
                     consulta = " update usuariosucursal set  status = " & estatusCelda & ", " &
-                                    " id_sucursalactualiza = " & IDSucursal & ", " &
+                                    " id_sucursalactualiza = " & ModuloVariablesGlobales.IDSucursal & ", " &
                                     " actualizacion = now() " &
                      " where " &
                       "id_usuario = '" & txtID.Text & "' and  " &

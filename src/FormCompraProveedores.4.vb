@@ -24,8 +24,8 @@ Partial Public Class FormCompraProveedores
         End If
     End Sub
     Private Sub txtCapturarImporte_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCapturarImporte.KeyPress
-        SoloNumeros(e)
-        SoloUnPunto(sender.text, e)
+        funciones.SoloNumeros(e)
+        funciones.SoloUnPunto(sender.text, e)
     End Sub
     Private Sub btnAceptar_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
         ' An empty amount keeps the panel open. Other validation happens only at save time.

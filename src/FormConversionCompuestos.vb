@@ -19,7 +19,7 @@ Public Class FormConversionCompuestos
             .ColumnaDefault = 1
             .ShowToolTip = False
             .ShowDialog = True
-            .Forma = ModuloVariablesGlobales.Formularios.ConversionCompuesta
+            .Forma = 45
 
         End With
         'Alternating

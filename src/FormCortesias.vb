@@ -374,7 +374,7 @@ Public Class FormCortesias
             ultimo_id = cnx.manipuladorDatos(" insert into cortesia set " & str & " id_sucursal = " & ID_SUCURSAL & ",  empresa = '" & EscaparTexto(EMPRESA) & "',  cantidad = " & CANTIDAD &
                             ",  codigo = unix_timestamp(),  fechaalta = now(),  status = 1, id_usuarioautoriza = " & ID_USUARIOAUTORIZA & ",  id_usuarioautorizasucursal = " & ID_USUARIOAUTORIZASUCURSAL & "  ;", True)
             'aqui le agrego el codigo
-            cnx.manipuladorDatos(" update cortesia set codigo=" & ultimo_id & ",  ID_SUCURSALACTUALIZA = " & IDSucursal & "  where id_cortesia=" & ultimo_id & "  and id_sucursal=" & ID_SUCURSAL & ";", False)
+            cnx.manipuladorDatos(" update cortesia set codigo=" & ultimo_id & ",  ID_SUCURSALACTUALIZA = " & ModuloVariablesGlobales.IDSucursal & "  where id_cortesia=" & ultimo_id & "  and id_sucursal=" & ID_SUCURSAL & ";", False)
             For Each row As DataGridViewRow In DataGridSucursal.Rows
                 Dim chkcell As DataGridViewCheckBoxCell = TryCast(row.Cells("APLICA"), DataGridViewCheckBoxCell)
                 Dim marcado As Boolean = Convert.ToBoolean(chkcell.Value)

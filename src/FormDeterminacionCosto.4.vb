@@ -313,7 +313,7 @@ Partial Public Class FormDeterminacionCosto
                                     "group by id_articulo) " &
                                     "as c on c.id_articulo=a.id_articulo " &
                                     "where i.id_sucursal='" & filaSucursal(0) & "' " &
-                                    "and date(i.fechaalta)='" & ConvertirFechaaMysql(MaxFechaInvFisico) & "' and i.status=1 and a.id_tipoarticulo=1;")
+                                    "and date(i.fechaalta)='" & funciones.ConvertirFechaaMysql(MaxFechaInvFisico) & "' and i.status=1 and a.id_tipoarticulo=1;")
                             End If
                         Else
                             ' A branch with no count on either day still gets a row with 0.0. It

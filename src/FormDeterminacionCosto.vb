@@ -27,7 +27,7 @@ Partial Public Class FormDeterminacionCosto
 
     'Manejador de la conexion con la ClassConexion
     Dim cnx As ClassConexion
-    Dim funciones As ClassFunciones
+    Dim funciones As New ClassFunciones
     Dim SucursalTable As DataTable
     Dim fechaInventarioTable As DataTable
 

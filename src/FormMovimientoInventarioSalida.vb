@@ -54,7 +54,7 @@ Public Class FormMovimientoInventarioSalida
                         .iID_TIPOMOVIMIENTOINVENTARIO = ComboTipoMovimientoInventario.SelectedValue
                         .sDETALLES = txtDetalles.Text
                         .iID_SUCURSAL = ComboSucursal.SelectedValue
-                        .AltaMovimientoInventario()  'ALTA DE ENCABEZADO
+                        .AltaMovimientoInventario("")  'ALTA DE ENCABEZADO
                         'ALTA DE DETALLE
                         For Each fila As DataGridViewRow In DataGridMovimientoInventario.Rows
                             .iID_ARTICULO = fila.Cells("ID_ARTICULO").Value

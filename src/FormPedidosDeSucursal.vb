@@ -25,7 +25,7 @@ Public Class FormPedidosDeSucursal
             .ColumnaDefault = 1
             .ShowToolTip = False
             .ShowDialog = True
-            .Forma = MConstantes.FormDialog.Articulos_Pedido
+            .Forma = 46
         End With
     End Sub
 

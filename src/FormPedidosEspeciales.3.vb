@@ -62,7 +62,7 @@ Partial Public Class FormPedidosEspeciales
     End Sub
     Private Sub limpiar()
         Try
-            RecorrerControles(Me, False)
+            funciones.RecorrerControles(Me, False)
             ' This shows the next free folio again after every reset.
             obtenerID()
             callCenter = False
@@ -331,7 +331,7 @@ Partial Public Class FormPedidosEspeciales
                 End If
                 gridProducto.Rows.Add(dr.GetValue(0), dr.GetValue(1), dr.GetValue(2), Format(dr.GetValue(3) * 1, "##,##0.00"), Format(dr.GetValue(4) * 1, "##,##0.00"), 0, "+", "-")
             End While
-            AlternarColoresGrid(Me.gridProducto)
+            funciones.AlternarColoresGrid(Me.gridProducto)
             dr.Close()
 
             cnx.Desconectar()

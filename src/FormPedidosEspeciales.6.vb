@@ -353,7 +353,7 @@ Partial Public Class FormPedidosEspeciales
                 .ColumnaDefault = 1
                 .ShowToolTip = False
                 .ShowDialog = True
-                .Forma = PROCESO.PEDIDOS_ESPECIALES
+                .Forma = 66
             End With
             mClassBuscaTel = New BusquedaGrid
             With mClassBuscaTel
@@ -366,7 +366,7 @@ Partial Public Class FormPedidosEspeciales
                 .ColumnaDefault = 7
                 .ShowToolTip = False
                 .ShowDialog = True
-                .Forma = PROCESO.PEDIDOS_ESPECIALES_TELEFONO
+                .Forma = 67
             End With
 
             limpiar()

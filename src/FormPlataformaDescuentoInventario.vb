@@ -190,7 +190,7 @@ Public Class FormPlataformaDescuentoInventario
             .ColumnaDefault = 1
             .ShowToolTip = False
             .ShowDialog = True
-            .Forma = Tipos_Busquedas.MOVIMIENTO_INVENTARIO
+            .Forma = 60
         End With
     End Sub
 

@@ -365,7 +365,7 @@ Partial Public Class FormPrincipal
         ' The grid is filled before the colours are alternated, so the colouring covers the new
         ' rows.
         Pendientes()
-        AlternarColoresGrid(gridPendientes)
+        Funciones.AlternarColoresGrid(gridPendientes)
 
         Dim LOGO As String = ""
         LOGO = "select img from imagen where status = 1;"

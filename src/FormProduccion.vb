@@ -140,7 +140,7 @@ Public Class FormProduccion
             Return
         End If
 
-        If Not Inventario.pararOperaciones(Me.Name, IDSucursal, Nombre) Then
+        If Not Inventario.pararOperaciones(Me.Name, IDSucursal, ModuloVariablesGlobales.Nombre) Then
             TSInsertar.Enabled = False
             Alta()
             TSInsertar.Enabled = True

@@ -74,7 +74,7 @@ Public Class FormProduccionCocina
     End Sub
     Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscar.Click
         Inventario.iID_SUCURSAL = ComboSucursal.SelectedValue
-        MuestraProveedor(Inventario.DataInventarioProduccion(""), lblIDCompuesto, txtNombre, 0, 1, Me, 5)
+        ClassBusquedas.MuestraProveedor(Inventario.DataInventarioProduccion(""), lblIDCompuesto, txtNombre, 0, 1, Me, 5)
         MostrarArticulosCompuesto()
     End Sub
     Sub MostrarArticulosCompuesto()
@@ -479,7 +479,7 @@ Public Class FormProduccionCocina
                 fechafolio = " and im.fechaalta >= '" & funciones.ConvertirFechaHoraaMysql(fecha) & "' "
             End If
 
-            MuestraProduccion(cnx.DataTable(" select im.id_inventariomovimiento,a.nombre, imd.cantidad ,im.fechaalta" _
+            ClassBusquedas.MuestraProduccion(cnx.DataTable(" select im.id_inventariomovimiento,a.nombre, imd.cantidad ,im.fechaalta" _
                                             & " from inventariomovimiento im " _
                                             & " inner join tipomovimientoinventario tmi on (im.id_tipomovimientoinventario = tmi.id_tipomovimientoinventario) " _
                                             & " inner join inventariomovimientodetalle imd on (imd.id_inventariomovimiento = im.id_inventariomovimiento and imd.ID_INVENTARIOmovimientosucursal = im.ID_SUCURSAL) " _

@@ -370,7 +370,7 @@ Public Class FormProgramacionEvento
                 Exit Sub
             Else
                 Dim query = "UPDATE programacionevento SET diaevento = '" & funciones.ConvertirFechaaMysql(CStr(dtDia.Value)) & " " & funciones.ConvertirHoraaMysql(CStr(dtHora.Value)) & "',direccion = '" & MySqlHelper.EscapeString(txtDireccion.Text) & "', anticipo = '" & MySqlHelper.EscapeString(txtAnticipo.Text) & "',paquete = '" & MySqlHelper.EscapeString(txtPaquete.Text) & "',informacion = '" & MySqlHelper.EscapeString(txtInfo.Text) & "',actualizacion = NOW(), id_cliente = '" & lblIdCliente.Text & "', id_clientesucursal = '" & txtSucursal.Text & "', id_usuarioactualiza = '" & IDUsuario & "',id_sucursalactualiza = '" & IDSucursal & "' where id_programacionevento = '" & Me.lblIdEvento.Text & "'"
-                cnx.manipuladorDatos(query)
+                cnx.manipuladorDatos(query, False)
                 ShowMessage.ShowMsg("SE HA MODIFICADO CORRECTAMENTE EL EVENTO", ShowMsgImage.Info)
                 Envia_Correo(lblIdEvento.Text, "MODIFICACION DE EVENTO", True)
             End If
@@ -382,7 +382,7 @@ Public Class FormProgramacionEvento
                 Exit Sub
             Else
                 Dim query = "UPDATE programacionevento SET status = 0,id_sucursalactualiza = '" & IDSucursal & "', id_usuarioactualiza = '" & IDUsuario & "' WHERE id_programacionevento = '" & lblIdEvento.Text & "'"
-                cnx.manipuladorDatos(query)
+                cnx.manipuladorDatos(query, False)
                 TSGenerar.Visible = True
                 TSModificar.Visible = False
                 TSEliminar.Visible = False

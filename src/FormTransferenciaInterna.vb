@@ -37,7 +37,7 @@ Public Class FormTransferenciaInterna
 
         Dim Controles() As Control = {lblIdArticulo, txtArticulo}
         Dim Indices() As Integer = {0, 1, 2}
-        Busqueda(DataTableArticulos(False), Controles, Indices, Me, False)
+        ClassBusquedas.Busqueda(DataTableArticulos(False), Controles, Indices, Me, False)
     End Sub
 
     Private Function DataTableArticulos(Optional Filtrar As Boolean = False) As DataTable
@@ -338,7 +338,7 @@ Public Class FormTransferenciaInterna
 
             Dim SQL As String = " SELECT id_transferenciainterna, t.id_sucursal , s.nombre AS 'TRANSFIERE' ,s2.nombre  AS 'SE TRANSFIERE A', DATE(t.fechaalta) FECHA, t.observaciones  FROM transferenciainterna  t INNER JOIN sucursal s ON s.id_sucursal = t.id_sucursal INNER JOIN sucursal s2 ON s2.id_sucursal = t.id_sucursaltransferenciainterna WHERE t.status = 1 ORDER BY t.id_transferenciainterna DESC"
             Dim Controles() As Control = {lblTransferencia, lblIDSucursal}
-            Busqueda(cnx.DataTable(SQL), Controles, Indice, Me, True)
+            ClassBusquedas.Busqueda(cnx.DataTable(SQL), Controles, Indice, Me, True)
 
             SQL = " SELECT id_sucursaltransferenciainterna, observaciones FROM transferenciainterna WHERE id_transferenciainterna = '" & lblTransferencia.Text & "' AND id_sucursal = '" & lblIDSucursal.Text & "'; "
             Dim DRC As MySqlDataReader = cnx.consulta(SQL)

@@ -150,8 +150,8 @@ Partial Public Class FormVentaAtencionClientes
 
 
     Private Sub txtExtension_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtExtension.KeyPress
-        TAB(e)
-        SoloNumeros(e)
+        funciones.TAB(e)
+        funciones.SoloNumeros(e)
         ' Only letters and digits flag the update, so Tab and control keys do not mark a found
         ' client as changed.
         If Char.IsLetterOrDigit(e.KeyChar) = True Then
@@ -194,12 +194,12 @@ Partial Public Class FormVentaAtencionClientes
                 .extension = Trim(txtExtension.Text)
 
                 If Trim(txtDetalles.Text).Length > 0 Then
-                    .detalles = quitarSaltosLinea(Trim(txtDetalles.Text).ToUpper, " ")
+                    .detalles = funciones.quitarSaltosLinea(Trim(txtDetalles.Text).ToUpper, " ")
                 Else
                     .detalles = ""
                 End If
                 If Trim(txtComentarios.Text).Length > 0 Then
-                    .comentario = quitarSaltosLinea(Trim(txtComentarios.Text).ToUpper, " ")
+                    .comentario = funciones.quitarSaltosLinea(Trim(txtComentarios.Text).ToUpper, " ")
                 Else
                     .comentario = ""
                 End If
@@ -235,7 +235,7 @@ Partial Public Class FormVentaAtencionClientes
     End Function
 
     Private Sub horaPedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        TAB(e)
+        funciones.TAB(e)
     End Sub
 
     Sub imgCerrarVentasPendientes_Click(sender As Object, e As EventArgs) Handles imgCerrarVentasPendientes.Click
@@ -329,8 +329,8 @@ Partial Public Class FormVentaAtencionClientes
     End Sub
 
     Private Sub cmbSucursales_KeyPress(sender As Object, e As KeyPressEventArgs) Handles cmbSucursales.KeyPress
-        TAB(e)
-        SinComillas(cmbSucursales.Text, e)
+        funciones.TAB(e)
+        funciones.SinComillas(cmbSucursales.Text, e)
     End Sub
 
     ''' <summary>
@@ -343,7 +343,7 @@ Partial Public Class FormVentaAtencionClientes
         Try
             ' Both sale ids are required; without them nothing is deleted.
             If Trim(lblD_Venta.Text) <> "" And Trim(lbIDVentaSuc.Text) <> "" Then
-                If MensajeRespuesta("¿Seguro desea cancelar la venta pendiente?") = MsgBoxResult.Ok Then
+                If funciones.MensajeRespuesta("¿Seguro desea cancelar la venta pendiente?") = MsgBoxResult.Ok Then
                     With ventas
                         .id_venta = Trim(lblD_Venta.Text)
                         .id_ventasucursal = Trim(lbIDVentaSuc.Text)
@@ -359,27 +359,27 @@ Partial Public Class FormVentaAtencionClientes
     End Sub
 
     Private Sub txtTipoVenta_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        TAB(e)
+        funciones.TAB(e)
     End Sub
 
     Private Sub txtClienteVenta_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        TAB(e)
+        funciones.TAB(e)
     End Sub
 
     Private Sub txtNtarjeta_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        TAB(e)
+        funciones.TAB(e)
     End Sub
 
     Private Sub txtPGenerados_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        TAB(e)
+        funciones.TAB(e)
     End Sub
 
     Private Sub txtPGastados_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        TAB(e)
+        funciones.TAB(e)
     End Sub
 
     Private Sub txtTotalVentaR_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        TAB(e)
+        funciones.TAB(e)
     End Sub
 
     Private Sub gridCalles_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles gridCalles.KeyPress
@@ -427,9 +427,9 @@ Partial Public Class FormVentaAtencionClientes
     End Sub
 
     Private Sub txtHora_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtHora.KeyPress
-        TAB(e)
-        SinPunto(txtHora.Text, e)
-        SoloNumeros(e)
+        funciones.TAB(e)
+        funciones.SinPunto(txtHora.Text, e)
+        funciones.SoloNumeros(e)
     End Sub
 
     Private Sub txtHora_Leave(sender As Object, e As EventArgs) Handles txtHora.Leave
@@ -450,9 +450,9 @@ Partial Public Class FormVentaAtencionClientes
     End Sub
 
     Private Sub txtMinutos_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtMinutos.KeyPress
-        TAB(e)
-        SinPunto(txtMinutos.Text, e)
-        SoloNumeros(e)
+        funciones.TAB(e)
+        funciones.SinPunto(txtMinutos.Text, e)
+        funciones.SoloNumeros(e)
     End Sub
 
     Private Sub txtMinutos_Leave(sender As Object, e As EventArgs) Handles txtMinutos.Leave
@@ -470,7 +470,7 @@ Partial Public Class FormVentaAtencionClientes
     End Sub
 
     Private Sub cmbampm_KeyPress(sender As Object, e As KeyPressEventArgs) Handles cmbampm.KeyPress
-        TAB(e)
+        funciones.TAB(e)
     End Sub
 
     Private Sub DataGridVenta_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles DataGridVenta.CurrentCellDirtyStateChanged

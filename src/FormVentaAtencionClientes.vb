@@ -39,7 +39,7 @@ Partial Public Class FormVentaAtencionClientes
     ''' member on them before that raises a NullReferenceException.
     ''' </summary>
     Dim cnx As ClassConexion
-    Dim funciones As ClassFunciones
+    Dim funciones As New ClassFunciones
     Dim ventas As ClassVentaAC
     Dim cliente As ClassClientesAC
 

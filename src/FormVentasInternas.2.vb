@@ -59,7 +59,7 @@ Partial Public Class FormVentasInternas
                 .ColumnaDefault = 1
                 .ShowToolTip = False
                 .ShowDialog = True
-                .Forma = EnumFormularios.Venta_Interna
+                .Forma = 20
             End With
 
             'instancia la clase de busqueda del articulo para la cancelacion 
@@ -70,7 +70,7 @@ Partial Public Class FormVentasInternas
                 .ColumnaDefault = 1
                 .ShowToolTip = False
                 .ShowDialog = True
-                .Forma = EnumFormularios.CancelacionVentaInterna
+                .Forma = 21
             End With
 
             CrearArticuloVentaPrecioTable()
