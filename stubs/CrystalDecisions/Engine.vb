@@ -1,6 +1,7 @@
 ' Stand-in for the Crystal Reports engine (CrystalDecisions.CrystalReports.Engine): there is no .rpt layout, so a
 ' report keeps what the program gives it (data, parameters, text objects) and renders it as plain text. The viewer
-' shows that text and PrintToPrinter appends it to a spool file.
+' shows that text and PrintToPrinter appends it to <printer name>.txt in the folder named by the environment variable
+' PRINT_SPOOL (default: "spool" under the current folder).
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Linq
@@ -102,7 +103,7 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             If String.IsNullOrEmpty(folder) Then folder = Path.Combine(Directory.GetCurrentDirectory(), "spool")
             Directory.CreateDirectory(folder)
             Dim fileName = If(String.IsNullOrEmpty(options.PrinterName), ReportName, options.PrinterName)
-            For Each c In Path.GetInvalidFileNameChars()
+            For Each c In "\/:*?""<>|" & New String(Path.GetInvalidFileNameChars())
                 fileName = fileName.Replace(c, "_"c)
             Next
             Dim text = Render()
