@@ -211,21 +211,21 @@ Public Class ClassBusquedas
     ''' </summary>
     Public Shared Sub Muestra(dt As DataTable, tb As TextBox, ltemp As TextBox, iCol As Integer, iTexto As Integer, forma As Form, iSel As Integer)
         Dim p As Point = New Point(tb.Left + tb.Parent.Location.X + forma.Location.X, tb.Location.Y + tb.Parent.Location.Y + forma.Location.Y + 50)
-        Dim frmCd As FormConsultaCiudad = New FormConsultaCiudad
+        Dim frmCd As FormConsultaSucursal = New FormConsultaSucursal
         frmCd.Configura(dt, tb, ltemp, p, iCol, iTexto)
         frmCd.ShowDialog(forma)
     End Sub
 
     Public Shared Sub MuestraProveedor(dt As DataTable, tb As Label, ltemp As TextBox, iCol As Integer, iTexto As Integer, forma As Form, iSel As Integer)
         Dim p As Point = New Point(tb.Left + tb.Parent.Location.X + forma.Location.X, tb.Location.Y + tb.Parent.Location.Y + forma.Location.Y + 50)
-        Dim frmCd As FormConsultaProveedores = New FormConsultaProveedores
+        Dim frmCd As FormConsultaArticulos = New FormConsultaArticulos
         frmCd.Configura(dt, tb, ltemp, p, iCol, iTexto)
         frmCd.ShowDialog(forma)
     End Sub
 
     Public Shared Sub MuestraInventario(dt As DataTable, tb As TextBox, ltemp As TextBox, iCol As Integer, iTexto As Integer, forma As Form, iSel As Integer)
         Dim p As Point = New Point(tb.Left + tb.Parent.Location.X + forma.Location.X, tb.Location.Y + tb.Parent.Location.Y + forma.Location.Y + 50)
-        Dim frminventario As FormConsultaArticulosInventario = New FormConsultaArticulosInventario
+        Dim frminventario As FormConsultaSucursal = New FormConsultaSucursal
         frminventario.Configura(dt, tb, ltemp, p, iCol, iTexto)
         frminventario.ShowDialog(forma)
     End Sub
@@ -246,7 +246,7 @@ Public Class ClassBusquedas
 
     Public Shared Sub MuestraCompra(dt As DataTable, tb As Label, ltemp As TextBox, iCol As Integer, iTexto As Integer, forma As Form, iSel As Integer)
         Dim p As Point = New Point(tb.Left + tb.Parent.Location.X + forma.Location.X, tb.Location.Y + tb.Parent.Location.Y + forma.Location.Y + 50)
-        Dim frmCompra As FormConsultaCompras = New FormConsultaCompras
+        Dim frmCompra As FormConsultaArticulos = New FormConsultaArticulos
         frmCompra.Configura(dt, tb, ltemp, p, iCol, iTexto)
         frmCompra.ShowDialog(forma)
     End Sub
@@ -259,7 +259,7 @@ Public Class ClassBusquedas
     End Sub
     Public Shared Sub MuestraMovimientoInventario(dt As DataTable, tb As Label, ltemp As TextBox, iCol As Integer, iTexto As Integer, forma As Form, iSel As Integer)
         Dim p As Point = New Point(tb.Left + tb.Parent.Location.X + forma.Location.X, tb.Location.Y + tb.Parent.Location.Y + forma.Location.Y + 50)
-        Dim frmConsultaMovimientos As FormConsultaMovimientoInventario = New FormConsultaMovimientoInventario
+        Dim frmConsultaMovimientos As FormConsultaArticulos = New FormConsultaArticulos
         frmConsultaMovimientos.Configura(dt, tb, ltemp, p, iCol, iTexto)
         frmConsultaMovimientos.ShowDialog(forma)
     End Sub
@@ -322,7 +322,7 @@ Public Class ClassBusquedas
 
     Public Shared Sub MuestraPromociones(dt As DataTable, tb As TextBox, ltemp As TextBox, iCol As Integer, iTexto As Integer, forma As Form, iSel As Integer)
         Dim p As Point = New Point(tb.Left + tb.Parent.Location.X + forma.Location.X, tb.Location.Y + tb.Parent.Location.Y + forma.Location.Y + 50)
-        Dim frmcostos As FormConsultaPromociones = New FormConsultaPromociones
+        Dim frmcostos As FormConsultaSucursal = New FormConsultaSucursal
         frmcostos.Configura(dt, tb, ltemp, p, iCol, iTexto)
         frmcostos.ShowDialog(forma)
     End Sub

@@ -6,6 +6,7 @@ Public Class FormAutorizacionesSimples
     Public opcion As String
     Dim huella As New ClassHuella
     Public permiso As Boolean = False
+    Public id_sucursal As Integer
     Private Sub txtUsuario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUsuario.KeyPress
         If Asc(e.KeyChar) = 13 Then
             If Trim(txtUsuario.Text) = "" Then
@@ -351,6 +352,11 @@ Public Class FormAutorizacionesSimples
                         permiso = False
 
                     End If
+                Case "ELIMINARPRODUCTOPEDIDO"
+                    ' An administrative user, or a supervisor of the branch the order is for.
+                    Dim dtAut As DataTable = TablaParametros("SELECT u.id_usuario FROM usuario u INNER JOIN tipousuario t ON t.id_tipousuario = u.id_tipousuario WHERE u.status = 1 AND u.usuario = @p0 AND (t.administrativo = 1 OR (t.supervisor = 1 AND EXISTS (SELECT 1 FROM usuariosucursal us WHERE us.id_usuario = u.id_usuario AND us.status = 1 AND us.id_sucursal = @p1))) LIMIT 1", Trim(txtUsuario.Text), id_sucursal)
+                    IDUsuarioAuditoria = If(dtAut.Rows.Count > 0, dtAut.Rows(0)(0), 0)
+                    permiso = IDUsuarioAuditoria > 0 AndAlso (Not validarHuel OrElse huella.validarHuella(IDUsuarioAuditoria, IDSucursal))
                 Case Else
                     permiso = False
 

@@ -46,7 +46,7 @@ Partial Public Class FormPrincipal
     End Sub
 
     Private Sub tFormReporteProveedores_Click(sender As Object, e As EventArgs) Handles tFormReporteProveedores.Click
-        FormReporteProveedores.ShowDialog()
+        FormProveedoresReporte.ShowDialog()
     End Sub
 
     Private Sub tFormReporteGastosAcreedores_Click(sender As Object, e As EventArgs) Handles tFormReporteGastosAcreedores.Click

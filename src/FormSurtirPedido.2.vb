@@ -19,10 +19,10 @@ Partial Public Class FormSurtirPedido
     ''' </summary>
     Private Function Autorizar(ByVal permiso As String) As Object
         Try
-            Form_AutorizacionesSimples.opcion = permiso
-            Form_AutorizacionesSimples.id_sucursal = ComboPedidoPara.SelectedValue
-            Form_AutorizacionesSimples.ShowDialog()
-            If Not Form_AutorizacionesSimples.permiso Then
+            FormAutorizacionesSimples.opcion = permiso
+            FormAutorizacionesSimples.id_sucursal = ComboPedidoPara.SelectedValue
+            FormAutorizacionesSimples.ShowDialog()
+            If Not FormAutorizacionesSimples.permiso Then
                 Return False
             End If
             ' The authorizing user is taken in priority order: auditoría, then procesadora, then

@@ -1,0 +1,13 @@
+''' <summary>
+''' Lookup of neighbourhoods (MuestraColonia): tb, ltemp and tmpText get the cells iCol, iTexto and
+''' iExtra. MuestraPrimera False hides the first column (the id).
+''' </summary>
+Public Class FormConsultaColonias
+    Inherits FormConsultaGeneral
+
+    Public Overloads Sub Configura(dt As DataTable, tb As Label, ltemp As TextBox, tmpText As Label, p As Point, iCol As Integer, iTexto As Integer, iExtra As Integer, MuestraPrimera As Boolean)
+        Text = "Consulta Colonias"
+        Configura(dt, New Control() {tb, ltemp, tmpText}, p, New Integer() {iCol, iTexto, iExtra})
+        gridBusqueda.Columns(0).Visible = MuestraPrimera
+    End Sub
+End Class
