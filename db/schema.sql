@@ -210,6 +210,7 @@ CREATE TABLE articulorango (
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   rango DECIMAL(18,4) DEFAULT 0,
   status INT DEFAULT 1,
+  almacen VARCHAR(255),
   PRIMARY KEY (id_articulorango)
 );
 CREATE TABLE articulorangoproduccion (
@@ -328,6 +329,9 @@ CREATE TABLE caja (
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   fechacorte DATETIME,
   status INT DEFAULT 1,
+  totalmostrador DECIMAL(18,4) DEFAULT 0,
+  totaltelefono DECIMAL(18,4) DEFAULT 0,
+  totalconsumos DECIMAL(18,4) DEFAULT 0,
   PRIMARY KEY (id_caja, id_sucursal)
 );
 CREATE TABLE cajamovimiento (
@@ -560,8 +564,8 @@ CREATE TABLE color (
   id_color INT NOT NULL AUTO_INCREMENT,
   actualizacion DATETIME,
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
-  fondo VARCHAR(255),
-  fuente VARCHAR(255),
+  fondo INT DEFAULT 0,
+  fuente INT DEFAULT 0,
   nombre VARCHAR(255),
   status INT DEFAULT 1,
   PRIMARY KEY (id_color)
@@ -2451,6 +2455,8 @@ CREATE TABLE tipomedio (
 CREATE TABLE tipomovimientocaja (
   id_tipomovimientocaja INT NOT NULL AUTO_INCREMENT,
   descripcion VARCHAR(500),
+  id_caja INT,
+  status INT DEFAULT 1,
   PRIMARY KEY (id_tipomovimientocaja)
 );
 CREATE TABLE tipomovimientoinventario (
