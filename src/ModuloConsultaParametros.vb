@@ -14,6 +14,23 @@ Module ModuloConsultaParametros
     End Function
 
     ''' <summary>
+    ''' As TablaParametros, with the 0/1 column named columna turned into a Boolean, so that a grid
+    ''' shows it as a check box.
+    ''' </summary>
+    Public Function TablaCasilla(columna As String, sql As String, ParamArray valores() As Object) As DataTable
+        Dim dt As DataTable = TablaParametros(sql, valores)
+        Dim casillas As DataTable = dt.Clone()
+        casillas.Columns(columna).DataType = GetType(Boolean)
+        For Each fila As DataRow In dt.Rows
+            Dim celdas() As Object = fila.ItemArray
+            celdas(dt.Columns(columna).Ordinal) = CInt(celdas(dt.Columns(columna).Ordinal)) <> 0
+            casillas.Rows.Add(celdas)
+        Next
+        casillas.AcceptChanges()
+        Return casillas
+    End Function
+
+    ''' <summary>
     ''' Runs an INSERT, UPDATE or DELETE and returns the rows affected.
     ''' </summary>
     Public Function EjecutarParametros(sql As String, ParamArray valores() As Object) As Integer
