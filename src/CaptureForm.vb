@@ -41,6 +41,12 @@ Partial Public Class CaptureForm
         DrawPicture(ConvertSampleToBitmap(Sample))
     End Sub
 
+    Protected Function ConvertSampleToBitmap(ByVal Sample As DPFP.Sample) As Bitmap
+        Dim bitmap As Bitmap = Nothing
+        Call New DPFP.Capture.SampleConversion().ConvertToPicture(Sample, bitmap)
+        Return bitmap
+    End Function
+
     ''' <summary>
     ''' Returns Nothing unless the extractor reports Good feedback, so callers must check for
     ''' Nothing.

@@ -172,12 +172,12 @@ Partial Public Class frmVentasInternasV2
             ' Columns are added only once. Repeated calls leave the table as it is.
             If Not ArticuloVentaPrecioTable.Columns.Contains("ID_COMPRAPRECIOARTICULO") Then
                 With ArticuloVentaPrecioTable
-                    .Columns.Add("ID_VENTAINTERNADETALLE", Type.GetType("System.Int32"))
-                    .Columns.Add("ID_COMPRAPRECIOARTICULO", Type.GetType("System.Int32"))
-                    .Columns.Add("CANTIDAD", Type.GetType("System.String"))
-                    .Columns.Add("PRECIOUNITARIO", Type.GetType("System.String"))
-                    .Columns.Add("PRECIOTOTAL", Type.GetType("System.String"))
-                    .Columns.Add("ID_SUCURSAL", Type.GetType("System.Int32"))
+                    .Columns.Add("ID_VENTAINTERNADETALLE", System.Type.GetType("System.Int32"))
+                    .Columns.Add("ID_COMPRAPRECIOARTICULO", System.Type.GetType("System.Int32"))
+                    .Columns.Add("CANTIDAD", System.Type.GetType("System.String"))
+                    .Columns.Add("PRECIOUNITARIO", System.Type.GetType("System.String"))
+                    .Columns.Add("PRECIOTOTAL", System.Type.GetType("System.String"))
+                    .Columns.Add("ID_SUCURSAL", System.Type.GetType("System.Int32"))
                 End With
             End If
         Catch ex As MySqlException
