@@ -24,7 +24,6 @@ Partial Class FormReporteProductosFaltantes
         Me.btnMostrar = New System.Windows.Forms.Button()
         Me.spcReporteProductos = New System.Windows.Forms.SplitContainer()
         Me.dgvFaltantes = New System.Windows.Forms.DataGridView()
-        CType(Me.spcReporteProductos, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dgvFaltantes, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         Me.dtpFechaActual.Location = New System.Drawing.Point(12, 12)
@@ -91,7 +90,6 @@ Partial Class FormReporteProductosFaltantes
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Reporte de Productos Faltantes"
         CType(Me.dgvFaltantes, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.spcReporteProductos, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
