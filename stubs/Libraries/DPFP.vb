@@ -67,13 +67,15 @@ Namespace Global.DPFP.Capture
         ''' <summary>The sample file as a picture; a file that is not an image shows its bytes as grey pixels.</summary>
         Public Sub ConvertToPicture(Sample As DPFP.Sample, ByRef Bitmap As Bitmap)
             Try
+                ' Reading the size makes GDI+ decode the image, so a file that only looks like one fails here.
                 Bitmap = New Bitmap(New MemoryStream(Sample.Data))
-            Catch ex As ArgumentException
-                Bitmap = New Bitmap(64, Math.Max(1, (Sample.Data.Length + 63) \ 64))
-                For i = 0 To Sample.Data.Length - 1
-                    Bitmap.SetPixel(i Mod 64, i \ 64, Color.FromArgb(Sample.Data(i), Sample.Data(i), Sample.Data(i)))
-                Next
+                If Bitmap.Width > 0 Then Return
+            Catch ex As Exception
             End Try
+            Bitmap = New Bitmap(64, Math.Max(1, (Sample.Data.Length + 63) \ 64))
+            For i = 0 To Sample.Data.Length - 1
+                Bitmap.SetPixel(i Mod 64, i \ 64, Color.FromArgb(Sample.Data(i), Sample.Data(i), Sample.Data(i)))
+            Next
         End Sub
     End Class
 
