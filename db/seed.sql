@@ -352,6 +352,7 @@ INSERT INTO tipomedio (id_tipomedio, medio, status) VALUES (1,'TELEFONO',1), (2,
 INSERT INTO tipoetiqueta (id_tipoetiqueta, tipo) VALUES (1,'INDIVIDUAL'), (2,'CAJA');
 INSERT INTO tipopagocompra (id_tipopagocompra, tipo, contado, status) VALUES (1,'CONTADO',1,1), (2,'CREDITO',0,1);
 INSERT INTO tiposalida (id_tiposalida, tipo) VALUES (1,'PEPS');
+INSERT INTO tipoarticulo (id_tipoarticulo, tipo, costo, gasto, status) VALUES (1,'PRODUCTO',1,0,1);
 INSERT INTO criterios_aceptacion (id_criterioaceptacion, id_sucursal, color, detalles, tipo_informe, status) VALUES
  (1,1,'VERDE','se informa en el resumen diario','DIARIO',1), (2,1,'AMARILLO','se informa en el resumen semanal','SEMANAL',1),
  (3,1,'ROJO','se informa en el momento','INMEDIATO',1);
