@@ -431,7 +431,7 @@ Public Class ClassVentaAC
         Try
             If grid.RowCount > 0 Then
 
-                For x = 0 To grid.Rows.Count - 1
+                For x As Integer = 0 To grid.Rows.Count - 1
                     id_articulo = grid.Rows(x).Cells(2).Value.ToString()
                     contador = arreglo.IndexOf(id_articulo)
 
@@ -1037,7 +1037,7 @@ Public Class ClassVentaAC
 
             If VentaGuardada > 0 Then
                 regresar = VentaGuardada
-                For x = 0 To grid.Rows.Count - 1
+                For x As Integer = 0 To grid.Rows.Count - 1
                     'validamos que el grid.rows
                     If grid.Rows(x).Cells(0).Value.ToString() <> "" Then
                         If grid.Rows(x).Cells(12).Value.ToString() <> "" Then

@@ -90,7 +90,7 @@ Partial Public Class FormAltaPerfiles
 
             ' Every control on the selected tab is used as a grid through late binding. A control
             ' without Rows raises an error that ends the loop, and the error is only logged.
-            For Each x In TabPermisos.SelectedTab.Controls
+            For Each x As Object In TabPermisos.SelectedTab.Controls
                 For Each r As DataGridViewRow In x.Rows
                     ' The checkbox is addressed by position here, while ModificarPerfil reads it
                     ' by column name. Each grid's checkbox column therefore has to stay first.

@@ -6,7 +6,7 @@ Public Class FormConsultaAjustes
     Private Sub FormConsultaAjustes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim taimg As New DataTable
         taimg = cnx.DataTable("SELECT img FROM imagen WHERE status = 1")
-        For Each x In taimg.Rows
+        For Each x As Object In taimg.Rows
             ' If several images have status 1, the last row wins. If none do, imglogo keeps its
             ' earlier value.
             imglogo = funciones.Bytes_Imagen(x(0))

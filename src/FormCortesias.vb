@@ -529,7 +529,7 @@ Public Class FormCortesias
                         If row.Cells(3).Value = 1 And row.Cells(4).Value = 1 Then
                             cnx.manipuladorDatos(" update cortesiasucursal set " &
                                                  " status = " & status & ", " &
-                                                 " id_sucursalactualiza = " & IDSucursal &
+                                                 " id_sucursalactualiza = " & ModuloVariablesGlobales.IDSucursal &
                                                  ", " & " actualizacion = now() " &
                                                  " where " & " id_cortesia = " & txtFolio.Text &
                                                  " and " & " id_sucursal = " & row.Cells(1).Value & " " & " ;", False)

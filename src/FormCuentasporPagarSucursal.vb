@@ -402,7 +402,7 @@ Public Class FormCuentasporPagarSucursal
         img = cnx.DataTable("SELECT img FROM imagen WHERE status = 1")
         ' When several images are active, the last row read is the one used. With no rows, imglogo
         ' keeps its previous value.
-        For Each x In img.Rows
+        For Each x As Object In img.Rows
             imglogo = funciones.Bytes_Imagen(x(0))
         Next
         PictureBox2.Image = imglogo

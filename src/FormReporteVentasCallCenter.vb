@@ -108,7 +108,7 @@ Public Class FormReporteVentasCallCenter
                 ' and order: name, one column per branch, TOTAL, MONTO, and the average.
                 dt1.Rows.Add()
                 Dim i As Integer = dt1.Rows.Count - 1
-                For x = 0 To dt1.Columns.Count - 1
+                For x As Integer = 0 To dt1.Columns.Count - 1
                     dt1.Rows(i).Item(x) = dr(x)
                 Next
             End While
@@ -161,7 +161,7 @@ Public Class FormReporteVentasCallCenter
                 Dim i As Integer = dt1.Rows.Count - 1
                 ' dt2's six columns fill the first six columns of dt1, and the rest of each row
                 ' stays empty.
-                For x = 0 To dt2.Columns.Count - 1
+                For x As Integer = 0 To dt2.Columns.Count - 1
                     dt1.Rows(i).Item(x) = R(x)
                 Next
             Next
@@ -195,7 +195,7 @@ Public Class FormReporteVentasCallCenter
             For Each R As DataRow In dt2.Rows
                 dt1.Rows.Add()
                 Dim i As Integer = dt1.Rows.Count - 1
-                For x = 0 To dt2.Columns.Count - 1
+                For x As Integer = 0 To dt2.Columns.Count - 1
                     dt1.Rows(i).Item(x) = R(x)
                 Next
             Next

@@ -1,0 +1,94 @@
+Imports System.Reflection
+Imports System.Threading
+Imports WindowsApplication1.My
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: one thread that runs the program's windows, as the program's own start would, and the
+''' answers to the message boxes and dialogs that the program's code opens on it.
+''' </summary>
+Public Module Programa
+
+    Private hilo As Thread
+    Private control As Control
+
+    ''' <summary>Runs accion on the program's window thread and waits for it; an exception in it fails the test.</summary>
+    Public Sub EnPrograma(ByVal accion As Action)
+        If hilo Is Nothing Then
+            Dim listo As New ManualResetEvent(False)
+            hilo = New Thread(Sub()
+                                  control = New Control()
+                                  control.CreateControl()
+                                  Dim h = control.Handle
+                                  listo.Set()
+                                  Application.Run()
+                              End Sub)
+            hilo.SetApartmentState(ApartmentState.STA)
+            hilo.IsBackground = True
+            hilo.Start()
+            listo.WaitOne()
+            ModuloVariablesGlobales.IP_System = "127.0.0.1"
+        End If
+        Dim fallo As Exception = Nothing
+        control.Invoke(Sub()
+                           Try
+                               accion()
+                           Catch ex As Exception
+                               fallo = ex
+                           End Try
+                       End Sub)
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+    End Sub
+
+    ''' <summary>
+    ''' Runs accion on the window thread, answering each message box it opens with respuesta, and handing each other
+    ''' dialog it opens to ventana. Returns the texts of the message boxes, in order.
+    ''' </summary>
+    Public Function Responder(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.OK, Optional ByVal ventana As Action(Of Form) = Nothing) As List(Of String)
+        Dim textos As New List(Of String)
+        EnPrograma(Sub()
+                       Dim vistos As New HashSet(Of Form)
+                       Dim reloj As New Windows.Forms.Timer With {.Interval = 100}
+                       AddHandler reloj.Tick, Sub()
+                                                  For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                      If Not f.Visible OrElse Not f.Modal OrElse vistos.Contains(f) Then Continue For
+                                                      If f.GetType().Name = "MessageBoxForm" Then
+                                                          textos.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                                          f.DialogResult = respuesta
+                                                      ElseIf ventana IsNot Nothing Then
+                                                          vistos.Add(f)
+                                                          ventana(f)
+                                                      End If
+                                                  Next
+                                              End Sub)
+                       reloj.Start()
+                       Try
+                           accion()
+                       Finally
+                           reloj.Dispose()
+                       End Try
+                   End Sub)
+        Return textos
+    End Function
+
+    ''' <summary>The program's default form instances, as its own code reaches them on the window thread.</summary>
+    Friend ReadOnly Property Ventanas As MyProject.MyForms
+        Get
+            Return MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Types the key into the box as a user would, with its KeyPress.</summary>
+    Public Sub Teclear(ByVal caja As Control, ByVal tecla As Char)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(caja, {New KeyPressEventArgs(tecla)})
+    End Sub
+
+    ''' <summary>First column of the first row of a query on the program's database.</summary>
+    Public Function Valor(ByVal sql As String) As Object
+        Dim resultado As Object = Nothing
+        EnPrograma(Sub() resultado = New ClassConexion().DevolverCAMPO("Tests", sql))
+        Return resultado
+    End Function
+
+End Module

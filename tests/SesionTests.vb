@@ -1,0 +1,32 @@
+''' <summary>J001: signing in at a branch opens the main window; a wrong password keeps the login window.</summary>
+Public Class SesionTests
+
+    Private Sub Entrar(ByVal clave As String)
+        Dim login = Ventanas.FormLogin
+        login.ServerTextBox.Text = "127.0.0.1"
+        login.Show()
+        login.SucursalCombobox.SelectedValue = 1
+        login.UsernameTextBox.Text = "admin"
+        login.PasswordTextBox.Text = clave
+        Teclear(login.PasswordTextBox, ChrW(13))
+        login.btbaceptar.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub J001_EntrarAbreLaVentanaPrincipalConUsuarioYSucursal()
+        Dim textos = Responder(Sub() Entrar("mala"))
+        Assert.Contains("Usuario o contraseña incorrectos", textos)
+        EnPrograma(Sub()
+                       Assert.True(Ventanas.FormLogin.Visible)
+                       Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is FormPrincipal AndAlso f.Visible)
+                   End Sub)
+        Responder(Sub() Entrar("admin"))
+        EnPrograma(Sub()
+                       Assert.True(Ventanas.FormPrincipal.Visible)
+                       Assert.False(Ventanas.FormLogin.Visible)
+                       Assert.Equal("ADMINISTRADOR", Ventanas.FormPrincipal.ToolStripNombreUsuario.Text)
+                       Assert.Equal("PEDIDO NACIONAL", Ventanas.FormPrincipal.ToolStripNombreSucursal.Text)
+                   End Sub)
+    End Sub
+
+End Class

@@ -1,0 +1,163 @@
+''' <summary>
+''' Lookup dialogs of ClassBusquedas, call-centre payment, authorisations and the other windows that
+''' were missing (issues 10 and 13).
+''' </summary>
+Public Class VentanasFaltantesTests
+
+    ''' <summary>Stands for the purchase windows that the unit lookup hands the chosen unit to.</summary>
+    Public Class FormaUnidades
+        Inherits Form
+        Public tb As New TextBox, combo As New ComboBox, agregado As String = ""
+        Public Sub New()
+            Controls.Add(tb) : Controls.Add(combo)
+        End Sub
+        Public Sub AgregarUnidad(id As Integer, unidad As String)
+            agregado = "principal " & id & " " & unidad
+        End Sub
+        Public Sub AgregarUnidadPiezas(id As Integer, unidad As String)
+            agregado = "piezas " & id & " " & unidad
+        End Sub
+    End Class
+
+    Private Shared Function Tabla(columnas As String, ParamArray filas()() As Object) As DataTable
+        Dim dt As New DataTable
+        For Each c As String In columnas.Split(","c)
+            dt.Columns.Add(c, If(c.StartsWith("id"), GetType(Integer), GetType(String)))
+        Next
+        For Each f In filas : dt.Rows.Add(f) : Next
+        Return dt
+    End Function
+
+    <Fact>
+    Public Sub ConsultaUsuarios_FiltraAlEscribirYDevuelveLasColumnas()
+        Dim id As TextBox = Nothing, nombre As TextBox = Nothing, suc As Label = Nothing
+        Responder(Sub()
+                      Dim forma As New Form
+                      id = New TextBox : nombre = New TextBox : suc = New Label
+                      forma.Controls.AddRange({id, nombre, suc})
+                      forma.Show()
+                      ClassBusquedas.MuestraUsuario(Tabla("id_usuario,id_sucursal,NOMBRE", {1, 1, "ANA"}, {2, 3, "BETO"}), id, nombre, suc, 0, 2, 1, forma, 5)
+                      forma.Close()
+                  End Sub, ventana:=Sub(f)
+                                        Dim c As FormConsultaGeneral = f
+                                        c.txtBuscar.Text = "BET"
+                                        Assert.Equal(1, c.gridBusqueda.Rows.Count)
+                                        c.gridBusqueda.Rows(0).Selected = True
+                                        f.Close()
+                                    End Sub)
+        Assert.Equal({"2", "BETO", "3"}, {id.Text, nombre.Text, suc.Text})
+    End Sub
+
+    <Fact>
+    Public Sub ConsultaUnidades_AgregaLaUnidadAlComboDeLaVentana()
+        Dim forma As FormaUnidades = Nothing
+        Responder(Sub()
+                      forma = New FormaUnidades
+                      forma.Show()
+                      ClassBusquedas.MuestraUnidad(Tabla("id,unidad", {3, "KG"}, {4, "CAJA"}), forma.tb, forma.combo, 0, 1, forma, 5, False, True, False)
+                      forma.Close()
+                  End Sub, ventana:=Sub(f)
+                                        Dim c As FormConsultaGeneral = f
+                                        c.gridBusqueda.Rows(1).Selected = True
+                                        f.Close()
+                                    End Sub)
+        Assert.Equal("piezas 4 CAJA", forma.agregado)
+        Assert.Equal("CAJA", forma.tb.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PagoVenta_TarjetaYEfectivo_QuedaVentaPendienteConSusPagos()
+        Dim idVenta As String = ""
+        Dim avisos = Responder(Sub()
+                                   Ventanas.FormPagoVenta.form = ""
+                                   Ventanas.FormPagoVenta.txtTotalVenta.Text = "150.00"
+                                   Ventanas.FormPagoVenta.ShowDialog()
+                               End Sub, ventana:=Sub(f)
+                                                     Dim p As FormPagoVenta = f
+                                                     p.cmbTipoPago.SelectedValue = 2 : p.txtImporte.Text = "200" : p.btnAgregar.PerformClick()
+                                                     p.txtImporte.Text = "100" : p.btnAgregar.PerformClick()
+                                                     p.btnGuardar.PerformClick()
+                                                     p.cmbTipoPago.SelectedValue = 1 : p.txtImporte.Text = "100" : p.btnAgregar.PerformClick()
+                                                     Assert.Equal("50", CStr(p.gridPagos.Rows(1).Cells("IMPORTEREAL").Value))
+                                                     idVenta = New ClassVentaAC().VentasPendientes(0, "", "", "", "", "", "PRUEBA PAGO", "150.00", 100, 0, 0, 0, 2, "", New DataGridView, "Tests", "", 1, 0)
+                                                     p.btnCancelar.PerformClick()
+                                                 End Sub)
+        Assert.Equal(2, avisos.Count)
+        Assert.NotEqual("", idVenta)
+        Assert.Equal("1", Valor("select status from ventatmp where id_venta = " & idVenta))
+        Assert.Equal("150.0000", Valor("select sum(importereal) from ventatmpdetallepago where id_ventatmp = " & idVenta))
+    End Sub
+
+    <Fact>
+    Public Sub Autorizaciones_ConcedeConLaContrasenaYNiegaSinElla()
+        For Each intento In {"mala", "admin"}
+            Responder(Sub()
+                          Ventanas.FormAutorizaciones.opcion = "ALERTAROLLOSPENDIENTES"
+                          Ventanas.FormAutorizaciones.ShowDialog()
+                      End Sub, ventana:=Sub(f)
+                                            Dim a As FormAutorizaciones = f
+                                            a.txtUsuario.Text = "admin" : a.txtPassword.Text = intento
+                                            a.btnAceptar.PerformClick()
+                                            If a.Visible Then a.btnCancelar.PerformClick()
+                                        End Sub)
+            Assert.Equal(If(intento = "admin", 5, 0), IDUsuarioAlertaRollos)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AutorizacionesSimples_EliminarProductoPedido()
+        For Each usuario In {"NADIE", "ADMIN"}
+            Responder(Sub()
+                          Ventanas.FormAutorizacionesSimples.opcion = "ELIMINARPRODUCTOPEDIDO"
+                          Ventanas.FormAutorizacionesSimples.id_sucursal = 1
+                          Ventanas.FormAutorizacionesSimples.ShowDialog()
+                      End Sub, ventana:=Sub(f)
+                                            Dim a As FormAutorizacionesSimples = f
+                                            a.txtUsuario.Text = usuario
+                                            a.btnAceptar.PerformClick()
+                                            If a.Visible Then a.btnCancelar.PerformClick()
+                                        End Sub)
+            Assert.Equal(usuario = "ADMIN", Ventanas.FormAutorizacionesSimples.permiso)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RelacionVentaSucursal_GuardaLasSucursalesMarcadas()
+        Dim destino As Object = Nothing
+        Responder(Sub()
+                      Dim r As New FrmRelacionVentaSucursal
+                      r.Show()
+                      r.cmbSucursal.SelectedValue = 1
+                      r.dgvSucursales.Rows(0).Cells("VENDE").Value = True
+                      destino = r.dgvSucursales.Rows(0).Cells("id_sucursal").Value
+                      r.btnGuardar.PerformClick()
+                      r.Close()
+                  End Sub)
+        Assert.Equal("1", Valor("select status from relacionventasucursal where id_sucursal = 1 and id_sucursalventa = " & destino))
+    End Sub
+
+    <Fact>
+    Public Sub Form1_PublicaLaVersionParaLasSucursalesMarcadas()
+        Dim version As String = "9." & Now.Ticks
+        Responder(Sub()
+                      Dim f As New Form1
+                      f.Show()
+                      f.txtVersion.Text = version
+                      f.dgvSucursales.Rows(0).Cells("ACTUALIZAR").Value = True
+                      f.btnSubir.PerformClick()
+                  End Sub)
+        Assert.Equal("1", Valor("select count(*) from actualizacion a inner join actualizacionsucursal s on s.id_actualizacion = a.id_actualizacion where a.tipo = 'P' and a.version = '" & version & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub DirectorioSucursales_FiltraPorNombre()
+        EnPrograma(Sub()
+                       Dim d As New FormDirectorioSucursales
+                       d.Show()
+                       Dim todas As Integer = d.dgvSucursales.Rows.Count
+                       d.txtBuscar.Text = "ALMACEN"
+                       Assert.True(d.dgvSucursales.Rows.Count >= 1 And d.dgvSucursales.Rows.Count < todas)
+                       d.Close()
+                   End Sub)
+    End Sub
+End Class
