@@ -132,7 +132,7 @@ END$$
 -- expected final, count of the day (inventariofisico with the given status) and the difference.
 CREATE PROCEDURE PACCorteDelDia(IN area INT, IN fecha DATE, IN estado INT, IN solodiferencias BOOLEAN)
 BEGIN
-  SELECT * FROM (
+  SELECT ID_ARTICULO, ARTICULO, INICIAL, COMPRA, VENTA, PA, PD, CD, CA, MERMA, AJUSTESUMA, AJUSTERESTA, FINAL, FISICO, DIFERENCIA FROM (
     SELECT x.*, x.INICIAL + x.COMPRA - x.VENTA + x.PA - x.PD - x.CD + x.CA - x.MERMA + x.AJUSTESUMA - x.AJUSTERESTA AS FINAL,
            x.FISICO - (x.INICIAL + x.COMPRA - x.VENTA + x.PA - x.PD - x.CD + x.CA - x.MERMA + x.AJUSTESUMA - x.AJUSTERESTA) AS DIFERENCIA
     FROM (

@@ -79,6 +79,7 @@ CREATE TABLE articulo (
   status INT DEFAULT 1,
   venta INT DEFAULT 0,
   ventaexterna INT DEFAULT 0,
+  centrocostos VARCHAR(255),
   PRIMARY KEY (id_articulo)
 );
 CREATE TABLE articulo_no_inventario (
@@ -144,6 +145,22 @@ CREATE TABLE articuloinventariotransferencia (
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   status INT DEFAULT 1,
   PRIMARY KEY (id_articuloinventariotransferencia)
+);
+CREATE TABLE articulonomina (
+  id_articulonomina INT NOT NULL AUTO_INCREMENT,
+  id_articulo INT,
+  periodicidad INT DEFAULT 0,
+  PRIMARY KEY (id_articulonomina)
+);
+CREATE TABLE articulonominamovimiento (
+  id_articulonominamovimiento INT NOT NULL AUTO_INCREMENT,
+  id_articulo INT,
+  cantidad DECIMAL(18,4) DEFAULT 0,
+  centrocostos VARCHAR(255),
+  fechafin DATETIME,
+  fechainicio DATE,
+  status INT DEFAULT 1,
+  PRIMARY KEY (id_articulonominamovimiento)
 );
 CREATE TABLE articuloporcentajemerma (
   id_articuloporcentajemerma INT NOT NULL AUTO_INCREMENT,
@@ -332,6 +349,7 @@ CREATE TABLE caja (
   totalmostrador DECIMAL(18,4) DEFAULT 0,
   totaltelefono DECIMAL(18,4) DEFAULT 0,
   totalconsumos DECIMAL(18,4) DEFAULT 0,
+  totaltodopagado DECIMAL(18,4) DEFAULT 0,
   PRIMARY KEY (id_caja, id_sucursal)
 );
 CREATE TABLE cajamovimiento (
@@ -751,6 +769,21 @@ CREATE TABLE comprainternadetalle (
   status INT DEFAULT 1,
   PRIMARY KEY (id_comprainternadetalle)
 );
+CREATE TABLE compraorden (
+  id_compraorden INT NOT NULL AUTO_INCREMENT,
+  id_proveedor INT,
+  id_sucursal INT,
+  fechacreada DATETIME,
+  PRIMARY KEY (id_compraorden)
+);
+CREATE TABLE compraordendetalle (
+  id_compraordendetalle INT NOT NULL AUTO_INCREMENT,
+  id_compraorden INT,
+  id_faltante INT,
+  id_sucursal INT,
+  costo DECIMAL(18,4) DEFAULT 0,
+  PRIMARY KEY (id_compraordendetalle)
+);
 CREATE TABLE compraprecioarticulo (
   id_compraprecioarticulo INT NOT NULL AUTO_INCREMENT,
   id_articulo INT,
@@ -1053,6 +1086,21 @@ CREATE TABLE departamentos (
   status INT DEFAULT 1,
   PRIMARY KEY (id_departamentos)
 );
+CREATE TABLE descansocambio (
+  id_descansocambio INT NOT NULL AUTO_INCREMENT,
+  id_usuario INT,
+  id_usuariosucursal INT,
+  fechadescanso DATE,
+  fechanueva DATE,
+  motivo VARCHAR(500),
+  id_usuarioautoriza INT,
+  id_usuarioalta INT,
+  id_usuarioaltasucursal INT,
+  id_sucursal INT,
+  status INT DEFAULT 1,
+  fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
+  PRIMARY KEY (id_descansocambio)
+);
 CREATE TABLE descripciondetalle (
   id_descripciondetalle INT NOT NULL AUTO_INCREMENT,
   id_articulo INT,
@@ -1161,6 +1209,7 @@ CREATE TABLE faltante (
   status INT DEFAULT 1,
   tarjeta INT DEFAULT 0,
   tipofaltante INT DEFAULT 0,
+  id_articulo INT,
   PRIMARY KEY (id_faltante, id_sucursal)
 );
 CREATE TABLE faltantedetallepago (
@@ -1358,6 +1407,11 @@ CREATE TABLE incidencias_sucursal (
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   PRIMARY KEY (id_incidencias_sucursal)
 );
+CREATE TABLE infoadic (
+  id_infoadic INT NOT NULL AUTO_INCREMENT,
+  descripcion VARCHAR(500),
+  PRIMARY KEY (id_infoadic)
+);
 CREATE TABLE inventario (
   id_inventario INT NOT NULL AUTO_INCREMENT,
   id_articulo INT,
@@ -1522,6 +1576,11 @@ CREATE TABLE lotes (
   num_lote VARCHAR(255),
   status INT DEFAULT 1,
   PRIMARY KEY (id_lotes)
+);
+CREATE TABLE marca (
+  id_marca INT NOT NULL AUTO_INCREMENT,
+  nombre VARCHAR(255),
+  PRIMARY KEY (id_marca)
 );
 CREATE TABLE medicion (
   id_medicion INT NOT NULL AUTO_INCREMENT,
@@ -1976,6 +2035,13 @@ CREATE TABLE rangoetiqueta (
   tipoetiqueta VARCHAR(100),
   PRIMARY KEY (id_rangoetiqueta)
 );
+CREATE TABLE receta (
+  id_receta INT NOT NULL AUTO_INCREMENT,
+  id_articulo INT,
+  id_recetaarticulo INT,
+  nombre VARCHAR(255),
+  PRIMARY KEY (id_receta)
+);
 CREATE TABLE relacionventacolonia (
   id_relacionventacolonia INT NOT NULL AUTO_INCREMENT,
   id_colonia INT,
@@ -2006,6 +2072,18 @@ CREATE TABLE relacionventasucursal (
   id_sucursalventa INT,
   status INT DEFAULT 1,
   PRIMARY KEY (id_relacionventasucursal)
+);
+CREATE TABLE reunion (
+  id_reunion INT NOT NULL AUTO_INCREMENT,
+  fecha DATETIME,
+  asunto VARCHAR(255),
+  participantes VARCHAR(500),
+  id_usuario INT,
+  id_usuariosucursal INT,
+  id_sucursal INT,
+  status INT DEFAULT 1,
+  fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
+  PRIMARY KEY (id_reunion)
 );
 CREATE TABLE ruta (
   id_ruta INT NOT NULL AUTO_INCREMENT,
@@ -2148,6 +2226,26 @@ CREATE TABLE sucursalhorariooperacion (
   horafinturno TIME,
   status INT DEFAULT 1,
   PRIMARY KEY (id_sucursalhorariooperacion)
+);
+CREATE TABLE sucursalreportedaily (
+  id_sucursalreportedaily INT NOT NULL AUTO_INCREMENT,
+  id_articulo INT,
+  id_infoadic INT,
+  id_marca INT,
+  id_sucursal INT,
+  fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
+  idfaltante INT,
+  status INT DEFAULT 1,
+  PRIMARY KEY (id_sucursalreportedaily)
+);
+CREATE TABLE sucursalreporteinventario (
+  id_sucursalreporteinventario INT NOT NULL AUTO_INCREMENT,
+  id_articulo INT,
+  id_sucursal INT,
+  cantidad DECIMAL(18,4) DEFAULT 0,
+  fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
+  inventariofisico VARCHAR(255),
+  PRIMARY KEY (id_sucursalreporteinventario)
 );
 CREATE TABLE surtido_pedidoautomatico (
   id_surtido_pedidoautomatico INT NOT NULL AUTO_INCREMENT,
