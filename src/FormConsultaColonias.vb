@@ -4,10 +4,18 @@
 ''' </summary>
 Public Class FormConsultaColonias
     Inherits FormConsultaGeneral
+    Private muestra As Boolean
 
     Public Overloads Sub Configura(dt As DataTable, tb As Label, ltemp As TextBox, tmpText As Label, p As Point, iCol As Integer, iTexto As Integer, iExtra As Integer, MuestraPrimera As Boolean)
         Text = "Consulta Colonias"
         Configura(dt, New Control() {tb, ltemp, tmpText}, p, New Integer() {iCol, iTexto, iExtra})
-        gridBusqueda.Columns(0).Visible = MuestraPrimera
+        muestra = MuestraPrimera
+    End Sub
+
+    ''' <summary>
+    ''' Applied on Load: columns set hidden before the window is shown come back when the grid binds.
+    ''' </summary>
+    Private Sub FormConsultaColonias_Load(sender As Object, e As EventArgs) Handles Me.Load
+        gridBusqueda.Columns(0).Visible = muestra
     End Sub
 End Class

@@ -13,6 +13,7 @@ Public Class FormConsultaGeneral
     Private iEx As Integer
     Private columnasBuscar() As Integer
     Private sFiltro As String
+    Private ocultar As Boolean
 
     Private TablaParaBuscar As DataTable = Nothing
 
@@ -30,6 +31,8 @@ Public Class FormConsultaGeneral
         End If
 
         ClassBusquedas.Encabezados(gridBusqueda, TablaParaBuscar)
+        ' Hidden again here: the columns hidden in Configura come back when the grid binds on showing.
+        If ocultar Then gridBusqueda.Columns(0).Visible = False : gridBusqueda.Columns(1).Visible = False
 
         With gridBusqueda
             If .RowCount > 0 Then
@@ -45,6 +48,7 @@ Public Class FormConsultaGeneral
     ''' </summary>
     Public Sub Configura(ByVal dt As DataTable, ByVal controles() As Control, ByVal pt As Point, ByVal columnaBusqueda() As Integer, Optional ByVal ocultaCampo As Boolean = False)
         c = controles
+        ocultar = ocultaCampo
         columnasBuscar = columnaBusqueda
         Me.MinimizeBox = False
         Me.MaximizeBox = False

@@ -8,6 +8,7 @@ Public Class FormRepartidoresSucursalAdmin
 
     Private Sub FormRepartidoresSucursalAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         cnx.LlenarCombo("select id_sucursal, nombre from sucursal where status = 1 order by nombre;", cmbSucursal, "nombre", "id_sucursal")
+        cmbSucursal_SelectedIndexChanged(cmbSucursal, e)
     End Sub
 
     Private Sub cmbSucursal_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSucursal.SelectedIndexChanged

@@ -17,8 +17,7 @@ Partial Class FormReporteFaltanteGrafico
         Me.dtpInicio = New System.Windows.Forms.DateTimePicker()
         Me.dtpFin = New System.Windows.Forms.DateTimePicker()
         Me.btnMostrar = New System.Windows.Forms.Button()
-        Me.Chart1 = New System.Windows.Forms.DataVisualization.Charting.Chart()
-        CType(Me.Chart1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlGrafico = New System.Windows.Forms.Panel()
         Me.SuspendLayout()
         Me.dtpInicio.Location = New System.Drawing.Point(12, 12)
         Me.dtpInicio.Name = "dtpInicio"
@@ -32,26 +31,25 @@ Partial Class FormReporteFaltanteGrafico
         Me.btnMostrar.Name = "btnMostrar"
         Me.btnMostrar.Size = New System.Drawing.Size(110, 33)
         Me.btnMostrar.Text = "Mostrar"
-        Me.Chart1.Location = New System.Drawing.Point(12, 50)
-        Me.Chart1.Name = "Chart1"
-        Me.Chart1.Size = New System.Drawing.Size(860, 440)
-        Me.Chart1.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.Chart1.ChartAreas.Add(New System.Windows.Forms.DataVisualization.Charting.ChartArea("ChartArea1"))
-        Me.Chart1.Series.Add(New System.Windows.Forms.DataVisualization.Charting.Series("FALTANTE") With {.IsValueShownAsLabel = True})
+        Me.pnlGrafico.Location = New System.Drawing.Point(12, 50)
+        Me.pnlGrafico.Name = "pnlGrafico"
+        Me.pnlGrafico.Size = New System.Drawing.Size(860, 440)
+        Me.pnlGrafico.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.pnlGrafico.BackColor = System.Drawing.Color.White
+        Me.pnlGrafico.AutoScroll = True
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.ClientSize = New System.Drawing.Size(884, 502)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.dtpInicio, Me.dtpFin, Me.btnMostrar, Me.Chart1})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.dtpInicio, Me.dtpFin, Me.btnMostrar, Me.pnlGrafico})
         Me.Font = New System.Drawing.Font("Segoe UI", 12.0!)
         Me.Name = "FormReporteFaltanteGrafico"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Reporte Gráfico de Faltantes"
-        CType(Me.Chart1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
     Friend WithEvents dtpInicio As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtpFin As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnMostrar As System.Windows.Forms.Button
-    Friend WithEvents Chart1 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents pnlGrafico As System.Windows.Forms.Panel
 End Class

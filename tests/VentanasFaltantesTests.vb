@@ -67,39 +67,34 @@ Public Class VentanasFaltantesTests
 
     <Fact>
     Public Sub PagoVenta_TarjetaYEfectivo_QuedaVentaPendienteConSusPagos()
-        Dim idVenta As String = ""
+        Dim idVenta As String = "", aplicado As String = ""
         Dim avisos = Responder(Sub()
-                                   Ventanas.FormPagoVenta.form = ""
-                                   Ventanas.FormPagoVenta.txtTotalVenta.Text = "150.00"
-                                   Ventanas.FormPagoVenta.ShowDialog()
-                               End Sub, ventana:=Sub(f)
-                                                     Dim p As FormPagoVenta = f
-                                                     p.cmbTipoPago.SelectedValue = 2 : p.txtImporte.Text = "200" : p.btnAgregar.PerformClick()
-                                                     p.txtImporte.Text = "100" : p.btnAgregar.PerformClick()
-                                                     p.btnGuardar.PerformClick()
-                                                     p.cmbTipoPago.SelectedValue = 1 : p.txtImporte.Text = "100" : p.btnAgregar.PerformClick()
-                                                     Assert.Equal("50", CStr(p.gridPagos.Rows(1).Cells("IMPORTEREAL").Value))
-                                                     idVenta = New ClassVentaAC().VentasPendientes(0, "", "", "", "", "", "PRUEBA PAGO", "150.00", 100, 0, 0, 0, 2, "", New DataGridView, "Tests", "", 1, 0)
-                                                     p.btnCancelar.PerformClick()
-                                                 End Sub)
+                                   Dim p As FormPagoVenta = Ventanas.FormPagoVenta
+                                   p.form = "" : p.txtTotalVenta.Text = "150.00" : p.Show()
+                                   p.cmbTipoPago.SelectedValue = 2 : p.txtImporte.Text = "200" : p.btnAgregar.PerformClick()
+                                   p.txtImporte.Text = "100" : p.btnAgregar.PerformClick()
+                                   p.btnGuardar.PerformClick()
+                                   p.cmbTipoPago.SelectedValue = 1 : p.txtImporte.Text = "100" : p.btnAgregar.PerformClick()
+                                   aplicado = CStr(p.gridPagos.Rows(1).Cells("IMPORTEREAL").Value)
+                                   idVenta = New ClassVentaAC().VentasPendientes(0, "", "", "", "", "", "PRUEBA PAGO", "150.00", 100, 0, 0, 0, 2, "", New DataGridView, "Tests", "", 1, 0)
+                                   p.Close()
+                               End Sub)
         Assert.Equal(2, avisos.Count)
-        Assert.NotEqual("", idVenta)
+        Assert.Equal("50.00", aplicado)
         Assert.Equal("1", Valor("select status from ventatmp where id_venta = " & idVenta))
-        Assert.Equal("150.0000", Valor("select sum(importereal) from ventatmpdetallepago where id_ventatmp = " & idVenta))
+        Assert.Equal(150D, CDec(Valor("select sum(importereal) from ventatmpdetallepago where id_ventatmp = " & idVenta)))
     End Sub
 
     <Fact>
     Public Sub Autorizaciones_ConcedeConLaContrasenaYNiegaSinElla()
         For Each intento In {"mala", "admin"}
             Responder(Sub()
-                          Ventanas.FormAutorizaciones.opcion = "ALERTAROLLOSPENDIENTES"
-                          Ventanas.FormAutorizaciones.ShowDialog()
-                      End Sub, ventana:=Sub(f)
-                                            Dim a As FormAutorizaciones = f
-                                            a.txtUsuario.Text = "admin" : a.txtPassword.Text = intento
-                                            a.btnAceptar.PerformClick()
-                                            If a.Visible Then a.btnCancelar.PerformClick()
-                                        End Sub)
+                          Dim a As FormAutorizaciones = Ventanas.FormAutorizaciones
+                          a.opcion = "ALERTAROLLOSPENDIENTES" : a.Show()
+                          a.txtUsuario.Text = "admin" : a.txtPassword.Text = intento
+                          a.btnAceptar.PerformClick()
+                          a.Close()
+                      End Sub)
             Assert.Equal(If(intento = "admin", 5, 0), IDUsuarioAlertaRollos)
         Next
     End Sub
@@ -107,17 +102,16 @@ Public Class VentanasFaltantesTests
     <Fact>
     Public Sub AutorizacionesSimples_EliminarProductoPedido()
         For Each usuario In {"NADIE", "ADMIN"}
+            Dim permiso As Boolean
             Responder(Sub()
-                          Ventanas.FormAutorizacionesSimples.opcion = "ELIMINARPRODUCTOPEDIDO"
-                          Ventanas.FormAutorizacionesSimples.id_sucursal = 1
-                          Ventanas.FormAutorizacionesSimples.ShowDialog()
-                      End Sub, ventana:=Sub(f)
-                                            Dim a As FormAutorizacionesSimples = f
-                                            a.txtUsuario.Text = usuario
-                                            a.btnAceptar.PerformClick()
-                                            If a.Visible Then a.btnCancelar.PerformClick()
-                                        End Sub)
-            Assert.Equal(usuario = "ADMIN", Ventanas.FormAutorizacionesSimples.permiso)
+                          Dim a As FormAutorizacionesSimples = Ventanas.FormAutorizacionesSimples
+                          a.opcion = "ELIMINARPRODUCTOPEDIDO" : a.id_sucursal = 1 : a.Show()
+                          a.txtUsuario.Text = usuario
+                          a.btnAceptar.PerformClick()
+                          permiso = a.permiso
+                          a.Close()
+                      End Sub)
+            Assert.Equal(usuario = "ADMIN", permiso)
         Next
     End Sub
 
