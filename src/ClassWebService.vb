@@ -36,7 +36,7 @@ Public Class ClassWebService
             ExisteKey = GetNewApiKey(Key)
             If (Not ExisteKey) Then Return OK
 
-            Dim URL As String = "http://orders.example/loginmobile/branch/service"
+            Dim URL As String = System.Configuration.ConfigurationManager.AppSettings("ServicioPedidos") & "/loginmobile/branch/service"
             Dim resp As String = GetData(URL)
             resp = resp.Trim()
             If (resp <> "") Then
@@ -97,7 +97,7 @@ Public Class ClassWebService
             parametros = "/{ " & quote & "telefono" & quote & ": " & quote & Telefono & quote & " }"
         End If
         Try
-            URL = "http://orders.example/consultar_pedidos/" & ApiKey & parametros
+            URL = System.Configuration.ConfigurationManager.AppSettings("ServicioPedidos") & "/consultar_pedidos/" & ApiKey & parametros
             Json = GetData(URL)
             ' The reply must be a top-level JSON array. Anything else throws and ends in the False
             ' path.

@@ -16,7 +16,7 @@ Public Class FormEncuestas
 		WebBrowser1.Refresh()
 		' Index 0 is the only survey item; with nothing selected (-1), no page loads.
 		If cmbEncuesta.SelectedIndex = 0 Then
-			WebBrowser1.Navigate("http://192.168.13.250:8080/limesurvey/index.php/565719?lang=es-MX&n=" & Trim(lbNombre.Text) & "&t=" & Trim(lbTelefono.Text) & "&s=" & Trim(lbSucursal.Text) & "&u=" & Trim(Nombre))
+			WebBrowser1.Navigate(System.Configuration.ConfigurationManager.AppSettings("ServidorEncuestas") & "/limesurvey/index.php/565719?lang=es-MX&n=" & Trim(lbNombre.Text) & "&t=" & Trim(lbTelefono.Text) & "&s=" & Trim(lbSucursal.Text) & "&u=" & Trim(Nombre))
 		End If
 	End Sub
 

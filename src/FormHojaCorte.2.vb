@@ -22,7 +22,7 @@ Partial Public Class FormHojaCorte
     Dim huella As New ClassHuella
 
     Private Function CreateWebRequest() As System.Net.HttpWebRequest
-        Dim request As HttpWebRequest = WebRequest.Create("http://ws.ventas.example/ws-ventas.wsdl")
+        Dim request As HttpWebRequest = WebRequest.Create(System.Configuration.ConfigurationManager.AppSettings("ServicioVentas") & "/ws-ventas.wsdl")
         request.Headers.Add("SOAPAction", "http://ws.ventas.example/ws-ventas.wsdl#save")
         Dim creds As String = Convert.ToBase64String(System.Text.Encoding.ASCII.GetBytes("YOUR_USER:YOUR_PASSWORD"))
         request.Headers.Add("Authorization", "Basic " & creds)
