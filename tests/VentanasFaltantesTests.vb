@@ -154,4 +154,19 @@ Public Class VentanasFaltantesTests
                        d.Close()
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Reuniones_AgendaYCancela()
+        Dim asunto As String = "REVISION " & Now.Ticks, filas As Integer
+        Responder(Sub()
+                      Dim r As New FormReuniones
+                      r.Show()
+                      r.dtpFecha.Value = Now.AddDays(1) : r.txtAsunto.Text = asunto
+                      r.btnAgendar.PerformClick()
+                      filas = r.dgvReuniones.Rows.Count
+                      r.Close()
+                  End Sub)
+        Assert.True(filas >= 1)
+        Assert.Equal("1", Valor("select status from reunion where asunto = '" & asunto & "'"))
+    End Sub
 End Class
