@@ -36,12 +36,11 @@ Partial Public Class FormAltaPerfiles
 
     ''' <summary>
     ''' Dim at class level makes these four fields Private to the form. The three object fields
-    ''' start as Nothing and BD starts as False. Each object field must be assigned before any
-    ''' member is called on it, or a NullReferenceException follows.
+    ''' are created with the form and BD starts as False.
     ''' </summary>
-    Dim cnx As ClassConexion
-    Dim funciones As ClassFunciones
-    Dim perfil As ClassPerfiles
+    Dim cnx As New ClassConexion
+    Dim funciones As New ClassFunciones
+    Dim perfil As New ClassPerfiles
     ''' <summary>
     ''' BD is independent of the BD text columns in each grid. A field name and a column name stay
     ''' separate identifiers because each column field carries its own prefix.

@@ -8,7 +8,7 @@ Partial Public Class FormDeterminacionCosto
     Friend WithEvents lblPorcentaje As System.Windows.Forms.Label
     Friend WithEvents ProgressBarAreas As System.Windows.Forms.ProgressBar
 
-    Private Sub TSSalir_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TSSalir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TSSalir.Click
         Me.Close()
     End Sub
 

@@ -26,9 +26,9 @@ Partial Public Class FormDeterminacionCosto
     Friend WithEvents ChKIva As System.Windows.Forms.CheckBox
 
     'Manejador de la conexion con la ClassConexion
-    Dim cnx As ClassConexion
+    Dim cnx As New ClassConexion
     Dim funciones As New ClassFunciones
-    Dim SucursalTable As DataTable
+    Dim SucursalTable As New DataTable
     Dim fechaInventarioTable As DataTable
 
     ''' <summary>

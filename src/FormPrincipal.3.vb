@@ -60,11 +60,11 @@ Partial Public Class FormPrincipal
         FormCuentasporPagar.ShowDialog()
     End Sub
 
-    Private Sub tFormContraRecibos_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub tFormContraRecibos_Click(sender As System.Object, e As System.EventArgs) Handles TSContrarecibos.Click
         FormContraRecibos.ShowDialog()
     End Sub
 
-    Private Sub tFormCompraGastos_Click_1(sender As System.Object, e As System.EventArgs) Handles tFormCompraGastos.Click
+    Private Sub tFormCompraGastos_Click_1(sender As System.Object, e As System.EventArgs) Handles tFormCompraGastos.Click, TSGastos.Click
         FormCompraGastos.ShowDialog()
     End Sub
 

@@ -45,7 +45,7 @@ Partial Public Class FormPrincipal
     End Sub
 
     Private Sub SeguimientoDeCódigosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SeguimientoDeCódigosToolStripMenuItem.Click
-        DemoMasterDetail.ShowDialog()
+        SuperGridDemo.DemoMasterDetail.ShowDialog()
     End Sub
     Private Sub tFormAltaCategorias_Click(sender As Object, e As EventArgs) Handles tFormAltaCategorias.Click
         FormAltaCategorias.Show()

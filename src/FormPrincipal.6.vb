@@ -222,8 +222,294 @@ Partial Public Class FormPrincipal
         AnalisisProyectos.Show()
     End Sub
 
-    Private Sub AgendarReunionesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AgendarReunionesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AgendarReunionesToolStripMenuItem.Click
         FormReuniones.Show()
     End Sub
+
+#Region "Menú y barras"
+
+    ''' <summary>
+    ''' Reloads the menu permissions of the signed-in profile. Every item is enabled first, so that
+    ''' after Cambiar Usuario no item stays locked by the previous profile; ValidaPermisos then
+    ''' applies the profile's rows.
+    ''' </summary>
+    Public Sub iniciar()
+        habilitarMenu(MenuPrincipal.Items)
+        perfil.ValidaPermisos(MenuPrincipal)
+    End Sub
+
+    Private Sub habilitarMenu(ByVal items As ToolStripItemCollection)
+        For Each item As ToolStripItem In items
+            item.Enabled = True
+            If TypeOf item Is ToolStripMenuItem Then habilitarMenu(CType(item, ToolStripMenuItem).DropDownItems)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The background timers run from the moment the main window opens after sign-in;
+    ''' TimerCronometro waits for pcbPlay.
+    ''' </summary>
+    Private Sub FormPrincipal_Load(sender As Object, e As EventArgs) Handles Me.Load
+        TimerPermisos.Start()
+        timerReporteAutomatico.Start()
+        timerEvento.Start()
+        TimerInvCorreo.Start()
+        TimerCorreoSucesos.Start()
+        TimerAlertaRollos.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the menu in step with permission changes made while the user works.
+    ''' </summary>
+    Private Sub TimerPermisos_Tick(sender As Object, e As EventArgs) Handles TimerPermisos.Tick
+        Try
+            iniciar()
+        Catch ex As Exception
+            cnx.Log(ex.Message, Me.Name, "TimerPermisos_Tick")
+        End Try
+    End Sub
+
+    Private Sub TSSalir_Click(sender As Object, e As EventArgs) Handles TSSalir.Click
+        Me.Close()
+    End Sub
+
+    Private Sub TSCalculadora_Click(sender As Object, e As EventArgs) Handles TSCalculadora.Click
+        Try
+            Process.Start("calc.exe")
+        Catch ex As Exception
+            cnx.Log(ex.Message, Me.Name, "TSCalculadora_Click")
+        End Try
+    End Sub
+
+    Private Sub TSAvisos_Click(sender As Object, e As EventArgs) Handles TSAvisos.Click
+        FormAviso.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Hides the main window and shows the login again; the next sign-in calls iniciar() and
+    ''' shows this window with that user's menu.
+    ''' </summary>
+    Private Sub TSCambiarUsuario_Click(sender As Object, e As EventArgs) Handles TSCambiarUsuario.Click
+        If Funciones.CheckForm(Nothing) Is Nothing Then
+            cnx.cerrarSesion()
+            Me.Hide()
+            FormLogin.UsernameTextBox.Text = ""
+            FormLogin.PasswordTextBox.Text = ""
+            FormLogin.Show()
+            FormLogin.UsernameTextBox.Focus()
+        Else
+            ShowMessage.ShowMsg("Cierre los formularios abiertos para poder cambiar de usuario.", ShowMsgImage.Alert)
+        End If
+    End Sub
+
+    Private Sub AcercaDeToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AcercaDeToolStripMenuItem1.Click
+        ShowMessage.ShowMsg(My.Application.Info.ProductName & " " & My.Application.Info.Version.ToString(), ShowMsgImage.Info, "Acerca de")
+    End Sub
+
+    Private Sub tFormAltaProveedores_Click(sender As Object, e As EventArgs) Handles tFormAltaProveedores.Click
+        FormAltaProveedores.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaArticulos_Click(sender As Object, e As EventArgs) Handles tFormAltaArticulos.Click
+        FormAltaArticulos.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaArticulosConversion_Click(sender As Object, e As EventArgs) Handles tFormAltaArticulosConversion.Click
+        FormAltaArticulosConversion.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaCompuestos_Click(sender As Object, e As EventArgs) Handles tFormAltaCompuestos.Click
+        FormAltaCompuestos.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaFamilia_Click(sender As Object, e As EventArgs) Handles tFormAltaFamilia.Click
+        FormAltaFamilia.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaLineas_Click(sender As Object, e As EventArgs) Handles tFormAltaLineas.Click
+        FormAltaLineas.ShowDialog()
+    End Sub
+
+    Private Sub tFormRangoArticulo_Click(sender As Object, e As EventArgs) Handles tFormRangoArticulo.Click
+        FormRangoArticulo.ShowDialog()
+    End Sub
+
+    Private Sub tFormArticuloporSucursal_Click(sender As Object, e As EventArgs) Handles tFormArticuloporSucursal.Click
+        FormArticuloporSucursal.ShowDialog()
+    End Sub
+
+    Private Sub tFormCambiarArticulos_Click(sender As Object, e As EventArgs) Handles tFormCambiarArticulos.Click
+        FormCambiarArticulos.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaCiudad_Click(sender As Object, e As EventArgs) Handles tFormAltaCiudad.Click
+        FormAltaCiudad.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaColonias_Click(sender As Object, e As EventArgs) Handles tFormAltaColonias.Click
+        FormAltaColonias.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaCP_Click(sender As Object, e As EventArgs) Handles tFormAltaCP.Click
+        FormAltaCP.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaInventario_Click(sender As Object, e As EventArgs) Handles tFormAltaInventario.Click
+        FormAltaInventario.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaUnidades_Click(sender As Object, e As EventArgs) Handles tFormAltaUnidades.Click
+        FormAltaUnidades.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaTipoInventario_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoInventario.Click
+        FormAltaTipoInventario.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaTipoMovimientoInventario_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoMovimientoInventario.Click
+        FormAltaTipoMovimientoInventario.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaTipoCompra_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoCompra.Click
+        FormAltaTipoCompra.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaTipoPagoCompra_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoPagoCompra.Click
+        FormAltaTipoPagoCompra.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaTipoPlazoCompra_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoPlazoCompra.Click
+        FormAltaTipoPlazoCompra.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaTipoVenta_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoVenta.Click
+        FormAltaTipoVenta.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaTipoPagoVenta_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoPagoVenta.Click
+        FormAltaTipoPagoVenta.ShowDialog()
+    End Sub
+
+    Private Sub tFormPromociones_Click(sender As Object, e As EventArgs) Handles tFormPromociones.Click
+        FormPromociones.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaTarjetaCortesia_Click(sender As Object, e As EventArgs) Handles tFormAltaTarjetaCortesia.Click
+        FormAltaTarjetaCortesia.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaGastos_Click(sender As Object, e As EventArgs) Handles tFormAltaGastos.Click
+        FormAltaGastos.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaGastoRecordatorio_Click(sender As Object, e As EventArgs) Handles tFormAltaGastoRecordatorio.Click
+        FormAltaGastoRecordatorio.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaSucursales_Click(sender As Object, e As EventArgs) Handles tFormAltaSucursales.Click
+        FormAltaSucursales.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaSucursalFactura_Click(sender As Object, e As EventArgs) Handles tFormAltaSucursalFactura.Click
+        FormAltaSucursalFactura.ShowDialog()
+    End Sub
+
+    Private Sub tFormProveedorArticulo_Click(sender As Object, e As EventArgs) Handles tFormProveedorArticulo.Click
+        FormProveedorArticulo.ShowDialog()
+    End Sub
+
+    Private Sub tFormMovimientoInventarioEntrada_Click(sender As Object, e As EventArgs) Handles tFormMovimientoInventarioEntrada.Click
+        FormMovimientoInventarioEntrada.ShowDialog()
+    End Sub
+
+    Private Sub tFormMovimientoInventarioSalida_Click(sender As Object, e As EventArgs) Handles tFormMovimientoInventarioSalida.Click
+        FormMovimientoInventarioSalida.ShowDialog()
+    End Sub
+
+    Private Sub tFormCortesias_Click(sender As Object, e As EventArgs) Handles tFormCortesias.Click
+        FormCortesias.ShowDialog()
+    End Sub
+
+    Private Sub tFormPedidos_Click(sender As Object, e As EventArgs) Handles tFormPedidos.Click
+        FormPedidos.ShowDialog()
+    End Sub
+
+    Private Sub tFormConsultaPedidoSucursal_Click(sender As Object, e As EventArgs) Handles tFormConsultaPedidoSucursal.Click
+        FormConsultaPedidoSucursal.ShowDialog()
+    End Sub
+
+    Private Sub tFormConcentradoPedido_Click(sender As Object, e As EventArgs) Handles tFormConcentradoPedido.Click
+        FormConcentradoPedido.ShowDialog()
+    End Sub
+
+    Private Sub tFormFacturarCompras_Click(sender As Object, e As EventArgs) Handles tFormFacturarCompras.Click
+        FormFacturarCompras.ShowDialog()
+    End Sub
+
+    Private Sub tFormConfirmarCompra_Click(sender As Object, e As EventArgs) Handles tFormConfirmarCompra.Click
+        FormConfirmarCompra.ShowDialog()
+    End Sub
+
+    Private Sub tFormCompraManual_Click(sender As Object, e As EventArgs) Handles tFormCompraManual.Click
+        FormCompraManual.ShowDialog()
+    End Sub
+
+    Private Sub tFormReporteCompras_Click(sender As Object, e As EventArgs) Handles tFormReporteCompras.Click
+        FormReporteCompras.ShowDialog()
+    End Sub
+
+    Private Sub tFormMovimientosArticulo_Click(sender As Object, e As EventArgs) Handles tFormMovimientosArticulo.Click
+        FormMovimientosArticulo.ShowDialog()
+    End Sub
+
+    Private Sub tFormProduccion_Click(sender As Object, e As EventArgs) Handles tFormProduccion.Click
+        FormProduccion.ShowDialog()
+    End Sub
+
+    Private Sub tFormConversion_Click(sender As Object, e As EventArgs) Handles tFormConversion.Click
+        FormConversion.ShowDialog()
+    End Sub
+
+    Private Sub tFormConversionCompuestos_Click(sender As Object, e As EventArgs) Handles tFormConversionCompuestos.Click
+        FormConversionCompuestos.ShowDialog()
+    End Sub
+
+    Private Sub tFormDeterminacionCostoporSucursal_Click(sender As Object, e As EventArgs) Handles tFormDeterminacionCostoporSucursal.Click
+        FormDeterminacionCostoporSucursal.ShowDialog()
+    End Sub
+
+    Private Sub tFormReporteTarjetaPuntos_Click(sender As Object, e As EventArgs) Handles tFormReporteTarjetaPuntos.Click
+        FormReporteTarjetaPuntos.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaUsuarios_Click(sender As Object, e As EventArgs) Handles tFormAltaUsuarios.Click
+        FormAltaUsuarios.ShowDialog()
+    End Sub
+
+    Private Sub tFormAltaPerfiles_Click(sender As Object, e As EventArgs) Handles tFormAltaPerfiles.Click
+        FormAltaPerfiles.ShowDialog()
+    End Sub
+
+    Private Sub tFormMiUsuario_Click(sender As Object, e As EventArgs) Handles tFormMiUsuario.Click
+        FormMiUsuario.ShowDialog()
+    End Sub
+
+    Private Sub tFormClaveTemporal_Click(sender As Object, e As EventArgs) Handles tFormClaveTemporal.Click
+        FormClaveTemporal.ShowDialog()
+    End Sub
+
+    Private Sub tFormCompraProveedores_Click(sender As Object, e As EventArgs) Handles tFormCompraProveedores.Click, TSCompras.Click
+        FormCompraProveedores.ShowDialog()
+    End Sub
+
+    Private Sub tFormVentasInternas_Click(sender As Object, e As EventArgs) Handles tFormVentasInternas.Click, TSVentasInternas.Click
+        FormVentasInternas.ShowDialog()
+    End Sub
+
+    Private Sub tFormVentaAtencionClientes_Click(sender As Object, e As EventArgs) Handles tFormVentaAtencionClientes.Click
+        FormVentaAtencionClientes.ShowDialog()
+    End Sub
+
+#End Region
 
 End Class

@@ -8,8 +8,8 @@ Partial Public Class FormReportePedidoPan
     ''' inventario is filled only on Wednesday and Friday. On Saturday it is neither refreshed nor
     ''' read.
     ''' </summary>
-    Dim cnx As ClassConexion
-    Dim funciones As ClassFunciones
+    Dim cnx As New ClassConexion
+    Dim funciones As New ClassFunciones
     Dim informacion As DataTable
     Dim inventario As DataTable
 
