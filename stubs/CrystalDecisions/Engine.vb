@@ -97,12 +97,17 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             Dispose()
         End Sub
 
-        ''' <summary>Sends the rendered text n times to the spool file named after PrintOptions.PrinterName.</summary>
+        ''' <summary>
+        ''' Sends the rendered text n times to the spool file named after PrintOptions.PrinterName, or else after the
+        ''' default printer (environment variable PRINTER), or else after the report.
+        ''' </summary>
         Public Sub PrintToPrinter(nCopies As Integer, collated As Boolean, startPageN As Integer, endPageN As Integer)
             Dim folder = Environment.GetEnvironmentVariable("PRINT_SPOOL")
             If String.IsNullOrEmpty(folder) Then folder = Path.Combine(Directory.GetCurrentDirectory(), "spool")
             Directory.CreateDirectory(folder)
-            Dim fileName = If(String.IsNullOrEmpty(options.PrinterName), ReportName, options.PrinterName)
+            Dim fileName = options.PrinterName
+            If String.IsNullOrEmpty(fileName) Then fileName = Environment.GetEnvironmentVariable("PRINTER")
+            If String.IsNullOrEmpty(fileName) Then fileName = ReportName
             For Each c In "\/:*?""<>|" & New String(Path.GetInvalidFileNameChars())
                 fileName = fileName.Replace(c, "_"c)
             Next
