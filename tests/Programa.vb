@@ -22,7 +22,7 @@ Public Module Programa
                                   control.CreateControl()
                                   Dim h = control.Handle
                                   listo.Set()
-                                  Application.Run()
+                                  System.Windows.Forms.Application.Run()
                               End Sub)
             hilo.SetApartmentState(ApartmentState.STA)
             hilo.IsBackground = True
@@ -49,27 +49,34 @@ Public Module Programa
         Dim textos As New List(Of String)
         EnPrograma(Sub()
                        Dim vistos As New HashSet(Of Form)
-                       Dim reloj As New Windows.Forms.Timer With {.Interval = 100}
-                       AddHandler reloj.Tick, Sub()
-                                                  For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                                      If Not f.Visible OrElse Not f.Modal OrElse vistos.Contains(f) Then Continue For
-                                                      If f.GetType().Name = "MessageBoxForm" Then
-                                                          textos.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                                                          f.DialogResult = respuesta
-                                                      ElseIf ventana IsNot Nothing Then
-                                                          vistos.Add(f)
-                                                          ventana(f)
-                                                      End If
+                       Dim cajas As New Windows.Forms.Timer With {.Interval = 100}
+                       Dim dialogos As New Windows.Forms.Timer With {.Interval = 100}
+                       AddHandler cajas.Tick, Sub()
+                                                  For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name = "MessageBoxForm")
+                                                      textos.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                                      f.DialogResult = respuesta
                                                   Next
-                                              End Sub)
-                       reloj.Start()
+                                              End Sub
+                       AddHandler dialogos.Tick, Sub()
+                                                     For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name <> "MessageBoxForm" AndAlso v.Modal AndAlso vistos.Add(v))
+                                                         If ventana IsNot Nothing Then ventana(f)
+                                                     Next
+                                                 End Sub
+                       cajas.Start()
+                       dialogos.Start()
                        Try
                            accion()
                        Finally
-                           reloj.Dispose()
+                           cajas.Dispose()
+                           dialogos.Dispose()
                        End Try
                    End Sub)
         Return textos
+    End Function
+
+    ''' <summary>The visible windows of the program.</summary>
+    Public Function Abiertas() As List(Of Form)
+        Return System.Windows.Forms.Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).ToList()
     End Function
 
     ''' <summary>The program's default form instances, as its own code reaches them on the window thread.</summary>

@@ -18,7 +18,7 @@ Public Class SesionTests
         Assert.Contains("Usuario o contraseña incorrectos", textos)
         EnPrograma(Sub()
                        Assert.True(Ventanas.FormLogin.Visible)
-                       Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is FormPrincipal AndAlso f.Visible)
+                       Assert.DoesNotContain(Abiertas(), Function(f) TypeOf f Is FormPrincipal)
                    End Sub)
         Responder(Sub() Entrar("admin"))
         EnPrograma(Sub()
