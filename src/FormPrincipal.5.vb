@@ -20,7 +20,7 @@ Partial Public Class FormPrincipal
         Try
             ' etiquetas.txt is how the branch id reaches Etiquetas.exe. It is deleted and
             ' recreated so it holds only the single line written below.
-            archivo = Application.StartupPath & "\etiquetas.txt"
+            archivo = IO.Path.Combine(Application.StartupPath, "etiquetas.txt")
             ' The connection is released before the external label program starts.
             cnx.Desconectar()
             If Not System.IO.File.Exists(archivo) Then
@@ -35,7 +35,7 @@ Partial Public Class FormPrincipal
             Escritor.Close()
             Dim PathExe As String
             Dim ProcessExec As New System.Diagnostics.Process
-            PathExe = Application.StartupPath & "\Etiquetas.exe"
+            PathExe = IO.Path.Combine(Application.StartupPath, "Etiquetas.exe")
             ' Process.Start does not wait, so this menu returns while Etiquetas.exe is still
             ' running.
             Process.Start(PathExe)

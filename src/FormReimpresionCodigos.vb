@@ -59,8 +59,8 @@ Public Class FormReimpresionCodigos
         Dim contadorImpresion As Integer = 0
         Dim fs As FileStream
         'NOMBRE, RUTA Y EJECUTABLE
-        nombre = Application.StartupPath + "\etiquetas.txt"
-        Exe = Application.StartupPath + "\ImpresionEtiquetas.exe"
+        nombre = IO.Path.Combine(Application.StartupPath, "etiquetas.txt")
+        Exe = IO.Path.Combine(Application.StartupPath, "ImpresionEtiquetas.exe")
         ' The file is recreated empty on each print so that earlier selections are not printed
         ' again, even though the writer appends.
         If File.Exists(nombre) = False Then
