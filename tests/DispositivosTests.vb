@@ -115,11 +115,58 @@ Public Class DispositivosTests
     End Sub
 
     <Fact>
-    Public Sub Etiquetas_ImagenCode128()
-        Dim b As New BarcodeLib.Barcode()
-        b.IncludeLabel = True
-        Dim imagen = b.Encode(BarcodeLib.TYPE.CODE128, "05092410304506012", 400, 100)
+    Public Sub Excel_UnaPestanaPorGrid()
+        Dim ruta = IO.Path.Combine(IO.Path.GetTempPath(), "libs-pestanas.xlsx")
+        Responder(Sub()
+                      Dim f As New ClassFunciones
+                      Dim libros As Microsoft.Office.Interop.Excel.Workbooks = f.crearLibrosExcel(f.crearAppExcel())
+                      Dim libro As Microsoft.Office.Interop.Excel.Workbook = f.crearLibroExcel(libros)
+                      For Each nombre In {"Totales", "Detalle"}
+                          Dim grid As New DataGridView With {.AllowUserToAddRows = False}
+                          grid.Columns.Add("SUCURSAL", "Sucursal")
+                          grid.Rows.Add(nombre)
+                          Assert.True(f.GridAExcelPestaña(grid, New ProgressBar, New Label, Nothing, libros, libro, nombre))
+                      Next
+                      libro.SaveAs(ruta)
+                  End Sub)
+        Using libro As New ClosedXML.Excel.XLWorkbook(ruta)
+            ' Each new sheet goes before the active one, as in Excel.
+            Assert.Equal({"Detalle", "Totales", "Hoja1"}, libro.Worksheets.Select(Function(h) h.Name).ToArray())
+            Assert.Equal("Totales", libro.Worksheet("Totales").Cell(2, 1).GetString())
+        End Using
+    End Sub
+
+    Private Shared Function Tabla(columna As String, valor As String) As DataTable
+        Dim dt As New DataTable
+        dt.Columns.Add(columna)
+        dt.Rows.Add(valor)
+        Return dt
+    End Function
+
+    <Fact>
+    Public Sub Etiquetas_FormEtiquetasMuestraElCodigoEnCode128()
+        Dim lote As String = "", imagen As Drawing.Image = Nothing
+        Valor("insert into rangoetiqueta (id_articulo, tipoetiqueta, cantidad, status) values (945, '1', 6, 1)")
+        Try
+            Responder(Sub()
+                          Dim f = Ventanas.FormEtiquetas
+                          f.Show()
+                          f.comboFamilia.DataSource = Tabla("id_familia", "3")
+                          f.comboFamilia.ValueMember = "id_familia"
+                          f.comboProducto.DataSource = Tabla("id_articulo", "945")
+                          f.comboProducto.ValueMember = "id_articulo"
+                          f.TSGenerar.PerformClick()
+                          lote = f.lblLote.Text
+                          imagen = f.PanelIndividual.BackgroundImage
+                          f.Close()
+                      End Sub)
+        Finally
+            Valor("delete from rangoetiqueta where id_articulo = 945")
+        End Try
         Assert.Equal(New Drawing.Size(400, 100), imagen.Size)
+        Dim leido = New ZXing.BarcodeReader().Decode(CType(imagen, Drawing.Bitmap))
+        Assert.Equal(ZXing.BarcodeFormat.CODE_128, leido.BarcodeFormat)
+        Assert.StartsWith(lote & "03945", leido.Text)
     End Sub
 
     <Fact>
