@@ -310,6 +310,10 @@ Partial Public Class FormPrincipal
         FormAltaProveedores.ShowDialog()
     End Sub
 
+    Private Sub tFormAltaAreas_Click(sender As Object, e As EventArgs) Handles tFormAltaAreas.Click
+        FormAltaAreas.ShowDialog()
+    End Sub
+
     Private Sub tFormAltaArticulos_Click(sender As Object, e As EventArgs) Handles tFormAltaArticulos.Click
         FormAltaArticulos.ShowDialog()
     End Sub

@@ -167,7 +167,6 @@ Partial Class FormPrincipal
         Me.TSProduccion.Text = "Producción"
         Me.TSHorneados.Name = "TSHorneados"
         Me.TSHorneados.Text = "Horneados"
-        Me.TSSalir.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
         Me.TSSalir.Name = "TSSalir"
         Me.TSSalir.Text = "Salir"
         Me.TSSalir.ToolTipText = "Salir del Sistema"
