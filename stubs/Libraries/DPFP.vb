@@ -50,7 +50,7 @@ Namespace Global.DPFP.Capture
     Public Class Capture
         Public Property EventHandler As EventHandler
 
-        ''' <summary>A finger is on the reader when DPFP_SAMPLE names a file: its bytes are the sample.</summary>
+        ''' <summary>A finger is on the reader when DPFP_SAMPLE names a file: its bytes are the sample, delivered at once on this thread.</summary>
         Public Sub StartCapture()
             Dim file = Environment.GetEnvironmentVariable("DPFP_SAMPLE")
             If EventHandler Is Nothing OrElse String.IsNullOrEmpty(file) OrElse Not IO.File.Exists(file) Then Return
