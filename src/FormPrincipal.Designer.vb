@@ -469,9 +469,9 @@ Partial Class FormPrincipal
         Me.btnAlarma.Text = "Alarma"
         Me.btnAlarma.UseVisualStyleBackColor = True
         '
-        'Timers. TimerCronometro makes 60 ticks a second; TimerAlertaRollos matches exact minutes,
-        'so it ticks twice a minute; recordatorio() sets timerEvento's hours. FormPrincipal_Load
-        'starts all of them but TimerCronometro, which pcbPlay starts.
+        'Timers. TimerCronometro's labels count 60 ticks to the second; TimerAlertaRollos matches
+        'exact minutes, so it ticks twice a minute; recordatorio() sets timerEvento's hours.
+        'FormPrincipal_Load starts all of them but TimerCronometro, which pcbPlay starts.
         '
         Me.TimerPermisos.Interval = 60000
         Me.timerReporteAutomatico.Interval = 300000
