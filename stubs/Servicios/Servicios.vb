@@ -6,7 +6,9 @@
 '   to ventas.txt and answers a saveResponse whose return is the number of saves kept;
 ' - the survey page (FormEncuestas): GET /limesurvey/index.php/<survey>?n=&t=&s=&u= shows a form with those
 '   fields and a "movesubmit" button; posting it appends the fields to encuestas.txt and shows a page without it.
-' Usage: Servicios.exe <port> [folder holding pedidos.json and the kept files; default the current folder]
+' Usage: Servicios.exe <port> [folder holding pedidos.json and the kept files; default the current folder]. Each order
+' in pedidos.json is an object with the fields the program reads: orden, sucursal, direccion, salio (Unix seconds
+' or ""), telefono, lat, lng (pedidos.json beside this file is a sample).
 Imports System.IO
 Imports System.Net
 Imports System.Threading
@@ -50,7 +52,8 @@ Public Module Servicios
         Dim cuerpo = New StreamReader(c.Request.InputStream).ReadToEnd()
         If ruta.StartsWith("/consultar_pedidos/") Then
             Dim consulta = JObject.Parse(ruta.Substring(ruta.IndexOf("{"c))).Properties().First()
-            Dim pedidos = JArray.Parse(File.ReadAllText(Path.Combine(carpeta, "pedidos.json")))
+            Dim archivo = Path.Combine(carpeta, "pedidos.json")
+            Dim pedidos = JArray.Parse(If(File.Exists(archivo), File.ReadAllText(archivo), "[]"))
             Dim hallados As New JArray(pedidos.Where(Function(p) p(consulta.Name) IsNot Nothing AndAlso p(consulta.Name).ToString() = consulta.Value.ToString()))
             Responder(c, 200, "application/json", hallados.ToString())
         ElseIf ruta = "/ws-ventas.wsdl" AndAlso c.Request.HttpMethod = "POST" Then
@@ -62,7 +65,14 @@ Public Module Servicios
             File.AppendAllText(archivo, sobre.OuterXml.Replace(vbCr, "").Replace(vbLf, " ") & vbLf)
             Responder(c, 200, "text/xml", "<?xml version=""1.0"" encoding=""UTF-8""?><SOAP-ENV:Envelope xmlns:SOAP-ENV=""http://schemas.xmlsoap.org/soap/envelope/"" xmlns:ns1=""" & save(0).NamespaceURI & """><SOAP-ENV:Body><ns1:saveResponse><return>" & File.ReadAllLines(archivo).Length & "</return></ns1:saveResponse></SOAP-ENV:Body></SOAP-ENV:Envelope>")
         ElseIf ruta.StartsWith("/limesurvey/index.php/") Then
-            Dim campos = If(c.Request.HttpMethod = "POST", Web.HttpUtility.ParseQueryString(cuerpo), c.Request.QueryString)
+            Dim campos = c.Request.QueryString
+            If c.Request.HttpMethod = "POST" Then
+                ' The posted form is parsed here: System.Web's parser would swap this process's configuration system.
+                campos = New Specialized.NameValueCollection
+                For Each par In cuerpo.Split({"&"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(p) (p & "=").Split("="c))
+                    campos.Add(Uri.UnescapeDataString(par(0).Replace("+", " ")), Uri.UnescapeDataString(par(1).Replace("+", " ")))
+                Next
+            End If
             Dim html As New Text.StringBuilder("<html><body><h1>Encuesta " & WebUtility.HtmlEncode(ruta.Substring(22)) & "</h1>")
             If c.Request.HttpMethod = "POST" Then
                 File.AppendAllText(Path.Combine(carpeta, "encuestas.txt"), ruta.Substring(22) & String.Concat(campos.AllKeys.Select(Function(k) vbTab & k & "=" & campos(k))) & vbLf)
