@@ -22,6 +22,7 @@ Public Class FormNominaSucursal
     ''' </summary>
     Dim AbortSelectedValueChanged As Boolean = True
     Private WithEvents celltextbox As DataGridViewTextBoxEditingControl
+    Dim calculando As Boolean
 
 
     Private Sub Limpiar()
@@ -539,7 +540,9 @@ WHERE anio = " & cmbAnio.SelectedValue & " AND semana = " & cmbSemanas.SelectedV
     End Sub
 
     Private Sub grdNominaSucursales_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles grdNominaSucursales.CellValueChanged
-        CalcularTotales()
+        ' The totals set cells themselves; those changes must not start another recount.
+        If calculando Then Exit Sub
+        calculando = True : CalcularTotales() : calculando = False
     End Sub
 
     Private Sub celltextbox_KeyDown(sender As Object, e As KeyEventArgs) Handles celltextbox.KeyDown

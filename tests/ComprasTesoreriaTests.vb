@@ -64,4 +64,35 @@ Public Class ComprasTesoreriaTests
         Assert.Equal(500D, CDec(Valor("select s.importe from tesoreriasaldo s join tesoreriacuenta c using (id_tesoreriacuenta) where c.cuenta='640064'")))
     End Sub
 
+    <Fact>
+    Public Sub J069_PresupuestoDelMesPorSucursalEImpreso()
+        Dim reporte As String = ""
+        Menu(Ventanas.FormPrincipal.PresupuestoToolStripMenuItem,
+            Sub(f)
+                Dim p As FormPresupuestos = f
+                p.btnBuscar.PerformClick()
+                p.grdPresupuestos.Rows(0).Cells(3).Value = 1234.5
+                p.TSGuardar.PerformClick()
+                Dialogo(Of FormReporte)(Sub() p.TSImprimir.PerformClick(), Sub(r) reporte = r.CrystalReportViewer1.Text)
+            End Sub)
+        Dim mes = "ENERO,FEBRERO,MARZO,ABRIL,MAYO,JUNIO,JULIO,AGOSTO,SEPTIEMBRE,OCTUBRE,NOVIEMBRE,DICIEMBRE".Split(","c)(Today.Month - 1)
+        Assert.Equal(1234.5D, CDec(Valor("select sum(" & mes & ") from presupuestos where año = year(curdate()) and id_sucursal = 2")))
+        Assert.Contains("PRESUPUESTO DEL AÑO: " & Today.Year, reporte)
+        Assert.Contains("1234.5", reporte)
+    End Sub
+
+    <Fact>
+    Public Sub J071_NominaDeLaSemanaPorSucursal()
+        Menu(Ventanas.FormPrincipal.NóminaPorSucursalToolStripMenuItem,
+            Sub(f)
+                Dim n As FormNominaSucursal = f
+                n.TSBuscar.PerformClick()
+                Dim fila = n.grdNominaSucursales.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 2)
+                fila.Cells(2).Value = 1000 : fila.Cells(5).Value = 100
+                Assert.Equal(1100D, CDec(fila.Cells(6).Value))
+                n.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal(1100D, CDec(Valor("select importe + bono from nominaporsucursal where id_sucursal = 2 and anio = year(curdate())")))
+    End Sub
+
 End Class
