@@ -47,6 +47,14 @@ Public Class ComprasTesoreriaTests
         Return id
     End Function
 
+    ''' <summary>A treasury account of a new bank with its zero balance row; returns its id.</summary>
+    Private Shared Function Cuenta(nombre As String) As Integer
+        Dim banco = Insertar("insert into tesoreriabanco set banco = ?p0, status = 1", "BANCO " & nombre)
+        Dim id = Insertar("insert into tesoreriacuenta set cuenta = ?p0, descripcion = ?p0, clave = ?p0, id_tesoreriabanco = ?p1, principal = 0, status = 1", nombre, banco)
+        Insertar("insert into tesoreriasaldo set id_sucursal = 1, id_tesoreriacuenta = ?p0, importe = 0, status = 1, corte = 0", id)
+        Return id
+    End Function
+
     <Fact>
     Public Sub J064_AltaDeCuentaConSuSaldoInicial()
         Dim textos = Menu(Ventanas.FormPrincipal.tFormCuentasCatalogo,
@@ -93,6 +101,37 @@ Public Class ComprasTesoreriaTests
                 n.TSGuardar.PerformClick()
             End Sub)
         Assert.Equal(1100D, CDec(Valor("select importe + bono from nominaporsucursal where id_sucursal = 2 and anio = year(curdate())")))
+    End Sub
+
+    <Fact>
+    Public Sub J065_SaldoInicialDeUnaCuenta()
+        Dim id = Cuenta("CTA J065")
+        Menu(Ventanas.FormPrincipal.tFormSaldosIniciales,
+            Sub(f)
+                Dim s As FormSaldosIniciales = f
+                s.DataGridSaldos.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("id_tesoreriacuenta").Value) = id).Cells("INICIAL").Value = "750.50"
+                s.TSCorte.PerformClick()
+            End Sub, DialogResult.OK)
+        Assert.Equal(750.5D, CDec(Valor("select importe from tesoreriamovimientocuenta where inicial = 1 and id_tesoreriatipomovimiento = 3 and id_tesoreriacuentamovimiento = " & id)))
+        Assert.Equal(750.5D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = " & id)))
+    End Sub
+
+    <Fact>
+    Public Sub J066_MovimientosDeUnaCuentaConSuSaldo()
+        Dim id = Cuenta("CTA J066")
+        Insertar("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 3, id_tesoreriacuentamovimiento = ?p0, importe = 300, status = 1, observacion = 'SALDO INICIAL', inicial = 1", id)
+        Insertar("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 1, id_tesoreriacuentamovimiento = ?p0, importe = 120, status = 1, observacion = 'PAGO'", id)
+        Dim saldo As Object = Nothing, filas As Integer
+        Menu(Ventanas.FormPrincipal.tFormReporteMovimientodeCuentas,
+            Sub(f)
+                Dim r As FormReporteMovimientodeCuentas = f
+                r.ComboCuenta.SelectedValue = id : r.DateInicio.Value = Today : r.DateFin.Value = Today
+                r.btnBuscar.PerformClick()
+                filas = r.DataGridMovimientos.Rows.Count
+                saldo = r.DataGridMovimientos.Rows(filas - 1).Cells(6).Value
+            End Sub)
+        Assert.Equal(3, filas)
+        Assert.Equal(180D, CDec(saldo))
     End Sub
 
 End Class
