@@ -1,0 +1,46 @@
+''' <summary>J072-J105: cash cuts, shortages, inventory and production, each run through its own window.</summary>
+Public Class CajaInventarioTests
+
+    ''' <summary>Signs in as the login would: user admin (5) of branch 1, profile 5.</summary>
+    Public Sub New()
+        EnPrograma(Sub()
+                       IDUsuario = 5 : IDSucursal = 1 : IDPerfil = 5 : Usuario = "admin" : Nombre = "ADMINISTRADOR"
+                       NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Now
+                   End Sub)
+    End Sub
+
+    ''' <summary>Runs a statement on the program's database, its values as parameters @0, @1, ...</summary>
+    Private Shared Sub Dato(ByVal sql As String, ParamArray valores() As Object)
+        EnPrograma(Sub()
+                       Dim cnx As New ClassConexion
+                       cnx.Conectar()
+                       Dim cmd = cnx.creadorSentencia(sql)
+                       For i = 0 To valores.Length - 1 : cmd.Parameters.AddWithValue("@" & i, valores(i)) : Next
+                       cmd.ExecuteNonQuery()
+                       cnx.Desconectar()
+                   End Sub)
+    End Sub
+
+    ''' <summary>An employee (not administrative) of branch 2.</summary>
+    Private Shared Sub Empleado(ByVal id As Integer, ByVal nombre As String)
+        Dato("insert ignore into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,id_tipousuario,status) values (@0,2,@1,@1,'',5,2,1)", id, nombre)
+        Dato("insert ignore into usuariosucursal (id_usuario,id_usuariosucursalalta,id_sucursal,id_sucursalalta,status) values (@0,2,2,2,1)", id)
+    End Sub
+
+    <Fact>
+    Public Sub J077_FaltanteDeInventarioSeGuardaPorEmpleado()
+        Empleado(900, "ANA FALTA")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormFaltanteInventario
+                                   f.Show()
+                                   f.cmbSucursal.SelectedValue = 2
+                                   f.btnNuevo.PerformClick()
+                                   f.DataGridView1.Rows(0).Cells(3).Value = 150D
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes)
+        Assert.Contains("ANA FALTA , CANTIDAD: $ 150", textos(0))
+        Assert.Equal("150.0000 2 2", Valor("select concat(cantidad,' ',id_sucursalfaltante,' ',tipofaltante) from faltante where id_usuario=900"))
+    End Sub
+
+End Class
