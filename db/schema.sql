@@ -2526,6 +2526,7 @@ CREATE TABLE tipoetiqueta (
 );
 CREATE TABLE tipofaltante (
   id_tipofaltante INT NOT NULL AUTO_INCREMENT,
+  tipo VARCHAR(100),
   status INT DEFAULT 1,
   PRIMARY KEY (id_tipofaltante)
 );

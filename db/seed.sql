@@ -383,3 +383,5 @@ INSERT INTO lannenex.tipoventa SELECT * FROM tipoventa;
 INSERT INTO lannenex.tipopagoventa SELECT * FROM tipopagoventa;
 INSERT INTO lannenex.tipo_suceso SELECT * FROM tipo_suceso;
 INSERT INTO lannenex.criterios_aceptacion SELECT * FROM criterios_aceptacion;
+-- Shortage types (the reports name 1 CAJA, 2 INVENTARIO, 3 DEPOSITO).
+INSERT INTO tipofaltante (id_tipofaltante, tipo, status) VALUES (1,'CAJA',1), (2,'INVENTARIO',1), (3,'DEPOSITO',1);

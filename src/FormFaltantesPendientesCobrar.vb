@@ -26,10 +26,10 @@ Public Class FormFaltantesPendientesCobrar
             ' When checked, the date range sits inside an SQL comment, so date1 and date2 do not
             ' filter and all pending shortfalls of the chosen type are listed.
             If CheckTodos.Checked Then
-                ' CANTIDAD is the shortfall less its active payments, both cut to 2 decimals:
+                ' CANTIDAD sums, per person, each shortfall less its active payments, both cut to 2 decimals:
                 ' 150.00 - (50.00 + 25.50) = 74.50. The outer ifnull keeps it from being NULL.
                 dr = cnx.consulta("select concat(u.nombre,' ',ifnull(u.apellido,'')) as NOMBRE,group_concat(distinct s.nombre) as SUCURSAL, " +
-                                "ifnull(truncate((ifnull(truncate(f.cantidad,2),0)- ifnull((select truncate(sum(cantidad),2) from faltantedetallepago where id_faltante=f.id_faltante and id_faltantesucursal = f.id_sucursal and status=1),0)),2),0) as CANTIDAD, " +
+                                "sum(ifnull(truncate((ifnull(truncate(f.cantidad,2),0)- ifnull((select truncate(sum(cantidad),2) from faltantedetallepago where id_faltante=f.id_faltante and id_faltantesucursal = f.id_sucursal and status=1),0)),2),0)) as CANTIDAD, " +
                                 " group_concat( distinct case f.tipofaltante when 1 then 'CAJA' when 2 then 'INVENTARIO' when 3 then 'DEPOSITO' end) as TIPOFALTANTE " +
                                 " from faltante f inner join usuario u on (u.id_usuario=f.id_usuario and u.id_sucursal=f.ID_USUARIOSUCURSAL) inner join sucursal s on (s.id_sucursal=f.id_sucursalfaltante) where f.status=1 and sobrante=0 and cobrado=0 and tipofaltante = '" & MySqlHelper.EscapeString(Convert.ToString(cmbTipo.SelectedValue)) & "' " &
                                 "/*and date(f.fechafaltante) between '" & date1 & "' and '" & date2 & "'*/ " &
@@ -39,7 +39,7 @@ Public Class FormFaltantesPendientesCobrar
                 ' Rows are grouped per user and user branch, so one person gives one row; SUCURSAL
                 ' joins their distinct branch names.
                 dr = cnx.consulta("select concat(u.nombre,' ',ifnull(u.apellido,'')) as NOMBRE,group_concat(distinct s.nombre) as SUCURSAL, " +
-                                  "ifnull(truncate((ifnull(truncate(f.cantidad,2),0)- ifnull((select truncate(sum(cantidad),2) from faltantedetallepago where id_faltante=f.id_faltante and id_faltantesucursal = f.id_sucursal and status=1),0)),2),0) as CANTIDAD, " +
+                                  "sum(ifnull(truncate((ifnull(truncate(f.cantidad,2),0)- ifnull((select truncate(sum(cantidad),2) from faltantedetallepago where id_faltante=f.id_faltante and id_faltantesucursal = f.id_sucursal and status=1),0)),2),0)) as CANTIDAD, " +
                                   " group_concat( distinct case f.tipofaltante when 1 then 'CAJA' when 2 then 'INVENTARIO' when 3 then 'DEPOSITO' end) as TIPOFALTANTE " +
                                   " from faltante f inner join usuario u on (u.id_usuario=f.id_usuario and u.id_sucursal=f.ID_USUARIOSUCURSAL) inner join sucursal s on (s.id_sucursal=f.id_sucursalfaltante) where f.status=1 and sobrante=0 and cobrado=0 and tipofaltante  = '" & MySqlHelper.EscapeString(Convert.ToString(cmbTipo.SelectedValue)) & "' " &
                                   "and date(f.fechafaltante) between '" & date1 & "' and '" & date2 & "' " &

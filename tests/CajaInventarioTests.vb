@@ -43,4 +43,31 @@ Public Class CajaInventarioTests
         Assert.Equal("150.0000 2 2", Valor("select concat(cantidad,' ',id_sucursalfaltante,' ',tipofaltante) from faltante where id_usuario=900"))
     End Sub
 
+    ''' <summary>A pending shortage of the employee, of type 1 (cash) or 2 (inventory), dated yesterday.</summary>
+    Private Shared Sub Faltante(ByVal usuario As Integer, ByVal cantidad As Decimal, ByVal tipo As Integer)
+        Dato("insert into faltante (id_sucursal,id_usuario,id_usuariosucursal,id_sucursalfaltante,cantidad,tipofaltante,fechafaltante,cobrado,status,sobrante) values (1,@0,2,2,@1,@2,curdate()-interval 1 day,0,1,0)", usuario, cantidad, tipo)
+    End Sub
+
+    <Fact>
+    Public Sub J079_ReportesDeFaltantesPendientesYDeInventario()
+        Empleado(901, "BETO CAJA")
+        Faltante(901, 80D, 1) : Faltante(901, 20D, 1) : Faltante(901, 45D, 2)
+        EnPrograma(Sub()
+                       Dim p = Ventanas.FormFaltantesPendientesCobrar
+                       p.Show()
+                       p.cmbTipo.SelectedValue = 1
+                       p.CheckTodos.Checked = True
+                       p.btnBuscar.PerformClick()
+                       Assert.Equal({"BETO CAJA ", "SUCURSAL 2", "CAJA"}, {p.gridFaltantes(0, 0).Value, p.gridFaltantes(1, 0).Value, p.gridFaltantes(3, 0).Value})
+                       Assert.Equal(100D, CDec(p.gridFaltantes(2, p.gridFaltantes.RowCount - 1).Value))
+                       p.Close()
+                       Dim i = Ventanas.FormReporteFaltantesInventario
+                       i.Show()
+                       i.fecha1.Value = Today.AddDays(-2)
+                       i.btnBuscar.PerformClick()
+                       Assert.Equal({"BETO CAJA ", "45.0000", "INVENTARIO"}, {i.gridFaltantes(0, 0).Value, CStr(i.gridFaltantes(2, 0).Value), i.gridFaltantes(3, 0).Value})
+                       i.Close()
+                   End Sub)
+    End Sub
+
 End Class
