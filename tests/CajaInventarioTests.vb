@@ -70,4 +70,20 @@ Public Class CajaInventarioTests
                    End Sub)
     End Sub
 
+    <Fact>
+    Public Sub J086_ConsultaDeAjustesTotalizaFaltantesYSobrantes()
+        Dato("insert into articulo (id_articulo,nombre,status) values (9001,'PECHUGA AJUSTE',1),(9002,'ALA AJUSTE',1)")
+        Dato("insert into inventariodiferencias (id_articulo,id_sucursal,costo,diferencia,fechainventario,status) values (9001,16,10,-2,now(),1),(9002,16,5,1,now(),1)")
+        EnPrograma(Sub()
+                       Dim f = Ventanas.FormConsultaAjustes
+                       f.Show()
+                       f.ComboArea.SelectedValue = 16
+                       f.btnBuscar.PerformClick()
+                       Assert.Equal(2, f.DataGridAjustes.RowCount)
+                       Assert.Equal("PECHUGA AJUSTE", f.DataGridAjustes(0, 0).Value)
+                       Assert.Equal({"20", "5"}, {f.txtAjusteFaltantes.Text, f.txtAjusteSobrantes.Text})
+                       f.Close()
+                   End Sub)
+    End Sub
+
 End Class
