@@ -135,10 +135,11 @@ Partial Public Class FormPrincipal
 
     ''' <summary>
     ''' Closing the main window ends the session first. Application.Exit then closes every other
-    ''' window, including modeless ones opened with Show.
+    ''' window, including modeless ones opened with Show; it closes this one again, so the handler lets go first.
     ''' </summary>
     Private Sub FormPrincipal_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         cnx.cerrarSesion()
+        RemoveHandler Me.FormClosing, AddressOf FormPrincipal_FormClosing
         Application.Exit()
 
     End Sub

@@ -30,14 +30,26 @@ Public Module Programa
             listo.WaitOne()
             ModuloVariablesGlobales.IP_System = "127.0.0.1"
         End If
+        If Thread.CurrentThread Is hilo Then
+            accion()
+            Return
+        End If
         Dim fallo As Exception = Nothing
-        control.Invoke(Sub()
-                           Try
-                               accion()
-                           Catch ex As Exception
-                               fallo = ex
-                           End Try
-                       End Sub)
+        Dim hecho As New ManualResetEvent(False)
+        control.BeginInvoke(Sub()
+                                Try
+                                    accion()
+                                Catch ex As Exception
+                                    fallo = ex
+                                Finally
+                                    hecho.Set()
+                                End Try
+                            End Sub)
+        If Not hecho.WaitOne(TimeSpan.FromMinutes(2)) Then
+            ' The window thread waits on a window that nobody answers: the next test gets a thread of its own.
+            hilo = Nothing
+            Throw New TimeoutException("The action did not end: a window of the program is waiting for an answer.")
+        End If
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
     End Sub
 
@@ -59,7 +71,7 @@ Public Module Programa
                                               End Sub
                        AddHandler dialogos.Tick, Sub()
                                                      For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name <> "MessageBoxForm" AndAlso v.Modal AndAlso vistos.Add(v))
-                                                         If ventana IsNot Nothing Then ventana(f)
+                                                         If ventana IsNot Nothing Then f.BeginInvoke(Sub() ventana(f))
                                                      Next
                                                  End Sub
                        cajas.Start()
