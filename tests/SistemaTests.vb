@@ -1,0 +1,89 @@
+''' <summary>
+''' Session, security, system, shared dialogs and the first catalogues (issue 15, J002-J020): each job opened from
+''' its menu item in the main window, filled and saved, with its result read back.
+''' </summary>
+Public Class SistemaTests
+
+    Public Sub New()
+        IDSucursal = 1 : NombreSucursal = "PEDIDO NACIONAL" : Servidor = 1 : IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5
+    End Sub
+
+    Private Shared Function Ejecutar(ByVal sql As String) As Long
+        Dim id As Long
+        EnPrograma(Sub() id = New ClassConexion().manipuladorDatos(sql, True))
+        Return id
+    End Function
+
+    ''' <summary>
+    ''' Clicks the menu item of the main window and runs trabajo on the window it opens (on the first one only; the
+    ''' window is closed afterwards). Message boxes are answered with respuesta; their texts are returned.
+    ''' </summary>
+    Private Shared Function Menu(ByVal item As Func(Of FormPrincipal, ToolStripItem), ByVal trabajo As Action(Of Form), Optional ByVal respuesta As DialogResult = DialogResult.OK) As List(Of String)
+        Dim fallo As Exception = Nothing, primera As Form = Nothing
+        Dim textos = Responder(Sub() item(Ventanas.FormPrincipal).PerformClick(), respuesta,
+                               Sub(f)
+                                   If primera IsNot Nothing Then Return
+                                   primera = f
+                                   Try
+                                       trabajo(f)
+                                   Catch ex As Exception
+                                       fallo = ex
+                                   Finally
+                                       f.Close()
+                                   End Try
+                               End Sub)
+        If primera Is Nothing Then Throw New Exception("The menu item opened no window")
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return textos
+    End Function
+
+    <Fact>
+    Public Sub J017_CiudadYCodigoPostal()
+        Dim ciudad = "CIUDAD " & Now.Ticks, cp = CStr(Now.Ticks Mod 100000)
+        Dim estado = Ejecutar("insert into estado set estado = 'ESTADO " & ciudad & "', status = 1")
+        Menu(Function(p) p.tFormAltaCiudad, Sub(f As FormAltaCiudad)
+                                    f.txtCiudad.Text = ciudad
+                                    f.comboEstado.SelectedValue = CInt(estado)
+                                    f.TSInsertar.PerformClick()
+                                End Sub)
+        Dim idCiudad = Valor("select id_ciudad from ciudad where ciudad = '" & ciudad & "' and id_estado = " & estado)
+        Assert.NotNull(idCiudad)
+        Menu(Function(p) p.tFormAltaCP, Sub(f As FormAltaCP)
+                                f.txtCP.Text = cp
+                                f.comboCiudad.SelectedValue = CInt(idCiudad)
+                                f.TSInsertar.PerformClick()
+                            End Sub)
+        Assert.Equal(CStr(idCiudad), CStr(Valor("select id_ciudad from cp where cp = '" & cp & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub J020_TiposDeCompraYVenta()
+        Dim nombre = "T" & Now.Ticks
+        Menu(Function(p) p.tFormAltaTipoCompra, Sub(f As FormAltaTipoCompra)
+                                        f.txtCompra.Text = nombre
+                                        f.TSInsertar.PerformClick()
+                                    End Sub)
+        Menu(Function(p) p.tFormAltaTipoPagoCompra, Sub(f As FormAltaTipoPagoCompra)
+                                            f.txtPago.Text = nombre
+                                            f.TSInsertar.PerformClick()
+                                        End Sub)
+        Menu(Function(p) p.tFormAltaTipoPlazoCompra, Sub(f As FormAltaTipoPlazoCompra)
+                                             f.txtPlazo.Text = nombre
+                                             f.TSInsertar.PerformClick()
+                                         End Sub)
+        Menu(Function(p) p.tFormAltaTipoVenta, Sub(f As FormAltaTipoVenta)
+                                       f.txtTipoVenta.Text = nombre
+                                       f.TSInsertar.PerformClick()
+                                   End Sub)
+        Menu(Function(p) p.tFormAltaTipoPagoVenta, Sub(f As FormAltaTipoPagoVenta)
+                                           f.txtPago.Text = nombre
+                                           f.TSInsertar.PerformClick()
+                                       End Sub)
+        Assert.Equal("1", CStr(Valor("select status from tipocompra where tipo = '" & nombre & "'")))
+        Assert.Equal("1", CStr(Valor("select count(*) from tipopagocompra where tipo = '" & nombre & "'")))
+        Assert.Equal("1", CStr(Valor("select count(*) from tipoplazocompra where plazo = '" & nombre & "'")))
+        Assert.Equal("1", CStr(Valor("select count(*) from tipoventa where tipo = '" & nombre & "'")))
+        Assert.Equal("1", CStr(Valor("select count(*) from tipopagoventa where tipo = '" & nombre & "'")))
+    End Sub
+
+End Class
