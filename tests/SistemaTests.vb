@@ -38,6 +38,40 @@ Public Class SistemaTests
     End Function
 
     <Fact>
+    Public Sub J010_CriterioSucesoYMotivo()
+        Dim color = "COLOR " & Now.Ticks
+        Menu(Function(p) p.tForm_CriteriosAceptacion, Sub(f As Form_CriteriosAceptacion)
+                                                           f.btnNuevo.PerformClick()
+                                                           f.txtColor.Text = color
+                                                           f.ComboTipoInforme.Text = "DIARIO"
+                                                           f.TSInsertar.PerformClick()
+                                                       End Sub)
+        Dim criterio = Valor("select id_criterioaceptacion from criterios_aceptacion where color = '" & color & "' and tipo_informe = 'DIARIO'")
+        Dim textos = Menu(Function(p) p.tForm_CatalogoSucesos, Sub(f As Form_CatalogoSucesos)
+                                                                   f.txtID.Text = color
+                                                                   Teclear(f.txtID, ChrW(13))
+                                                                   f.ComboCriterio.SelectedValue = CInt(criterio)
+                                                                   f.ComboSistema.SelectedIndex = 0
+                                                                   f.TSInsertar.PerformClick()
+                                                                   f.txtID.Text = color
+                                                                   Teclear(f.txtID, ChrW(13))
+                                                                   f.txtSuceso.Text = "SUCESO " & color
+                                                                   f.ComboCriterio.SelectedValue = CInt(criterio)
+                                                                   f.ComboSistema.SelectedIndex = 0
+                                                                   f.TSInsertar.PerformClick()
+                                                               End Sub)
+        Assert.Equal({"Es necesario capturar el SUCESO", "Información guardada con éxito"}, textos)
+        Dim suceso = Valor("select id_tiposuceso from tipo_suceso where clave = '" & color & "' and id_criterioaceptacion = " & criterio & " and sistema = 'SISTEMA ADMINISTRATIVO'")
+        Menu(Function(p) p.tForm_CatalogoMotivos, Sub(f As Form_CatalogoMotivos)
+                                                      f.btnNuevo.PerformClick()
+                                                      f.ComboSuceso.SelectedValue = CInt(suceso)
+                                                      f.txtMotivo.Text = "MOTIVO " & color
+                                                      f.TSInsertar.PerformClick()
+                                                  End Sub)
+        Assert.Equal(CStr(suceso), CStr(Valor("select id_tiposuceso from sucesos_motivos where motivo = 'MOTIVO " & color & "'")))
+    End Sub
+
+    <Fact>
     Public Sub J017_CiudadYCodigoPostal()
         Dim ciudad = "CIUDAD " & Now.Ticks, cp = CStr(Now.Ticks Mod 100000)
         Dim estado = Ejecutar("insert into estado set estado = 'ESTADO " & ciudad & "', status = 1")
