@@ -2476,7 +2476,7 @@ CREATE TABLE tiempoproduccion (
   id_usuariosucursalactualizacion INT,
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   status INT DEFAULT 1,
-  tiempo_produccion DECIMAL(18,4) DEFAULT 0,
+  tiempo_produccion VARCHAR(8),
   PRIMARY KEY (id_tiempoproduccion)
 );
 CREATE TABLE tipo_suceso (

@@ -5,9 +5,11 @@ Public Class CatalogosTests
     Private Shared Function Menu(item As ToolStripItem, ventana As Action(Of Form), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
         IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1 : Servidor = 1
         Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
-        Dim fallo As Exception = Nothing
+        Dim fallo As Exception = Nothing, primera As Form = Nothing
         Dim textos = Responder(Sub() item.PerformClick(), respuesta,
                                Sub(f)
+                                   If primera IsNot Nothing Then Return
+                                   primera = f
                                    Try
                                        ventana(f)
                                    Catch ex As Exception
@@ -17,6 +19,26 @@ Public Class CatalogosTests
                                End Sub)
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
         Return textos
+    End Function
+
+    ''' <summary>Inside a window: runs accion and, in the picker it opens, selects the row holding valor and closes it.</summary>
+    Private Shared Function Elegir(accion As Action, valor As Object) As List(Of String)
+        Return Responder(accion, DialogResult.OK, Sub(f)
+                                                      Dim g = Rejilla(f)
+                                                      Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) CStr(c.Value & "") = CStr(valor)))
+                                                      g.CurrentCell = fila.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                                                      g.ClearSelection() : fila.Selected = True
+                                                      f.Close()
+                                                  End Sub)
+    End Function
+
+    Private Shared Function Rejilla(c As Control) As DataGridView
+        If TypeOf c Is DataGridView Then Return c
+        For Each h As Control In c.Controls
+            Dim g = Rejilla(h)
+            If g IsNot Nothing Then Return g
+        Next
+        Return Nothing
     End Function
 
     ''' <summary>Writes a prerequisite row; values go as ?p0, ?p1...; returns the new id.</summary>
@@ -33,6 +55,15 @@ Public Class CatalogosTests
         Return id
     End Function
 
+    ''' <summary>An article of type PRODUCTO with a new unit, inventory type, family and line; returns its id.</summary>
+    Private Shared Function Articulo(nombre As String) As Integer
+        Dim u = Insertar("insert into unidad set unidad = 'PZA', contenedor = 1, status = 1")
+        Dim t = Insertar("insert into tipoinventario set tipo = 'INVENTARIO', status = 1")
+        Dim fa = Insertar("insert into familia set familia = ?p0, status = 1", "FAMILIA " & nombre)
+        Dim l = Insertar("insert into linea set linea = ?p0, status = 1", "LINEA " & nombre)
+        Return Insertar("insert into articulo set nombre = ?p0, clave = ?p0, id_unidad = ?p1, id_tipoinventario = ?p2, id_familia = ?p3, id_linea = ?p4, id_tipoarticulo = 1, status = 1", nombre, u, t, fa, l)
+    End Function
+
     <Fact>
     Public Sub J021_AltaDeUnidad()
         Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaUnidades, Sub(f)
@@ -43,6 +74,20 @@ Public Class CatalogosTests
                                                                   End Sub)
         Assert.Equal("1", Valor("select count(*) from unidad where unidad = 'CAJA J021' and status = 1"))
         Assert.StartsWith("Este campo es requerido", textos(0))
+    End Sub
+
+    <Fact>
+    Public Sub J029_TiempoDeProduccionDeUnArticulo()
+        Dim id = Articulo("POLLO J029")
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormTiemposProduccion, Sub(f)
+                                                                           Dim t As FormTiemposProduccion = f
+                                                                           t.TSGuardar.PerformClick()
+                                                                           Elegir(Sub() t.btnBuscar.PerformClick(), id)
+                                                                           t.MaskedTextBox1.Text = "013000"
+                                                                           t.TSGuardar.PerformClick()
+                                                                       End Sub)
+        Assert.Equal({"Es necesario capturar el articulo.", "Información guardada correctamente."}, textos)
+        Assert.Equal("01:30:00", Valor("select tiempo_produccion from tiempoproduccion where status = 1 and id_articulo = " & id))
     End Sub
 
 End Class
