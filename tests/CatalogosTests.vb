@@ -6,17 +6,21 @@ Public Class CatalogosTests
         IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1 : Servidor = 1
         Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
         Dim fallo As Exception = Nothing, primera As Form = Nothing
-        Dim textos = Responder(Sub() item.PerformClick(), respuesta,
-                               Sub(f)
-                                   If primera IsNot Nothing Then Return
-                                   primera = f
-                                   Try
-                                       ventana(f)
-                                   Catch ex As Exception
-                                       fallo = If(fallo, ex)
-                                   End Try
-                                   f.Close()
-                               End Sub)
+        Dim usar = Sub(f As Form)
+                       If primera IsNot Nothing Then Return
+                       primera = f
+                       Try
+                           ventana(f)
+                       Catch ex As Exception
+                           fallo = If(fallo, ex)
+                       End Try
+                       f.Close()
+                   End Sub
+        Dim textos = Responder(Sub()
+                                   Dim antes = Abiertas()
+                                   item.PerformClick()
+                                   If primera Is Nothing Then usar(Abiertas().Except(antes).Last())
+                               End Sub, respuesta, usar)
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
         Return textos
     End Function
@@ -88,6 +92,25 @@ Public Class CatalogosTests
                                                                        End Sub)
         Assert.Equal({"Es necesario capturar el articulo.", "Información guardada correctamente."}, textos)
         Assert.Equal("01:30:00", Valor("select tiempo_produccion from tiempoproduccion where status = 1 and id_articulo = " & id))
+    End Sub
+
+    <Fact>
+    Public Sub J037_PrecioPactadoAutorizado()
+        Dim id = Articulo("POLLO J037")
+        Insertar("insert into inventario set id_articulo = ?p0, id_sucursal = 16, existencia = 0, status = 1", id)
+        Insertar("insert into usuario set id_usuario = 152, id_sucursal = 1, usuario = 'autoriza', password = md5('a'), nombre = 'AUTORIZA', id_perfil = 5, status = 1")
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormCompraPrecioProveedor,
+            Sub(f)
+                Dim c As FormCompraPrecioProveedor = f
+                c.gridPrecioProveedor.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("ID").Value) = id).Cells("PRECIO").Value = 25.5D
+                c.BindingContext(c.gridPrecioProveedor.DataSource).EndCurrentEdit()
+                Responder(Sub() c.TSGuardar.PerformClick(), , Sub(a)
+                                                                  Dim s As FormAutorizacionesSimples = a
+                                                                  s.txtUsuario.Text = "autoriza" : s.btnAceptar.PerformClick()
+                                                              End Sub)
+            End Sub)
+        Assert.Contains("Modificación Exitosa", textos)
+        Assert.Equal(25.5D, CDec(Valor("select costopactoprov from articulo where id_articulo = " & id)))
     End Sub
 
 End Class
