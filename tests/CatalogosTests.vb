@@ -113,4 +113,20 @@ Public Class CatalogosTests
         Assert.Equal(25.5D, CDec(Valor("select costopactoprov from articulo where id_articulo = " & id)))
     End Sub
 
+    <Fact>
+    Public Sub J024_ConversionEntreArticulos()
+        Dim a = Articulo("POLLO J024"), b = Articulo("PIERNA J024")
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaArticulosConversion,
+            Sub(f)
+                Dim c As FormAltaArticulosConversion = f
+                Elegir(Sub() c.btnBusquedaArticulo.PerformClick(), a)
+                c.btnAgregar.PerformClick()
+                Elegir(Sub() c.btnBusquedaArticuloConversion.PerformClick(), b)
+                c.btnAgregar.PerformClick()
+                c.TSInsertar.PerformClick()
+            End Sub)
+        Assert.Equal({"Favor de seleccionar", "¿Desea guardar los articulos?"}, textos)
+        Assert.Equal("1", Valor("select count(*) from articuloconversion where status = 1 and id_articulo = " & a & " and id_articuloconvertir = " & b))
+    End Sub
+
 End Class
