@@ -68,7 +68,7 @@ Public Class ServiciosWebTests
         Console.SetOut(salida)
         Try
             ' The button is hidden on the window, so its click is raised directly.
-            EnPrograma(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(New FormHojaCorte().btnPruebaFacturacion, {EventArgs.Empty}))
+            Responder(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(New FormHojaCorte().btnPruebaFacturacion, {EventArgs.Empty}))
         Finally
             Console.SetOut(consola)
         End Try
