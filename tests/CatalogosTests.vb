@@ -129,4 +129,19 @@ Public Class CatalogosTests
         Assert.Equal("1", Valor("select count(*) from articuloconversion where status = 1 and id_articulo = " & a & " and id_articuloconvertir = " & b))
     End Sub
 
+    <Fact>
+    Public Sub J040_AltaDeLoteDeUnaFamilia()
+        Dim fam = Insertar("insert into familia set familia = 'FAMILIA J040', status = 1")
+        Dim textos = Menu(Ventanas.FormPrincipal.GeneraciónDeLotesToolStripMenuItem,
+            Sub(f)
+                Dim l As FormLotes = f
+                l.comboFamilia.SelectedValue = fam
+                l.TSInsertar.PerformClick()
+                l.txtLote.Text = "7" : l.dtpFechaCaduca.Value = Today.AddDays(10)
+                l.TSInsertar.PerformClick()
+            End Sub)
+        Assert.Equal({"Es necesario capturar el número de lote. Favor de Verificar", "Información Guardada Correctamente."}, textos)
+        Assert.Equal(Today.AddDays(10), CDate(Valor("select fechacaduca from lote where status = 1 and num_lote = '7' and id_familia = " & fam)))
+    End Sub
+
 End Class
