@@ -144,4 +144,23 @@ Public Class CatalogosTests
         Assert.Equal(Today.AddDays(10), CDate(Valor("select fechacaduca from lote where status = 1 and num_lote = '7' and id_familia = " & fam)))
     End Sub
 
+    <Fact>
+    Public Sub J038_RangoDeEtiquetaMasterDeUnArticulo()
+        Dim id = Articulo("POLLO J038")
+        Insertar("insert into filtroarticulos set id_articulo = ?p0, id_sucursal = 16, status = 1", id)
+        Insertar("insert into articulorango set id_articulo = ?p0, rango = 12, status = 1", id)
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaCodeBar,
+            Sub(f)
+                Dim c As FormAltaCodeBar = f
+                c.TSAlta.PerformClick()
+                c.ComboArea.SelectedValue = 16 : c.ComboTipoEtiqueta.SelectedValue = "2"
+                Elegir(Sub() c.txtBuscar.PerformClick(), id)
+                c.txtCantidad.Text = "10"
+                c.TSAlta.PerformClick()
+            End Sub)
+        Assert.Equal({"No se ha seleccionado ningún articulo. Favor de Verificar", "Información Guardada Correctamente"}, textos)
+        Assert.Equal("12.0000", Valor("select rango from rangoetiqueta where status = 1 and id_tipoetiqueta = 2 and cantidad = 10 and id_articulo = " & id))
+        Assert.Equal("1", Valor("select etiqueta from filtroarticulos where id_sucursal = 16 and id_articulo = " & id))
+    End Sub
+
 End Class
