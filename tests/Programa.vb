@@ -55,7 +55,8 @@ Public Module Programa
 
     ''' <summary>
     ''' Runs accion on the window thread, answering each message box it opens with respuesta, and handing each other
-    ''' dialog it opens to ventana. Returns the texts of the message boxes, in order.
+    ''' dialog it opens to ventana (a dialog that ventana opens in turn needs a Responder of its own inside it). Returns
+    ''' the texts of the message boxes, in order.
     ''' </summary>
     Public Function Responder(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.OK, Optional ByVal ventana As Action(Of Form) = Nothing) As List(Of String)
         Dim textos As New List(Of String)
@@ -71,7 +72,7 @@ Public Module Programa
                                               End Sub
                        AddHandler dialogos.Tick, Sub()
                                                      For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name <> "MessageBoxForm" AndAlso v.Modal AndAlso vistos.Add(v))
-                                                         If ventana IsNot Nothing Then f.BeginInvoke(Sub() ventana(f))
+                                                         If ventana IsNot Nothing Then ventana(f)
                                                      Next
                                                  End Sub
                        cajas.Start()
