@@ -163,4 +163,23 @@ Public Class CatalogosTests
         Assert.Equal("1", Valor("select etiqueta from filtroarticulos where id_sucursal = 16 and id_articulo = " & id))
     End Sub
 
+    <Fact>
+    Public Sub J039_ReimpresionDeEtiquetasMarcadas()
+        Dim id = Articulo("ALAS J039")
+        Insertar("insert into codigobarra set id_articulo = ?p0, id_tipoetiqueta = 1, codigo = '0390391', status = 1", id)
+        Dim archivo = IO.Path.Combine(Application.StartupPath, "etiquetas.txt"), escrito = ""
+        Menu(Ventanas.FormPrincipal.tFormReimpresionCodigos,
+            Sub(f)
+                Dim r As FormReimpresionCodigos = f
+                r.dtpFecha.Value = Today
+                r.btnBuscar.PerformClick()
+                r.dgvCodigos.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("Codigo").Value) = "0390391").Cells("chk").Value = True
+                ' Under the test host the program's folder is the host's, where no label program lies: the file is the result.
+                Assert.Throws(Of ComponentModel.Win32Exception)(Sub() r.TSImprimir.PerformClick())
+                escrito = IO.File.ReadAllText(archivo)
+                IO.File.Delete(archivo)
+            End Sub)
+        Assert.Equal("0390391|ALAS J039||", escrito.Trim())
+    End Sub
+
 End Class
