@@ -182,4 +182,22 @@ Public Class CatalogosTests
         Assert.Equal("0390391|ALAS J039||", escrito.Trim())
     End Sub
 
+    <Fact>
+    Public Sub J032_FiltroDeArticulosParaUnReporte()
+        Dim id = Articulo("MOLLEJA J032")
+        Insertar("insert into inventario set id_articulo = ?p0, id_sucursal = 16, existencia = 0, status = 1", id)
+        Dim reporte = Insertar("insert into tiporeporte set nombre = 'REPORTE J032', status = 1")
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormFiltroArticulos,
+            Sub(f)
+                Dim r As FormFiltroArticulos = f
+                r.cmbTipoReporte.SelectedValue = reporte : r.cmbArea.SelectedValue = 16
+                r.txtNombreArticulo.Text = "J032"
+                r.btnBuscarArticulos.PerformClick()
+                GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(r.DataGridFiltro, {New DataGridViewCellEventArgs(2, 0)})
+                r.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"LOS CAMBIOS SE HAN REALIZADO"}, textos)
+        Assert.Equal("1", Valor("select status from filtroarticulos where id_sucursal = 16 and id_tiporeporte = " & reporte & " and id_articulo = " & id))
+    End Sub
+
 End Class
