@@ -86,4 +86,23 @@ Public Class CajaInventarioTests
                    End Sub)
     End Sub
 
+    <Fact>
+    Public Sub J093_ReporteDeMermaPorAreaSumaCantidadYCosto()
+        Dato("insert into unidad (id_unidad,unidad,status) values (901,'KG MERMA',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,status) values (9011,'MUSLO MERMA',901,1)")
+        Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (9011,1,40,now()-interval 1 day,1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,status) values (9011,16,10,1),(9012,16,10,1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_articulo,cantidad,status) values (16,9011,9011,1.5,1),(16,9012,9011,2,1)")
+        EnPrograma(Sub()
+                       Dim f = Ventanas.FormReporteMermaArea
+                       f.Show()
+                       f.ComboArea.SelectedValue = 16
+                       f.TSGenerar.PerformClick()
+                       Dim fila = f.dgvMerma.Rows(0)
+                       Assert.Equal({"MUSLO MERMA", "KG MERMA"}, {fila.Cells(0).Value, fila.Cells(2).Value})
+                       Assert.Equal({3.5D, 140D}, {CDec(fila.Cells(1).Value), CDec(fila.Cells(3).Value)})
+                       f.Close()
+                   End Sub)
+    End Sub
+
 End Class
