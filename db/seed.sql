@@ -21,6 +21,10 @@ INSERT INTO sucursal (id_sucursal, nombre, clave, ip, servidor, venta, administr
  (34,'AREA 34','SUC34','127.0.0.1',0,0,0,0,0,1,34),
  (36,'AREA 36','SUC36','127.0.0.1',0,0,0,0,0,1,36),
  (39,'AREA 39','SUC39','127.0.0.1',0,0,0,0,0,1,39);
+-- Zones 1 and 2 (the operating summary reports zones "1,2"); the stores are in zone 1 (the measurements
+-- settings list the branches that have a zone).
+INSERT INTO zona (id_zona, descripcion, status) VALUES (1,'ZONA 1',1), (2,'ZONA 2',1);
+UPDATE sucursal SET id_zona = 1 WHERE venta = 1;
 
 -- User admin / admin (md5), home branch 1, profile 5 (full rights), may sign in at every branch.
 INSERT INTO tipousuario (id_tipousuario, tipo, administrativo, repartidor, supervisor, status) VALUES

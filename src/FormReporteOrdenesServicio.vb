@@ -122,7 +122,7 @@ Public Class FormReporteOrdenesServicio
     End Sub
 
     Private Sub limpiar()
-        Me.gridReporte.DataSource = ""
+        Me.gridReporte.DataSource = Nothing
         Me.cmbArea.SelectedValue = 0
         Me.cmbDepartamento.SelectedValue = 0
         Me.cmbEstado.SelectedValue = 0

@@ -13,7 +13,7 @@ Public Class CallCenterTests
         Dim color As Integer
         Responder(Sub()
                       Dim f As New FormCallCenterConfiguracion
-                      f.Show()
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
                       f.txt1.Text = "15" : f.txtTimer.Text = "5000"
                       f.btnRuta.PerformClick()
                       color = f.btnRuta.BackColor.ToArgb()
@@ -21,6 +21,45 @@ Public Class CallCenterTests
                       f.Close()
                   End Sub, DialogResult.OK, Sub(d) d.DialogResult = DialogResult.OK)
         Assert.Equal("15.0000|5000|" & color, Valor("select concat(columna1, '|', timer, '|', color_ruta) from callcenter where status = 1 order by idcallcenter desc limit 1"))
+    End Sub
+
+    <Fact>
+    Public Sub J128_Queja_SeRegistraSeFinalizaYSeReporta()
+        fechaHora = Now
+        Dim tipo = ReportesVentasTests.Ejecutar("insert into tipoqueja set tipo = 'PRODUCTO " & Now.Ticks & "', status = 1")
+        Dim tiempo = ReportesVentasTests.Ejecutar("insert into tipotiempo set descripcion = 'INMEDIATA', status = 1")
+        Dim f As FormAltaQuejas = Nothing
+        Dim textos = Responder(Sub()
+                                   f = New FormAltaQuejas
+                                   f.Show() : System.Windows.Forms.Application.DoEvents()
+                                   f.TSGuardar.PerformClick()
+                                   f.txtNombre.Text = "JUAN PEREZ" : f.cmbSucursal.SelectedValue = 2
+                                   f.cmbTipoQueja.SelectedValue = CInt(tipo) : f.cmbTiempo.SelectedValue = CInt(tiempo)
+                                   f.txtInconformidad.Text = "el pollo llego frio"
+                               End Sub)
+        Assert.Equal({"Es necesario introducir el nombre del cliente, por favor"}, textos)
+        textos = Responder(Sub() f.TSGuardar.PerformClick())
+        Assert.Contains("Información guardada con éxito.", textos)
+        Responder(Sub() f.btnBuscarQueja.PerformClick(), ventana:=Sub(c)
+                                                                       CType(c, FormConsultaGeneral).gridBusqueda.Rows(0).Selected = True
+                                                                       c.Close()
+                                                                   End Sub)
+        textos = Responder(Sub()
+                               f.txtSolucion.Text = "se repuso el pedido"
+                               f.TSFinalizar.PerformClick()
+                               f.Close()
+                           End Sub)
+        Assert.Contains("Respuesta a la queja concluida con éxito. Gracias.", textos)
+        Dim quejas As List(Of String) = Nothing
+        Responder(Sub()
+                      Dim r As New FormReporteQuejas
+                      r.Show() : System.Windows.Forms.Application.DoEvents()
+                      r.cmbSucursal.SelectedValue = 2
+                      r.TSGenerar.PerformClick()
+                      quejas = r.gridQuejas.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(5).Value) & "|" & CStr(x.Cells(6).Value)).ToList()
+                      r.Close()
+                  End Sub)
+        Assert.Contains("EL POLLO LLEGO FRIO|SE REPUSO EL PEDIDO", quejas)
     End Sub
 
 End Class

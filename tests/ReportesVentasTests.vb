@@ -15,10 +15,10 @@ Public Class ReportesVentasTests
     End Function
 
     ''' <summary>A sale of one article at a branch, with its status, type and total.</summary>
-    Friend Shared Function Venta(ByVal articulo As String, ByVal sucursal As Integer, ByVal status As Integer, Optional ByVal tipo As Integer = 1, Optional ByVal total As Decimal = 100) As Long
+    Friend Shared Function Venta(ByVal articulo As String, ByVal sucursal As Integer, ByVal status As Integer, Optional ByVal tipo As Integer = 1, Optional ByVal total As Decimal = 100, Optional ByVal fecha As String = "now()") As Long
         Dim art = Ejecutar("insert into articulo set nombre = '" & articulo & "', clave = '" & articulo & "', venta = 1, status = 1")
-        Dim id = Ejecutar("insert into venta set id_sucursal = " & sucursal & ", id_tipoventa = " & tipo & ", id_usuario = 5, pagototal = " & total & ", efectivo = " & total & ", observacion = 'PRUEBA " & articulo & "', actualizacion = now(), status = " & status)
-        Ejecutar("insert into ventadetalle set id_sucursal = " & sucursal & ", id_venta = " & id & ", id_ventasucursal = " & sucursal & ", id_articulo = " & art & ", cantidad = 2, costo = " & total / 2)
+        Dim id = Ejecutar("insert into venta set id_sucursal = " & sucursal & ", id_tipoventa = " & tipo & ", id_usuario = 5, pagototal = " & total & ", efectivo = " & total & ", observacion = 'PRUEBA " & articulo & "', fechaalta = " & fecha & ", actualizacion = now(), status = " & status)
+        Ejecutar("insert into ventadetalle set id_sucursal = " & sucursal & ", id_venta = " & id & ", id_ventasucursal = " & sucursal & ", id_articulo = " & art & ", cantidad = 2, costo = " & total / 2 & ", fechaalta = " & fecha)
         Return id
     End Function
 
@@ -33,7 +33,7 @@ Public Class ReportesVentasTests
         Dim articulos As List(Of String) = Nothing
         Responder(Sub()
                       Dim f As New FormReporteCancelacionVentas
-                      f.Show()
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
                       f.cmbSucursal.SelectedValue = 2
                       f.TSGenerar.PerformClick()
                       articulos = Columna(f.dgv_cancelacion, "ARTICULO")
@@ -49,19 +49,93 @@ Public Class ReportesVentasTests
         Dim entradas As List(Of String) = Nothing, incidencias As Object = Nothing
         Responder(Sub()
                       Dim f As New FormReporteChecadorEncargadosOP
-                      f.Show()
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
                       f.ComboSucursal.SelectedValue = 5
                       f.TSBuscar.PerformClick()
                       entradas = Columna(f.gridChecador, "HORA_ENTRADA")
                       f.Close()
                       Dim i As New FormReporteIncidenciasSucursal
-                      i.Show()
+                      i.Show() : System.Windows.Forms.Application.DoEvents()
                       i.TSGenerar.PerformClick()
                       incidencias = i.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("NOMBRE").Value) = "ADMINISTRADOR").Cells("ASISTENCIAS").Value
                       i.Close()
                   End Sub)
         Assert.Equal({"08:05:00"}, entradas)
         Assert.True(CInt(incidencias) >= 1)
+    End Sub
+
+    <Fact>
+    Public Sub J142_ReporteAnual_DaLaVentaPorDesplazamientoDelAnio()
+        Dim nombre = "ANUAL" & Now.Ticks
+        Venta(nombre, 2, 1, , , "'2017-03-01 10:00:00'")
+        Dim fila As DataGridViewRow = Nothing
+        Responder(Sub()
+                      Dim f As New FormReporteAnual
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.ComboAnio.SelectedItem = "2017"
+                      f.RadioVentaDes.Checked = True
+                      f.btnBuscar.PerformClick()
+                      fila = f.DataVentaDesplazamiento.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = nombre)
+                      f.Close()
+                  End Sub)
+        Assert.Equal({"0", "0", "2", "2"}, {fila.Cells(1).Value, fila.Cells(2).Value, fila.Cells(3).Value, fila.Cells(13).Value}.Select(Function(v) CStr(CDec(v))))
+    End Sub
+
+    <Fact>
+    Public Sub J145_OrdenDeServicio_SeGuardaYSeVeEnElReporte()
+        Dim depto = Ejecutar("insert into departamentos set nombre = 'MANTENIMIENTO " & Now.Ticks & "', correo = 'mantenimiento@localhost', servicio = 1, status = 1")
+        Dim textos As New List(Of String)
+        For Each trabajo In {"CORTO", "LA FREIDORA DOS NO CALIENTA DESDE AYER"}
+            textos.AddRange(Responder(Sub()
+                                          Dim f As New FormOrdenServicio
+                                          f.Show() : System.Windows.Forms.Application.DoEvents()
+                                          f.BusquedaArt = True
+                                          f.txtProblema.Text = "SUCURSAL 5" : f.lblIdSucursal.Text = "5"
+                                          f.cmbDepartamento.SelectedValue = CInt(depto)
+                                          f.txtTrabajoSolicitado.Text = trabajo
+                                          f.TSGenerar.PerformClick()
+                                          f.Close()
+                                      End Sub, DialogResult.Yes))
+        Next
+        Assert.Contains("SE DEBE ESCRIBIR MINIMO 25 CARACTERES", textos)
+        Assert.Contains("LA ORDEN DE SERVICIO HA SIDO REGISTRADA", textos)
+        Dim areas As List(Of String) = Nothing
+        Responder(Sub()
+                      Dim r As New FormReporteOrdenesServicio
+                      r.Show() : System.Windows.Forms.Application.DoEvents()
+                      r.cmbDepartamento.SelectedValue = CInt(depto)
+                      r.TSGenerar.PerformClick()
+                      areas = Columna(r.gridReporte, "AREA DE PROBLEMA")
+                      r.Close()
+                  End Sub)
+        Assert.Equal({"SUCURSAL 5"}, areas)
+    End Sub
+
+    <Fact>
+    Public Sub J146_Mediciones_SeConfiguranYSeReportan()
+        Ejecutar("insert into medicion set id_sucursal = 5, medicion_luz = '120', medicion_agua = '30', medicion_gas = '15', status = 1")
+        Dim luz As List(Of String) = Nothing
+        Responder(Sub()
+                      Dim f As New FormConfiguracionMediciones
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      Dim lista = f.CheckedListSucursal
+                      For i = 0 To lista.Items.Count - 1
+                          lista.SetItemChecked(i, CInt(lista.Items(i)("id_sucursal")) = 5)
+                      Next
+                      For Each t In {f.txtConsumoMañanaAgua, f.txtConsumoTardeAgua, f.txtCostoAgua, f.txtConsumoMañanaGas, f.txtConsumoTardeGas, f.txtCostoGas, f.txtConsumoMañanaLuz, f.txtConsumoTardeLuz, f.txtCostoLuz}
+                          t.Text = "10"
+                      Next
+                      f.txtCostoLuz.Text = "2.5"
+                      f.TSGuardar.PerformClick()
+                      f.Close()
+                      Dim r As New FormReporteMedicion
+                      r.Show() : System.Windows.Forms.Application.DoEvents()
+                      r.TSGenerar.PerformClick()
+                      luz = Columna(r.dgvReporte, "LUZ")
+                      r.Close()
+                  End Sub, DialogResult.Yes)
+        Assert.Equal("2.5000", CStr(Valor("select group_concat(costo order by servicio) from configuracionmediciones where id_sucursal = 5 and servicio = 3")))
+        Assert.Contains("120", luz)
     End Sub
 
 End Class
