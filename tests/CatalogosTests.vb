@@ -27,7 +27,9 @@ Public Class CatalogosTests
 
     ''' <summary>Inside a window: runs accion and, in the picker it opens, selects the row holding valor and closes it.</summary>
     Private Shared Function Elegir(accion As Action, valor As Object) As List(Of String)
+        Dim antes = Abiertas()
         Return Responder(accion, DialogResult.OK, Sub(f)
+                                                      If antes.Contains(f) Then Return
                                                       Dim g = Rejilla(f)
                                                       Dim fila = g.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) CStr(c.Value & "") = CStr(valor)))
                                                       g.CurrentCell = fila.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
