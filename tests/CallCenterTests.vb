@@ -62,4 +62,23 @@ Public Class CallCenterTests
         Assert.Contains("EL POLLO LLEGO FRIO|SE REPUSO EL PEDIDO", quejas)
     End Sub
 
+    <Fact>
+    Public Sub J130_ReporteVentasAtencionClientes_DaLasVentasPorMedio()
+        fechaHora = Now
+        Dim art = ReportesVentasTests.Ejecutar("insert into articulo set nombre = 'POLLO AC " & Now.Ticks & "', status = 1")
+        Dim venta = ReportesVentasTests.Ejecutar("insert into ventatmp set id_sucursal = 30, id_sucursalenvia = 5, id_usuario = 5, id_usuariosucursal = 1, pagototal = 250, tabla = 'VENTA', status = 1")
+        ReportesVentasTests.Ejecutar("insert into ventatmpdetalle set id_venta = " & venta & ", id_ventasucursal = 30, id_articulo = " & art & ", cantidad = 2, costo = 125")
+        ReportesVentasTests.Ejecutar("insert into relacionventas set id_sucursal = 30, id_tipomedio = 2, id_usuario = 5, id_usuariosucursal = 1, id_venta = " & venta & ", id_ventasucursal = 30, status = 1")
+        Dim filas As List(Of String) = Nothing
+        Responder(Sub()
+                      Dim f As New FormReporteVentasAC
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.cmbUsuario.SelectedIndex = 0
+                      f.TSGenerar.PerformClick()
+                      filas = f.gridPendientes.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Take(4).Select(Function(c) CStr(c.Value)))).ToList()
+                      f.Close()
+                  End Sub)
+        Assert.Contains(filas, Function(x) x.Contains("|WHATSAPP|250.0000|2 POLLO AC "))
+    End Sub
+
 End Class

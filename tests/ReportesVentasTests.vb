@@ -17,7 +17,7 @@ Public Class ReportesVentasTests
     ''' <summary>A sale of one article at a branch, with its status, type and total.</summary>
     Friend Shared Function Venta(ByVal articulo As String, ByVal sucursal As Integer, ByVal status As Integer, Optional ByVal tipo As Integer = 1, Optional ByVal total As Decimal = 100, Optional ByVal fecha As String = "now()") As Long
         Dim art = Ejecutar("insert into articulo set nombre = '" & articulo & "', clave = '" & articulo & "', venta = 1, status = 1")
-        Dim id = Ejecutar("insert into venta set id_sucursal = " & sucursal & ", id_tipoventa = " & tipo & ", id_usuario = 5, pagototal = " & total & ", efectivo = " & total & ", observacion = 'PRUEBA " & articulo & "', fechaalta = " & fecha & ", actualizacion = now(), status = " & status)
+        Dim id = Ejecutar("insert into venta set id_sucursal = " & sucursal & ", id_tipoventa = " & tipo & ", id_usuario = 5, id_usuariosucursal = 1, pagototal = " & total & ", efectivo = " & total & ", observacion = 'PRUEBA " & articulo & "', fechaalta = " & fecha & ", actualizacion = now(), status = " & status)
         Ejecutar("insert into ventadetalle set id_sucursal = " & sucursal & ", id_venta = " & id & ", id_ventasucursal = " & sucursal & ", id_articulo = " & art & ", cantidad = 2, costo = " & total / 2 & ", fechaalta = " & fecha)
         Return id
     End Function
@@ -136,6 +136,44 @@ Public Class ReportesVentasTests
                   End Sub, DialogResult.Yes)
         Assert.Equal("2.5000", CStr(Valor("select group_concat(costo order by servicio) from configuracionmediciones where id_sucursal = 5 and servicio = 3")))
         Assert.Contains("120", luz)
+    End Sub
+
+    <Fact>
+    Public Sub J139_ReporteCortesias_ListaLasNoCanjeadas()
+        Dim empresa = "EMPRESA " & Now.Ticks
+        Dim art = Ejecutar("insert into articulo set nombre = 'CORTESIA', status = 1")
+        Ejecutar("insert into cortesia set id_articulo = " & art & ", id_sucursal = 1, cantidad = 3, empresa = '" & empresa & "', codigo = 'C1', canjeado = 0, status = 1")
+        Dim empresas As List(Of String) = Nothing
+        Responder(Sub()
+                      Dim f As New FormReporteCortesias
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.CheckNoCanjeado.Checked = True
+                      empresas = Columna(f.DataGridCortesia, "empresa")
+                      f.Close()
+                  End Sub)
+        Assert.Contains(empresa, empresas)
+    End Sub
+
+    <Fact>
+    Public Sub J143_ReimpresionDeTickets_BuscaLaVentaYPideElMotivo()
+        IDPerfil = 5 : fechaHora = Now
+        Dim folio = Venta("REIMPRESO" & Now.Ticks, 5, 1, 1, 80)
+        Dim folios As List(Of String) = Nothing
+        Dim textos = Responder(Sub()
+                                   Dim f As New FormReimpresionDeTickets
+                                   f.Show() : System.Windows.Forms.Application.DoEvents()
+                                   f.cmbSucursal.SelectedValue = 5
+                                   f.TSBuscar.PerformClick()
+                                   folios = Columna(f.DataGridView1, "FOLIO")
+                                   f.DataGridView1.CurrentCell = f.DataGridView1.Rows(folios.IndexOf(CStr(folio))).Cells(0)
+                                   f.TSReimprimir.PerformClick()
+                                   f.txtMotivo.Text = "EL CLIENTE LO PIDIO"
+                                   f.TSReimprimir.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.OK, Sub(d) d.DialogResult = DialogResult.OK)
+        Assert.Contains(CStr(folio), folios)
+        Assert.Contains("DEBE ESPECIFICAR EL MOTIVO DE LA REIMPRESIÓN, POR FAVOR", textos)
+        Assert.Equal("1", CStr(Valor("select count(*) from auditoria where movimiento like 'REIMPRIME TICKET: VENTA CON FOLIO: " & folio & " %EL CLIENTE LO PIDIO'")))
     End Sub
 
 End Class
