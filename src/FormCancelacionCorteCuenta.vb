@@ -32,18 +32,18 @@ Public Class FormCancelacionCorteCuenta
         Try
             Dim dataReader As MySqlDataReader
             DataGridCortes.Rows.Clear()
-            ' Lists only active cut-offs (status 1, corte 1) on the account's most recent cut-off
+            ' Lists only active cut-offs (status 1, corte set to the cut id) on the account's most recent cut-off
             ' date. That date can hold more than one row.
             dataReader = cnx.consulta(" SELECT ID_TESORERIASALDO as folio,date(ts.fechaalta) as fecha,ifnull(banco,'EMPRESA DEMO') AS BANCO ,cuenta, importe, u.nombre " & _
                                       " FROM tesoreriasaldo ts  " & _
                                       " inner join tesoreriacuenta tc on (tc.id_tesoreriacuenta = ts.ID_TESORERIACUENTA) " & _
                                       " left join tesoreriabanco tb on (tb.id_tesoreriabanco = tc.id_tesoreriabanco) " & _
                                       " inner join usuario u on (u.id_usuario = ts.id_usuario and u.id_sucursal = ts.id_usuariosucursal) " & _
-                                      " where ts.status=1 and ts.corte = 1 and ts.id_tesoreriacuenta = " & ComboCuenta.SelectedValue & " " & _
+                                      " where ts.status=1 and ts.corte > 0 and ts.id_tesoreriacuenta = " & ComboCuenta.SelectedValue & " " & _
                                       " and date(ts.Fechaalta) = " & _
                                       " (select MAX(DATE(ts2.fechaalta)) from tesoreriasaldo ts2 " & _
                                       " WHERE " & _
-                                      " ts2.status = 1 and ts2.corte = 1" & _
+                                      " ts2.status = 1 and ts2.corte > 0" & _
                                       " AND ts2.id_tesoreriacuenta = " & ComboCuenta.SelectedValue & ") " & _
                                       "  ; ")
 

@@ -80,7 +80,7 @@ Public Class FormReporteCorteCuenta
 
             ' Column order in this SELECT must match the grid's column order, because rows are
             ' added by index 0 to 5. An account with no bank gets the fixed name instead of NULL.
-            rsDatos = cnx.consulta(" SELECT ID_TESORERIACORTE as CORTE,date(ts.fechaalta) as fecha,ifnull(banco,'EMPRESA EJEMPLO') AS BANCO ,descripcion, importe, u.nombre  FROM	tesoreriacorte tcc  inner Join tesoreriasaldo ts On (tcc.id_tesoreriacorte = ts.corte)   inner join tesoreriacuenta tc on (tc.id_tesoreriacuenta = ts.ID_TESORERIACUENTA)  left join tesoreriabanco tb on (tb.id_tesoreriabanco = tc.id_tesoreriabanco)  inner join usuario u on (u.id_usuario = ts.id_usuario and u.id_sucursal = ts.id_usuariosucursal)  where ts.status=1 and ts.corte = 1 and tcc.id_tesoreriacorte = " & idCorte.ToString() & " " & filtro & "; ")
+            rsDatos = cnx.consulta(" SELECT ID_TESORERIACORTE as CORTE,date(ts.fechaalta) as fecha,ifnull(banco,'EMPRESA EJEMPLO') AS BANCO ,descripcion, importe, u.nombre  FROM	tesoreriacorte tcc  inner Join tesoreriasaldo ts On (tcc.id_tesoreriacorte = ts.corte)   inner join tesoreriacuenta tc on (tc.id_tesoreriacuenta = ts.ID_TESORERIACUENTA)  left join tesoreriabanco tb on (tb.id_tesoreriabanco = tc.id_tesoreriabanco)  inner join usuario u on (u.id_usuario = ts.id_usuario and u.id_sucursal = ts.id_usuariosucursal)  where ts.status=1 and ts.corte > 0 and tcc.id_tesoreriacorte = " & idCorte.ToString() & " " & filtro & "; ")
 
 
             If rsDatos.HasRows Then

@@ -12,16 +12,25 @@ Public Class ComprasTesoreriaTests
     ''' <summary>Clicks the main menu item as the user does; the window it opens goes to ventana.</summary>
     Private Shared Function Menu(item As ToolStripItem, ventana As Action(Of Form), Optional respuesta As DialogResult = DialogResult.Yes) As List(Of String)
         Sesion()
-        Dim fallo As Exception = Nothing
-        Dim textos = Responder(Sub() item.PerformClick(), respuesta,
-                               Sub(f)
-                                   Try
-                                       ventana(f)
-                                   Catch ex As Exception
-                                       fallo = If(fallo, ex)
-                                   End Try
-                                   f.Close()
-                               End Sub)
+        Dim fallo As Exception = Nothing, tomada = False
+        ' Only the window the item opens: the dialogs opened inside it go to their own Dialogo.
+        Dim manejar = Sub(f As Form)
+                          If tomada Then Return
+                          tomada = True
+                          Try
+                              ventana(f)
+                          Catch ex As Exception
+                              fallo = If(fallo, ex)
+                          End Try
+                          f.Close()
+                      End Sub
+        ' A window the item opens with Show() (not modal) is handled once it has shown.
+        Dim textos = Responder(Sub()
+                                   Dim antes = Abiertas()
+                                   item.PerformClick()
+                                   System.Windows.Forms.Application.DoEvents()
+                                   For Each f In Abiertas().Except(antes).Where(Function(v) Not v.Modal).ToList() : manejar(f) : Next
+                               End Sub, respuesta, manejar)
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
         Return textos
     End Function
@@ -132,6 +141,128 @@ Public Class ComprasTesoreriaTests
             End Sub)
         Assert.Equal(3, filas)
         Assert.Equal(180D, CDec(saldo))
+    End Sub
+
+    ''' <summary>A supplier with its address (city, postal code, colony); returns its id.</summary>
+    Private Shared Function Proveedor(nombre As String) As Integer
+        Dim ciudad = Insertar("insert into ciudad set ciudad = 'MONTERREY', status = 1")
+        Dim cp = Insertar("insert into cp set cp = '64000', id_ciudad = ?p0, status = 1", ciudad)
+        Dim colonia = Insertar("insert into colonia set nombre = 'CENTRO', id_cp = ?p0, status = 1", cp)
+        Return Insertar("insert into proveedor set nombre = ?p0, razonsocial = ?p0, rfc = 'XAXX010101000', email = 'p@x.mx', calle = 'JUAREZ', numeroext = '1', " &
+                        "id_ciudad = ?p1, cp = ?p2, colonia = ?p3, telefono = '8181', status = 1", nombre, ciudad, cp, colonia)
+    End Function
+
+    ''' <summary>The row of the grid whose cell col holds texto.</summary>
+    Private Shared Function Fila(grid As DataGridView, col As Object, texto As String) As DataGridViewRow
+        Return grid.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) CStr(r.Cells(col).Value & "") = texto)
+    End Function
+
+    <Fact>
+    Public Sub J052_CorteDeFacturasDeCompras()
+        Dim prov = Proveedor("PROV J052")
+        Insertar("insert into compra set id_proveedor = ?p0, id_sucursal = 1, factura = 'F052', total = 250, status = 1", prov)
+        Dim total As Object = Nothing
+        Menu(Ventanas.FormPrincipal.tFormCorteFacturaCompras,
+            Sub(f)
+                Dim c As FormCorteFacturaCompras = f
+                c.DateTimeInicio.Value = Today : c.DateTimeFin.Value = Today.AddDays(1)
+                c.TSGenerar.PerformClick()
+                total = Fila(c.DataGridFacturasCompras, "FACTURACOMPRA", "F052").Cells("TOTALCOMPRAS").Value
+            End Sub)
+        Assert.Equal(250D, CDec(total))
+    End Sub
+
+    <Fact>
+    Public Sub J053_ComprasDelDia()
+        Dim prov = Proveedor("PROV J053")
+        Insertar("insert into compra set id_proveedor = ?p0, id_sucursal = 1, factura = 'F053', subtotal = 100, iva = 16, total = 116, status = 1", prov)
+        Dim hallada As DataGridViewRow = Nothing
+        Menu(Ventanas.FormPrincipal.tFormReporteCompraDia,
+            Sub(f)
+                Dim r As FormReporteCompraDia = f
+                r.btnBuscar.PerformClick()
+                hallada = Fila(r.DataGridCompra, 2, "F053")
+            End Sub)
+        Assert.Equal("PROV J053", hallada.Cells(1).Value)
+        Assert.Equal(116D, CDec(hallada.Cells(6).Value))
+    End Sub
+
+    <Fact>
+    Public Sub J054_CuentasPorPagarConSuDeuda()
+        Dim prov = Proveedor("PROV J054")
+        Dim cxp = Insertar("insert into cuentaporpagar set id_proveedor = ?p0, id_sucursal = 1, factura = 'F054', total = 500, status = 1, pagado = 0", prov)
+        Insertar("insert into cuentaporpagarabono set id_cuentaporpagar = ?p0, id_cuentaporpagarsucursal = 1, abono = 200, status = 1", cxp)
+        Dim deuda As Object = Nothing
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormReporteCxP,
+            Sub(f)
+                Dim r As FormReporteCxP = f
+                r.CheckProveedor.Checked = True
+                r.TSBuscar.PerformClick()
+                r.CheckProveedor.Checked = False
+                r.TSBuscar.PerformClick()
+                deuda = r.DataCXP.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(0).Value) = CStr(prov) And CStr(x.Cells(2).Value) = CStr(cxp)).Cells("DEUDA").Value
+            End Sub)
+        Assert.Contains("ESCRIBA EL NOMBRE DEL PROVEEDOR", textos(0))
+        Assert.Equal(300D, CDec(deuda))
+    End Sub
+
+    <Fact>
+    Public Sub J056_ListaDeProveedoresImpresa()
+        Proveedor("PROV J056")
+        Dim reporte = ""
+        Menu(Ventanas.FormPrincipal.ReporteDeProveedoresToolStripMenuItem,
+            Sub(f)
+                Dim p As FormProveedoresReporte = f
+                p.txtBuscar.Text = "J056"
+                Dialogo(Of FormReporte)(Sub() p.TSImprimir.PerformClick(), Sub(r) reporte = r.CrystalReportViewer1.Text)
+            End Sub)
+        Assert.Contains("PROV J056", reporte)
+        Assert.Contains("JUAREZ 1 CENTRO MONTERREY 64000", reporte)
+    End Sub
+
+    <Fact>
+    Public Sub J062_GastosDelDia()
+        Dim prov = Proveedor("PROV J062")
+        Dim gasto = Insertar("insert into compragasto set id_proveedor = ?p0, id_sucursal = 1, id_tipopagocompra = 2, folio = 'G062', subtotal = 100, iva = 16, total = 116, status = 1", prov)
+        Insertar("insert into cuentaporpagar set id_compragasto = ?p0, id_compragastosucursal = 1, id_proveedor = ?p1, id_sucursal = 1, total = 116, status = 1", gasto, prov)
+        Dim hallada As DataGridViewRow = Nothing
+        Menu(Ventanas.FormPrincipal.tFormReporteGastoDiario,
+            Sub(f)
+                Dim r As FormReporteGastoDiario = f
+                r.DateTimePicker1.Value = Today
+                r.btnBuscar.PerformClick()
+                hallada = Fila(r.DataGridGastos, 4, "G062")
+            End Sub)
+        Assert.Equal("PROV J062", hallada.Cells(3).Value)
+        Assert.Equal(116D, CDec(hallada.Cells(8).Value))
+    End Sub
+
+    <Fact>
+    Public Sub J067_CorteDeCuentaConsultadoYCancelado()
+        Dim id = Cuenta("CTA J067")
+        Dim corte = Insertar("insert into tesoreriacorte set id_sucursal = 1, id_usuario = 5, id_usuariosucursal = 1, status = 1")
+        Insertar("update tesoreriasaldo set corte = ?p0, importe = 900, id_usuario = 5, id_usuariosucursal = 1 where id_tesoreriacuenta = ?p1", corte, id)
+        Dim saldo As Object = Nothing
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormReporteCorteCuenta,
+            Sub(f)
+                Dim r As FormReporteCorteCuenta = f
+                r.TSGenerar.PerformClick()
+                r.txtIDCorte.Text = CStr(corte)
+                r.TSGenerar.PerformClick()
+                saldo = Fila(r.DataGridCortes, 3, "CTA J067").Cells(4).Value
+            End Sub)
+        Menu(Ventanas.FormPrincipal.tFormCancelacionCorteCuenta,
+            Sub(f)
+                Dim c As FormCancelacionCorteCuenta = f
+                c.ComboCuenta.SelectedValue = id
+                c.btnBuscar.PerformClick()
+                c.TSEliminar.PerformClick()
+                c.txtCancelacion.Text = "ERROR DE CAPTURA"
+                c.btnAceptar.PerformClick()
+            End Sub)
+        Assert.Equal("Es necesario seleccionar un corte", textos(0))
+        Assert.Equal(900D, CDec(saldo))
+        Assert.Equal(0, CInt(Valor("select status from tesoreriasaldo where id_tesoreriacuenta = " & id)))
     End Sub
 
 End Class
