@@ -202,4 +202,28 @@ Public Class CatalogosTests
         Assert.Equal("1", Valor("select status from filtroarticulos where id_sucursal = 16 and id_tiporeporte = " & reporte & " and id_articulo = " & id))
     End Sub
 
+    <Fact>
+    Public Sub J030_NuevoCostoDeUnArticuloDeLaLinea()
+        Dim id = Articulo("PECHUGA J030")
+        Dim linea = CInt(Valor("select id_linea from articulo where id_articulo = " & id))
+        Insertar("insert into compraprecioarticulo set id_sucursal = 1, id_articulo = ?p0, cantidad = 1, preciounitario = 10, fechaalta = now() - interval 1 day, status = 1", id)
+        Insertar("insert into inventariomovimiento set id_sucursal = 16, id_tipomovimientoinventario = 20, fechaalta = now() - interval 2 day, status = 1")
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormModificarCostoArticulo,
+            Sub(f)
+                Dim m As FormModificarCostoArticulo = f
+                m.TSGuardar.PerformClick()
+                m.cmbLinea.SelectedValue = linea
+                GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.cmbLinea, {EventArgs.Empty})
+                Dim g = m.DataGridModificarCosto
+                g.CurrentCell = g.Rows(0).Cells("NUEVOPRECIO")
+                g.CurrentCell.Value = 12.5D
+                GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0)})
+                m.TSGuardar.PerformClick()
+                m.txtJustificacion.Text = "AJUSTE J030"
+                m.btnAceptar.PerformClick()
+            End Sub, DialogResult.Yes)
+        Assert.Equal({"Elija primero una linea", "¿Desea modificar los costos de los articulos?"}, textos)
+        Assert.Equal(12.5D, CDec(Valor("select preciounitario from compraprecioarticulo where status = 1 and id_articulo = " & id & " order by fechaalta desc limit 1")))
+    End Sub
+
 End Class
