@@ -81,4 +81,21 @@ Public Class CallCenterTests
         Assert.Contains(filas, Function(x) x.Contains("|WHATSAPP|250.0000|2 POLLO AC "))
     End Sub
 
+    <Fact>
+    Public Sub J131_ReporteRepartidores_DaLosPedidosPorRepartidor()
+        Dim venta = ReportesVentasTests.Venta("DOMICILIO", 26, 1, 2, 90, "'2020-06-06 14:00:00'")
+        ReportesVentasTests.Ejecutar("insert into tiempo set id_sucursal = 26, id_venta = " & venta & ", id_ventasucursal = 26, id_usuariorepartidor = 5, id_usuariorepartidorsucursal = 1, horaventa = '2020-06-06 14:00:00', horavuelta = '2020-06-06 14:40:00'")
+        Dim fila As String = Nothing
+        Responder(Sub()
+                      Dim f As New FormReporteRepartidores
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.fecha1.Value = #6/6/2020# : f.fecha2.Value = #6/6/2020#
+                      f.TSReporte.PerformClick()
+                      Dim r = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("SUCURSAL").Value) = "SUCURSAL 26")
+                      fila = r.Cells("VENTAS DE DOMICILIO").Value & "|" & r.Cells("NUM. DE PEDIDOS POR REPARTIDOR").Value
+                      f.Close()
+                  End Sub)
+        Assert.Equal("1|(1) ADMINISTRADOR ", fila)
+    End Sub
+
 End Class

@@ -176,4 +176,21 @@ Public Class ReportesVentasTests
         Assert.Equal("1", CStr(Valor("select count(*) from auditoria where movimiento like 'REIMPRIME TICKET: VENTA CON FOLIO: " & folio & " %EL CLIENTE LO PIDIO'")))
     End Sub
 
+    <Fact>
+    Public Sub J138_ReporteVentaTicket_DaTicketsEImportesPorSucursal()
+        Venta("TICKET1", 26, 1, 1, 100, "'2020-05-05 12:00:00'")
+        Venta("TICKET2", 26, 1, 2, 60, "'2020-05-05 13:00:00'")
+        Dim fila As String() = Nothing
+        Responder(Sub()
+                      Dim f As New FormReporteVentaTicket
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.DateTimeInicio.Value = #5/5/2020# : f.DateTimeFin.Value = #5/5/2020#
+                      f.TSGenerar.PerformClick()
+                      fila = f.DataGridVentaPorTicket.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray()
+                      f.Close()
+                  End Sub)
+        Assert.Equal({"SUCURSAL 26", "1", "$100.00", "$100.00"}, fila.Take(4))
+        Assert.Equal({"1", "$60.00"}, fila.Skip(5).Take(2))
+    End Sub
+
 End Class
