@@ -98,4 +98,37 @@ Public Class CallCenterTests
         Assert.Equal("1|(1) ADMINISTRADOR ", fila)
     End Sub
 
+    <Fact>
+    Public Sub J134_QuienEntrego_DaLosRollosPorSucursalYRepartidor()
+        ReportesVentasTests.Ejecutar("insert into historialenviorollos set id_sucursalenviar = 5, id_usuario = 5, id_usuariosucursal = 1, cantidad = 12, fechaalta = '2020-07-07 10:00:00', status = 1")
+        Dim fila As String = Nothing
+        Responder(Sub()
+                      Dim f As New FormQuienEntregoPedidosEspeciales
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.dtInicio.Value = #7/7/2020# : f.dtFinal.Value = #7/7/2020#
+                      f.btnBuscar.PerformClick()
+                      fila = String.Join("|", f.gridInforme.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))
+                      f.Close()
+                  End Sub)
+        Assert.Equal("SUCURSAL 5|12.0000", fila)
+    End Sub
+
+    <Fact>
+    Public Sub J135_SupervisionRollos_DaLosRollosPorSucursalYHorario()
+        Dim pedido = ReportesVentasTests.Ejecutar("insert into pedidoespecial set id_sucursal = 1, id_sucursalenviar = 26, fechaentrega = concat(curdate(), ' 14:00:00'), status = 1")
+        ReportesVentasTests.Ejecutar("insert into pedidoespecialdetalle set id_pedidoespecial = " & pedido & ", id_pedidoespecialsucursal = 1, id_sucursal = 1, id_articulo = 598, cantidad = 3, costo = 150, status = 1")
+        Dim total As String = Nothing, botones As List(Of String) = Nothing
+        Responder(Sub()
+                      Dim f As New FormSupervisionRollos
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.TSMostrar.PerformClick()
+                      total = f.pnlEtiquetas.Controls("02:00:00").Text
+                      botones = f.pnlSucursales.Controls.Cast(Of Control).Where(Function(b) CStr(b.Tag) = "26").Select(Function(b) b.Text).ToList()
+                      f.Close()
+                  End Sub)
+        Assert.Equal("TOTAL: 3", total)
+        Assert.Equal("SUCURSAL 26", botones(0))
+        Assert.Contains("3.0000", botones)
+    End Sub
+
 End Class
