@@ -46,6 +46,27 @@ Public Class VentasInternasTests
         Return id
     End Function
 
+    ''' <summary>An article of unit KG, in the inventory of the branch (when given) with that stock; returns its id.</summary>
+    Private Shared Function Articulo(nombre As String, Optional sucursal As Integer = 0, Optional existencia As Decimal = 0) As Integer
+        Dim unidad = Insertar("insert into unidad set unidad = 'KG', status = 1")
+        Dim familia = Insertar("insert into familia set familia = ?p0, status = 1", "FAMILIA " & nombre)
+        Dim id = Insertar("insert into articulo set nombre = ?p0, clave = ?p0, id_unidad = ?p1, id_familia = ?p2, cobro = 1, status = 1", nombre, unidad, familia)
+        If sucursal > 0 Then Insertar("insert into inventario set id_articulo = ?p0, id_sucursal = ?p1, id_tiposalida = 1, existencia = ?p2, status = 1", id, sucursal, existencia)
+        Return id
+    End Function
+
+    ''' <summary>A call-centre sale taken by admin at branch 1 for branch 26, due minutos ago: 2 of a new article, for a customer with that phone.</summary>
+    Private Shared Function VentaCallCenter(cliente As String, telefono As String, Optional minutos As Integer = 0) As Integer
+        Dim art = Articulo("POLLO " & cliente)
+        Dim tel = Insertar("insert into telefono set id_sucursal = 1, telefono = ?p0", telefono)
+        Dim cli = Insertar("insert into cliente set id_sucursal = 1, id_telefono = ?p0, id_telefonosucursal = 1, nombre = ?p1", tel, cliente)
+        Dim venta = Insertar("insert into ventatmp set id_sucursal = 1, id_sucursalenvia = 26, id_cliente = ?p0, id_clientesucursal = 1, id_usuario = 5, id_usuariosucursal = 1, id_ventaweb = 0, id_remoto = 0, " &
+                             "fechaentrega = now() - interval ?p1 minute, pagototal = 250, recibido = 1, status = 1", cli, minutos)
+        Insertar("insert into ventatmpdetalle set id_sucursal = 1, id_venta = ?p0, id_ventasucursal = 1, id_articulo = ?p1, cantidad = 2, costo = 125", venta, art)
+        Insertar("insert into relacionventas set id_sucursal = 1, id_tipomedio = 1, id_usuario = 5, id_usuariosucursal = 1, id_venta = ?p0, id_ventasucursal = 1", venta)
+        Return venta
+    End Function
+
     Private Shared Function Celdas(grid As DataGridView, columna As Integer) As List(Of String)
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(columna).Value)).ToList()
     End Function
@@ -86,6 +107,22 @@ Public Class VentasInternasTests
                                                                   f.btnBuscar.PerformClick()
                                                                   Assert.Contains("C120", Celdas(f.DataGridRuta, 3))
                                                               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J125_VentasPendientesDelUsuarioYDeSucursales()
+        Dim venta = VentaCallCenter("CLIENTE J125", "5550125")
+        Abrir(Of FormDatosVentasPendientes)(Principal.tFormDatosVentasPendientes,
+            Sub(f)
+                Dim fila = f.gridPendientes.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("folio").Value) = venta)
+                Assert.Equal("TELEFONO", fila.Cells("medio").Value)
+                Assert.Contains("2 POLLO CLIENTE J125", CStr(fila.Cells("detalles_de_venta").Value))
+                Assert.Contains("TOTAL VENTA: $250", CStr(fila.Cells("detalles_de_venta").Value))
+                Assert.Equal("PEDIDO NACIONAL - SUCURSAL 26", fila.Cells("sucursales").Value)
+                IDSucursal = 26
+                f.TSTodos.PerformClick()
+                Assert.Contains(f.gridPendientes.Rows.Cast(Of DataGridViewRow), Function(r) CInt(r.Cells("folio").Value) = venta)
+            End Sub)
     End Sub
 
 End Class
