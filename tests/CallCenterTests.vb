@@ -131,4 +131,40 @@ Public Class CallCenterTests
         Assert.Contains("3.0000", botones)
     End Sub
 
+    ''' <summary>A customer with phone and neighbourhood, registered at branch 1; returns its id.</summary>
+    Friend Shared Function Cliente(ByVal telefono As String) As Long
+        Dim colonia = ReportesVentasTests.Ejecutar("insert into colonia set id_sucursal = 1, nombre = 'CENTRO', status = 1")
+        Dim tel = ReportesVentasTests.Ejecutar("insert into telefono set id_sucursal = 1, telefono = '" & telefono & "', status = 1")
+        Return ReportesVentasTests.Ejecutar("insert into cliente set id_sucursal = 1, nombre = 'ANA', apellido = 'LOPEZ', calle = 'JUAREZ', numero = '10', id_colonia = " & colonia & ", id_coloniasucursal = 1, id_telefono = " & tel & ", id_telefonosucursal = 1, status = 1")
+    End Function
+
+    <Fact>
+    Public Sub J136_Evento_SeRegistraEImprimeSuContrato()
+        Dim cli = Cliente("33" & (Now.Ticks Mod 100000000))
+        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
+        Dim textos As List(Of String)
+        Try
+            textos = Responder(Sub()
+                                   Dim f As New FormEventos
+                                   f.Show() : System.Windows.Forms.Application.DoEvents()
+                                   f.TSGuardar.PerformClick()
+                                   f.lblIDCliente.Text = CStr(cli) : f.lblIDClienteSucursal.Text = "1"
+                                   f.buscarCliente(True)
+                                   f.cmbSucursal.SelectedValue = 5 : f.dtpFecha.Value = Today.AddDays(3)
+                                   f.txtDireccion.Text = "SALON LAS PALMAS" : f.txtPaquete.Text = "50 PIEZAS" : f.txtCotizacion.Text = "1000"
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes)
+        Finally
+            Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+        End Try
+        Assert.Equal({"PORFAVOR SELECCIONE EL TELÉFONO DEL CLIENTE", "GUARDAR EVENTO" & vbCrLf & "¿DESEA REGISTRAR EL EVENTO?", "EL EVENTO HA SIDO REGISTRADO"}, textos)
+        Dim evento = CStr(Valor("select concat(id_evento, '|', id_sucursalenviar, '|', cotizacion, '|', anticipo) from eventos where id_cliente = " & cli))
+        Assert.EndsWith("|5|1000.0000|500.0000", evento)
+        Dim contrato = IO.File.ReadAllText(IO.Directory.GetFiles(spool).Single())
+        Assert.Contains("txtFolio: " & evento.Split("|"c)(0) & "-1", contrato)
+        Assert.Contains("txtCliente: ANA LOPEZ", contrato)
+    End Sub
+
 End Class
