@@ -43,8 +43,8 @@ Public Class FormReporteCodigosBarra
             lineas.Add(etiquetas(i) & "|" & If(i + 1 < etiquetas.Count, etiquetas(i + 1), "|"))
         Next
         Try
-            IO.File.WriteAllLines(Application.StartupPath & "\etiquetas.txt", lineas)
-            Process.Start(Application.StartupPath & "\ImpresionEtiquetas.exe")
+            IO.File.WriteAllLines(IO.Path.Combine(Application.StartupPath, "etiquetas.txt"), lineas)
+            Process.Start(IO.Path.Combine(Application.StartupPath, "ImpresionEtiquetas.exe"))
         Catch ex As Exception
             Dim cnx As New ClassConexion
             cnx.Log(ex.Message, "FormReporteCodigosBarra", "ImprimirEtiquetas")
