@@ -8,7 +8,7 @@ Public Class VentasInternasTests
     End Sub
 
     ''' <summary>Clicks the main menu item; the window of type T it opens (shown or modal) goes to accion, then closes.</summary>
-    Private Shared Function Abrir(Of T As Form)(item As ToolStripItem, accion As Action(Of T), Optional respuesta As DialogResult = DialogResult.Yes) As List(Of String)
+    Private Shared Function Abrir(Of T As Form)(item As Func(Of FormPrincipal, ToolStripItem), accion As Action(Of T), Optional respuesta As DialogResult = DialogResult.Yes) As List(Of String)
         Sesion()
         Dim fallo As Exception = Nothing, abierta = False
         Dim usar = Sub(f As Form)
@@ -21,7 +21,7 @@ Public Class VentasInternasTests
                        f.Close()
                    End Sub
         Dim textos = Responder(Sub()
-                                   item.PerformClick()
+                                   item(Ventanas.FormPrincipal).PerformClick()
                                    Dim f = Abiertas().OfType(Of T).FirstOrDefault()
                                    If f IsNot Nothing Then usar(f)
                                End Sub, respuesta, Sub(f)
@@ -71,39 +71,33 @@ Public Class VentasInternasTests
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(columna).Value)).ToList()
     End Function
 
-    Private Shared ReadOnly Property Principal As FormPrincipal
-        Get
-            Return Ventanas.FormPrincipal
-        End Get
-    End Property
-
     <Fact>
     Public Sub J108_VentanasSinLogicaAbrenYNoHacenNada()
-        Dim textos = Abrir(Of FormDefinicionCostos)(Principal.DefiniciónDeCostosToolStripMenuItem, Sub(f)
+        Dim textos = Abrir(Of FormDefinicionCostos)(Function(p) p.DefiniciónDeCostosToolStripMenuItem, Sub(f)
                                                                                                       f.TSBuscar.PerformClick()
                                                                                                       f.TSInsertar.PerformClick()
                                                                                                       Assert.Equal(0, f.grdCostos.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                                                                                                   End Sub)
         Assert.Equal(1, textos.Count)
-        Abrir(Of FormTendenciaArticulo)(Principal.tFormTendenciaArticulo, Sub(f) Assert.Equal(Today, f.MonthCalendar1.MaxDate))
-        Abrir(Of AnalisisProyectos)(Principal.AnalisisDeProyectosToolStripMenuItem, Sub(f) Assert.Equal("Analisis de Proyectos", f.Text))
+        Abrir(Of FormTendenciaArticulo)(Function(p) p.tFormTendenciaArticulo, Sub(f) Assert.Equal(Today, f.MonthCalendar1.MaxDate))
+        Abrir(Of AnalisisProyectos)(Function(p) p.AnalisisDeProyectosToolStripMenuItem, Sub(f) Assert.Equal("Analisis de Proyectos", f.Text))
     End Sub
 
     <Fact>
     Public Sub J120_RutasDelDiaEnConsultaRepartoYCodigos()
         Dim ruta = Insertar("insert into ruta set id_rutasucursal = 1, id_usuario = 5, id_usuariosucursal = 1, id_usuarioacepta = 5, id_usuarioaceptasucursal = 1, fechallegada = now() + interval 30 minute, status = 2")
         Insertar("insert into rutadetalle set id_ruta = ?p0, id_rutasucursal = 1, id_sucursal = 26, codigo = 'C120', status = 1", ruta)
-        Abrir(Of FormConsultaRuta)(Principal.tFormConsultaRuta, Sub(f)
+        Abrir(Of FormConsultaRuta)(Function(p) p.tFormConsultaRuta, Sub(f)
                                                                   f.btnBuscar.PerformClick()
                                                                   Assert.Contains("FINALIZADA", Celdas(f.DataGridRuta, 2))
                                                                   Assert.Contains("SUCURSAL 26", Celdas(f.DataGridRuta, 1))
                                                               End Sub)
-        Abrir(Of FormReporteReparto)(Principal.tFormReporteReparto, Sub(f)
+        Abrir(Of FormReporteReparto)(Function(p) p.tFormReporteReparto, Sub(f)
                                                                       f.btnBuscar.PerformClick()
                                                                       Dim i = Celdas(f.DataGridRuta, 0).IndexOf(CStr(ruta))
                                                                       Assert.Equal("30 min.", CStr(f.DataGridRuta(7, i).Value))
                                                                   End Sub)
-        Abrir(Of FormCodigosVenta)(Principal.tFormCodigosVenta, Sub(f)
+        Abrir(Of FormCodigosVenta)(Function(p) p.tFormCodigosVenta, Sub(f)
                                                                   f.btnBuscar.PerformClick()
                                                                   Assert.Contains("C120", Celdas(f.DataGridRuta, 3))
                                                               End Sub)
@@ -112,7 +106,7 @@ Public Class VentasInternasTests
     <Fact>
     Public Sub J125_VentasPendientesDelUsuarioYDeSucursales()
         Dim venta = VentaCallCenter("CLIENTE J125", "5550125")
-        Abrir(Of FormDatosVentasPendientes)(Principal.tFormDatosVentasPendientes,
+        Abrir(Of FormDatosVentasPendientes)(Function(p) p.tFormDatosVentasPendientes,
             Sub(f)
                 Dim fila = f.gridPendientes.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("folio").Value) = venta)
                 Assert.Equal("TELEFONO", fila.Cells("medio").Value)
