@@ -54,7 +54,7 @@ Public Class FormConcentradoVentasInternas
 
         Try
             ' Clearing first leaves the grid empty if building or running the query fails.
-            gridConcentrado.DataSource = ""
+            gridConcentrado.DataSource = Nothing
 
             If checkTodos.Checked = False Then
                 If Trim(lblIDArticulo.Text).Length > 0 Then

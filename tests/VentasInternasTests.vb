@@ -119,4 +119,39 @@ Public Class VentasInternasTests
             End Sub)
     End Sub
 
+    ''' <summary>An internal sale made today by area 16 (PLANTA) to branch 26: cantidad of a new article; returns its folio.</summary>
+    Private Shared Function VentaInterna(articulo As Integer, cantidad As Decimal) As Integer
+        Dim venta = Insertar("insert into ventainterna set id_sucursal = 16, id_sucursalventa = 26, id_usuarioventa = 5, id_usuarioventasucursal = 1, surtido = 1, status = 1")
+        Insertar("insert into ventainternadetalle set id_sucursal = 16, id_ventainterna = ?p0, id_ventainternasucursal = 16, id_articulo = ?p1, cantidad = ?p2, cantidadtotal = ?p2, status = 1", venta, articulo, cantidad)
+        Return venta
+    End Function
+
+    <Fact>
+    Public Sub J118_VentasInternasEnMisVentasYEnElConcentrado()
+        Dim art = Articulo("MUSLO J118"), venta = VentaInterna(art, 3)
+        Insertar("insert into categoriasarticulosdetalle set id_articulo = ?p0, id_categoriaarticulo = ?p1", art, Insertar("insert into categoriaarticulo set categoria = 'POLLO J118'"))
+        Abrir(Of FormVentasDiarias)(Function(p) p.tFormVentasDiarias,
+            Sub(f)
+                f.ComboArea.SelectedValue = 16
+                f.btnBuscar.PerformClick()
+                Dim i = Celdas(f.DataGridVentas, 1).IndexOf(CStr(venta))
+                Assert.Equal("SUCURSAL 26", CStr(f.DataGridVentas(2, i).Value))
+                Assert.Equal("SURTIDA", CStr(f.DataGridVentas(4, i).Value))
+            End Sub)
+        ' The report goes to the system's default printer, which this host lacks: the window skips printing and says so.
+        Dim textos = Abrir(Of FormConcentradoVentasInternas)(Function(p) p.tFormConcentradoVentasInternas,
+            Sub(f)
+                f.TSGenerar.PerformClick()
+                f.cmbSucursal.SelectedValue = 16 : f.cmbSucursal2.SelectedValue = -2 : f.txtPorcentaje.Text = "0"
+                f.TSGenerar.PerformClick()
+                Dim fila = f.gridConcentrado.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ARTICULO").Value) = "MUSLO J118")
+                Assert.Equal("3.00", CStr(fila.Cells("SUC26").Value))
+                Assert.Equal(3D, CDec(fila.Cells("TOTAL").Value))
+                Assert.Contains("MUSLO J118", Celdas(f.gridCategoria, 0))
+                Assert.Equal("POLLO J118", CStr(f.gridFinal(0, 0).Value))
+                f.TSImprimir.PerformClick()
+            End Sub)
+        Assert.Equal({"Seleccione la sucursal que realizó la venta, por favor", "IMPRESION EXITOSA"}, textos)
+    End Sub
+
 End Class
