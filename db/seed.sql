@@ -350,11 +350,13 @@ INSERT INTO tipoventa (id_tipoventa, tipo, mostrador, domicilio, consumo, cortes
 INSERT INTO tipopagoventa (id_tipopagoventa, tipo, efectivo, credito, status) VALUES
  (1,'EFECTIVO',1,0,1), (2,'TARJETA',0,0,1), (3,'CREDITO',0,1,1);
 INSERT INTO tipomovimientocaja (id_tipomovimientocaja, descripcion, status) VALUES (1,'RETIRO',1), (5,'GASTO',1);
+-- Treasury movement types: balances and reports take 1 as money out and 2, 3 as money in; payments look up clave 'SAL'.
 INSERT INTO tesoreriatipomovimiento (id_tesoreriatipomovimiento, clave, tipo, status) VALUES
- (1,'ENT','ENTRADA',1), (2,'SAL','SALIDA',1), (3,'INI','SALDO INICIAL',1);
+ (1,'SAL','SALIDA DINERO',1), (2,'ENT','ENTRADA DINERO',1), (3,'INI','INICIAL',1);
 INSERT INTO tipomedio (id_tipomedio, medio, status) VALUES (1,'TELEFONO',1), (2,'WHATSAPP',1), (3,'APLICACION',1), (5,'PLATAFORMA',1);
 INSERT INTO tipoetiqueta (id_tipoetiqueta, tipo) VALUES (1,'INDIVIDUAL'), (2,'CAJA');
 INSERT INTO tipopagocompra (id_tipopagocompra, tipo, contado, status) VALUES (1,'CONTADO',1,1), (2,'CREDITO',0,1);
+INSERT INTO gastotipo (id_gastotipo, gastotipo, status) VALUES (1,'FIJO',1), (2,'VARIABLE',1);
 INSERT INTO tiposalida (id_tiposalida, tipo) VALUES (1,'PEPS');
 INSERT INTO tipoarticulo (id_tipoarticulo, tipo, costo, gasto, status) VALUES (1,'PRODUCTO',1,0,1);
 INSERT INTO criterios_aceptacion (id_criterioaceptacion, id_sucursal, color, detalles, tipo_informe, status) VALUES

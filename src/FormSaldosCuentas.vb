@@ -136,8 +136,8 @@ Public Class FormSaldosCuentas
                 Dim fecha As String
 
                 'agregado para traer todas las cuentas con movimientos
-                importeInicial = cnx.DevolverCAMPO(Me.Name, "Select importe From tesoreriamovimientocuenta Where id_tesoreriacuentamovimiento = " & row(0) & " " & _
-                                         "And observacion = 'SALDO INICIAL' And id_corte is null And status = 1")
+                importeInicial = Val(cnx.DevolverCAMPO(Me.Name, "Select importe From tesoreriamovimientocuenta Where id_tesoreriacuentamovimiento = " & row(0) & " " & _
+                                         "And observacion = 'SALDO INICIAL' And id_corte is null And status = 1"))
 
                 ' fecha holds the type 2 total, which is added; entrada holds the type 1 total,
                 ' which is subtracted. SALDO INICIAL rows written by Corte are type 3, so they
