@@ -31,7 +31,7 @@ Public Class FormSupervisorHorneados
         Try
             ' Clearing first means a failed query leaves the grid empty instead of showing the
             ' previous search.
-            dgvProyeccionSucursales.DataSource = ""
+            dgvProyeccionSucursales.DataSource = Nothing
             Dim idSucursal As Integer
             Dim fecha As String = funciones.ConvertirFechaaMysql(dtpFecha.Value)
             If rdbSucursales.Checked = True Then

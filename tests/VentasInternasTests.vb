@@ -68,7 +68,7 @@ Public Class VentasInternasTests
     End Function
 
     Private Shared Function Celdas(grid As DataGridView, columna As Integer) As List(Of String)
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(columna).Value)).ToList()
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(columna).Value)).ToList()
     End Function
 
     <Fact>
@@ -152,6 +152,36 @@ Public Class VentasInternasTests
                 f.TSImprimir.PerformClick()
             End Sub)
         Assert.Equal({"Seleccione la sucursal que realizó la venta, por favor", "IMPRESION EXITOSA"}, textos)
+    End Sub
+
+    <Fact>
+    Public Sub J106_ExistenciasYNivelesDeProduccionHorneadosYProduccionDeSucursales()
+        Dim art = Articulo("PIERNA J106", 2, 4)
+        Insertar("insert into filtroarticulos set id_articulo = ?p0, id_tiporeporte = 3", art)
+        Insertar("insert into nivelesproduccion set id_articulo = ?p0, id_sucursal = 2, cantidad = 10", art)
+        Insertar("insert into articulopronosticos set id_articulo = ?p0, id_sucursal = 2, total = 12, vendidos = 9, disponible = 3", art)
+        Dim mov = Insertar("insert into inventariomovimiento set id_sucursal = 2, id_tipomovimientoinventario = 15, id_usuario = 5, id_usuariosucursal = 1")
+        Insertar("insert into inventariomovimientodetalle set id_sucursal = 2, id_inventariomovimiento = ?p0, id_inventariomovimientosucursal = 2, id_articulo = ?p1, cantidad = 5", mov, art)
+        Abrir(Of FormProducciones)(Function(p) p.TSProduccion,
+            Sub(f)
+                Dim filas = f.gridReporte.Rows.Cast(Of DataGridViewRow).Where(Function(r) Convert.ToString(r.Cells("PRODUCTO").Value) = "PIERNA J106").ToList()
+                Assert.Equal("4.0", CStr(filas(0).Cells("SUCURSAL 2").Value))
+                Assert.Equal("4.0 /10.0000", CStr(filas(1).Cells("SUCURSAL 2").Value))
+            End Sub)
+        Abrir(Of FormSupervisorHorneados)(Function(p) p.SupervisorDeHorneadosToolStripMenuItem,
+            Sub(f)
+                f.rdbSucursales.Checked = True
+                f.btnBuscar.PerformClick()
+                Dim fila = f.dgvProyeccionSucursales.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID_ARTICULO").Value) = art)
+                Assert.Equal("SUCURSAL 2", fila.Cells("SUCURSAL").Value)
+                Assert.Equal(3D, CDec(fila.Cells("DISPONIBLE").Value))
+            End Sub)
+        Abrir(Of FormReporteProduccionSucursales)(Function(p) p.tFormReporteProduccionSucursales,
+            Sub(f)
+                f.cmbSucursal.SelectedValue = 2 : f.txtNombre.Text = "PIERNA J106"
+                f.TSGenerar.PerformClick()
+                Assert.Equal({"PIERNA J106", "5", "5"}, {CStr(f.DataGridView1(0, 0).Value), CStr(f.DataGridView1(1, 0).Value), CStr(f.DataGridView1(3, 0).Value)})
+            End Sub)
     End Sub
 
 End Class
