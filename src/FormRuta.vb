@@ -68,7 +68,7 @@ Public Class FormRuta
                 While dr.Read()
 
                     ' The leading 0 fills ACEPTAR, so every branch starts unticked.
-                    DataGridRuta.Rows.Add(0, dr.GetValue(0), dr.GetValue(1), dr.GetValue(2), dr.GetValue(3))
+                    DataGridRuta.Rows.Add(0, dr.GetValue(0), dr.GetValue(1), dr.GetValue(2), dr.GetValue(3), dr.GetValue(4))
 
                 End While
 

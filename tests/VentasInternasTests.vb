@@ -184,4 +184,31 @@ Public Class VentasInternasTests
             End Sub)
     End Sub
 
+    ''' <summary>In the driver's confirmation: types admin's user and password and accepts; the window it hands on goes to siguiente.</summary>
+    Private Shared Sub Confirmar(c As FormRutaConfirma, Optional siguiente As Action(Of Form) = Nothing)
+        c.txtUsuario.Text = "admin" : c.txtContra.Text = "admin"
+        Responder(Sub() c.btnAceptar.PerformClick(), DialogResult.Yes, siguiente)
+    End Sub
+
+    <Fact>
+    Public Sub J119_RutaAsignadaConLaVentaDelDiaYTerminada()
+        Dim venta = VentaInterna(Articulo("ALITA J119"), 2)
+        Dim textos = Abrir(Of FormRuta)(Function(p) p.tFormRuta,
+            Sub(f)
+                f.TSInsertar.PerformClick()
+                Dim fila = f.DataGridRuta.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID_SUCURSAL").Value) = 26)
+                Assert.Equal(CStr(venta), fila.Cells("FOLIOALMACEN").Value)
+                fila.Cells("ACEPTAR").Value = True
+                Responder(Sub() f.TSInsertar.PerformClick(), DialogResult.Yes, Sub(c) If TypeOf c Is FormRutaConfirma Then Confirmar(c))
+            End Sub)
+        Assert.Equal("Seleccione al menos una sucursal", textos(0))
+        Dim ruta = Valor("select rd.id_ruta from rutadetalleventa v join rutadetalle rd using (id_rutadetalle) where v.id_ventainterna = " & venta)
+        Assert.Equal("1", CStr(Valor("select status from ruta where id_usuarioacepta = 5 and id_ruta = " & ruta)))
+        Abrir(Of FormRutaConfirma)(Function(p) p.tFormRegresoRuta,
+            Sub(c) Confirmar(c, Sub(r)
+                                    If TypeOf r Is FormRegresoRuta Then CType(r, FormRegresoRuta).TSTerminar.PerformClick()
+                                End Sub))
+        Assert.Equal("2", CStr(Valor("select status from ruta where id_ruta = " & ruta)))
+    End Sub
+
 End Class
