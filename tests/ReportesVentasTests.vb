@@ -22,6 +22,22 @@ Public Class ReportesVentasTests
         Return id
     End Function
 
+    ''' <summary>
+    ''' Runs accion taking the window thread's errors: Mono's DataGridView fails to paint the search list's grid
+    ''' (BusquedaGrid) while it has no columns, and with no handler Mono then ends the whole application.
+    ''' </summary>
+    Friend Shared Function ConListaDeBusqueda(ByVal accion As Action) As Action
+        Dim pintura As System.Threading.ThreadExceptionEventHandler = Sub(s, e) Return
+        Return Sub()
+                   AddHandler System.Windows.Forms.Application.ThreadException, pintura
+                   Try
+                       accion()
+                   Finally
+                       RemoveHandler System.Windows.Forms.Application.ThreadException, pintura
+                   End Try
+               End Sub
+    End Function
+
     Friend Shared Function Columna(ByVal grid As DataGridView, ByVal nombre As String) As List(Of String)
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(nombre).Value)).ToList()
     End Function
@@ -86,7 +102,7 @@ Public Class ReportesVentasTests
         Dim depto = Ejecutar("insert into departamentos set nombre = 'MANTENIMIENTO " & Now.Ticks & "', correo = 'mantenimiento@localhost', servicio = 1, status = 1")
         Dim textos As New List(Of String)
         For Each trabajo In {"CORTO", "LA FREIDORA DOS NO CALIENTA DESDE AYER"}
-            textos.AddRange(Responder(Sub()
+            textos.AddRange(Responder(ConListaDeBusqueda(Sub()
                                           Dim f As New FormOrdenServicio
                                           f.Show() : System.Windows.Forms.Application.DoEvents()
                                           f.BusquedaArt = True
@@ -95,7 +111,7 @@ Public Class ReportesVentasTests
                                           f.txtTrabajoSolicitado.Text = trabajo
                                           f.TSGenerar.PerformClick()
                                           f.Close()
-                                      End Sub, DialogResult.Yes))
+                                      End Sub), DialogResult.Yes))
         Next
         Assert.Contains("SE DEBE ESCRIBIR MINIMO 25 CARACTERES", textos)
         Assert.Contains("LA ORDEN DE SERVICIO HA SIDO REGISTRADA", textos)
@@ -191,6 +207,30 @@ Public Class ReportesVentasTests
                   End Sub)
         Assert.Equal({"SUCURSAL 26", "1", "$100.00", "$100.00"}, fila.Take(4))
         Assert.Equal({"1", "$60.00"}, fila.Skip(5).Take(2))
+    End Sub
+
+    <Fact>
+    Public Sub J144_VentaExterna_SeCobraYDescuentaElInventario()
+        Dim art = Ejecutar("insert into articulo set nombre = 'CAJA POLLO EXT " & Now.Ticks & "', clave = 'EXT', precioventa = 50, ventaexterna = 1, status = 1")
+        Ejecutar("insert into inventario set id_articulo = " & art & ", id_sucursal = 17, id_tiposalida = 1, existencia = 10, status = 1")
+        Dim textos = Responder(ConListaDeBusqueda(Sub()
+                                   Dim f = Ventanas.FormVentasExternas
+                                   f.Show() : System.Windows.Forms.Application.DoEvents()
+                                   f.TSGuardar.PerformClick()
+                                   f.btnBusquedaArticulo.PerformClick()
+                                   f.txtCantidad.Focus() : f.txtCantidad.Text = "3" : f.btnAgregar.Focus()
+                                   f.btnAgregar.PerformClick()
+                                   f.txtCliente.Text = "TIENDA LA ESQUINA" : f.txtPago.Text = "200"
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub), DialogResult.OK, Sub(d)
+                                                             Dim g = CType(d, FormConsultaArticulos).DataGridProveedores
+                                                             g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(art)).Selected = True
+                                                             d.Close()
+                                                         End Sub)
+        Assert.Equal({"AGREGUE ARTICULOS PARA PODER REALIZAR UNA VENTA", "LA VENTA SE HA REALIZADO CORRECTAMENTE"}, textos)
+        Assert.Equal("TIENDA LA ESQUINA|150.0000|3.0000|50.0000|200.0000", CStr(Valor("select concat(v.alias_cliente, '|', v.pagototal, '|', d.cantidad, '|', d.costo, '|', p.importe) from ventaexterna v inner join ventaexternadetalle d on d.id_ventaexterna = v.id_ventaexterna inner join ventaexternadetallepago p on p.id_ventaexterna = v.id_ventaexterna where d.id_articulo = " & art)))
+        Assert.Equal("3.0000", CStr(Valor("select d.cantidad from inventariomovimientodetalle d inner join inventariomovimiento m on m.id_inventariomovimiento = d.id_inventariomovimiento where m.tabla = 'VENTAEXTERNA' and d.id_articulo = " & art)))
     End Sub
 
 End Class
