@@ -16,10 +16,18 @@ Public Class CatalogosTests
                        End Try
                        f.Close()
                    End Sub
+        ' Mono's grid throws while painting a grid without columns that is narrower than its row headers (the program's
+        ' search lists); Windows paints it. Any other error on the window thread fails the test.
+        Dim errores As Threading.ThreadExceptionEventHandler = Sub(s, e) If Not e.Exception.StackTrace.Contains("DataGridView.RefreshScrollBars") Then fallo = If(fallo, e.Exception)
         Dim textos = Responder(Sub()
-                                   Dim antes = Abiertas()
-                                   item.PerformClick()
-                                   If primera Is Nothing Then usar(Abiertas().Except(antes).Last())
+                                   AddHandler Application.ThreadException, errores
+                                   Try
+                                       Dim antes = Abiertas()
+                                       item.PerformClick()
+                                       If primera Is Nothing Then usar(Abiertas().Except(antes).Last())
+                                   Finally
+                                       RemoveHandler Application.ThreadException, errores
+                                   End Try
                                End Sub, respuesta, usar)
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
         Return textos
@@ -224,6 +232,41 @@ Public Class CatalogosTests
             End Sub, DialogResult.Yes)
         Assert.Equal({"Elija primero una linea", "¿Desea modificar los costos de los articulos?"}, textos)
         Assert.Equal(12.5D, CDec(Valor("select preciounitario from compraprecioarticulo where status = 1 and id_articulo = " & id & " order by fechaalta desc limit 1")))
+    End Sub
+
+    <Fact>
+    Public Sub J027_RangoDeVentaDeUnArticulo()
+        Dim id = Articulo("MUSLO J027")
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormRangoArticulo,
+            Sub(f)
+                Dim r As FormRangoArticulo = f
+                r.btnAgregar.PerformClick()
+                Elegir(Sub() r.btnBuscarProveedor.PerformClick(), id)
+                r.txtCantidadSalida.Text = "1" : r.txtRangoSalida.Text = "20"
+                r.ComboUnidadSalida.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = " & id))
+                r.btnAgregar.PerformClick()
+                r.TSInsertar.PerformClick()
+            End Sub)
+        Assert.StartsWith("Este campo es requerido", textos(0))
+        Assert.Equal("¿Desea dar de alta los rangos de articulos?", textos.Last())
+        Assert.Equal(20D, CDec(Valor("select rango from articulorango where status = 1 and id_articulo = " & id)))
+    End Sub
+
+    <Fact>
+    Public Sub J028_DescripcionDeTicketDeUnArticulo()
+        Dim id = Articulo("COMBO J028")
+        Insertar("update articulo set venta = 1 where id_articulo = ?p0", id)
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormDescripcionTicket,
+            Sub(f)
+                Dim d As FormDescripcionTicket = f
+                Elegir(Sub() d.btnBuscar.PerformClick(), id)
+                d.btnAgregar.PerformClick()
+                d.txtCantidad.Text = "2" : d.txtDescripcion.Text = "PIEZAS DE POLLO"
+                d.btnAgregar.PerformClick()
+                d.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"Es necesario capturar la cantidad. Favor de verificar", "Información Guardada Correctamente."}, textos)
+        Assert.Equal("PIEZAS DE POLLO", Valor("select descripcion from descripciondetalle where status = 1 and cantidad = 2 and id_articulo = " & id))
     End Sub
 
 End Class
