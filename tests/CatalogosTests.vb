@@ -269,4 +269,20 @@ Public Class CatalogosTests
         Assert.Equal("PIEZAS DE POLLO", Valor("select descripcion from descripciondetalle where status = 1 and cantidad = 2 and id_articulo = " & id))
     End Sub
 
+    <Fact>
+    Public Sub J026_ArticuloEnElInventarioDeSucursales()
+        Dim id = Articulo("HIGADO J026")
+        Dim nombres As New List(Of String)
+        Menu(Ventanas.FormPrincipal.tFormArticuloInventarioSucursal,
+            Sub(f)
+                Dim a As FormArticuloInventarioSucursal = f
+                Elegir(Sub() a.btnBuscar.PerformClick(), id)
+                a.CheckReporte.Checked = True
+                a.btnAgregar.PerformClick()
+                nombres = a.gridArticulos.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToList()
+            End Sub)
+        Assert.Contains("HIGADO J026", nombres)
+        Assert.Equal("1", Valor("select reporte from articuloinventariosucursal where status = 1 and id_articulo = " & id))
+    End Sub
+
 End Class
