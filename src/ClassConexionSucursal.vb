@@ -39,7 +39,7 @@ Public Class ClassConexionSucursal
             ' Crea la la conexion con los valores de la base de datos
             falloConexion = 0
             conexion = New MySqlConnection
-            conexion.ConnectionString = "User ID=lannenex;Password=<DB_PASSWORD>;Host= " & Host & "; Database=" & BD & "; allow user variables = true;default command timeout=3600; CharSet=utf8;"
+            conexion.ConnectionString = "User ID=lannenex;Password=<password>;Host= " & Host & "; Database=" & BD & "; allow user variables = true;default command timeout=3600; CharSet=utf8;"
         Catch ex As MySqlException 'Atrapa los errores basados en mysql (servidor no encontrado, aplicacion no registrada, etc)
             MsgBox("No se ha podido conectar a la sucursal", MsgBoxStyle.OkOnly, "Puro Pollo")
             bandera_cnx = False

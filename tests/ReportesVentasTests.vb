@@ -233,4 +233,26 @@ Public Class ReportesVentasTests
         Assert.Equal("3.0000", CStr(Valor("select d.cantidad from inventariomovimientodetalle d inner join inventariomovimiento m on m.id_inventariomovimiento = d.id_inventariomovimiento where m.tabla = 'VENTAEXTERNA' and d.id_articulo = " & art)))
     End Sub
 
+    <Fact>
+    Public Sub J141_CancelarFolioVenta_CancelaLaVentaEnLaSucursal()
+        Dim caja = Ejecutar("insert into lannenex.caja set id_sucursal = 5, corte = 0, status = 1")
+        Dim turno = Ejecutar("insert into lannenex.cajaturno set id_caja = " & caja & ", id_cajasucursal = 5, id_sucursal = 5, finturno = 0, status = 1")
+        Dim folio = Ejecutar("insert into lannenex.venta set id_sucursal = 5, id_tipoventa = 2, id_usuario = 5, id_usuariosucursal = 1, id_cajaturno = " & turno & ", pagototal = 120, alias_cliente = 'LUIS', status = 1")
+        Ejecutar("insert into lannenex.ventadetallepago set id_sucursal = 5, id_venta = " & folio & ", id_ventasucursal = 5, id_tipopagoventa = 1, importereal = 120, status = 1")
+        Dim textos = Responder(Sub()
+                                   Dim f As New FormCancelarFolioVenta
+                                   f.Show() : System.Windows.Forms.Application.DoEvents()
+                                   f.cmbSucursal.SelectedValue = 5
+                                   f.txtFolio.Text = "99999999" : Teclear(f.txtFolio, ChrW(13))
+                                   f.txtFolio.Text = CStr(folio) : Teclear(f.txtFolio, ChrW(13))
+                                   Assert.Equal("120.0000|DOMICILIO|LUIS|EFECTIVO", String.Join("|", f.txtTotalVenta.Text, f.txtTipoVenta.Text, f.txtCliente.Text, f.txtFormaPago.Text))
+                                   f.TSCancelar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes, Sub(d) CType(d, FormMotivoSucesos).btnAceptar.PerformClick())
+        Assert.Equal("NO SE HA ENCONTRADO EL FOLIO 99999999.", textos(0))
+        Assert.Equal("SE CANCELÓ CORRECTAMENTE", textos.Last())
+        Assert.Equal("3", CStr(Valor("select status from lannenex.venta where id_sucursal = 5 and id_venta = " & folio)))
+        Assert.Equal("1", CStr(Valor("select count(*) from lannenex.sucesos where detalles like 'CANCELACION DE VENTA CON FOLIO: " & folio & "-%'")))
+    End Sub
+
 End Class
