@@ -142,7 +142,8 @@ Public Class FormBajaArticulosxMovimientos
             dt = cnx.DataTable("select id_articulo,nombre,venta from articulo where status=1 and venta=1 and compuesto=0 and ID_TIPOARTICULO=1 " & articulo & linea & "union select id_articulo,nombre,venta from articulo where status=1 and venta=0 and ID_TIPOARTICULO=1 " & articulo & linea & "order by nombre;")
             For Each rowItm In dt.Rows
                 ' This runs one query per article. Its aggregates have no GROUP BY, so each query
-                ' yields a single summary row. The date filter limits which movements are counted
+                ' yields a single summary row; the id and name shown come from the article itself, since an article
+                ' without movements gives NULL there. The date filter limits which movements are counted
                 ' and dated, not which articles are listed.
                 tab = cnx.consulta("select a.id_articulo,a.nombre,group_concat(distinct s.nombre), count(i.id_inventariomovimientodetalle) as movimientos, max(i.fechaalta) from inventariomovimientodetalle i inner join articulo a on (a.id_articulo=i.id_articulo) inner join sucursal s on (s.id_sucursal=i.id_sucursal) where i.status=1 and a.id_articulo='" & rowItm(0) & "' " & fecha & ";")
                 If tab.HasRows Then
@@ -154,12 +155,12 @@ Public Class FormBajaArticulosxMovimientos
                             ' counts 0 through 3. A value beyond the Int32 range makes CInt throw,
                             ' and the catch below logs it, leaving the grid partly filled.
                             If CInt(tab.GetValue(3)) <= CInt(movimientos) Then
-                                DataGridView1.Rows.Add(0, tab.GetValue(0), tab.GetValue(1), tab.GetValue(2), tab.GetValue(3), tab.GetValue(4))
+                                DataGridView1.Rows.Add(0, rowItm(0), rowItm(1), tab.GetValue(2), tab.GetValue(3), tab.GetValue(4))
                             End If
 
                         Else
 
-                            DataGridView1.Rows.Add(0, tab.GetValue(0), tab.GetValue(1), tab.GetValue(2), tab.GetValue(3), tab.GetValue(4))
+                            DataGridView1.Rows.Add(0, rowItm(0), rowItm(1), tab.GetValue(2), tab.GetValue(3), tab.GetValue(4))
 
                         End If
 

@@ -285,4 +285,29 @@ Public Class CatalogosTests
         Assert.Equal("1", Valor("select reporte from articuloinventariosucursal where status = 1 and id_articulo = " & id))
     End Sub
 
+    <Fact>
+    Public Sub J031_BajaDeArticuloSinMovimientos()
+        Dim id = Articulo("PATA J031")
+        Insertar("insert into inventario set id_articulo = ?p0, id_sucursal = 16, existencia = 0, status = 1", id)
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormBajaArticulosxMovimientos,
+            Sub(f)
+                Dim b As FormBajaArticulosxMovimientos = f
+                b.checkArticulo.Checked = True
+                b.TSGenerar.PerformClick()
+                Elegir(Sub() b.btnBuscar.PerformClick(), id)
+                b.checkMovimiento.Checked = True : b.txtMovimiento.Text = "0"
+                b.TSGenerar.PerformClick()
+                Dim g = b.DataGridView1
+                Assert.Equal("PATA J031", CStr(g.Rows(0).Cells("nombre").Value))
+                g.CurrentCell = g.Rows(0).Cells(0)
+                GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, 0)})
+                b.TSBaja.PerformClick()
+                b.txtMotivo.Text = "SIN USO"
+                b.btnCancelar.PerformClick()
+            End Sub, DialogResult.Yes)
+        Assert.Equal("ESPECIFICA EL ARTÍCULO QUE DESEAS BUSCAR, POR FAVOR", textos(0))
+        Assert.Equal("0", Valor("select status from articulo where id_articulo = " & id))
+        Assert.Equal("0", Valor("select status from inventario where id_articulo = " & id))
+    End Sub
+
 End Class
