@@ -38,6 +38,19 @@ Public Class ReportesVentasTests
                End Sub
     End Function
 
+    ''' <summary>Runs accion in the program's locale (es-MX: its amounts are written and read back with "$").</summary>
+    Friend Shared Function EnMexico(ByVal accion As Action) As Action
+        Return Sub()
+                   Dim antes = Threading.Thread.CurrentThread.CurrentCulture
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+                   Try
+                       accion()
+                   Finally
+                       Threading.Thread.CurrentThread.CurrentCulture = antes
+                   End Try
+               End Sub
+    End Function
+
     Friend Shared Function Columna(ByVal grid As DataGridView, ByVal nombre As String) As List(Of String)
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(nombre).Value)).ToList()
     End Function
@@ -196,17 +209,18 @@ Public Class ReportesVentasTests
     Public Sub J138_ReporteVentaTicket_DaTicketsEImportesPorSucursal()
         Venta("TICKET1", 26, 1, 1, 100, "'2020-05-05 12:00:00'")
         Venta("TICKET2", 26, 1, 2, 60, "'2020-05-05 13:00:00'")
-        Dim fila As String() = Nothing
-        Responder(Sub()
-                      Dim f As New FormReporteVentaTicket
-                      f.Show() : System.Windows.Forms.Application.DoEvents()
-                      f.DateTimeInicio.Value = #5/5/2020# : f.DateTimeFin.Value = #5/5/2020#
-                      f.TSGenerar.PerformClick()
-                      fila = f.DataGridVentaPorTicket.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray()
-                      f.Close()
-                  End Sub)
-        Assert.Equal({"SUCURSAL 26", "1", "$100.00", "$100.00"}, fila.Take(4))
-        Assert.Equal({"1", "$60.00"}, fila.Skip(5).Take(2))
+        Dim filas As List(Of String()) = Nothing
+        Responder(EnMexico(Sub()
+                               Dim f As New FormReporteVentaTicket
+                               f.Show() : System.Windows.Forms.Application.DoEvents()
+                               f.DateTimeInicio.Value = #5/5/2020# : f.DateTimeFin.Value = #5/5/2020#
+                               f.TSGenerar.PerformClick()
+                               filas = f.DataGridVentaPorTicket.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray()).ToList()
+                               f.Close()
+                           End Sub))
+        Assert.Equal({"SUCURSAL 26", "1", "$100.00", "$100.00"}, filas(0).Take(4))
+        Assert.Equal({"1", "$60.00"}, filas(0).Skip(5).Take(2))
+        Assert.Equal({"TOTALES:", "1.00", "$100.00"}, filas(1).Take(3))
     End Sub
 
     <Fact>
@@ -253,6 +267,23 @@ Public Class ReportesVentasTests
         Assert.Equal("SE CANCELÓ CORRECTAMENTE", textos.Last())
         Assert.Equal("3", CStr(Valor("select status from lannenex.venta where id_sucursal = 5 and id_venta = " & folio)))
         Assert.Equal("1", CStr(Valor("select count(*) from lannenex.sucesos where detalles like 'CANCELACION DE VENTA CON FOLIO: " & folio & "-%'")))
+    End Sub
+
+    <Fact>
+    Public Sub J137_AnalisisDetalleVenta_DaLaVentaDeLaSucursal()
+        Dim folio = Venta("ANALISIS", 26, 1, 1, 100, "'2020-08-08 12:00:00'")
+        Ejecutar("insert into ventadetallepago set id_sucursal = 26, id_venta = " & folio & ", id_ventasucursal = 26, id_tipopagoventa = 1, importereal = 100, id_remoto = 0, fechaalta = '2020-08-08 12:00:00', status = 1")
+        Dim fila As String = Nothing
+        Responder(EnMexico(Sub()
+                      Dim f As New FormAnalisisDetalleVentaNuevo
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.DateTimeFecha.Value = #8/8/2020# : f.DateTimeFechaFin.Value = #8/8/2020#
+                      f.btnBuscar.PerformClick()
+                      fila = String.Join("|", f.DataGridAnalisisVenta.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))))
+                      f.Close()
+                  End Sub))
+        Assert.StartsWith("SUCURSAL 26,$100.00,$0.00,$100.00,$100.00,", fila)
+        Assert.Contains("|TOTALES:,$100.00,$0.00,$100.00,$100.00,", fila)
     End Sub
 
 End Class
