@@ -84,7 +84,7 @@ CREATE PROCEDURE PCCODIGOBARRA(IN opcion INT, IN articulo INT, IN codigo VARCHAR
 BEGIN
   IF opcion = 2 THEN
     SELECT c.id_articulocodigobarra, c.id_articulo, c.codigobarra AS codigo, c.id_unidad, u.unidad, c.cantidad,
-           c.compraexterna, c.comprainterna, c.ventaexterna, c.ventainterna, c.status, 1 AS guardado, 0 AS modificado
+           c.compraexterna, c.comprainterna, c.ventaexterna, c.ventainterna, c.status, '1' AS guardado, '0' AS modificado
     FROM articulocodigobarra c LEFT JOIN unidad u ON u.id_unidad = c.id_unidad
     WHERE c.id_articulo = articulo ORDER BY c.id_articulocodigobarra;
   END IF;

@@ -310,4 +310,21 @@ Public Class CatalogosTests
         Assert.Equal("0", Valor("select status from inventario where id_articulo = " & id))
     End Sub
 
+    <Fact>
+    Public Sub J025_CodigoDeBarrasDeUnArticulo()
+        Dim id = Articulo("ALITAS J025")
+        Dim textos = Menu(Ventanas.FormPrincipal.CodigosDeBarraToolStripMenuItem,
+            Sub(f)
+                Dim c As FormAltaArticulosCodigosBarra = f
+                c.TSGuardar.PerformClick()
+                Elegir(Sub() c.btnBuscar.PerformClick(), id)
+                c.txtCodigo.Text = "7501234567890" : c.txtCantidad.Text = "1" : c.chkVentaExterna.Checked = True
+                c.cmbUnidad.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = " & id))
+                c.btnAgregar.PerformClick()
+                c.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"ES NECESARIO SELECCIONAR UN ARTÍCULO", "INFORMACIÓN REGISTRADA CORRECTAMENTE"}, textos)
+        Assert.Equal("1", Valor("select ventaexterna from articulocodigobarra where status = 1 and codigobarra = '7501234567890' and id_articulo = " & id))
+    End Sub
+
 End Class
