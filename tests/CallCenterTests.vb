@@ -167,4 +167,33 @@ Public Class CallCenterTests
         Assert.Contains("txtCliente: ANA LOPEZ", contrato)
     End Sub
 
+    <Fact>
+    Public Sub J133_PedidoEspecial_SeGuardaConSuAnticipo()
+        Dim cli = Cliente("44" & (Now.Ticks Mod 100000000))
+        Dim art = ReportesVentasTests.Ejecutar("insert into articulo set nombre = 'PAQUETE FIESTA " & Now.Ticks & "', precioventa = 150, venta = 1, status = 1")
+        Dim textos = Responder(ReportesVentasTests.ConListaDeBusqueda(Sub()
+                                   Dim f = Ventanas.FormPedidosEspeciales
+                                   f.Show() : System.Windows.Forms.Application.DoEvents()
+                                   f.TSGuardar.PerformClick()
+                                   f.lblIdCliente.Text = CStr(cli) : f.lblIdClienteSucursal.Text = "1"
+                                   f.buscarCliente(True)
+                                   f.btnProducto.PerformClick()
+                                   f.txtCantidad.Text = "2"
+                                   f.btnAgregarProducto.PerformClick()
+                                   f.cmbSucursal.SelectedValue = 5 : f.chkEntrega.Checked = True
+                                   f.dtFechaEntrega.Value = Today.AddDays(2) : f.cmbHorarios.SelectedValue = "3"
+                                   f.btnCobrar.PerformClick() : f.btnPagoEfectivo.PerformClick()
+                                   f.txtEfectivo.Text = "100" : f.btnEfectivo.PerformClick() : f.btnGuardar.PerformClick()
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub), DialogResult.Yes, Sub(d)
+                                                               Dim g = CType(d, FormConsultaArticulos).DataGridProveedores
+                                                               g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(art)).Selected = True
+                                                               d.Close()
+                                                           End Sub)
+        Assert.Equal("PORFAVOR SELECCIONE LA SUCURSAL DONDE SE ENVIARA EL PEDIDO", textos(0))
+        Assert.Equal("EL PEDIDO HA SIDO REGISTRADO", textos.Last())
+        Assert.Equal("300.0000|5|" & Today.AddDays(2).ToString("yyyy-MM-dd") & " 11:00:00|2.0000|150.0000|100.0000|1", CStr(Valor("select concat(p.pagototal, '|', p.id_sucursalenviar, '|', p.fechaentrega, '|', d.cantidad, '|', d.costo, '|', a.anticipo, '|', a.id_tipopagoventa) from pedidoespecial p inner join pedidoespecialdetalle d on d.id_pedidoespecial = p.id_pedidoespecial inner join anticipos a on a.id_pedidoespecial = p.id_pedidoespecial where p.id_cliente = " & cli)))
+    End Sub
+
 End Class
