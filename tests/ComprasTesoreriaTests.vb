@@ -265,4 +265,21 @@ Public Class ComprasTesoreriaTests
         Assert.Equal(0, CInt(Valor("select status from tesoreriasaldo where id_tesoreriacuenta = " & id)))
     End Sub
 
+    <Fact>
+    Public Sub J046_FacturaAsignadaAUnaCuentaDeProveedorDeSucursal()
+        Dim prov = Proveedor("PROV J046")
+        Insertar("update proveedor set proveedorsucursal = 1 where id_proveedor = ?p0", prov)
+        Dim cxp = Insertar("insert into cuentaporpagar set id_proveedor = ?p0, id_sucursal = 2, total = 80, status = 1, pagado = 0", prov)
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormAsignarFactura,
+            Sub(f)
+                Dim a As FormAsignarFactura = f
+                a.TSInsertar.PerformClick()
+                Fila(a.DataGridFactura, "id_cuentaporpagar", CStr(cxp)).Cells("Seleccionar").Value = True
+                a.txtFactura.Text = "FAC046"
+                a.TSInsertar.PerformClick()
+            End Sub, DialogResult.OK)
+        Assert.Equal("Es necesario especificar la factura", textos(0))
+        Assert.Equal("FAC046", Valor("select factura from cuentaporpagar where id_cuentaporpagar = " & cxp))
+    End Sub
+
 End Class
