@@ -327,4 +327,20 @@ Public Class CatalogosTests
         Assert.Equal("1", Valor("select ventaexterna from articulocodigobarra where status = 1 and codigobarra = '7501234567890' and id_articulo = " & id))
     End Sub
 
+    <Fact>
+    Public Sub J035_ArticulosQueDescuentaUnaVenta()
+        Dim combo = Articulo("COMBO J035"), pollo = Articulo("POLLO J035"), papas = Articulo("PAPAS J035")
+        Insertar("update articulo set venta = 1, compuesto = 1, produccion = 0 where id_articulo = ?p0", combo)
+        Insertar("insert into compuestodetalle set id_articulocompuesto = ?p0, id_articulo = ?p1, cantidad = 0.5, status = 1", combo, pollo)
+        Insertar("insert into compuestodetalle set id_articulocompuesto = ?p0, id_articulo = ?p1, cantidad = 2, status = 1", combo, papas)
+        Dim filas As New List(Of String)
+        Menu(Ventanas.FormPrincipal.tFormPlataformaDescuentoInventario,
+            Sub(f)
+                Dim p As FormPlataformaDescuentoInventario = f
+                Elegir(Sub() p.btnBuscar.PerformClick(), combo)
+                filas = p.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value) & " " & CDec(r.Cells(1).Value)).ToList()
+            End Sub)
+        Assert.Equal({"PAPAS J035 2.0000", "POLLO J035 0.5000"}, filas)
+    End Sub
+
 End Class
