@@ -343,4 +343,23 @@ Public Class CatalogosTests
         Assert.Equal({"PAPAS J035 2.0000", "POLLO J035 0.5000"}, filas)
     End Sub
 
+    <Fact>
+    Public Sub J036_ArticuloDeUnProveedorConSuRango()
+        Dim art = Articulo("POLLO J036")
+        Dim prov = Insertar("insert into proveedor set nombre = 'PROVEEDOR J036', status = 1")
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormProveedorArticulo,
+            Sub(f)
+                Dim p As FormProveedorArticulo = f
+                Elegir(Sub() p.btnBuscar.PerformClick(), prov)
+                Elegir(Sub() p.btnBuscarProvArt.PerformClick(), art)
+                p.btnAgregar.PerformClick()
+                p.txtCantidad.Text = "1" : p.txtRango.Text = "10"
+                p.btnAgregar.PerformClick()
+                p.TSInsertar.PerformClick()
+            End Sub)
+        Assert.Equal({"Favor de poner un rango.", "¿Desea guardar los cambios?"}, textos)
+        Assert.Equal("1", Valor("select status from articuloproveedor where id_proveedor = " & prov & " and id_articulo = " & art))
+        Assert.Equal(10D, CDec(Valor("select rango from compraunidad where status = 1 and id_proveedor = " & prov & " and id_articulo = " & art)))
+    End Sub
+
 End Class
