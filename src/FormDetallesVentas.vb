@@ -82,10 +82,10 @@ Public Class FormDetallesVentas
     ''' </summary>
     Sub datos(ByVal id_venta As String, ByVal id_suc As String, Optional ByVal IDRemoto As String = "", Optional ByVal ID_VentaWeb As String = "")
         Try
-            If IDRemoto <> 0 Then
+            If Val(IDRemoto) <> 0 Then
                 datosVenta(id_venta, id_suc, IDRemoto)
             Else
-                If ID_VentaWeb <> 0 Then
+                If Val(ID_VentaWeb) <> 0 Then
                     datosVenta(id_venta, id_suc, , ID_VentaWeb)
                 Else
                     datosVenta(id_venta, id_suc)

@@ -184,6 +184,22 @@ Public Class VentasInternasTests
             End Sub)
     End Sub
 
+    ''' <summary>Runs accion answering its message boxes; the dialog of type T it opens goes to ventana and is closed after.</summary>
+    Private Shared Function Dialogo(Of T As Form)(accion As Action, ventana As Action(Of T), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
+        Dim fallo As Exception = Nothing
+        Dim textos = Responder(accion, respuesta, Sub(d)
+                                                      If TypeOf d IsNot T Then Return
+                                                      Try
+                                                          ventana(CType(d, T))
+                                                      Catch ex As Exception
+                                                          fallo = If(fallo, ex)
+                                                      End Try
+                                                      d.Close()
+                                                  End Sub)
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return textos
+    End Function
+
     ''' <summary>In the driver's confirmation: types admin's user and password and accepts; the window it hands on goes to siguiente.</summary>
     Private Shared Sub Confirmar(c As FormRutaConfirma, Optional siguiente As Action(Of Form) = Nothing)
         c.txtUsuario.Text = "admin" : c.txtContra.Text = "admin"
@@ -209,6 +225,27 @@ Public Class VentasInternasTests
                                     If TypeOf r Is FormRegresoRuta Then CType(r, FormRegresoRuta).TSTerminar.PerformClick()
                                 End Sub))
         Assert.Equal("2", CStr(Valor("select status from ruta where id_ruta = " & ruta)))
+    End Sub
+
+    <Fact>
+    Public Sub J124_VentaBuscadaPorTelefonoYCanceladaConSuMotivo()
+        Dim venta = VentaCallCenter("CLIENTE J124", "5550124")
+        Abrir(Of FormBusquedaVentaCallCenter)(Function(p) p.tFormBusquedaVentaCallCenter,
+            Sub(f)
+                f.TSBuscar.PerformClick()
+                Assert.StartsWith("* INGRESA POR LO MENOS UN CRITERIO", f.lbMensaje.Text)
+                f.txtTelefono.Text = "5550124"
+                f.TSBuscar.PerformClick()
+                Dim boton As Button = f.PanelBotones.Controls.Cast(Of Control).Single(Function(b) b.Name = venta & "-1")
+                Dialogo(Of FormDetallesVentas)(Sub() boton.PerformClick(),
+                    Sub(d)
+                        Assert.Equal(CStr(venta), d.txtFolio.Text)
+                        Dialogo(Of FormMotivoSucesos)(Sub() d.TSCancelar.PerformClick(), Sub(m) m.btnAceptar.PerformClick())
+                    End Sub)
+            End Sub, DialogResult.OK)
+        Assert.Equal("0 VENTA PENDIENTE CANCELADA CALL CENTER", CStr(Valor("select concat(status, ' ', detalle) from ventatmp where id_venta = " & venta)))
+        Assert.Equal("0", CStr(Valor("select status from relacionventas where id_venta = " & venta)))
+        Assert.Contains("CANCELACIÓN DE VENTA CON FOLIO EN OFICINA: " & venta, CStr(Valor("select group_concat(detalles) from sucesos")))
     End Sub
 
 End Class
