@@ -17,8 +17,8 @@ Public Class FormPromociones
   Private Sub Iniciar()
     ' The branch list is filled before Limpiar, which clears its checks.
     cnx.LlenarList("select * from sucursal where status = 1 and venta=1;", CheckedListSucursal, "nombre", "id_sucursal")
-    Limpiar()
     CrearDataTableVenta()
+    Limpiar()
 
     mClassArticulo = New BusquedaGrid
     With mClassArticulo

@@ -362,4 +362,26 @@ Public Class CatalogosTests
         Assert.Equal(10D, CDec(Valor("select rango from compraunidad where status = 1 and id_proveedor = " & prov & " and id_articulo = " & art)))
     End Sub
 
+    <Fact>
+    Public Sub J033_PromocionDeUnArticuloEnUnaSucursal()
+        Dim art = Articulo("ALAS J033")
+        Insertar("update articulo set venta = 1 where id_articulo = ?p0", art)
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormPromociones,
+            Sub(f)
+                Dim p As FormPromociones = f
+                p.TSInsertar.PerformClick()
+                p.txtNombre.Text = "PROMO J033" : p.txtPrecio.Text = "99"
+                Elegir(Sub() p.btnBuscar.PerformClick(), art)
+                p.txtCantidad.Text = "2"
+                p.btnAgregar.PerformClick()
+                p.CheckedListSucursal.SetItemChecked(p.CheckedListSucursal.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CInt(r("id_sucursal")) = 2), True)
+                p.TSInsertar.PerformClick()
+            End Sub)
+        Assert.StartsWith("Este campo es requerido", textos(0))
+        Assert.Equal("¿Desea guardar la promoción?", textos.Last())
+        Dim promo = Valor("select id_promocion from promocion where status = 1 and nombre = 'PROMO J033'")
+        Assert.Equal(2D, CDec(Valor("select cantidad from promociondetalle where id_promocion = " & promo & " and id_articulo = " & art)))
+        Assert.Equal("2", Valor("select group_concat(id_sucursal) from promocionsucursal where id_promocion = " & promo))
+    End Sub
+
 End Class
