@@ -109,17 +109,18 @@ Public Class CatalogosTests
         Dim id = Articulo("POLLO J037")
         Insertar("insert into inventario set id_articulo = ?p0, id_sucursal = 16, existencia = 0, status = 1", id)
         Insertar("insert into usuario set id_usuario = 152, id_sucursal = 1, usuario = 'autoriza', password = md5('a'), nombre = 'AUTORIZA', id_perfil = 5, status = 1")
+        Dim dentro As New List(Of String)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormCompraPrecioProveedor,
             Sub(f)
                 Dim c As FormCompraPrecioProveedor = f
                 c.gridPrecioProveedor.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("ID").Value) = id).Cells("PRECIO").Value = 25.5D
                 c.BindingContext(c.gridPrecioProveedor.DataSource).EndCurrentEdit()
-                Responder(Sub() c.TSGuardar.PerformClick(), , Sub(a)
+                dentro = Responder(Sub() c.TSGuardar.PerformClick(), , Sub(a)
                                                                   Dim s As FormAutorizacionesSimples = a
                                                                   s.txtUsuario.Text = "autoriza" : s.btnAceptar.PerformClick()
                                                               End Sub)
             End Sub)
-        Assert.Contains("Modificación Exitosa", textos)
+        Assert.Contains("Modificación Exitosa", textos.Union(dentro))
         Assert.Equal(25.5D, CDec(Valor("select costopactoprov from articulo where id_articulo = " & id)))
     End Sub
 
@@ -382,6 +383,32 @@ Public Class CatalogosTests
         Dim promo = Valor("select id_promocion from promocion where status = 1 and nombre = 'PROMO J033'")
         Assert.Equal(2D, CDec(Valor("select cantidad from promociondetalle where id_promocion = " & promo & " and id_articulo = " & art)))
         Assert.Equal("2", Valor("select group_concat(id_sucursal) from promocionsucursal where id_promocion = " & promo))
+    End Sub
+
+    <Fact>
+    Public Sub J034_CortesiaDeUnArticuloImpresa()
+        Dim art = Articulo("REFRESCO J034")
+        Insertar("update articulo set venta = 1 where id_articulo = ?p0", art)
+        Dim reporte = "", dentro As New List(Of String)
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormCortesias,
+            Sub(f)
+                Dim c As FormCortesias = f
+                c.txtNombre.Text = "EMPRESA J034" : c.txtCantidad.Text = "3"
+                Elegir(Sub() c.btnBuscar.PerformClick(), art)
+                c.comboUsuario.SelectedValue = "admin"
+                c.DataGridSucursal.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(1).Value) = 2).Cells("APLICA").Value = True
+                Dim antes = Abiertas()
+                dentro = Responder(Sub() c.TSInsertar.PerformClick(), , Sub(r)
+                                                                   If antes.Contains(r) Then Return
+                                                                   reporte = DirectCast(r, FormReporte).CrystalReportViewer1.Text
+                                                                   r.Close()
+                                                               End Sub)
+            End Sub)
+        Assert.Equal({"¿Está seguro que ADMINISTRADOR  es responsable de la cortesía?", "¿Desea guardar la cortesia?"}, textos.Union(dentro))
+        Dim id = Valor("select id_cortesia from cortesia where empresa = 'EMPRESA J034' and cantidad = 3 and id_articulo = " & art)
+        Assert.Equal("2", Valor("select group_concat(id_sucursal) from cortesiasucursal where status = 1 and id_cortesia = " & id))
+        Assert.Contains("EMPRESA J034", reporte)
+        Assert.Contains("REFRESCO J034", reporte)
     End Sub
 
 End Class
