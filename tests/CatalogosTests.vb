@@ -411,4 +411,29 @@ Public Class CatalogosTests
         Assert.Contains("REFRESCO J034", reporte)
     End Sub
 
+    <Fact>
+    Public Sub J041_TrazabilidadDeUnLote()
+        Dim art = Articulo("POLLO J041")
+        Dim lote = Insertar("insert into lote set num_lote = 'L041', id_familia = (select id_familia from articulo where id_articulo = ?p0), status = 1", art)
+        Dim cb = Insertar("insert into codigobarra set id_articulo = ?p0, id_lote = ?p1, id_tipoetiqueta = 1, codigo = '0410411', status = 1", art, lote)
+        Dim mov = Insertar("insert into inventariomovimiento set id_sucursal = 16, id_tipomovimientoinventario = 2, id_sucursalreferencia = 17, tabla = 'traspaso', id_tabla = 7, status = 1")
+        Insertar("insert into inventariomovimientodetalle set id_sucursal = 16, id_inventariomovimiento = ?p0, id_inventariomovimientosucursal = 16, id_articulo = ?p1, id_codigobarra = ?p2, id_lote = ?p3, cantidad = 1, status = 1", mov, art, cb, lote)
+        Dim codigos As DataTable = Nothing
+        Menu(Ventanas.FormPrincipal.SeguimientoDeCódigosToolStripMenuItem,
+            Sub(f)
+                Dim d As SuperGridDemo.DemoMasterDetail = f
+                d.rbLote.Checked = True
+                Elegir(Sub() d.btnBuscar_Lote.PerformClick(), "L041")
+                d.TSGenerar.PerformClick()
+                Dim grid = GetType(SuperGridDemo.DemoMasterDetail).GetField("superGridControl1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)
+                Dim limite = Now.AddSeconds(30)
+                While grid.PrimaryGrid.DataSource Is Nothing AndAlso Now < limite
+                    Application.DoEvents() : Threading.Thread.Sleep(50)
+                End While
+                codigos = DirectCast(grid.PrimaryGrid.DataSource, DataSet).Tables("codigos")
+            End Sub)
+        Dim fila = codigos.Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"0410411", "PLANTA", "ALMACEN", "TRASPASO ENTRADA"}, {fila("CODIGO"), fila("SUCURSAL"), fila("REFERENCIA"), fila("MOVIMIENTO")})
+    End Sub
+
 End Class
