@@ -112,43 +112,43 @@ Public Class FormSurtidoPedidoAutomatico
 
                     ' Only the value 1 counts as ticked here. New rows start at 0, and
                     ' CellContentClick and chkTodo write 1.
-                    If dgvSurtido.Rows(i).Cells("Lunes").Value = 1 Then
+                    If dgvSurtido.Rows(i).Cells("Lunes").Value = 1 Or dgvSurtido.Rows(i).Cells("Lunes").Value = True Then
                         Lunes = 1
                     Else
                         Lunes = 0
                     End If
 
-                    If dgvSurtido.Rows(i).Cells("Martes").Value = 1 Then
+                    If dgvSurtido.Rows(i).Cells("Martes").Value = 1 Or dgvSurtido.Rows(i).Cells("Martes").Value = True Then
                         Martes = 1
                     Else
                         Martes = 0
                     End If
 
-                    If dgvSurtido.Rows(i).Cells("Miercoles").Value = 1 Then
+                    If dgvSurtido.Rows(i).Cells("Miercoles").Value = 1 Or dgvSurtido.Rows(i).Cells("Miercoles").Value = True Then
                         Miercoles = 1
                     Else
                         Miercoles = 0
                     End If
 
-                    If dgvSurtido.Rows(i).Cells("Jueves").Value = 1 Then
+                    If dgvSurtido.Rows(i).Cells("Jueves").Value = 1 Or dgvSurtido.Rows(i).Cells("Jueves").Value = True Then
                         Jueves = 1
                     Else
                         Jueves = 0
                     End If
 
-                    If dgvSurtido.Rows(i).Cells("Viernes").Value = 1 Then
+                    If dgvSurtido.Rows(i).Cells("Viernes").Value = 1 Or dgvSurtido.Rows(i).Cells("Viernes").Value = True Then
                         Viernes = 1
                     Else
                         Viernes = 0
                     End If
 
-                    If dgvSurtido.Rows(i).Cells("Sabado").Value = 1 Then
+                    If dgvSurtido.Rows(i).Cells("Sabado").Value = 1 Or dgvSurtido.Rows(i).Cells("Sabado").Value = True Then
                         Sabado = 1
                     Else
                         Sabado = 0
                     End If
 
-                    If dgvSurtido.Rows(i).Cells("Domingo").Value = 1 Then
+                    If dgvSurtido.Rows(i).Cells("Domingo").Value = 1 Or dgvSurtido.Rows(i).Cells("Domingo").Value = True Then
                         Domingo = 1
                     Else
                         Domingo = 0

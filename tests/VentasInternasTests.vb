@@ -1,3 +1,5 @@
+Imports System.Reflection
+
 ''' <summary>J106-J126: production, orders, internal sales, delivery routes and call centre, each through its window.</summary>
 Public Class VentasInternasTests
 
@@ -246,6 +248,18 @@ Public Class VentasInternasTests
         Assert.Equal("0 VENTA PENDIENTE CANCELADA CALL CENTER", CStr(Valor("select concat(status, ' ', detalle) from ventatmp where id_venta = " & venta)))
         Assert.Equal("0", CStr(Valor("select status from relacionventas where id_venta = " & venta)))
         Assert.Contains("CANCELACIÓN DE VENTA CON FOLIO EN OFICINA: " & venta, CStr(Valor("select group_concat(detalles) from sucesos")))
+    End Sub
+
+    <Fact>
+    Public Sub J112_DiasDeSurtidoDelPedidoAutomaticoGuardados()
+        Dim textos = Abrir(Of FormSurtidoPedidoAutomatico)(Function(p) p.tFormSurtidoPedidoAutomatico,
+            Sub(f)
+                Dim fila = f.dgvSurtido.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 26)
+                fila.Cells("Lunes").Value = True : fila.Cells("Jueves").Value = True
+                f.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"Información Guardada Correctamente"}, textos)
+        Assert.Equal("1 0 1", CStr(Valor("select concat(lunes, ' ', martes, ' ', jueves) from surtido_pedidoautomatico where id_sucursal = 26")))
     End Sub
 
 End Class
