@@ -1326,6 +1326,7 @@ CREATE TABLE gastotipo (
 CREATE TABLE grupoarticulo (
   id_grupoarticulo INT NOT NULL AUTO_INCREMENT,
   activo INT DEFAULT 0,
+  nombre VARCHAR(255),
   PRIMARY KEY (id_grupoarticulo)
 );
 CREATE TABLE historialenviorollos (

@@ -436,4 +436,25 @@ Public Class CatalogosTests
         Assert.Equal({"0410411", "PLANTA", "ALMACEN", "TRASPASO ENTRADA"}, {fila("CODIGO"), fila("SUCURSAL"), fila("REFERENCIA"), fila("MOVIMIENTO")})
     End Sub
 
+    <Fact>
+    Public Sub J022_AltaDeArticuloDeInventario()
+        Dim unidad = Insertar("insert into unidad set unidad = 'KG J022', contenedor = 0, status = 1")
+        Dim linea = Insertar("insert into linea set linea = 'LINEA J022', status = 1")
+        Dim tipo = Insertar("insert into tipoinventario set tipo = 'TIPO J022', status = 1")
+        Dim iva = Insertar("insert into iva set iva = 0, status = 1")
+        Dim grupo = Insertar("insert into grupoarticulo set nombre = 'GRUPO J022', activo = 1")
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaArticulos,
+            Sub(f)
+                Dim a As FormAltaArticulos = f
+                a.TSInsertar.PerformClick()
+                a.txtNombre.Text = "PECHUGA J022" : a.txtClave.Text = "PJ022" : a.txtPuntos.Text = "0" : a.txtPrecioVenta.Text = "0"
+                a.ComboUnidad.SelectedValue = unidad : a.ComboFamilia.SelectedValue = linea : a.ComboTipoArticulo.SelectedValue = 1
+                a.ComboTipoInventario.SelectedValue = tipo : a.ComboIVA.SelectedValue = iva : a.comboGrupos.SelectedValue = grupo
+                a.TSInsertar.PerformClick()
+            End Sub)
+        Assert.StartsWith("Este campo es requerido", textos(0))
+        Assert.Equal("¿Desea guardar este registro?", textos.Last())
+        Assert.Equal(linea & " " & unidad & " " & tipo, Valor("select concat_ws(' ', id_linea, id_unidad, id_tipoinventario) from articulo where status = 1 and nombre = 'PECHUGA J022'"))
+    End Sub
+
 End Class
