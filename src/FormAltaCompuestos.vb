@@ -12,6 +12,7 @@ Public Class FormAltaCompuestos
     Dim ArticuloTable As New DataTable("Articulo")
     Dim CompuestosTable As New DataTable("Articulo")
     Private Sub FormAltaCompuestos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        COMPUESTO.CrearDataTableArticulo()
         limpiar()
 
         mClassArticulo = New BusquedaGrid
@@ -34,7 +35,6 @@ Public Class FormAltaCompuestos
             .ShowDialog = True
             .Forma = 17
         End With
-        COMPUESTO.CrearDataTableArticulo()
         CrearDataTableExtra()
     End Sub
     Private Sub btnBuscarArticulo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBuscarArticulo.Click

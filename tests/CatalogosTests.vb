@@ -457,4 +457,22 @@ Public Class CatalogosTests
         Assert.Equal(linea & " " & unidad & " " & tipo, Valor("select concat_ws(' ', id_linea, id_unidad, id_tipoinventario) from articulo where status = 1 and nombre = 'PECHUGA J022'"))
     End Sub
 
+    <Fact>
+    Public Sub J023_RecetaDeUnCompuesto()
+        Dim combo = Articulo("COMBO J023"), pollo = Articulo("POLLO J023")
+        Insertar("update articulo set compuesto = 1, venta = 1 where id_articulo = ?p0", combo)
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaCompuestos,
+            Sub(f)
+                Dim c As FormAltaCompuestos = f
+                Elegir(Sub() c.btnBuscarArticulo.PerformClick(), combo)
+                Elegir(Sub() c.btnBuscarDetalleCompuesto.PerformClick(), pollo)
+                c.btnAgregar.PerformClick()
+                c.txtCantidad.Text = "0.25"
+                c.btnAgregar.PerformClick()
+                c.TSInsertar.PerformClick()
+            End Sub)
+        Assert.Equal({"Favor de escribir la cantidad", "¿Desea guardar el compuesto?"}, textos)
+        Assert.Equal(0.25D, CDec(Valor("select cantidad from compuestodetalle where status = 1 and id_articulocompuesto = " & combo & " and id_articulo = " & pollo)))
+    End Sub
+
 End Class
