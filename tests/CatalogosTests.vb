@@ -141,8 +141,9 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
-    Public Sub J040_AltaDeLoteDeUnaFamilia()
-        Dim fam = Insertar("insert into familia set familia = 'FAMILIA J040', status = 1")
+    Public Sub J040_LoteDeUnaFamiliaYSuMerma()
+        Dim art = Articulo("PIERNA J040")
+        Dim fam = CInt(Valor("select id_familia from articulo where id_articulo = " & art))
         Dim textos = Menu(Ventanas.FormPrincipal.GeneraciónDeLotesToolStripMenuItem,
             Sub(f)
                 Dim l As FormLotes = f
@@ -152,7 +153,20 @@ Public Class CatalogosTests
                 l.TSInsertar.PerformClick()
             End Sub)
         Assert.Equal({"Es necesario capturar el número de lote. Favor de Verificar", "Información Guardada Correctamente."}, textos)
-        Assert.Equal(Today.AddDays(10), CDate(Valor("select fechacaduca from lote where status = 1 and num_lote = '7' and id_familia = " & fam)))
+        Dim lote = CInt(Valor("select id_lote from lote where status = 1 and num_lote = '7' and date(fechacaduca) = curdate() + interval 10 day and id_familia = " & fam))
+        Insertar("insert into existencialote set id_lote = ?p0, id_articulo = ?p1, existencia = 10, status = 1", lote, art)
+        textos = Menu(Ventanas.FormPrincipal.tFormCapturaMermaLote,
+            Sub(f)
+                Dim m As FormCapturaMermaLote = f
+                m.comboLote.SelectedValue = lote
+                Elegir(Sub() m.btnBusquedaArticulo.PerformClick(), art)
+                m.txtCantidad.Text = "2" : m.txtDetalles.Text = "CAIDA"
+                m.btnAgregar.PerformClick()
+                m.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal("SE CAPTURÓ LA MERMA CON ÉXITO.", textos.Last())
+        Assert.Equal(8D, CDec(Valor("select existencia from existencialote where id_lote = " & lote & " and id_articulo = " & art)))
+        Assert.Equal("10", Valor("select m.id_tipomovimientoinventario from inventariomovimientodetalle d join inventariomovimiento m on m.id_inventariomovimiento = d.id_inventariomovimiento where d.id_lote = " & lote))
     End Sub
 
     <Fact>
