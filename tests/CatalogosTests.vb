@@ -170,7 +170,7 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
-    Public Sub J038_RangoDeEtiquetaMasterDeUnArticulo()
+    Public Sub J038_RangoDeEtiquetaMasterYSusCodigos()
         Dim id = Articulo("POLLO J038")
         Insertar("insert into filtroarticulos set id_articulo = ?p0, id_sucursal = 16, status = 1", id)
         Insertar("insert into articulorango set id_articulo = ?p0, rango = 12, status = 1", id)
@@ -180,12 +180,27 @@ Public Class CatalogosTests
                 c.TSAlta.PerformClick()
                 c.ComboArea.SelectedValue = 16 : c.ComboTipoEtiqueta.SelectedValue = "2"
                 Elegir(Sub() c.txtBuscar.PerformClick(), id)
-                c.txtCantidad.Text = "10"
+                c.txtCantidad.Text = "2"
                 c.TSAlta.PerformClick()
             End Sub)
         Assert.Equal({"No se ha seleccionado ningún articulo. Favor de Verificar", "Información Guardada Correctamente"}, textos)
-        Assert.Equal("12.0000", Valor("select rango from rangoetiqueta where status = 1 and id_tipoetiqueta = 2 and cantidad = 10 and id_articulo = " & id))
+        Assert.Equal("12.0000", Valor("select rango from rangoetiqueta where status = 1 and id_tipoetiqueta = 2 and cantidad = 2 and id_articulo = " & id))
         Assert.Equal("1", Valor("select etiqueta from filtroarticulos where id_sucursal = 16 and id_articulo = " & id))
+        Dim master = Insertar("insert into codigobarra set id_articulo = ?p0, id_tipoetiqueta = 2, codigo = 'M038', status = 1", id)
+        For Each codigo In {"U0381", "U0382"}
+            Insertar("insert into codigobarra set id_articulo = ?p0, id_tipoetiqueta = 1, codigo = ?p1, status = 1", id, codigo)
+        Next
+        textos = Menu(Ventanas.FormPrincipal.tFormCodigosMaster,
+            Sub(f)
+                Dim m As FormCodigosMaster = f
+                m.TSGuardar.PerformClick()
+                m.txtMaster.Text = "M038" : Teclear(m.txtMaster, ChrW(13))
+                m.txtUnitario.Text = "U0381" : Teclear(m.txtUnitario, ChrW(13))
+                m.txtUnitario.Text = "U0382" : Teclear(m.txtUnitario, ChrW(13))
+                m.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"No se ha seleccionado ningún Master", "Información Guardada Correctamente"}, textos)
+        Assert.Equal("U0381,U0382", Valor("select group_concat(codigobarracompone order by codigobarracompone) from codigobarra_detalle where id_codigobarra = " & master))
     End Sub
 
     <Fact>
