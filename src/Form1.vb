@@ -6,7 +6,7 @@ Public Class Form1
     Dim dt As DataTable
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        dt = TablaCasilla("ACTUALIZAR", "SELECT id_sucursal, nombre AS SUCURSAL, 0 AS ACTUALIZAR FROM sucursal WHERE status = 1 ORDER BY nombre;")
+        dt = New ClassConexion().TablaCasilla("ACTUALIZAR", "SELECT id_sucursal, nombre AS SUCURSAL, 0 AS ACTUALIZAR FROM sucursal WHERE status = 1 ORDER BY nombre;")
         dgvSucursales.DataSource = dt
         dgvSucursales.Columns("id_sucursal").Visible = False
         dgvSucursales.Columns("SUCURSAL").ReadOnly = True
@@ -20,9 +20,9 @@ Public Class Form1
             ShowMsg("Capture la versión y marque al menos una sucursal.", ShowMsgImage.Alert)
             Exit Sub
         End If
-        Dim id As Object = TablaParametros("INSERT INTO actualizacion (tipo, version, status) VALUES ('P', @p0, 1); SELECT LAST_INSERT_ID();", Trim(txtVersion.Text)).Rows(0)(0)
+        Dim id As Object = New ClassConexion().DataTableParametros("INSERT INTO actualizacion (tipo, version, status) VALUES ('P', ?p0, 1); SELECT LAST_INSERT_ID();", Trim(txtVersion.Text)).Rows(0)(0)
         For Each fila As DataRow In sucursales
-            EjecutarParametros("INSERT INTO actualizacionsucursal (id_actualizacion, id_sucursal, status) VALUES (@p0, @p1, 1);", id, fila("id_sucursal"))
+            Call New ClassConexion().manipuladorParametros("INSERT INTO actualizacionsucursal (id_actualizacion, id_sucursal, status) VALUES (?p0, ?p1, 1);", id, fila("id_sucursal"))
         Next
         ShowMsg("Se publicó la versión " & Trim(txtVersion.Text) & " para " & sucursales.Length & " sucursal(es).", ShowMsgImage.Info)
         Close()

@@ -6,8 +6,8 @@ Public Class FormReporteFaltanteGrafico
     Friend datos As DataTable
 
     Private Sub btnMostrar_Click(sender As Object, e As EventArgs) Handles btnMostrar.Click
-        datos = TablaParametros("SELECT s.nombre AS SUCURSAL, SUM(f.cantidad) AS FALTANTE FROM faltante f INNER JOIN sucursal s ON s.id_sucursal = f.id_sucursalfaltante " &
-            "WHERE f.status = 1 AND f.sobrante = 0 AND DATE(f.fechafaltante) BETWEEN @p0 AND @p1 GROUP BY s.id_sucursal ORDER BY FALTANTE DESC;", dtpInicio.Value.Date, dtpFin.Value.Date)
+        datos = New ClassConexion().DataTableParametros("SELECT s.nombre AS SUCURSAL, SUM(f.cantidad) AS FALTANTE FROM faltante f INNER JOIN sucursal s ON s.id_sucursal = f.id_sucursalfaltante " &
+            "WHERE f.status = 1 AND f.sobrante = 0 AND DATE(f.fechafaltante) BETWEEN ?p0 AND ?p1 GROUP BY s.id_sucursal ORDER BY FALTANTE DESC;", dtpInicio.Value.Date, dtpFin.Value.Date)
         pnlGrafico.Invalidate()
         If datos.Rows.Count = 0 Then ShowMsg("No hay faltantes en el periodo indicado.", ShowMsgImage.Info)
     End Sub

@@ -9,15 +9,15 @@ Imports MySql.Data.MySqlClient
 Public Module ModuloConsultasParametros
 
     ''' <summary>
-    ''' Runs the statement and returns the id it inserted, or 0 when it inserted none.
+    ''' Runs the statement and returns the id it inserted, or, when it inserted none, the rows it changed.
     ''' </summary>
     <Extension()>
     Public Function manipuladorParametros(cnx As ClassConexion, sql As String, ParamArray valores() As Object) As Long
         Dim comando As MySqlCommand = ComandoParametros(cnx, sql, valores)
         cnx.Conectar()
         Try
-            comando.ExecuteNonQuery()
-            Return comando.LastInsertedId
+            Dim filas As Integer = comando.ExecuteNonQuery()
+            Return If(comando.LastInsertedId > 0, comando.LastInsertedId, filas)
         Finally
             cnx.Desconectar()
         End Try
@@ -51,6 +51,24 @@ Public Module ModuloConsultasParametros
         combo.DisplayMember = texto
         combo.ValueMember = id
     End Sub
+
+    ''' <summary>
+    ''' As DataTableParametros, with the 0/1 column named columna turned into a Boolean, so that a grid
+    ''' shows it as a check box.
+    ''' </summary>
+    <Extension()>
+    Public Function TablaCasilla(cnx As ClassConexion, columna As String, sql As String, ParamArray valores() As Object) As DataTable
+        Dim dt As DataTable = DataTableParametros(cnx, sql, valores)
+        Dim casillas As DataTable = dt.Clone()
+        casillas.Columns(columna).DataType = GetType(Boolean)
+        For Each fila As DataRow In dt.Rows
+            Dim celdas() As Object = fila.ItemArray
+            celdas(dt.Columns(columna).Ordinal) = CInt(celdas(dt.Columns(columna).Ordinal)) <> 0
+            casillas.Rows.Add(celdas)
+        Next
+        casillas.AcceptChanges()
+        Return casillas
+    End Function
 
     Private Function ComandoParametros(cnx As ClassConexion, sql As String, valores() As Object) As MySqlCommand
         Dim comando As MySqlCommand = cnx.creadorSentencia(sql)
