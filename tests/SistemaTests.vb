@@ -15,26 +15,54 @@ Public Class SistemaTests
     End Function
 
     ''' <summary>
-    ''' Clicks the menu item of the main window and runs trabajo on the window it opens (on the first one only; the
-    ''' window is closed afterwards). Message boxes are answered with respuesta; their texts are returned.
+    ''' Clicks the menu item of the main window and runs trabajo on the window it opens (the window is closed
+    ''' afterwards); the dialogs that window opens go to consulta. Message boxes are answered with respuesta; their
+    ''' texts are returned.
     ''' </summary>
-    Private Shared Function Menu(ByVal item As Func(Of FormPrincipal, ToolStripItem), ByVal trabajo As Action(Of Form), Optional ByVal respuesta As DialogResult = DialogResult.OK) As List(Of String)
+    Private Shared Function Menu(ByVal item As Func(Of FormPrincipal, ToolStripItem), ByVal trabajo As Action(Of Form), Optional ByVal respuesta As DialogResult = DialogResult.OK, Optional ByVal consulta As Action(Of Form) = Nothing) As List(Of String)
         Dim fallo As Exception = Nothing, primera As Form = Nothing
+        Dim vistos As New HashSet(Of Form)
+        ' Under Mono a call handed on with BeginInvoke waits for the one running, so the dialogs that the window opens
+        ' are answered from a timer of its own.
+        Dim hacer = Sub(f As Form, accion As Action(Of Form))
+                        Try
+                            accion(f)
+                        Catch ex As Exception
+                            fallo = If(fallo, ex)
+                        Finally
+                            f.Close()
+                        End Try
+                    End Sub
         Dim textos = Responder(Sub() item(Ventanas.FormPrincipal).PerformClick(), respuesta,
                                Sub(f)
                                    If primera IsNot Nothing Then Return
                                    primera = f
-                                   Try
-                                       trabajo(f)
-                                   Catch ex As Exception
-                                       fallo = ex
-                                   Finally
-                                       f.Close()
-                                   End Try
+                                   Using reloj As New Windows.Forms.Timer With {.Interval = 100}
+                                       AddHandler reloj.Tick, Sub()
+                                                                  For Each d In Abiertas().Where(Function(v) v IsNot primera AndAlso v.Modal AndAlso v.GetType().Name <> "MessageBoxForm" AndAlso vistos.Add(v))
+                                                                      hacer(d, consulta)
+                                                                  Next
+                                                              End Sub
+                                       reloj.Start()
+                                       hacer(f, trabajo)
+                                   End Using
                                End Sub)
         If primera Is Nothing Then Throw New Exception("The menu item opened no window")
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
         Return textos
+    End Function
+
+    ''' <summary>Picks, in a lookup window, the row holding texto, and closes the window with it.</summary>
+    Private Shared Sub Elegir(ByVal f As Form, ByVal texto As String)
+        Dim grid = Todos(f).OfType(Of DataGridView).First(Function(g) g.Visible)
+        Dim fila = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) CStr(c.FormattedValue) = texto))
+        grid.CurrentCell = fila.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        fila.Selected = True
+        f.Close()
+    End Sub
+
+    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
     End Function
 
     <Fact>
@@ -69,6 +97,20 @@ Public Class SistemaTests
                                                       f.TSInsertar.PerformClick()
                                                   End Sub)
         Assert.Equal(CStr(suceso), CStr(Valor("select id_tiposuceso from sucesos_motivos where motivo = 'MOTIVO " & color & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub J013_ConsultaEligeUnRegistro()
+        Dim nombre = "CONSULTA " & Now.Ticks, elegido As String = Nothing
+        Dim id = Ejecutar("insert into tipocompra set tipo = '" & nombre & "', status = 1, fechaalta = now()")
+        Menu(Function(p) p.tFormAltaTipoCompra, Sub(f As FormAltaTipoCompra)
+                                                    f.btnBuscar.PerformClick()
+                                                    elegido = f.txtID.Text & " " & f.txtCompra.Text & " " & f.TSEliminar.Text
+                                                End Sub, consulta:=Sub(c As FormConsultaSucursal)
+                                                                       c.txtBuscar.Text = nombre
+                                                                       Elegir(c, nombre)
+                                                                   End Sub)
+        Assert.Equal(id & " " & nombre & " Desactivar", elegido)
     End Sub
 
     <Fact>
