@@ -25,7 +25,7 @@ Public Class CallCenterTests
 
     <Fact>
     Public Sub J128_Queja_SeRegistraSeFinalizaYSeReporta()
-        fechaHora = Now
+        fechaHora = Today
         Dim tipo = ReportesVentasTests.Ejecutar("insert into tipoqueja set tipo = 'PRODUCTO " & Now.Ticks & "', status = 1")
         Dim tiempo = ReportesVentasTests.Ejecutar("insert into tipotiempo set descripcion = 'INMEDIATA', status = 1")
         Dim f As FormAltaQuejas = Nothing
@@ -64,7 +64,7 @@ Public Class CallCenterTests
 
     <Fact>
     Public Sub J130_ReporteVentasAtencionClientes_DaLasVentasPorMedio()
-        fechaHora = Now
+        fechaHora = Today
         Dim art = ReportesVentasTests.Ejecutar("insert into articulo set nombre = 'POLLO AC " & Now.Ticks & "', status = 1")
         Dim venta = ReportesVentasTests.Ejecutar("insert into ventatmp set id_sucursal = 30, id_sucursalenvia = 5, id_usuario = 5, id_usuariosucursal = 1, pagototal = 250, tabla = 'VENTA', status = 1")
         ReportesVentasTests.Ejecutar("insert into ventatmpdetalle set id_venta = " & venta & ", id_ventasucursal = 30, id_articulo = " & art & ", cantidad = 2, costo = 125")

@@ -185,7 +185,7 @@ Public Class ReportesVentasTests
 
     <Fact>
     Public Sub J143_ReimpresionDeTickets_BuscaLaVentaYPideElMotivo()
-        IDPerfil = 5 : fechaHora = Now
+        IDPerfil = 5 : fechaHora = Today
         Dim folio = Venta("REIMPRESO" & Now.Ticks, 5, 1, 1, 80)
         Dim folios As List(Of String) = Nothing
         Dim textos = Responder(Sub()
