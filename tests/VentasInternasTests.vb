@@ -10,7 +10,7 @@ Public Class VentasInternasTests
     End Sub
 
     ''' <summary>Clicks the main menu item; the window of type T it opens (shown or modal) goes to accion, then closes.</summary>
-    Private Shared Function Abrir(Of T As Form)(item As Func(Of FormPrincipal, ToolStripItem), accion As Action(Of T), Optional respuesta As DialogResult = DialogResult.Yes) As List(Of String)
+    Private Shared Function Abrir(Of T As Form)(item As Func(Of FormPrincipal, ToolStripItem), accion As Action(Of T), Optional respuesta As DialogResult = DialogResult.Yes, Optional lista As Boolean = False) As List(Of String)
         Sesion()
         Dim fallo As Exception = Nothing, abierta = False
         Dim usar = Sub(f As Form)
@@ -22,11 +22,12 @@ Public Class VentasInternasTests
                        End Try
                        f.Close()
                    End Sub
-        Dim textos = Responder(Sub()
-                                   item(Ventanas.FormPrincipal).PerformClick()
-                                   Dim f = Abiertas().OfType(Of T).FirstOrDefault()
-                                   If f IsNot Nothing Then usar(f)
-                               End Sub, respuesta, Sub(f)
+        Dim abrirla As Action = Sub()
+                                    item(Ventanas.FormPrincipal).PerformClick()
+                                    Dim f = Abiertas().OfType(Of T).FirstOrDefault()
+                                    If f IsNot Nothing Then usar(f)
+                                End Sub
+        Dim textos = Responder(If(lista, ReportesVentasTests.ConListaDeBusqueda(abrirla), abrirla), respuesta, Sub(f)
                                                        If TypeOf f Is T Then usar(f)
                                                    End Sub)
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
@@ -260,6 +261,33 @@ Public Class VentasInternasTests
             End Sub)
         Assert.Equal({"Información Guardada Correctamente"}, textos)
         Assert.Equal("1 0 1", CStr(Valor("select concat(lunes, ' ', martes, ' ', jueves) from surtido_pedidoautomatico where id_sucursal = 26")))
+    End Sub
+
+    <Fact>
+    Public Sub J109_PedidoExtraDeSucursalGuardadoYEnElHistorico()
+        Dim linea = Insertar("insert into linea set linea = 'LINEA J109', id_area = ?p0", Insertar("insert into area set id_sucursalproveedor = 16, area = 'AREA J109'"))
+        Dim art = Articulo("BOLSA J109", 5, 10)
+        Insertar("update articulo set id_linea = ?p0 where id_articulo = ?p1", linea, art)
+        Dim textos = Abrir(Of FormPedidosDeSucursal)(Function(p) p.tFormPedidosDeSucursal,
+            Sub(f)
+                f.cmbSucursal.SelectedValue = 5 : f.cmbPedido.SelectedValue = 16
+                f.TSGuardar.PerformClick()
+                f.txtArticulo.Text = "BOLSA J109"
+                GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.gridArticulos, {New KeyEventArgs(Keys.Enter)})
+                f.txtCantidad.Text = "3"
+                f.btnAgregar.PerformClick()
+                f.TSGuardar.PerformClick()
+            End Sub, DialogResult.OK, True)
+        Assert.Equal("Es necesario agregar artículos al pedido", textos(0))
+        Dim pedido = Valor("select id_pedidosucursal from pedidosucursaldetalle where id_articulo = " & art)
+        Assert.Equal("5 16 3.0000", CStr(Valor("select concat(p.id_sucursal, ' ', p.id_sucursalpedido, ' ', d.cantidad) from pedidosucursal p join pedidosucursaldetalle d using (id_pedidosucursal) where p.id_pedidosucursal = " & pedido)))
+        Abrir(Of FormHistoricoPedidos)(Function(p) p.tFormHistoricoPedidos,
+            Sub(f)
+                f.cmbArea.SelectedValue = 5
+                f.btnBuscar.PerformClick()
+                Dim i = Celdas(f.gridFolios, 0).IndexOf(CStr(pedido))
+                Assert.Equal({"SUCURSAL 5", "PLANTA", "NO"}, {CStr(f.gridFolios(2, i).Value), CStr(f.gridFolios(3, i).Value), CStr(f.gridFolios(6, i).Value)})
+            End Sub)
     End Sub
 
 End Class
