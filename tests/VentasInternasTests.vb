@@ -290,4 +290,22 @@ Public Class VentasInternasTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub J122_AltaDeClienteConTelefonoYColoniaElegida()
+        Dim ciudad = Insertar("insert into ciudad set ciudad = 'CIUDAD J122'")
+        Dim cp = Insertar("insert into cp set id_ciudad = ?p0, id_sucursal = 1, id_sucursalalta = 1, cp = '45122'", ciudad)
+        Dim colonia = Insertar("insert into colonia set id_cp = ?p0, id_cpsucursal = 1, id_sucursal = 1, nombre = 'COLONIA J122'", cp)
+        Dim textos = Abrir(Of FormAltaClientesAdministrativo)(Function(p) p.tFormAltaClientesAdministrativo,
+            Sub(f)
+                f.TSInsertar.PerformClick()
+                f.txtTelefono.Text = "5550122" : f.txtNombre.Text = "CLIENTE J122" : f.txtCalle.Text = "CALLE UNO" : f.txtNumero.Text = "12"
+                f.txtColonia.Text = "COLONIA J12"
+                GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DataGridBusquedaProveedor, {New KeyEventArgs(Keys.Enter)})
+                Assert.Equal({CStr(colonia), "45122"}, {f.lblIDColonia.Text, f.txtCP.Text})
+                f.TSInsertar.PerformClick()
+            End Sub, DialogResult.OK, True)
+        Assert.StartsWith("Este campo es requerido", textos(0))
+        Assert.Equal("5550122 " & colonia, CStr(Valor("select concat(t.telefono, ' ', c.id_colonia) from cliente c join telefono t on t.id_telefono = c.id_telefono and t.id_sucursal = c.id_telefonosucursal where c.nombre = 'CLIENTE J122'")))
+    End Sub
+
 End Class
