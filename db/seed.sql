@@ -391,3 +391,5 @@ INSERT INTO lannenex.tipo_suceso SELECT * FROM tipo_suceso;
 INSERT INTO lannenex.criterios_aceptacion SELECT * FROM criterios_aceptacion;
 -- Shortage types (the reports name 1 CAJA, 2 INVENTARIO, 3 DEPOSITO).
 INSERT INTO tipofaltante (id_tipofaltante, tipo, status) VALUES (1,'CAJA',1), (2,'INVENTARIO',1), (3,'DEPOSITO',1);
+-- Articles the bread and tortilla orders name by id (FormAumentoPedidoPan, FormReportePedidoPan, FormSupervisorHorneados).
+INSERT INTO articulo (id_articulo, nombre, clave, status) VALUES (61,'TORTILLA','TORTILLA',1), (217,'PAN COLCHON','PAN COLCHON',1), (309,'PAN BAGUETTE','PAN BAGUETTE',1);

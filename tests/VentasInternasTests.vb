@@ -308,4 +308,19 @@ Public Class VentasInternasTests
         Assert.Equal("5550122 " & colonia, CStr(Valor("select concat(t.telefono, ' ', c.id_colonia) from cliente c join telefono t on t.id_telefono = c.id_telefono and t.id_sucursal = c.id_telefonosucursal where c.nombre = 'CLIENTE J122'")))
     End Sub
 
+    <Fact>
+    Public Sub J113_AumentoDePedidoDePanGuardadoConSuHistorico()
+        Dim textos = Abrir(Of FormAumentoPedidoPan)(Function(p) p.AumentoPedidoPanToolStripMenuItem,
+            Sub(f)
+                f.txtCantidad.Text = "15"
+                f.TSGuardar.PerformClick()
+                f.cmbSucursal.SelectedValue = 26 : f.cmbProducto.SelectedItem = "PAN BAGUETTE" : f.txtCantidad.Text = "15"
+                f.TSGuardar.PerformClick()
+                Dim fila = f.dgvInformacion.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("SUCURSAL").Value) = "SUCURSAL 26")
+                Assert.Equal({"PAN BAGUETTE", "15.0000"}, {CStr(fila.Cells("PRODUCTO").Value), CStr(fila.Cells("AUMENTO").Value)})
+            End Sub)
+        Assert.Contains("Seleccione una sucursal. Favor de verificar", textos)
+        Assert.Equal("1", CStr(Valor("select count(*) from aumentopedidopan_historico where id_sucursal = 26 and id_articulo = 309")))
+    End Sub
+
 End Class
