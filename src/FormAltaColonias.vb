@@ -38,7 +38,7 @@ Public Class FormAltaColonias
                             " actualizacion = now()," &
                             " status = 1, " &
                             " fechaalta = now(), " & colorSql &
-                            " id_sucursal= '" & IDSucursal & "' " &
+                            " id_sucursal= '" & ModuloVariablesGlobales.IDSucursal & "' " &
                             "; ", True)
 
                 cnx.Bitacora(idcol, "colonia", "INSERT")
@@ -68,7 +68,7 @@ Public Class FormAltaColonias
 
                 End If
                 cnx.manipuladorDatos("insert into coloniaporsucursal set id_sucursal = " & fila.Cells(1).Value & "  , id_colonia=" & idcol & ", " &
-                                                            "id_coloniasucursal = " & IDSucursal & ", " &
+                                                            "id_coloniasucursal = " & ModuloVariablesGlobales.IDSucursal & ", " &
                                                         "fechaalta=now(), status=" & isChecked & " ;", False)
 
             Next
@@ -134,7 +134,7 @@ Public Class FormAltaColonias
                                                      "costoenvio = '" & MySqlHelper.EscapeString(txtCosto.Text) & "', " &
                                                      "id_cp = '" & comboCP.SelectedValue & "', " &
                                                      "id_cpsucursal = '" & lblCPSucursal.Text & "', " &
-                                                     "id_sucursalactualiza = " & IDSucursal & ", " &
+                                                     "id_sucursalactualiza = " & ModuloVariablesGlobales.IDSucursal & ", " &
                                                      "actualizacion = now()," &
                                                      colorSql &
                                                      "status = 1 " &

@@ -61,9 +61,33 @@ Public Class SistemaTests
         f.Close()
     End Sub
 
+    ''' <summary>Raises the event the user's action raises (OnX of the control) with its arguments.</summary>
+    Private Shared Sub Evento(ByVal c As Object, ByVal metodo As String, ByVal args As EventArgs)
+        c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args})
+    End Sub
+
     Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
     End Function
+
+    <Fact>
+    Public Sub J009_PanelDeSincronizacion()
+        Ejecutar("insert into sync set id_sucursal = 2, fechaactualiza = now()")
+        Ejecutar("insert into sync set id_sucursal = 5, fechaactualiza = now() - interval 7 minute")
+        Dim estados As New Dictionary(Of String, String)
+        Menu(Function(p) p.tFormAdministracionSync, Sub(f As FormAdministracionSync)
+                                                        Dim hasta = Now.AddSeconds(10)
+                                                        While f.DataGridAdministracion.Rows.Count = 0 AndAlso Now < hasta
+                                                            System.Windows.Forms.Application.DoEvents()
+                                                        End While
+                                                        For Each r As DataGridViewRow In f.DataGridAdministracion.Rows
+                                                            estados(CStr(r.Cells("SUCURSAL").Value)) = CStr(r.Cells("ESTATUS").Value)
+                                                        Next
+                                                        f.TSSalir.PerformClick()
+                                                    End Sub)
+        Assert.Equal("ACTIVO", estados("SUCURSAL 2"))
+        Assert.Equal("INACTIVO", estados("SUCURSAL 5"))
+    End Sub
 
     <Fact>
     Public Sub J010_CriterioSucesoYMotivo()
@@ -130,6 +154,22 @@ Public Class SistemaTests
                                 f.TSInsertar.PerformClick()
                             End Sub)
         Assert.Equal(CStr(idCiudad), CStr(Valor("select id_ciudad from cp where cp = '" & cp & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub J018_ColoniaRepartidaPorLasSucursales()
+        Dim nombre = "COLONIA " & Now.Ticks, cp = CStr(Now.Ticks Mod 100000)
+        Ejecutar("insert into cp set cp = '" & cp & "', id_ciudad = 1, id_sucursal = 1, id_sucursalalta = 1, status = 1")
+        Menu(Function(p) p.tFormAltaColonias, Sub(f As FormAltaColonias)
+                                                  f.txtColonia.Text = nombre : f.txtCosto.Text = "15"
+                                                  f.comboCP.Text = cp
+                                                  Evento(f.comboCP, "OnSelectionChangeCommitted", EventArgs.Empty)
+                                                  f.CheckTodas.Checked = True
+                                                  f.TSInsertar.PerformClick()
+                                              End Sub)
+        Dim colonia = Valor("select id_colonia from colonia where nombre = '" & nombre & "' and costoenvio = 15 and id_cpsucursal = 1")
+        Assert.NotNull(colonia)
+        Assert.Equal(Valor("select count(*) from sucursal where venta = 1 and status = 1"), Valor("select count(*) from coloniaporsucursal where status = 1 and id_colonia = " & colonia))
     End Sub
 
     <Fact>
