@@ -265,9 +265,7 @@ Public Class VentasInternasTests
 
     <Fact>
     Public Sub J109_PedidoExtraDeSucursalGuardadoYEnElHistorico()
-        Dim linea = Insertar("insert into linea set linea = 'LINEA J109', id_area = ?p0", Insertar("insert into area set id_sucursalproveedor = 16, area = 'AREA J109'"))
-        Dim art = Articulo("BOLSA J109", 5, 10)
-        Insertar("update articulo set id_linea = ?p0 where id_articulo = ?p1", linea, art)
+        Dim art = ArticuloDePlanta("BOLSA J109", 5, 10)
         Dim textos = Abrir(Of FormPedidosDeSucursal)(Function(p) p.tFormPedidosDeSucursal,
             Sub(f)
                 f.cmbSucursal.SelectedValue = 5 : f.cmbPedido.SelectedValue = 16
@@ -321,6 +319,42 @@ Public Class VentasInternasTests
             End Sub)
         Assert.Contains("Seleccione una sucursal. Favor de verificar", textos)
         Assert.Equal("1", CStr(Valor("select count(*) from aumentopedidopan_historico where id_sucursal = 26 and id_articulo = 309")))
+    End Sub
+
+    ''' <summary>An article of a line whose area the plant (16) supplies, with stock at that branch; returns its id.</summary>
+    Private Shared Function ArticuloDePlanta(nombre As String, sucursal As Integer, existencia As Decimal) As Integer
+        Dim linea = Insertar("insert into linea set linea = ?p0, id_area = ?p1", "LINEA " & nombre, Insertar("insert into area set id_sucursalproveedor = 16, area = ?p0", "AREA " & nombre))
+        Dim art = Articulo(nombre, sucursal, existencia)
+        Insertar("update articulo set id_linea = ?p0 where id_articulo = ?p1", linea, art)
+        Return art
+    End Function
+
+    ''' <summary>A sent order of a branch to the plant (16) for cantidad of the article; extra 1 is an extra order.</summary>
+    Private Shared Function Pedido(sucursal As Integer, articulo As Integer, cantidad As Decimal, extra As Integer) As Integer
+        Dim id = Insertar("insert into pedidosucursal set id_sucursal = ?p0, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, extra = ?p1, status = 1", sucursal, extra)
+        Insertar("insert into pedidosucursaldetalle set id_pedidosucursal = ?p0, id_pedidosucursalsucursal = ?p1, id_sucursal = ?p1, id_articulo = ?p2, cantidad = ?p3, rango = 1, total = ?p3, enviado = 1, status = 1", id, sucursal, articulo, cantidad)
+        Return id
+    End Function
+
+    <Fact>
+    Public Sub J110_ConcentradosDePedidosExtrasYDeAreasConSuReporte()
+        Dim art = ArticuloDePlanta("HUEVO J110", 16, 50)
+        Pedido(5, art, 4, 1) : Pedido(20, art, 6, 0)
+        Abrir(Of FormConcentradoExtras)(Function(p) p.tFormConcentradoExtras,
+            Sub(f)
+                f.ComboConcentrado.SelectedValue = 16
+                f.TSGenerar.PerformClick()
+                Dim fila = f.DataGridConcentradoPedidos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ARTICULO").Value) = "HUEVO J110")
+                Assert.Equal({4D, 4D}, {CDec(fila.Cells("SUCMO").Value), CDec(fila.Cells("TOTAL").Value)})
+                Dialogo(Of FormReporte)(Sub() f.TSGuardar.PerformClick(), Sub(r) Assert.Contains("HUEVO J110", r.CrystalReportViewer1.Text))
+            End Sub)
+        Abrir(Of FormConcentradoPedidoAreas)(Function(p) p.tFormConcentradoPedidoAreas,
+            Sub(f)
+                f.cmbArea.SelectedValue = 16
+                f.TSGenerar.PerformClick()
+                Dim fila = f.DataGridConcentradoPedidos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("articulo").Value) = "HUEVO J110")
+                Assert.Equal("6", CStr(fila.Cells("SUC20").Value))
+            End Sub)
     End Sub
 
 End Class
