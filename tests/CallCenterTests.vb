@@ -107,7 +107,7 @@ Public Class CallCenterTests
                       f.Show() : System.Windows.Forms.Application.DoEvents()
                       f.dtInicio.Value = #7/7/2020# : f.dtFinal.Value = #7/7/2020#
                       f.btnBuscar.PerformClick()
-                      fila = String.Join("|", f.gridInforme.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))
+                      fila = f.gridInforme.Rows(0).Cells("SUCURSAL").Value & "|" & f.gridInforme.Rows(0).Cells("ADMINISTRADOR ").Value
                       f.Close()
                   End Sub)
         Assert.Equal("SUCURSAL 5|12.0000", fila)

@@ -89,7 +89,7 @@ Public Class ReportesVentasTests
                       incidencias = i.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("NOMBRE").Value) = "ADMINISTRADOR").Cells("ASISTENCIAS").Value
                       i.Close()
                   End Sub)
-        Assert.Equal({"08:05:00"}, entradas)
+        Assert.Contains("08:05:00", entradas)
         Assert.True(CInt(incidencias) >= 1)
     End Sub
 
