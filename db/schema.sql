@@ -2706,7 +2706,7 @@ CREATE TABLE usuario (
   nombre VARCHAR(255),
   password VARCHAR(64),
   status INT DEFAULT 1,
-  temporal INT DEFAULT 0,
+  temporal VARCHAR(64),
   usuario VARCHAR(255),
   PRIMARY KEY (id_usuario, id_sucursal)
 );

@@ -71,6 +71,32 @@ Public Class SistemaTests
     End Function
 
     <Fact>
+    Public Sub J007_MiContrasenaYContrasenaTemporal()
+        Dim usuario = "U" & Now.Ticks
+        Dim id = Ejecutar("insert into usuario set usuario = '" & usuario & "', id_sucursal = 1, password = md5('vieja'), nombre = 'PRUEBA', apellido = 'TEMPORAL', id_perfil = 5, status = 1")
+        IDUsuario = CInt(id)
+        Dim textos = Menu(Function(p) p.tFormMiUsuario, Sub(f As FormMiUsuario)
+                                                            f.txtContraActual.Text = "vieja" : f.txtContraNueva.Text = "nueva" : f.txtContraConfirmar.Text = "otra"
+                                                            f.TSGuardar.PerformClick()
+                                                            f.txtContraConfirmar.Text = "nueva"
+                                                            f.TSGuardar.PerformClick()
+                                                        End Sub, DialogResult.Yes)
+        Assert.Equal("Las contraseñas no coinciden.", textos.First())
+        Assert.Equal("Se actualizó correctamente.", textos.Last())
+        Assert.Equal("1", CStr(Valor("select count(*) from usuario where password = md5('nueva') and id_usuario = " & id)))
+        Dim temporal As String = Nothing
+        Menu(Function(p) p.tFormClaveTemporal, Sub(f As FormClaveTemporal)
+                                                   f.btnBusquedaArticulo.PerformClick()
+                                                   Assert.Equal("PRUEBA", f.txtNombre.Text)
+                                                   f.btnGenerar.PerformClick()
+                                                   temporal = f.txtContraTemp.Text
+                                                   f.TSGuardar.PerformClick()
+                                               End Sub, consulta:=Sub(c) Elegir(c, usuario))
+        Assert.Equal(9, temporal.Length)
+        Assert.Equal(temporal, CStr(Valor("select temporal from usuario where activotemporal = 1 and id_usuario = " & id)))
+    End Sub
+
+    <Fact>
     Public Sub J009_PanelDeSincronizacion()
         Ejecutar("insert into sync set id_sucursal = 2, fechaactualiza = now()")
         Ejecutar("insert into sync set id_sucursal = 5, fechaactualiza = now() - interval 7 minute")
