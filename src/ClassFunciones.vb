@@ -1296,7 +1296,7 @@ Public Class ClassFunciones
     End Function
     Public Function GenerarNumero(numeroCaracteres As Integer) As String
         Dim cadena As String = String.Empty
-        Dim factor As New Random(CInt(DateTime.Now.Ticks))
+        Dim factor As New Random(CInt(DateTime.Now.Ticks And Integer.MaxValue))
         For i As Integer = 0 To numeroCaracteres - 1
             Dim valor As Integer = factor.Next(0, 9)
             cadena = cadena & valor

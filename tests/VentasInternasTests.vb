@@ -357,4 +357,23 @@ Public Class VentasInternasTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub J123_TarjetaDeCortesiaDadaDeAltaYEnElReporteDePuntos()
+        Dim numero As String = Nothing
+        Dim textos = Abrir(Of FormAltaTarjetaCortesia)(Function(p) p.tFormAltaTarjetaCortesia,
+            Sub(f)
+                f.TSInsertar.PerformClick()
+                f.txtNombre.Text = "CLIENTE" : f.txtApellido.Text = "J123" : numero = f.txtNumero.Text
+                f.TSInsertar.PerformClick()
+            End Sub, DialogResult.OK)
+        Assert.StartsWith("Este campo es requerido", textos(0))
+        Dim tarjeta = Valor("select t.id_tarjetapuntos from tarjetapuntos t join cliente c on c.id_cliente = t.id_cliente where t.clave = '1' and c.apellido = 'J123' and t.numero = '" & numero & "'")
+        Insertar("insert into tarjetapuntosmovimiento set id_sucursal = 1, id_tarjetapuntos = ?p0, id_tarjetapuntossucursal = 1, id_venta = 77, puntosgenerados = 12", tarjeta)
+        Abrir(Of FormReporteTarjetaPuntos)(Function(p) p.tFormReporteTarjetaPuntos,
+            Sub(f)
+                Dim fila = f.DataGridReporteTarjeta.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("tarjeta").Value) = numero)
+                Assert.Equal({"CLIENTE J123", "12.0000", "77"}, {CStr(fila.Cells("cliente").Value), CStr(fila.Cells("generados").Value), CStr(fila.Cells("folio").Value)})
+            End Sub)
+    End Sub
+
 End Class
