@@ -71,6 +71,28 @@ Public Class SistemaTests
     End Function
 
     <Fact>
+    Public Sub J005_BajaYAltaDeUnUsuario()
+        Dim nombre = "BAJA" & Now.Ticks
+        Dim id = Ejecutar("insert into usuario set usuario = '" & nombre & "', id_sucursal = 1, nombre = '" & nombre & "', id_perfil = 5, id_tipousuario = 2, status = 1")
+        Dim marcar = Sub(f As FormBajaUsuarios)
+                         f.txtNombre.Text = nombre
+                         f.btnBuscar.PerformClick()
+                         f.gridUsuarios.CurrentCell = f.gridUsuarios.Rows(0).Cells(3)
+                         Evento(f.gridUsuarios, "OnCellClick", New DataGridViewCellEventArgs(3, 0))
+                     End Sub
+        Dim textos = Menu(Function(p) p.tFormBajaUsuarios, Sub(f As FormBajaUsuarios)
+                                                               marcar(f)
+                                                               f.TSBaja.PerformClick()
+                                                               Assert.Equal("BAJA-" & nombre, CStr(Valor("select usuario from usuario where status = 0 and id_usuario = " & id)))
+                                                               f.checkBajas.Checked = True
+                                                               marcar(f)
+                                                               f.TSAlta.PerformClick()
+                                                           End Sub)
+        Assert.Equal({"Se dieron de baja correctamente los usuarios seleccionados", "Se dieron de alta correctamente los usuarios seleccionados"}, textos)
+        Assert.Equal("1", CStr(Valor("select status from usuario where id_usuario = " & id)))
+    End Sub
+
+    <Fact>
     Public Sub J007_MiContrasenaYContrasenaTemporal()
         Dim usuario = "U" & Now.Ticks
         Dim id = Ejecutar("insert into usuario set usuario = '" & usuario & "', id_sucursal = 1, password = md5('vieja'), nombre = 'PRUEBA', apellido = 'TEMPORAL', id_perfil = 5, status = 1")
