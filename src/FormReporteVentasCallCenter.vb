@@ -235,7 +235,7 @@ Public Class FormReporteVentasCallCenter
         End Try
     End Sub
     Private Sub FormReporteVentasCallCenter_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        Me.gridReporte.DataSource = ""
+        Me.gridReporte.DataSource = Nothing
     End Sub
     Private Sub FormReporteVentasCallCenter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim dt As New DataTable

@@ -69,7 +69,7 @@ Public Class CallCenterTests
         Dim venta = ReportesVentasTests.Ejecutar("insert into ventatmp set id_sucursal = 30, id_sucursalenvia = 5, id_usuario = 5, id_usuariosucursal = 1, pagototal = 250, tabla = 'VENTA', status = 1")
         ReportesVentasTests.Ejecutar("insert into ventatmpdetalle set id_venta = " & venta & ", id_ventasucursal = 30, id_articulo = " & art & ", cantidad = 2, costo = 125")
         ReportesVentasTests.Ejecutar("insert into relacionventas set id_sucursal = 30, id_tipomedio = 2, id_usuario = 5, id_usuariosucursal = 1, id_venta = " & venta & ", id_ventasucursal = 30, status = 1")
-        Dim filas As List(Of String) = Nothing
+        Dim filas As List(Of String) = Nothing, enviadas As Object = Nothing
         Responder(Sub()
                       Dim f As New FormReporteVentasAC
                       f.Show() : System.Windows.Forms.Application.DoEvents()
@@ -77,8 +77,14 @@ Public Class CallCenterTests
                       f.TSGenerar.PerformClick()
                       filas = f.gridPendientes.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Take(4).Select(Function(c) CStr(c.Value)))).ToList()
                       f.Close()
+                      Dim c As New FormReporteVentasCallCenter
+                      c.Show() : System.Windows.Forms.Application.DoEvents()
+                      c.TSGenerar.PerformClick()
+                      enviadas = c.gridReporte.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "ADMINISTRADOR").Cells("SUCURSAL 5").Value
+                      c.Close()
                   End Sub)
         Assert.Contains(filas, Function(x) x.Contains("|WHATSAPP|250.0000|2 POLLO AC "))
+        Assert.True(CInt(enviadas) >= 1)
     End Sub
 
     <Fact>
