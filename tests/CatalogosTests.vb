@@ -300,7 +300,7 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
-    Public Sub J026_ArticuloEnElInventarioDeSucursales()
+    Public Sub J026_ArticuloEnElInventarioYEnLaVentaDeSucursales()
         Dim id = Articulo("HIGADO J026")
         Dim nombres As New List(Of String)
         Menu(Ventanas.FormPrincipal.tFormArticuloInventarioSucursal,
@@ -313,6 +313,19 @@ Public Class CatalogosTests
             End Sub)
         Assert.Contains("HIGADO J026", nombres)
         Assert.Equal("1", Valor("select reporte from articuloinventariosucursal where status = 1 and id_articulo = " & id))
+        Insertar("update articulo set venta = 1 where id_articulo = ?p0", id)
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormArticuloporSucursal,
+            Sub(f)
+                Dim a As FormArticuloporSucursal = f
+                a.txtArticulo.Text = "HIGADO J026"
+                Dim g = a.dtgSucursal
+                g.CurrentCell = g.Rows(0).Cells("SUC02")
+                g.CurrentCell.Value = 1
+                GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0)})
+                a.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"Se actualizarón los registros con éxito"}, textos)
+        Assert.Equal("1", Valor("select status from articuloporsucursal where id_sucursal = 2 and id_articulo = " & id))
     End Sub
 
     <Fact>
