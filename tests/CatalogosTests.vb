@@ -223,7 +223,7 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
-    Public Sub J032_FiltroDeArticulosParaUnReporte()
+    Public Sub J032_ArticuloFiltradoParaUnReporteYExcluidoDeAuditorias()
         Dim id = Articulo("MOLLEJA J032")
         Insertar("insert into inventario set id_articulo = ?p0, id_sucursal = 16, existencia = 0, status = 1", id)
         Dim reporte = Insertar("insert into tiporeporte set nombre = 'REPORTE J032', status = 1")
@@ -238,6 +238,18 @@ Public Class CatalogosTests
             End Sub)
         Assert.Equal({"LOS CAMBIOS SE HAN REALIZADO"}, textos)
         Assert.Equal("1", Valor("select status from filtroarticulos where id_sucursal = 16 and id_tiporeporte = " & reporte & " and id_articulo = " & id))
+        textos = Menu(Ventanas.FormPrincipal.tFormArticulosExluidos,
+            Sub(f)
+                Dim x As FormArticulosExluidos = f
+                x.txtArticulo.Text = "MOLLEJA J032"
+                Dim g = x.DataGridBusquedaArticulo
+                g.CurrentCell = g.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New KeyEventArgs(Keys.Enter)})
+                x.btnAgregar.PerformClick()
+                x.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"Información guardada correctamente."}, textos)
+        Assert.Equal(CStr(id), Valor("select valor from configuracionesauditoria where configuracion = 'ARTICULOS EXCLUIDOS'"))
     End Sub
 
     <Fact>
