@@ -295,7 +295,7 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
-    Public Sub J028_DescripcionDeTicketDeUnArticulo()
+    Public Sub J028_TextosDelTicketDeArticuloYSucursal()
         Dim id = Articulo("COMBO J028")
         Insertar("update articulo set venta = 1 where id_articulo = ?p0", id)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormDescripcionTicket,
@@ -309,6 +309,16 @@ Public Class CatalogosTests
             End Sub)
         Assert.Equal({"Es necesario capturar la cantidad. Favor de verificar", "Información Guardada Correctamente."}, textos)
         Assert.Equal("PIEZAS DE POLLO", Valor("select descripcion from descripciondetalle where status = 1 and cantidad = 2 and id_articulo = " & id))
+        textos = Menu(Ventanas.FormPrincipal.tFormAltaMensajeTicket,
+            Sub(f)
+                Dim m As FormAltaMensajeTicket = f
+                m.TSGuardar.PerformClick()
+                m.txtMensaje.Text = "GRACIAS J028"
+                m.DataGridSucursal.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(1).Value) = 2).Cells("APLICA").Value = True
+                m.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"Escribe el mensaje de texto para el ticket, por favor", "Se guardó la información correctamente."}, textos)
+        Assert.Equal("1", Valor("select s.status from mensajeticketsucursal s join mensajeticket m using (id_mensajeticket) where m.mensaje = 'GRACIAS J028' and s.id_sucursal = 2"))
     End Sub
 
     <Fact>
