@@ -522,7 +522,7 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
-    Public Sub J023_RecetaDeUnCompuesto()
+    Public Sub J023_RecetaDeUnCompuestoYCambioDeComponente()
         Dim combo = Articulo("COMBO J023"), pollo = Articulo("POLLO J023")
         Insertar("update articulo set compuesto = 1, venta = 1 where id_articulo = ?p0", combo)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaCompuestos,
@@ -537,6 +537,18 @@ Public Class CatalogosTests
             End Sub)
         Assert.Equal({"Favor de escribir la cantidad", "¿Desea guardar el compuesto?"}, textos)
         Assert.Equal(0.25D, CDec(Valor("select cantidad from compuestodetalle where status = 1 and id_articulocompuesto = " & combo & " and id_articulo = " & pollo)))
+        Dim muslo = Articulo("MUSLO J023")
+        textos = Menu(Ventanas.FormPrincipal.tFormActualizarCompuestos,
+            Sub(f)
+                Dim a As FormActualizarCompuestos = f
+                a.Button1.PerformClick()
+                Elegir(Sub() a.btnBuscar.PerformClick(), pollo)
+                Elegir(Sub() a.Button1.PerformClick(), muslo)
+                a.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal("SELECCIONE PRIMERO EL ARTÍCULO COMPUESTO QUE SE VA REEMPLAZAR", textos(0))
+        Assert.Equal("SE GUARDÓ CORRECTAMENTE LA INFORMACIÓN", textos.Last())
+        Assert.Equal(CStr(muslo), Valor("select id_articulo from compuestodetalle where status = 1 and id_articulocompuesto = " & combo))
     End Sub
 
 End Class
