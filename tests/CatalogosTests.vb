@@ -501,7 +501,7 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
-    Public Sub J022_AltaDeArticuloDeInventario()
+    Public Sub J022_AltaDeArticuloYDeFamiliaDeUnaLinea()
         Dim unidad = Insertar("insert into unidad set unidad = 'KG J022', contenedor = 0, status = 1")
         Dim linea = Insertar("insert into linea set linea = 'LINEA J022', status = 1")
         Dim tipo = Insertar("insert into tipoinventario set tipo = 'TIPO J022', status = 1")
@@ -519,6 +519,14 @@ Public Class CatalogosTests
         Assert.StartsWith("Este campo es requerido", textos(0))
         Assert.Equal("¿Desea guardar este registro?", textos.Last())
         Assert.Equal(linea & " " & unidad & " " & tipo, Valor("select concat_ws(' ', id_linea, id_unidad, id_tipoinventario) from articulo where status = 1 and nombre = 'PECHUGA J022'"))
+        textos = Menu(Ventanas.FormPrincipal.tFormAltaFamilia,
+            Sub(f)
+                Dim fa As FormAltaFamilia = f
+                fa.txtFamilia.Text = "FAMILIA J022" : fa.ComboLinea.SelectedValue = linea
+                fa.TSInsertar.PerformClick()
+            End Sub)
+        Assert.Equal({"¿Desea guardar el registro?"}, textos)
+        Assert.Equal(CStr(linea), Valor("select id_linea from familia where familia = 'FAMILIA J022'"))
     End Sub
 
     <Fact>
