@@ -186,6 +186,23 @@ Public Class SistemaTests
     End Sub
 
     <Fact>
+    Public Sub J016_DatosDeFacturacionDeSucursal()
+        Dim rfc = "RFC" & Now.Ticks Mod 10000000000
+        Dim ciudad = Ejecutar("insert into ciudad set ciudad = 'CIUDAD " & rfc & "', id_estado = 1, status = 1")
+        Dim textos = Menu(Function(p) p.tFormAltaSucursalFactura, Sub(f As FormAltaSucursalFactura)
+                                                                      f.txtRFC.Text = rfc : f.txtRazon.Text = "RAZON " & rfc : f.txtCalle.Text = "CALLE"
+                                                                      f.txtNumExt.Text = "10" : f.txtColonia.Text = "CENTRO" : f.txtCP.Text = "12345"
+                                                                      f.ComboCiudad.SelectedValue = CInt(ciudad)
+                                                                      f.TSInsertar.PerformClick()
+                                                                      f.chekedListSucursales.SetItemChecked(f.chekedListSucursales.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CInt(r("id_sucursal")) = 2), True)
+                                                                      f.TSInsertar.PerformClick()
+                                                                  End Sub)
+        Assert.Equal("Favor de elegir al menos una sucursal", textos.First())
+        Dim id = Valor("select id_sucursalfactura from sucursalfactura where rfc = '" & rfc & "' and cp = '12345' and id_ciudad = " & ciudad)
+        Assert.Equal("2", CStr(Valor("select group_concat(id_sucursal) from sucursalfacturadetalle where status = 1 and id_sucursalfactura = " & id)))
+    End Sub
+
+    <Fact>
     Public Sub J017_CiudadYCodigoPostal()
         Dim ciudad = "CIUDAD " & Now.Ticks, cp = CStr(Now.Ticks Mod 100000)
         Dim estado = Ejecutar("insert into estado set estado = 'ESTADO " & ciudad & "', status = 1")
