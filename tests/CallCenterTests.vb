@@ -77,11 +77,11 @@ Public Class CallCenterTests
                       f.TSGenerar.PerformClick()
                       filas = f.gridPendientes.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Take(4).Select(Function(c) CStr(c.Value)))).ToList()
                       f.Close()
-                      Dim c As New FormReporteVentasCallCenter
-                      c.Show() : System.Windows.Forms.Application.DoEvents()
-                      c.TSGenerar.PerformClick()
-                      enviadas = c.gridReporte.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "ADMINISTRADOR").Cells("SUCURSAL 5").Value
-                      c.Close()
+                      Dim v As New FormReporteVentasCallCenter
+                      v.Show() : System.Windows.Forms.Application.DoEvents()
+                      v.TSGenerar.PerformClick()
+                      enviadas = v.gridReporte.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "ADMINISTRADOR").Cells("SUCURSAL 5").Value
+                      v.Close()
                   End Sub)
         Assert.Contains(filas, Function(x) x.Contains("|WHATSAPP|250.0000|2 POLLO AC "))
         Assert.True(CInt(enviadas) >= 1)
