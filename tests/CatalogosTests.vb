@@ -79,15 +79,23 @@ Public Class CatalogosTests
     End Function
 
     <Fact>
-    Public Sub J021_AltaDeUnidad()
-        Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaUnidades, Sub(f)
-                                                                      Dim u = DirectCast(f, FormAltaUnidades)
-                                                                      u.TSInsertar.PerformClick()
-                                                                      u.txtUnidad.Text = "CAJA J021"
-                                                                      u.TSInsertar.PerformClick()
-                                                                  End Sub)
+    Public Sub J021_AltaDeUnidadYDeTipoDeInventario()
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaUnidades,
+            Sub(f)
+                Dim u As FormAltaUnidades = f
+                u.TSInsertar.PerformClick()
+                u.txtUnidad.Text = "CAJA J021"
+                u.TSInsertar.PerformClick()
+            End Sub)
         Assert.Equal("1", Valor("select count(*) from unidad where unidad = 'CAJA J021' and status = 1"))
         Assert.StartsWith("Este campo es requerido", textos(0))
+        Menu(Ventanas.FormPrincipal.tFormAltaTipoInventario,
+            Sub(f)
+                Dim t As FormAltaTipoInventario = f
+                t.txtInventario.Text = "PERECEDERO J021" : t.numericRango.Value = 3
+                t.TSInsertar.PerformClick()
+            End Sub)
+        Assert.Equal("3", Valor("select dias from tipoinventario where status = 1 and tipo = 'PERECEDERO J021'"))
     End Sub
 
     <Fact>
