@@ -70,7 +70,7 @@ Public Class FormAltaGastoRecordatorio
                             ' inicia is built as current year, '-', the INICIA month number,
                             ' '-01'. For INICIA "3" it becomes "<year>-3-01", taking the year at
                             ' save time and not the year the row was added.
-                            cnx.manipuladorDatos(" insert into gastodetalle set detalle = " & TextoSql(row.Cells("SERVICIO").Value) & ", " & " id_sucursal = " & TextoSql(row.Cells("id_sucursal").Value) & ", " & " periodo = " & TextoSql(row.Cells("periodo").Value) & ", " & " diapago = " & TextoSql(row.Cells("diapago").Value) & ", " &
+                            cnx.manipuladorDatos(" insert into gastodetalle set detalle = " & TextoSql(row.Cells("SERVICIO").Value) & ", " & " id_gasto = " & TextoSql(txtID.Text) & ", " & " id_sucursal = " & TextoSql(row.Cells("id_sucursal").Value) & ", " & " periodo = " & TextoSql(row.Cells("periodo").Value) & ", " & " diapago = " & TextoSql(row.Cells("diapago").Value) & ", " &
                             " inicia = concat(year(now()),'-'," & TextoSql(row.Cells("inicia").Value) & ",'-01'), " & " fechaalta  = now() " & ";", True)
                         ElseIf row.Cells("ELIMINADO").Value = 1 And row.Cells("BD").Value = 1 Then
                             ' Deletion is soft: status = 0 hides the row from MostrarGastos, which

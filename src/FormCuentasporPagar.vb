@@ -456,7 +456,7 @@ Public Class FormCuentasporPagar
     Private Sub LimpiarCheck()
         CheckFecha.Checked = False
         DateTimeFecha.Enabled = False
-        DateTimeFecha.Text = cnx.DevolverCAMPO(Me.Name, "select date(now())")
+        DateTimeFecha.Value = CDate(cnx.DevolverCAMPO(Me.Name, "select date(now())"))
     End Sub
 
     'PARA DISMINUIR DEL SALDO DE ACUERDO A CADA PAGO O TRASLADO SALIENTE
