@@ -282,4 +282,33 @@ Public Class ComprasTesoreriaTests
         Assert.Equal("FAC046", Valor("select factura from cuentaporpagar where id_cuentaporpagar = " & cxp))
     End Sub
 
+    <Fact>
+    Public Sub J055_ComparativoDeComprasYVentasPorSucursal()
+        Dim columnas As New List(Of String)
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormReporteComparativoComprasVentas,
+            Sub(f)
+                Dim r As FormReporteComparativoComprasVentas = f
+                r.TSGenerar.PerformClick()
+                r.cmbSucursal.SelectedValue = 16 : r.DateFecha.Value = Today
+                r.TSGenerar.PerformClick()
+                columnas.AddRange(r.DataGridComprasVentas.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
+            End Sub)
+        Assert.Equal("DEBE SELECCIONAR UN VENDEDOR", textos(0))
+        Assert.Equal({"ID_ARTICULO", "ARTICULO", "SUC16", "SUC02", "SUC16", "SUCMO", "SUC16", "SUC30", "ACUMULADO", "ACUMULADOSUC"}, columnas)
+    End Sub
+
+    <Fact>
+    Public Sub J045_CompraRevisadaYAutorizada()
+        Dim compra = Insertar("insert into compra set id_proveedor = ?p0, id_sucursal = 1, factura = 'F045', total = 90, status = 3", Proveedor("PROV J045"))
+        Menu(Ventanas.FormPrincipal.tFormRevisionCompras,
+            Sub(f)
+                Dim r As FormRevisionCompras = f
+                Dim c = Fila(r.DataGridCompra, "FOLIO", CStr(compra)).Cells("AUTORIZA")
+                r.DataGridCompra.CurrentCell = c
+                c.Value = True
+                r.TSInsertar.PerformClick()
+            End Sub, DialogResult.OK)
+        Assert.Equal(2, CInt(Valor("select status from compra where id_compra = " & compra)))
+    End Sub
+
 End Class
