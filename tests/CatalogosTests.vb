@@ -538,7 +538,7 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
-    Public Sub J023_RecetaDeUnCompuestoYCambioDeComponente()
+    Public Sub J023_RecetaCambioDeComponenteYRangoDeProduccion()
         Dim combo = Articulo("COMBO J023"), pollo = Articulo("POLLO J023")
         Insertar("update articulo set compuesto = 1, venta = 1 where id_articulo = ?p0", combo)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaCompuestos,
@@ -565,6 +565,16 @@ Public Class CatalogosTests
         Assert.Equal("SELECCIONE PRIMERO EL ARTÍCULO COMPUESTO QUE SE VA REEMPLAZAR", textos(0))
         Assert.Equal("SE GUARDÓ CORRECTAMENTE LA INFORMACIÓN", textos.Last())
         Assert.Equal(CStr(muslo), Valor("select id_articulo from compuestodetalle where status = 1 and id_articulocompuesto = " & combo))
+        Menu(Ventanas.FormPrincipal.tFormArticuloRangoProduccion,
+            Sub(f)
+                Dim r As FormArticuloRangoProduccion = f
+                Elegir(Sub() r.btnBuscarProveedor.PerformClick(), muslo)
+                r.txtCantidadSalida.Text = "1" : r.txtRangoSalida.Text = "5"
+                r.ComboUnidadSalida.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = " & muslo))
+                r.btnAgregar.PerformClick()
+                r.TSInsertar.PerformClick()
+            End Sub)
+        Assert.Equal(5D, CDec(Valor("select rango from articulorangoproduccion where status = 1 and id_articulo = " & muslo)))
     End Sub
 
 End Class
