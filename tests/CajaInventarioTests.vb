@@ -6,8 +6,14 @@ Public Class CajaInventarioTests
         EnPrograma(Sub()
                        IDUsuario = 5 : IDSucursal = 1 : IDPerfil = 5 : Usuario = "admin" : Nombre = "ADMINISTRADOR"
                        NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Now
+                       ' Under Mono a grid whose leading columns are hidden can throw while painting (RefreshScrollBars);
+                       ' the error is kept so that it does not end the window thread of the tests that follow.
+                       If Not conManejador Then AddHandler System.Windows.Forms.Application.ThreadException, Sub(o, e) Console.WriteLine(e.Exception)
+                       conManejador = True
                    End Sub)
     End Sub
+
+    Private Shared conManejador As Boolean
 
     ''' <summary>Runs a statement on the program's database, its values as parameters @0, @1, ...</summary>
     Private Shared Sub Dato(ByVal sql As String, ParamArray valores() As Object)
@@ -21,6 +27,11 @@ Public Class CajaInventarioTests
                    End Sub)
     End Sub
 
+    ''' <summary>Runs accion on the window thread, answering its message boxes; any other dialog it opens is closed.</summary>
+    Private Shared Function Correr(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.OK) As List(Of String)
+        Return Responder(accion, respuesta, Sub(v) v.Close())
+    End Function
+
     ''' <summary>An employee (not administrative) of branch 2.</summary>
     Private Shared Sub Empleado(ByVal id As Integer, ByVal nombre As String)
         Dato("insert ignore into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,id_tipousuario,status) values (@0,2,@1,@1,'',5,2,1)", id, nombre)
@@ -30,7 +41,7 @@ Public Class CajaInventarioTests
     <Fact>
     Public Sub J077_FaltanteDeInventarioSeGuardaPorEmpleado()
         Empleado(900, "ANA FALTA")
-        Dim textos = Responder(Sub()
+        Dim textos = Correr(Sub()
                                    Dim f = Ventanas.FormFaltanteInventario
                                    f.Show()
                                    f.cmbSucursal.SelectedValue = 2
@@ -52,7 +63,7 @@ Public Class CajaInventarioTests
     Public Sub J079_ReportesDeFaltantesPendientesYDeInventario()
         Empleado(901, "BETO CAJA")
         Faltante(901, 80D, 1) : Faltante(901, 20D, 1) : Faltante(901, 45D, 2)
-        EnPrograma(Sub()
+        Correr(Sub()
                        Dim p = Ventanas.FormFaltantesPendientesCobrar
                        p.Show()
                        p.cmbTipo.SelectedValue = 1
@@ -74,7 +85,7 @@ Public Class CajaInventarioTests
     Public Sub J086_ConsultaDeAjustesTotalizaFaltantesYSobrantes()
         Dato("insert into articulo (id_articulo,nombre,status) values (9001,'PECHUGA AJUSTE',1),(9002,'ALA AJUSTE',1)")
         Dato("insert into inventariodiferencias (id_articulo,id_sucursal,costo,diferencia,fechainventario,status) values (9001,16,10,-2,now(),1),(9002,16,5,1,now(),1)")
-        EnPrograma(Sub()
+        Correr(Sub()
                        Dim f = Ventanas.FormConsultaAjustes
                        f.Show()
                        f.ComboArea.SelectedValue = 16
@@ -93,7 +104,7 @@ Public Class CajaInventarioTests
         Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (9011,1,40,now()-interval 1 day,1)")
         Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,status) values (9011,16,10,1),(9012,16,10,1)")
         Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_articulo,cantidad,status) values (16,9011,9011,1.5,1),(16,9012,9011,2,1)")
-        EnPrograma(Sub()
+        Correr(Sub()
                        Dim f = Ventanas.FormReporteMermaArea
                        f.Show()
                        f.ComboArea.SelectedValue = 16
@@ -103,6 +114,45 @@ Public Class CajaInventarioTests
                        Assert.Equal({3.5D, 140D}, {CDec(fila.Cells(1).Value), CDec(fila.Cells(3).Value)})
                        f.Close()
                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J073_CorteDeCajaDeSucursalMuestraVentasYCoordinador()
+        Dato("insert into caja (id_caja,id_sucursal,corte,fechaalta,status) values (9073,5,1,curdate()-interval 4 day,1)")
+        Dato("insert into corte (id_caja,id_cajasuc,id_sucursal,id_supervisor,id_supervisorsuc,id_usuariocaja,id_usuariocajasuc,id_usuariotel,id_usuariotelsuc,status) values (9073,5,5,5,1,5,1,5,1,1)")
+        Dato("insert into venta (id_venta,id_caja,id_cajasucursal,id_sucursal,pagototal,id_tipoventa,todopagado,status,fechaalta) values (9073,9073,5,5,300,1,0,1,curdate()-interval 4 day)")
+        Dato("insert into ventadetallepago (id_venta,id_ventasucursal,id_tipopagoventa,importereal,status) values (9073,5,1,300,1)")
+        Correr(Sub()
+                       Dim f = Ventanas.FormCorteSucursalDetalles
+                       f.Show()
+                       f.date1.Value = Today.AddDays(-4)
+                       f.cmbSucursal.SelectedValue = 5
+                       f.TSGenerar.PerformClick()
+                       Dim g = f.DataGridView1
+                       Assert.Equal({300D, 300D}, {CDec(g(1, 0).Value), CDec(g(1, 13).Value)})
+                       Assert.StartsWith("COORDINADOR: ADMINISTRADOR", CStr(g(0, g.RowCount - 1).Value))
+                       f.Close()
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J091_ExistenciaDeArticulosDelInventarioInicialYSusVentas()
+        Dato("insert into articulo (id_articulo,nombre,status) values (9091,'ALITA EXISTENCIA',1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,reporte,status) values (9091,5,1,1)")
+        Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (9091,5,7,curdate()-interval 7 day,1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (9091,5,15,curdate()-interval 6 day,1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (5,9091,5,9091,2,1)")
+        Correr(Sub()
+                      Dim f = Ventanas.FormExistenciaArticulos
+                      f.Show()
+                      f.ComboSucursal.SelectedValue = 5
+                      f.CheckBox1.Checked = True
+                      f.dtpFecha.Value = Today.AddDays(-6)
+                      f.TSGenerar.PerformClick()
+                      Dim fila = f.dgvExistencia.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("nombre").Value) = "ALITA EXISTENCIA")
+                      Assert.Equal({7D, 2D, 5D}, {CDec(fila.Cells("inicial").Value), CDec(fila.Cells("ventas").Value), CDec(fila.Cells("final").Value)})
+                      f.Close()
+                  End Sub)
     End Sub
 
 End Class
