@@ -172,6 +172,24 @@ Public Class SistemaTests
     End Sub
 
     <Fact>
+    Public Sub J011_ReporteDeSucesosPorTipo()
+        Dim clave = "SUC" & Now.Ticks
+        Dim criterio = Ejecutar("insert into criterios_aceptacion set id_sucursal = 1, color = '" & clave & "', tipo_informe = 'DIARIO', status = 1")
+        Dim tipo = Ejecutar("insert into tipo_suceso set clave = '" & clave & "', id_criterioaceptacion = " & criterio & ", descripcion = 'TIPO " & clave & "', sistema = 'SISTEMA ADMINISTRATIVO', status = 1")
+        Dim motivo = Ejecutar("insert into sucesos_motivos set id_sucursal = 1, id_tiposuceso = " & tipo & ", motivo = 'MOTIVO " & clave & "', status = 1")
+        EnPrograma(Sub() Call New ClassConexion().GuardarSuceso(2, "SISTEMA ADMINISTRATIVO", "FormPrueba", "Prueba", CInt(criterio), CInt(motivo), "DETALLE " & clave, 5, 1))
+        Dim filas As New List(Of String)
+        Menu(Function(p) p.tFormReporteSucesos, Sub(f As FormReporteSucesos)
+                                                    f.ComboMotivo.SelectedValue = CInt(tipo)
+                                                    f.TSGenerar.PerformClick()
+                                                    For Each r As DataGridViewRow In f.dgvSucesos.Rows
+                                                        filas.Add(String.Join("|", r.Cells.Cast(Of DataGridViewCell).Take(6).Select(Function(c) CStr(c.Value))))
+                                                    Next
+                                                End Sub)
+        Assert.Equal({"SUCURSAL 2|SISTEMA ADMINISTRATIVO|TIPO " & clave & "|ADMINISTRADOR|MOTIVO " & clave & "|DETALLE " & clave}, filas)
+    End Sub
+
+    <Fact>
     Public Sub J013_ConsultaEligeUnRegistro()
         Dim nombre = "CONSULTA " & Now.Ticks, elegido As String = Nothing
         Dim id = Ejecutar("insert into tipocompra set tipo = '" & nombre & "', status = 1, fechaalta = now()")
