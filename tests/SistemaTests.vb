@@ -93,6 +93,23 @@ Public Class SistemaTests
     End Sub
 
     <Fact>
+    Public Sub J006_PerfilConSusPermisos()
+        Dim nombre = "PERFIL " & Now.Ticks
+        Dim filas As Integer
+        Menu(Function(p) p.tFormAltaPerfiles, Sub(f As FormAltaPerfiles)
+                                                  f.txtNombre.Text = nombre : f.txtDetalles.Text = "PRUEBA"
+                                                  f.comboTipoUsuario.SelectedValue = 1
+                                                  Dim grid = Todos(f.TabPermisos).OfType(Of DataGridView).First(Function(g) g.Rows.Count > 0)
+                                                  grid.Rows(0).Cells(0).Value = True
+                                                  filas = Todos(f.TabPermisos).OfType(Of DataGridView).Sum(Function(g) g.Rows.Count)
+                                                  f.TSInsertar.PerformClick()
+                                              End Sub)
+        Dim perfil = Valor("select id_perfil from perfil where id_tipousuario = 1 and perfil = '" & nombre & "'")
+        Assert.Equal(CStr(filas), CStr(Valor("select count(*) from perfildetalle where id_perfil = " & perfil)))
+        Assert.NotEqual("0", CStr(Valor("select sum(status) from perfildetalle where id_perfil = " & perfil)))
+    End Sub
+
+    <Fact>
     Public Sub J007_MiContrasenaYContrasenaTemporal()
         Dim usuario = "U" & Now.Ticks
         Dim id = Ejecutar("insert into usuario set usuario = '" & usuario & "', id_sucursal = 1, password = md5('vieja'), nombre = 'PRUEBA', apellido = 'TEMPORAL', id_perfil = 5, status = 1")
