@@ -221,6 +221,22 @@ Public Class SistemaTests
     End Sub
 
     <Fact>
+    Public Sub J014_VistaPreviaDelReporteDeOtraVentana()
+        Dim nombre = "PROVEEDOR " & Now.Ticks
+        Dim ciudad = Ejecutar("insert into ciudad set ciudad = 'CIUDAD " & nombre & "', id_estado = 1, status = 1")
+        Dim cp = Ejecutar("insert into cp set cp = '54321', id_ciudad = " & ciudad & ", status = 1")
+        Dim colonia = Ejecutar("insert into colonia set nombre = 'COLONIA " & nombre & "', id_cp = " & cp & ", id_sucursal = 1, status = 1")
+        Ejecutar("insert into proveedor set nombre = '" & nombre & "', razonsocial = 'RAZON', rfc = 'RFC', calle = 'CALLE', numeroext = '1', colonia = " & colonia & ", id_ciudad = " & ciudad & ", cp = " & cp & ", status = 1")
+        Dim texto As String = Nothing
+        Menu(Function(p) p.tFormReporteProveedores, Sub(f As FormProveedoresReporte)
+                                                        f.txtBuscar.Text = nombre
+                                                        f.TSImprimir.PerformClick()
+                                                    End Sub, consulta:=Sub(r As FormReporte) texto = r.CrystalReportViewer1.Text)
+        Assert.Contains(nombre, texto)
+        Assert.Contains("FILTRADO", texto)
+    End Sub
+
+    <Fact>
     Public Sub J016_DatosDeFacturacionDeSucursal()
         Dim rfc = "RFC" & Now.Ticks Mod 10000000000
         Dim ciudad = Ejecutar("insert into ciudad set ciudad = 'CIUDAD " & rfc & "', id_estado = 1, status = 1")
