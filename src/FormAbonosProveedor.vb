@@ -224,7 +224,7 @@ Public Class FormAbonosProveedor
                     End If
 
                     'Disminuimos el saldo de la cuenta 
-                    cnx.manipuladorDatos("Update tesoreriasaldo Set importe = importe - " & Fila.cells("DEUDA").value & " Where id_tesoreriacuenta = " & ComboCuenta.SelectedValue & " And corte = 0", False)
+                    cnx.manipuladorDatos("Update tesoreriasaldo Set importe = importe - " & Fila.cells("APLICAR").value & " Where id_tesoreriacuenta = " & ComboCuenta.SelectedValue & " And corte = 0", False)
 
                     cnx.manipuladorDatos(" INSERT INTO cuentaporpagarabono set " & _
                     " id_sucursal =" & Fila.cells("ID_SUCURSAL").value & ", " & _
@@ -286,7 +286,7 @@ Public Class FormAbonosProveedor
         DateTimeFecha.Enabled = False
         ' Takes the default date from the database server so it matches now() used when the date
         ' is not changed.
-        DateTimeFecha.Text = cnx.DevolverCAMPO(Me.Name, "select date(now())")
+        DateTimeFecha.Value = CDate(cnx.DevolverCAMPO(Me.Name, "select date(now())"))
     End Sub
 
     Private Sub FormAbonosProveedor_Shown(sender As Object, e As EventArgs) Handles Me.Shown
