@@ -291,4 +291,21 @@ BEGIN
   WHERE d.status = 1 AND cb.id_lote IS NOT NULL AND (tipo <> 1 OR cb.id_lote = lote) ORDER BY d.fechaalta;
 END$$
 
+-- Cash count of every branch on a day (FormReportePuntero): SUCURSAL, one column per denomination counted that day
+-- (named by its value, holding the pieces), TOTAL counted, PUNTERO (the float it should hold) and DIFERENCIA.
+CREATE PROCEDURE denominaciones(IN fecha DATE)
+BEGIN
+  SET @cols = (SELECT GROUP_CONCAT(DISTINCT CONCAT('SUM(IF(d.denominacion = ', d.denominacion, ', d.cantidad, 0)) AS `',
+      TRIM(TRAILING '.' FROM TRIM(TRAILING '0' FROM d.denominacion)), '`') ORDER BY d.denominacion DESC)
+    FROM puntero p JOIN punterodetalle d ON d.id_puntero = p.id_puntero AND d.status = 1 WHERE p.status = 1 AND p.fecha = fecha);
+  SET @sql = CONCAT('SELECT s.nombre AS SUCURSAL, ', IFNULL(CONCAT(@cols, ', '), ''),
+    'SUM(d.denominacion * d.cantidad) AS TOTAL, p.importe AS PUNTERO, SUM(d.denominacion * d.cantidad) - p.importe AS DIFERENCIA ',
+    'FROM puntero p JOIN sucursal s ON s.id_sucursal = p.id_sucursal JOIN punterodetalle d ON d.id_puntero = p.id_puntero AND d.status = 1 ',
+    'WHERE p.status = 1 AND p.fecha = ? GROUP BY p.id_puntero ORDER BY s.nombre');
+  SET @fecha = fecha;
+  PREPARE consulta FROM @sql;
+  EXECUTE consulta USING @fecha;
+  DEALLOCATE PREPARE consulta;
+END$$
+
 DELIMITER ;

@@ -2010,6 +2010,23 @@ CREATE TABLE proveedortipoarticulo (
   status INT DEFAULT 1,
   PRIMARY KEY (id_proveedortipoarticulo)
 );
+-- Cash count (puntero) of a branch on a day: the float it should hold and the pieces counted per denomination (FormReportePuntero).
+CREATE TABLE puntero (
+  id_puntero INT NOT NULL AUTO_INCREMENT,
+  id_sucursal INT,
+  fecha DATE,
+  importe DECIMAL(18,4) DEFAULT 0,
+  status INT DEFAULT 1,
+  PRIMARY KEY (id_puntero)
+);
+CREATE TABLE punterodetalle (
+  id_punterodetalle INT NOT NULL AUTO_INCREMENT,
+  id_puntero INT,
+  denominacion DECIMAL(18,2) DEFAULT 0,
+  cantidad INT DEFAULT 0,
+  status INT DEFAULT 1,
+  PRIMARY KEY (id_punterodetalle)
+);
 CREATE TABLE proyeccionsucursal (
   id_proyeccionsucursal INT NOT NULL AUTO_INCREMENT,
   id_articulo INT,

@@ -22,7 +22,7 @@ Public Class FormReportePuntero
 
             fecha = funciones.ConvertirFechaaMysql(dtpFecha.Value)
 
-            sql = "denominaciones('" & fecha & "');"
+            sql = "call denominaciones('" & fecha & "');"
 
             punteroSucursales = cnx.DataTable(sql)
 

@@ -155,4 +155,83 @@ Public Class CajaInventarioTests
                   End Sub)
     End Sub
 
+    <Fact>
+    Public Sub J090_MovimientosDeInventarioPorFechaDeUnArea()
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (9090,16,10,curdate()-interval 9 day,1)")
+        Correr(Sub()
+                   Servidor = 1
+                   Dim f = Ventanas.FormMovimientosInventarioFecha
+                   f.Show()
+                   f.comboArea.SelectedValue = 16
+                   f.DateTimeInicio.Value = Today.AddDays(-9)
+                   f.DateTimeFin.Value = Today.AddDays(-9)
+                   f.btnBuscar.PerformClick()
+                   Dim fila = f.DataGridMovimientos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("FOLIO").Value) = 9090)
+                   Assert.Equal("MERMA", fila.Cells("MOVIMIENTO").Value)
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J096_MaximosYMinimosDeUnArticuloEnLaSucursal()
+        Dato("insert into area (id_area,id_sucursalproveedor,area,status) values (9096,16,'AREA STOCK',1)")
+        Dato("insert into linea (id_linea,linea,id_area,status) values (9096,'LINEA STOCK',9096,1)")
+        Dato("insert into unidad (id_unidad,unidad,status) values (9096,'PZA STOCK',1)")
+        Dato("insert into articulo (id_articulo,nombre,clave,id_linea,id_unidad,status) values (9096,'BOLSA STOCK','9096',9096,9096,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,status) values (9096,5,1)")
+        Dim textos = Correr(Sub()
+                                Dim f = Ventanas.FormStockSucursal
+                                f.Show()
+                                f.ComboSucursal.SelectedValue = 5
+                                f.ComboArea.SelectedValue = 16
+                                f.btnBuscar.PerformClick()
+                                Dim fila = f.dgvInventario.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 9096)
+                                fila.Cells("Minimo").Value = 3 : fila.Cells("Maximo").Value = 12
+                                f.TSGuardar.PerformClick()
+                                f.Close()
+                            End Sub)
+        Assert.Equal("Información guardado correctamente", textos.Single())
+        Assert.Equal("3 12", Valor("select concat(minimo_automatico,' ',maximo_automatico) from inventario where id_articulo=9096 and id_sucursal=5"))
+    End Sub
+
+    <Fact>
+    Public Sub J080_RetirosDeValoresDeUnaSucursalDelDia()
+        Dato("insert into valoresretiros (id_sucursal,id_sucursalalta,id_usuario,id_usuariosucursal,fecharecoleccion,totalentregado,totalrecibido,status) values (5,5,5,1,curdate()-interval 11 day,900,880,1)")
+        Correr(Sub()
+                   Dim f = Ventanas.FormReporteRetirosdeValores
+                   f.Show()
+                   f.cmbSucursal.SelectedValue = 5
+                   f.cbFecha.Checked = True
+                   f.dtpFecha.Value = Today.AddDays(-11)
+                   f.TSGenerar.PerformClick()
+                   Dim fila = f.dgvRetirosValores.Rows(0)
+                   Assert.Equal({"SUCURSAL 5", "ADMINISTRADOR "}, {fila.Cells("SUCURSAL").Value, fila.Cells("NOMBRE VALORES").Value})
+                   Assert.Equal({900D, 880D}, {CDec(fila.Cells("ENTREGADOS EN SUC").Value), CDec(fila.Cells("RECIBIDO POR VALORES").Value)})
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J081_PunteroPorDenominacionEnPantallaYReporte()
+        Dato("insert into puntero (id_puntero,id_sucursal,fecha,importe,status) values (9081,5,curdate()-interval 12 day,1000,1)")
+        Dato("insert into punterodetalle (id_puntero,denominacion,cantidad,status) values (9081,500,1,1),(9081,200,2,1),(9081,50,3,1)")
+        Dim reporte = ""
+        Responder(Sub()
+                      Dim f = Ventanas.FormReportePuntero
+                      f.Show()
+                      f.dtpFecha.Value = Today.AddDays(-12)
+                      f.TSReporte.PerformClick()
+                      Dim g = f.dgvPunteroSucursales
+                      Assert.Equal({"SUCURSAL", "500", "200", "50", "TOTAL", "PUNTERO", "DIFERENCIA"}, g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Name))
+                      Assert.Equal({1D, 2D, 3D, 1050D, 50D}, {CDec(g(1, 0).Value), CDec(g(2, 0).Value), CDec(g(3, 0).Value), CDec(g(4, 0).Value), CDec(g(6, 0).Value)})
+                      f.TSImprimir.PerformClick()
+                      f.Close()
+                  End Sub, DialogResult.OK, Sub(v)
+                                                reporte = DirectCast(v, FormReporte).CrystalReportViewer1.Text
+                                                v.Close()
+                                            End Sub)
+        Assert.Contains("Reporte puntero de sucursales", reporte)
+        Assert.Contains("SUCURSAL 5", reporte)
+    End Sub
+
 End Class
