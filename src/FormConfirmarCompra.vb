@@ -43,7 +43,7 @@ Public Class FormConfirmarCompra
                 ' Grid indexes follow the designer's column order, not the SELECT order;
                 ' reordering columns there changes which value lands in each field.
                 FormComprasInterna.txtIDVenta.Text = DataGridCompra(0, DataGridCompra.CurrentRow.Index).Value
-                FormComprasInterna.ID_SUCURSAL = DataGridCompra(1, DataGridCompra.CurrentRow.Index).Value
+                FormComprasInterna.ID_SUCURSAL = DataGridCompra("ID_SUCURSAL", DataGridCompra.CurrentRow.Index).Value
                 FormComprasInterna.txtFecha.Text = DataGridCompra(5, DataGridCompra.CurrentRow.Index).Value
                 FormComprasInterna.txtDetalles.Text = DataGridCompra(6, DataGridCompra.CurrentRow.Index).Value
                 FormComprasInterna.ID_SUCURSALCOMPRA = DataGridCompra(7, DataGridCompra.CurrentRow.Index).Value

@@ -376,4 +376,22 @@ Public Class VentasInternasTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub J117_VentaPorProcesosDeUnAreaAOtra()
+        Dim art = Articulo("MOLLEJA J117", 20, 10)
+        Dim textos = Abrir(Of FormElegirArea)(Function(p) p.tFormElegirArea,
+            Sub(e)
+                e.ComboSucursal.SelectedValue = 20 : e.ComboArea.SelectedValue = 21
+                Dialogo(Of FormVentasProcesos)(Sub() e.btnAceptar.PerformClick(),
+                    Sub(v)
+                        v.txtNombreArticulo.Text = "MOLLEJA J117"
+                        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v.DataGridBusquedaCodigo, {New KeyEventArgs(Keys.Enter)})
+                        v.txtCantidad.Text = "2"
+                        v.btnAgregar.PerformClick()
+                        v.TSGuardar.PerformClick()
+                    End Sub)
+            End Sub, DialogResult.OK, True)
+        Assert.Equal("21 2.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', d.cantidad) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = v.id_sucursal where v.id_sucursal = 20 and d.id_articulo = " & art)))
+    End Sub
+
 End Class
