@@ -16,9 +16,16 @@ Partial Public Class FormPrincipal
     Inherits System.Windows.Forms.Form
 
 
+    ' The active window is kept by the forms themselves: user32 is not to be had where the program runs.
     Public Class User32
-        Declare Auto Function GetActiveWindow Lib "user32" Alias "GetActiveWindow" () As Integer
-        Declare Auto Function SetActiveWindow Lib "user32" Alias "SetActiveWindow" (ByVal hwnd As Integer) As Integer
+        Public Shared Function GetActiveWindow() As Integer
+            Return If(Form.ActiveForm Is Nothing, 0, Form.ActiveForm.Handle.ToInt32())
+        End Function
+        Public Shared Function SetActiveWindow(ByVal hwnd As Integer) As Integer
+            Dim ventana = TryCast(Control.FromHandle(New IntPtr(hwnd)), Form)
+            If ventana IsNot Nothing Then ventana.Activate()
+            Return hwnd
+        End Function
     End Class
 
 

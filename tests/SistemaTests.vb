@@ -71,6 +71,24 @@ Public Class SistemaTests
     End Function
 
     <Fact>
+    Public Sub J003_RecordatorioDeEventosYVerEvento()
+        Dim nombre = "EVENTO " & Now.Ticks
+        Dim cliente = Ejecutar("insert into cliente set id_sucursal = 1, nombre = '" & nombre & "', apellido = 'X', status = 1")
+        Dim programado = Ejecutar("insert into programacionevento set id_cliente = " & cliente & ", id_clientesucursal = 1, diaevento = now() + interval 1 day, informacion = 'INFO " & nombre & "', status = 1")
+        Dim visto As String = Nothing
+        Responder(Sub()
+                      Evento(Ventanas.FormPrincipal.timerEvento, "OnTick", EventArgs.Empty)
+                      Dim r = Ventanas.FormRecordatorio
+                      visto = r.Visible & " " & r.lblCliente.Text & " " & r.lblInformacion.Text
+                      r.BtnVer.PerformClick()
+                      visto &= " " & Ventanas.FormProgramacionEvento.lblIdEvento.Text
+                      Ventanas.FormProgramacionEvento.Close()
+                      r.Close()
+                  End Sub)
+        Assert.Equal("True " & nombre & " X INFO " & nombre & " " & programado, visto)
+    End Sub
+
+    <Fact>
     Public Sub J005_BajaYAltaDeUnUsuario()
         Dim nombre = "BAJA" & Now.Ticks
         Dim id = Ejecutar("insert into usuario set usuario = '" & nombre & "', id_sucursal = 1, nombre = '" & nombre & "', id_perfil = 5, id_tipousuario = 2, status = 1")
