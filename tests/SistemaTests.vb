@@ -89,6 +89,29 @@ Public Class SistemaTests
     End Sub
 
     <Fact>
+    Public Sub J004_AlertaDeRollosCuatroHorasAntesDelHorario()
+        Dim horario = Now.AddHours(4)
+        Dim pedido = Ejecutar("insert into pedidoespecial set id_sucursal = 17, fechaentrega = '" & horario.ToString("yyyy-MM-dd HH:mm:00") & "', status = 1, surtido = 0, entregado = 0")
+        Ejecutar("insert into pedidoespecialdetalle set id_pedidoespecial = " & pedido & ", id_articulo = 598, cantidad = 3, status = 1")
+        Ejecutar("update configuracionesauditoria set valor = '1' where configuracion = 'ALARMA PEDIDOS ESPECIALES ROLLO'")
+        Dim horarios = CStr(Valor("select valor from configuracionesauditoria where configuracion = 'HORARIOS VENTA'"))
+        Ejecutar("update configuracionesauditoria set valor = '" & horario.ToString("HH:mm:00") & "' where configuracion = 'HORARIOS VENTA'")
+        IDSucursal = 17
+        Dim alerta As Form = Nothing
+        Try
+            Responder(Sub() Evento(Ventanas.FormPrincipal.TimerAlertaRollos, "OnTick", EventArgs.Empty), ventana:=Sub(f)
+                                                                                                                  alerta = f
+                                                                                                                  f.Close()
+                                                                                                              End Sub)
+        Finally
+            Ejecutar("update configuracionesauditoria set valor = '0' where configuracion = 'ALARMA PEDIDOS ESPECIALES ROLLO'")
+            Ejecutar("update configuracionesauditoria set valor = '" & horarios & "' where configuracion = 'HORARIOS VENTA'")
+        End Try
+        Assert.IsType(Of FormAlertaRollos)(alerta)
+        Assert.True(DirectCast(alerta, FormAlertaRollos).PreguntarUsuario)
+    End Sub
+
+    <Fact>
     Public Sub J005_BajaYAltaDeUnUsuario()
         Dim nombre = "BAJA" & Now.Ticks
         Dim id = Ejecutar("insert into usuario set usuario = '" & nombre & "', id_sucursal = 1, nombre = '" & nombre & "', id_perfil = 5, id_tipousuario = 2, status = 1")
