@@ -71,6 +71,21 @@ Public Class SistemaTests
     End Function
 
     <Fact>
+    Public Sub J002_MenusSegunLosPermisosDelPerfil()
+        Dim habilitado = Function(permiso As Integer)
+                             Ejecutar("update perfildetalle set status = " & permiso & " where id_perfil = 5 and id_ventanadetalle is null and id_ventana = (select id_ventana from ventana where formname = 'FormAltaCiudad')")
+                             Dim activo As Boolean
+                             EnPrograma(Sub()
+                                            Evento(Ventanas.FormPrincipal.TimerPermisos, "OnTick", EventArgs.Empty)
+                                            activo = Ventanas.FormPrincipal.tFormAltaCiudad.Enabled
+                                        End Sub)
+                             Return activo
+                         End Function
+        Assert.False(habilitado(0))
+        Assert.True(habilitado(1))
+    End Sub
+
+    <Fact>
     Public Sub J003_RecordatorioDeEventosYVerEvento()
         Dim nombre = "EVENTO " & Now.Ticks
         Dim cliente = Ejecutar("insert into cliente set id_sucursal = 1, nombre = '" & nombre & "', apellido = 'X', status = 1")
