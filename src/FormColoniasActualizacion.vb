@@ -22,7 +22,7 @@ Public Class FormColoniasActualizacion
         txtColoniaNueva.Text = ""
         lbIDColoniaNueva.Text = ""
         lblIDColoniaNuevaSuc.Text = ""
-        gridClientes.DataSource = ""
+        gridClientes.DataSource = Nothing
         lbTotal.Text = "0"
         txtColoniaActual.Focus()
     End Sub
@@ -76,7 +76,7 @@ Public Class FormColoniasActualizacion
             txtColoniaActual.Text = ""
             lbIDColoniaActual.Text = ""
             lblIDColoniaActualSuc.Text = ""
-            gridClientes.DataSource = ""
+            gridClientes.DataSource = Nothing
             lbTotal.Text = "0"
             ' Only active neighbourhoods are offered, newest first. Customers load only if the
             ' pick filled both the id and the branch.
