@@ -234,4 +234,22 @@ Public Class CajaInventarioTests
         Assert.Contains("SUCURSAL 5", reporte)
     End Sub
 
+    <Fact>
+    Public Sub J097_ArticuloSinInventarioDadoDeAltaEnUnArea()
+        Dato("insert into articulo_no_inventario (id_articulo,nombre,status) values (9097,'SERVILLETA TRANSFER',1)")
+        Dim textos = Correr(Sub()
+                                Dim f = Ventanas.FormAltaInventarioTransferencia
+                                f.Show()
+                                f.cmbArea.SelectedValue = 16
+                                f.btnAgregar.PerformClick()
+                                f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = "9097"
+                                f.txtCantidad.Text = "25"
+                                f.btnAgregar.PerformClick()
+                                f.TSInsertar.PerformClick()
+                                f.Close()
+                            End Sub)
+        Assert.Equal({"PORFAVOR SELECCIONE UNA ARTICULO PARA AGREGAR", "CAMBIOS REALIZADOS"}, textos)
+        Assert.Equal(25D, CDec(Valor("select existencia from articuloinventariotransferencia where id_articulo=9097 and id_sucursal=16")))
+    End Sub
+
 End Class
