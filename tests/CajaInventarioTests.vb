@@ -6,14 +6,8 @@ Public Class CajaInventarioTests
         EnPrograma(Sub()
                        IDUsuario = 5 : IDSucursal = 1 : IDPerfil = 5 : Usuario = "admin" : Nombre = "ADMINISTRADOR"
                        NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Now
-                       ' Under Mono a grid whose leading columns are hidden can throw while painting (RefreshScrollBars);
-                       ' the error is kept so that it does not end the window thread of the tests that follow.
-                       If Not conManejador Then AddHandler System.Windows.Forms.Application.ThreadException, Sub(o, e) Console.WriteLine(e.Exception)
-                       conManejador = True
                    End Sub)
     End Sub
-
-    Private Shared conManejador As Boolean
 
     ''' <summary>Runs a statement on the program's database, its values as parameters @0, @1, ...</summary>
     Private Shared Sub Dato(ByVal sql As String, ParamArray valores() As Object)

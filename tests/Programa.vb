@@ -21,6 +21,9 @@ Public Module Programa
                                   control = New Control()
                                   control.CreateControl()
                                   Dim h = control.Handle
+                                  ' Under Mono a grid whose leading columns are hidden can throw while painting (RefreshScrollBars);
+                                  ' the error is written out, so that it does not end the window thread of the tests that follow.
+                                  AddHandler System.Windows.Forms.Application.ThreadException, Sub(o, e) Console.WriteLine(e.Exception)
                                   listo.Set()
                                   System.Windows.Forms.Application.Run()
                               End Sub)
