@@ -19,6 +19,8 @@ Public Class SistemaTests
     ''' afterwards); the dialogs that window opens go to consulta. Message boxes are answered with respuesta; their
     ''' texts are returned.
     ''' </summary>
+    Private Shared conManejador As Boolean
+
     Private Shared Function Menu(ByVal item As Func(Of FormPrincipal, ToolStripItem), ByVal trabajo As Action(Of Form), Optional ByVal respuesta As DialogResult = DialogResult.OK, Optional ByVal consulta As Action(Of Form) = Nothing) As List(Of String)
         Dim fallo As Exception = Nothing, primera As Form = Nothing
         Dim vistos As New HashSet(Of Form)
@@ -33,6 +35,12 @@ Public Class SistemaTests
                             f.Close()
                         End Try
                     End Sub
+        ' Under Mono a grid whose leading columns are hidden can throw while painting; the error is written out so
+        ' that it does not end the window thread.
+        EnPrograma(Sub()
+                       If Not conManejador Then AddHandler System.Windows.Forms.Application.ThreadException, Sub(o, e) Console.WriteLine(e.Exception)
+                       conManejador = True
+                   End Sub)
         Dim textos = Responder(Sub() item(Ventanas.FormPrincipal).PerformClick(), respuesta,
                                Sub(f)
                                    If primera IsNot Nothing Then Return
@@ -342,6 +350,27 @@ Public Class SistemaTests
         Dim colonia = Valor("select id_colonia from colonia where nombre = '" & nombre & "' and costoenvio = 15 and id_cpsucursal = 1")
         Assert.NotNull(colonia)
         Assert.Equal(Valor("select count(*) from sucursal where venta = 1 and status = 1"), Valor("select count(*) from coloniaporsucursal where status = 1 and id_colonia = " & colonia))
+    End Sub
+
+    <Fact>
+    Public Sub J015_SucursalConColoniaYSusAjustesDeInventario()
+        Dim nombre = "SUC " & Now.Ticks
+        Dim ciudad = Ejecutar("insert into ciudad set ciudad = 'CIUDAD " & nombre & "', id_estado = 1, status = 1")
+        Dim cp = Ejecutar("insert into cp set cp = '" & Now.Ticks Mod 100000 & "', id_ciudad = " & ciudad & ", status = 1")
+        Dim colonia = Ejecutar("insert into colonia set nombre = 'COLONIA " & nombre & "', id_cp = " & cp & ", id_sucursal = 1, status = 1")
+        Menu(Function(p) p.tFormAltaSucursales, Sub(f As FormAltaSucursales)
+                                                    f.comboCiudad.SelectedValue = CInt(ciudad)
+                                                    ' The branches found by name show in a list under the box; Escape closes it.
+                                                    f.txtNombre.Text = nombre
+                                                    GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtNombre, {New KeyEventArgs(Keys.Escape)})
+                                                    f.txtClave.Text = "S" & colonia : f.txtCalle.Text = "CALLE" : f.txtNumero.Text = "1"
+                                                    f.txtTelefono.Text = "555" : f.txtIP.Text = "127.0.0.1"
+                                                    f.btnBuscarColonia.PerformClick()
+                                                    f.CheckSucursalVenta.Checked = False
+                                                    f.TSInsertar.PerformClick()
+                                                End Sub, consulta:=Sub(c) Elegir(c, "COLONIA " & nombre))
+        Assert.Equal(CStr(colonia), CStr(Valor("select id_colonia from sucursal where nombre = '" & nombre & "' and ip = '127.0.0.1' and venta = 0")))
+        Assert.Equal("3", CStr(Valor("select count(*) from configuracionesauditoria where configuracion like '% " & nombre & "'")))
     End Sub
 
     <Fact>
