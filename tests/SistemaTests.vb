@@ -374,6 +374,33 @@ Public Class SistemaTests
     End Sub
 
     <Fact>
+    Public Sub J019_ClientesPasanALaColoniaCorregida()
+        Dim nombre = "COL" & Now.Ticks
+        Dim ciudad = Ejecutar("insert into ciudad set ciudad = 'CIUDAD " & nombre & "', id_estado = 1, status = 1")
+        Dim cp = Ejecutar("insert into cp set cp = '" & Now.Ticks Mod 100000 & "', id_ciudad = " & ciudad & ", id_sucursal = 1, id_sucursalalta = 1, status = 1")
+        Dim vieja = Ejecutar("insert into colonia set nombre = 'VIEJA " & nombre & "', id_cp = " & cp & ", id_cpsucursal = 1, id_sucursal = 1, status = 1")
+        Dim nueva = Ejecutar("insert into colonia set nombre = 'NUEVA " & nombre & "', id_cp = " & cp & ", id_cpsucursal = 1, id_sucursal = 1, status = 1")
+        Dim telefono = Ejecutar("insert into telefono set id_sucursal = 1, telefono = '" & Now.Ticks Mod 10000000 & "'")
+        Dim cliente = Ejecutar("insert into cliente set id_sucursal = 1, nombre = 'CLIENTE " & nombre & "', id_colonia = " & vieja & ", id_coloniasucursal = 1, id_telefono = " & telefono & ", id_telefonosucursal = 1, status = 1")
+        Dim total As String = Nothing
+        ' Each neighbourhood is typed into its box and picked with Enter in the list that comes up under it.
+        Dim elegirColonia = Sub(caja As TextBox, lista As DataGridView, colonia As String)
+                                caja.Text = colonia.ToLower()
+                                lista.CurrentCell = lista.Rows(0).Cells(2)
+                                Evento(lista, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                            End Sub
+        Menu(Function(p) p.tFormColoniasActualizacion, Sub(f As FormColoniasActualizacion)
+                                                           elegirColonia(f.txtColoniaActual, f.gridColonia, "VIEJA " & nombre)
+                                                           total = f.lbTotal.Text
+                                                           elegirColonia(f.txtColoniaNueva, f.gridColoniaNueva, "NUEVA " & nombre)
+                                                           f.TSActualizar.PerformClick()
+                                                       End Sub)
+        Assert.Equal("1", total)
+        Assert.Equal(CStr(nueva), CStr(Valor("select id_colonia from cliente where id_cliente = " & cliente)))
+        Assert.Equal("0", CStr(Valor("select status from colonia where id_colonia = " & vieja)))
+    End Sub
+
+    <Fact>
     Public Sub J020_TiposDeCompraYVenta()
         Dim nombre = "T" & Now.Ticks
         Menu(Function(p) p.tFormAltaTipoCompra, Sub(f As FormAltaTipoCompra)
