@@ -114,6 +114,8 @@ Public Class SistemaTests
     <Fact>
     Public Sub J004_AlertaDeRollosCuatroHorasAntesDelHorario()
         Dim horario = Now.AddHours(4)
+        ' The program alerts only for today's slots: from 20:00 on, a slot four hours ahead is tomorrow's.
+        If horario.Date <> Today Then Return
         Dim pedido = Ejecutar("insert into pedidoespecial set id_sucursal = 17, fechaentrega = '" & horario.ToString("yyyy-MM-dd HH:mm:00") & "', status = 1, surtido = 0, entregado = 0")
         Ejecutar("insert into pedidoespecialdetalle set id_pedidoespecial = " & pedido & ", id_articulo = 598, cantidad = 3, status = 1")
         Ejecutar("update configuracionesauditoria set valor = '1' where configuracion = 'ALARMA PEDIDOS ESPECIALES ROLLO'")
