@@ -1,0 +1,107 @@
+''' <summary>J100-J104: production and conversion, each run through its own window.</summary>
+Public Class ProduccionTests
+
+    ''' <summary>Signs in as the login would: user admin (5) of branch 1, profile 5.</summary>
+    Public Sub New()
+        EnPrograma(Sub()
+                       IDUsuario = 5 : IDUsuarioSucursal = 1 : IDSucursal = 1 : IDPerfil = 5 : Usuario = "admin" : Nombre = "ADMINISTRADOR"
+                       NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Now : Servidor = 1
+                   End Sub)
+    End Sub
+
+    ''' <summary>Runs a statement on the program's database, its values as parameters @0, @1, ...</summary>
+    Private Shared Sub Dato(ByVal sql As String, ParamArray valores() As Object)
+        EnPrograma(Sub()
+                       Dim cnx As New ClassConexion
+                       cnx.Conectar()
+                       Dim cmd = cnx.creadorSentencia(sql)
+                       For i = 0 To valores.Length - 1 : cmd.Parameters.AddWithValue("@" & i, valores(i)) : Next
+                       cmd.ExecuteNonQuery()
+                       cnx.Desconectar()
+                   End Sub)
+    End Sub
+
+    ''' <summary>Presses Enter on a control (a grid's current row, a box).</summary>
+    Private Shared Sub Enter(ByVal control As Control)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    ''' <summary>Answers a window's dialogs: picks the article in the lookup, accepts the check (its wait over).</summary>
+    Private Shared Function Dialogos(ByVal articulo As Integer) As Action(Of Form)
+        Return Sub(d)
+                   If TypeOf d Is FormConsultaArticulos OrElse TypeOf d Is FormConsultaSucursal Then
+                       CType(d.Controls.Find("DataGridProveedores", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(articulo)).Selected = True
+                   ElseIf TypeOf d Is formMsgValidar Then
+                       CType(d, formMsgValidar).btnAceptar.Enabled = True
+                       CType(d, formMsgValidar).btnAceptar.PerformClick()
+                   End If
+                   d.Close()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub J101_ProduccionCocinaConsumeLaRecetaPorRango()
+        Dato("insert into unidad (id_unidad,unidad,status) values (99101,'KG COCINA',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,compuesto,produccion,status) values (99101,'SALSA COCINA',99101,1,1,1),(99102,'CHILE COCINA',99101,0,0,1)")
+        Dato("insert into compuestodetalle (id_articulocompuesto,id_articulo,cantidad,status) values (99101,99102,0.5,1)")
+        Dato("insert into articulorangoproduccion (id_articulo,rango,status) values (99101,2,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,maximo,status) values (99101,19,0,100,1),(99102,19,10,100,1)")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormProduccionCocina
+                                   f.Show()
+                                   f.btnBuscar.PerformClick()
+                                   f.txtCantidad.Text = "4"
+                                   Enter(f.txtCantidad)
+                                   f.TSInsertar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes, Dialogos(99101))
+        Assert.Equal("Producción Exitosa", textos.Last())
+        Assert.Equal("4.0000 2.0000 8.0000 8.0000", Valor("select concat(p.total,' ',p.rango,' ',group_concat(i.existencia order by i.id_articulo separator ' ')) from produccion p, inventario i where p.id_articulo=99101 and i.id_articulo in (99101,99102) and i.id_sucursal=19"))
+    End Sub
+
+    <Fact>
+    Public Sub J102_ConversionDeArticuloEnLaCocina()
+        Dato("insert into unidad (id_unidad,unidad,status) values (99120,'KG CONV',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,id_linea,status) values (99121,'POLLO CONV',99120,10,1),(99122,'PIERNA CONV',99120,0,1)")
+        Dato("insert into articuloconversion (id_articulo,id_articuloconvertir,status) values (99121,99122,1)")
+        Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99121,19,50,now()-interval 1 day,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (99121,19,10,1),(99122,19,0,1)")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormConversionArticulo
+                                   f.Show()
+                                   f.btnBusquedaArticulo.PerformClick()
+                                   Dim g = f.DataGridConversion
+                                   g.Rows(0).Cells("CANTIDAD").Value = 3
+                                   g.CurrentCell = g.Rows(0).Cells("CANTIDAD")
+                                   GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0)})
+                                   f.TSInsertar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes, Dialogos(99121))
+        Assert.Equal("Conversión Exitosa", textos.Last())
+        Assert.Equal("7.0000 3.0000", Valor("select group_concat(existencia order by id_articulo separator ' ') from inventario where id_articulo in (99121,99122) and id_sucursal=19"))
+        Assert.Equal("50.0000", CStr(Valor("select preciounitario from compraprecioarticulo where id_articulo=99122")))
+    End Sub
+
+    <Fact>
+    Public Sub J104_CancelarConversionDevuelveLaExistencia()
+        Dato("insert into articulo (id_articulo,nombre,status) values (99104,'POLLO CANCELA',1),(99105,'PIEZA CANCELA',1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (99104,16,0,1),(99105,16,4,1)")
+        Dato("insert into inventariomovimiento (id_sucursal,id_tipomovimientoinventario,detalles,fechaalta,status) values (16,11,'',now(),1)")
+        Dim folio = CInt(Valor("select max(id_inventariomovimiento) from inventariomovimiento"))
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (16,@0,16,99104,2,1,1),(16,@0,16,99105,4,0,1)", folio)
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormCancelarConversion
+                                   f.Show()
+                                   f.comboArea.SelectedValue = 16
+                                   f.btnBuscar.PerformClick()
+                                   f.DataGridMovimientos.CurrentCell = f.DataGridMovimientos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(1).Value) = folio).Cells(1)
+                                   Enter(f.DataGridMovimientos)
+                                   f.TSEliminar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes, Sub(m) CType(m, FormMotivoSucesos).btnAceptar.PerformClick())
+        Assert.Equal("CANCELACION EXITOSA DEL FOLIO: " & folio, textos.Last())
+        Assert.Equal("0 2.0000 0.0000", Valor("select concat(im.status,' ',group_concat(i.existencia order by i.id_articulo separator ' ')) from inventariomovimiento im, inventario i where im.id_inventariomovimiento=" & folio & " and i.id_articulo in (99104,99105) and i.id_sucursal=16"))
+        Assert.Contains("CON FOLIO: " & folio, CStr(Valor("select group_concat(detalles) from sucesos")))
+    End Sub
+
+End Class
