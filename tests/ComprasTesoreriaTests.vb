@@ -240,7 +240,7 @@ Public Class ComprasTesoreriaTests
     <Fact>
     Public Sub J067_CorteDeCuentaConsultadoYCancelado()
         Dim id = Cuenta("CTA J067")
-        Dim corte = Insertar("insert into tesoreriacorte set id_sucursal = 1, id_usuario = 5, id_usuariosucursal = 1, status = 1")
+        Dim corte = Insertar("insert into tesoreriacorte set id_sucursal = 1, id_usuario = 5, id_usuariosucursal = 1, status = 1, fechaalta = curdate() - interval 1 day")
         Insertar("update tesoreriasaldo set corte = ?p0, importe = 900, id_usuario = 5, id_usuariosucursal = 1 where id_tesoreriacuenta = ?p1", corte, id)
         Dim saldo As Object = Nothing
         Dim textos = Menu(Ventanas.FormPrincipal.tFormReporteCorteCuenta,
