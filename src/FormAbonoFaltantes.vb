@@ -93,7 +93,7 @@ Public Class FormAbonoFaltantes
     Private Sub LimpiarCheck()
         CheckFecha.Checked = False
         DateTimeFecha.Enabled = False
-        DateTimeFecha.Text = fechaHora
+        DateTimeFecha.Value = fechaHora
         cnx.LlenarCombo("select id_tipopagofaltante,tipo from tipopagofaltante where status=1", cmbTipoPago, "tipo", "id_tipopagofaltante")
     End Sub
     Private Sub FormAbonoFaltantes_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
@@ -373,7 +373,7 @@ Public Class FormAbonoFaltantes
         If e.ColumnIndex = 9 Then
             Dim abono As Decimal = 0, resto As Decimal = 0, sobrante As Decimal = 0
             Try
-                If row.Cells("APLICAR").Value.Length = 0 Then row.Cells("APLICAR").Value = 0
+                If Convert.ToString(row.Cells("APLICAR").Value).Length = 0 Then row.Cells("APLICAR").Value = 0
 
                 If txtTotalDeuda.Text.Length = 0 Then txtTotalDeuda.Text = 0
                 If txtResto.Text.Length = 0 Then txtResto.Text = 0

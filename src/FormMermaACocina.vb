@@ -277,8 +277,8 @@ Public Class FormMermaACocina
     End Sub
 
     Private Sub TSGuardar_Click(sender As Object, e As EventArgs) Handles TSGuardar.Click
-        ' Nothing is saved when fnInventarioCapturado returns True for the current branch.
-        If Inventario.fnInventarioCapturado(Me.Name, ModuloVariablesGlobales.IDSucursal, ModuloVariablesGlobales.NombreSucursal) Then
+        ' Nothing is saved once the current branch's daily inventory is captured.
+        If Not Inventario.fnInventarioCapturado(Me.Name, ModuloVariablesGlobales.IDSucursal, ModuloVariablesGlobales.NombreSucursal) Then
             Return
         End If
         Dim cantConsulta As Double

@@ -246,4 +246,75 @@ Public Class CajaInventarioTests
         Assert.Equal(25D, CDec(Valor("select existencia from articuloinventariotransferencia where id_articulo=9097 and id_sucursal=16")))
     End Sub
 
+    <Fact>
+    Public Sub J078_SobranteDeSucursalSeRegistraConSuMotivo()
+        Dato("insert into tesoreriacaja (id_sucursal,fechacaja,corte,status) values (1,curdate()-interval 13 day,0,1)")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormSobrantes
+                                   f.Show()
+                                   f.fechaSobrante.Value = Today.AddDays(-13)
+                                   f.cmbSucursal.SelectedValue = 5
+                                   f.txtCantidad.Text = "35.5"
+                                   f.txtDetalle.Text = "billete de mas"
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes, Sub(d) CType(d, FormMotivoSucesos).btnAceptar.PerformClick())
+        Assert.StartsWith("Se registrará un sobrante de SUCURSAL 5 por la cantidad $35.5", textos.Single())
+        Assert.Equal("35.5000 BILLETE DE MAS", Valor("select concat(cantidad,' ',observacionfaltante) from faltante where id_sucursalfaltante=5 and sobrante=1"))
+    End Sub
+
+    <Fact>
+    Public Sub J099_MermaDeSucursalConvertidaEnExistenciaDeCocina()
+        Dato("insert into articulo (id_articulo,nombre,status) values (9099,'PIEL MERMA',1),(9098,'CHICHARRON COCINA',1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,status) values (9099,17,1),(9098,17,1),(9098,16,1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (9099,5,10,curdate()-interval 14 day,1)")
+        Dato("insert into inventariomovimientodetalle (id_inventariomovimientodetalle,id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (9099,5,9099,5,9099,4,1)")
+        Dim textos = Correr(Sub()
+                                Dim f = Ventanas.FormMermaACocina
+                                f.Show()
+                                f.dtpFecha.Value = Today.AddDays(-14)
+                                f.BusquedaArt = True : f.txtArticuloMerma.Text = "PIEL MERMA" : f.lbl_IDArticuloMerma.Text = "9099"
+                                f.BusquedaArtSuma = True : f.txtArticuloSuma.Text = "CHICHARRON COCINA" : f.lbl_IDArticuloSuma.Text = "9098"
+                                f.btnBuscar.PerformClick()
+                                Assert.Equal({"SUCURSAL 5", "4.0000"}, {f.dgvMerma(3, 0).Value, CStr(f.dgvMerma(5, 0).Value)})
+                                f.dgvMerma(6, 0).Value = 1.5 : f.dgvMerma(7, 0).Value = 1
+                                f.comboArea.SelectedValue = 16
+                                f.TSGuardar.PerformClick()
+                                f.Close()
+                            End Sub)
+        Assert.Equal("Información Guardada Correctamente", textos.Single())
+        Dim ligado = CStr(Valor("select tabla from inventariomovimientodetalle where id_inventariomovimientodetalle=9099 and id_sucursal=5")).Split("-"c)
+        Assert.Equal("16", ligado(1))
+        Assert.Equal("9098 1.5000", Valor("select concat(id_articulo,' ',cantidad) from inventariomovimientodetalle where id_inventariomovimientodetalle=" & ligado(0) & " and id_sucursal=16"))
+    End Sub
+
+    <Fact>
+    Public Sub J076_AbonoQueSaldaUnFaltanteLoDaPorCobrado()
+        Empleado(902, "CARLA ABONO")
+        Faltante(902, 60D, 1)
+        Dato("insert into tipopagofaltante (id_tipopagofaltante,tipo,status) values (9076,'EFECTIVO ABONO',1)")
+        Dato("insert into tesoreriacuenta (id_tesoreriacuenta,cuenta,principal,status) values (9076,'CAJA CORTE',2,1)")
+        Dato("insert into tesoreriasaldo (id_sucursal,id_tesoreriacuenta,importe,corte,status) values (1,9076,0,0,1)")
+        Dato("insert into tesoreriacaja (id_sucursal,fechacaja,corte,status) values (1,curdate()-interval 15 day,0,1)")
+        Dim textos = Correr(Sub()
+                                Dim f = Ventanas.FormAbonoFaltantes
+                                f.Show()
+                                f.CheckFecha.Checked = True
+                                f.DateTimeFecha.Value = Today.AddDays(-15)
+                                f.BusquedaUsuario = True : f.txtUsuario.Text = "CARLA ABONO"
+                                f.lblIDUsuario.Text = "902" : f.lbIDUsuarioSuc.Text = "2"
+                                f.BuscarUsuario()
+                                Dim g = f.DataGridAbonos
+                                g.Rows(0).Cells("TIPO").Value = 9076
+                                g.CurrentCell = g.Rows(0).Cells("APLICAR")
+                                g.BeginEdit(True) : g.EditingControl.Text = "60" : g.CurrentCell = g.Rows(0).Cells("TIPO")
+                                Assert.Equal("0.00", f.txtResto.Text)
+                                f.TSInsertar.PerformClick()
+                                f.Close()
+                            End Sub, DialogResult.Yes)
+        Assert.Contains("CARLA ABONO  se hará en EFECTIVO ABONO con un abono de 60", textos.Single())
+        Assert.Equal("1 60.0000", Valor("select concat(f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902"))
+        Assert.Equal(60D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=9076")))
+    End Sub
+
 End Class
