@@ -26,7 +26,7 @@ Public Class ProduccionTests
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
-    ''' <summary>Answers a window's dialogs: picks the article in the lookup, accepts the check (its wait over).</summary>
+    ''' <summary>Answers a window's dialogs: picks the article in the lookup, accepts the check (its wait over), prints on TICKETS.</summary>
     Private Shared Function Dialogos(ByVal articulo As Integer) As Action(Of Form)
         Return Sub(d)
                    If TypeOf d Is FormConsultaArticulos OrElse TypeOf d Is FormConsultaSucursal Then
@@ -34,10 +34,41 @@ Public Class ProduccionTests
                    ElseIf TypeOf d Is formMsgValidar Then
                        CType(d, formMsgValidar).btnAceptar.Enabled = True
                        CType(d, formMsgValidar).btnAceptar.PerformClick()
+                   ElseIf d.GetType().Name = "DialogForm" Then
+                       ' Mono lists no printers here: the printer TICKETS is chosen as the user would pick it in the list.
+                       Dim ajustes = CType(d.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), PrintDialog).PrinterSettings
+                       ajustes.GetType().GetField("printer_name", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(ajustes, "TICKETS")
+                       d.DialogResult = DialogResult.OK
+                       Return
                    End If
                    d.Close()
                End Sub
     End Function
+
+    <Fact>
+    Public Sub J100_ProduccionDeLaPlantaYSuTicketDeCorte()
+        Dato("insert into unidad (id_unidad,unidad,status) values (99100,'PZA PLANTA',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,compuesto,produccion,status) values (99100,'TORTA PLANTA',99100,1,1,1),(99103,'PAN PLANTA',99100,0,0,1)")
+        Dato("insert into compuestodetalle (id_articulocompuesto,id_articulo,cantidad,status) values (99100,99103,1,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,maximo,status) values (99100,16,0,50,1),(99103,16,20,50,1)")
+        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormProduccion
+                                   f.Show()
+                                   f.ComboSucursal.SelectedValue = 16
+                                   f.btnBuscar.PerformClick()
+                                   f.txtCantidad.Text = "5"
+                                   Enter(f.txtCantidad)
+                                   f.TSInsertar.PerformClick()
+                                   f.TSCorte.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes, Dialogos(99100))
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+        Assert.Equal("Producción Exitosa", textos.Last())
+        Assert.Equal("5.0000 15.0000", Valor("select group_concat(existencia order by id_articulo separator ' ') from inventario where id_articulo in (99100,99103) and id_sucursal=16"))
+        Assert.Contains("TORTA PLANTA", IO.File.ReadAllText(IO.Directory.GetFiles(spool).Single()))
+    End Sub
 
     <Fact>
     Public Sub J101_ProduccionCocinaConsumeLaRecetaPorRango()
