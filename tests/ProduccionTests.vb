@@ -26,11 +26,11 @@ Public Class ProduccionTests
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
-    ''' <summary>Answers a window's dialogs: picks the article in the lookup, accepts the check (its wait over), prints on TICKETS.</summary>
-    Private Shared Function Dialogos(ByVal articulo As Integer) As Action(Of Form)
+    ''' <summary>Answers a window's dialogs: picks one of the articles in the lookup, accepts the check (its wait over), prints on TICKETS.</summary>
+    Private Shared Function Dialogos(ParamArray articulos() As Integer) As Action(Of Form)
         Return Sub(d)
                    If TypeOf d Is FormConsultaArticulos OrElse TypeOf d Is FormConsultaSucursal Then
-                       CType(d.Controls.Find("DataGridProveedores", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(articulo)).Selected = True
+                       CType(d.Controls.Find("DataGridProveedores", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).First(Function(r) articulos.Contains(CInt(r.Cells(0).Value))).Selected = True
                    ElseIf TypeOf d Is formMsgValidar Then
                        CType(d, formMsgValidar).btnAceptar.Enabled = True
                        CType(d, formMsgValidar).btnAceptar.PerformClick()
@@ -111,6 +111,49 @@ Public Class ProduccionTests
         Assert.Equal("Conversión Exitosa", textos.Last())
         Assert.Equal("7.0000 3.0000", Valor("select group_concat(existencia order by id_articulo separator ' ') from inventario where id_articulo in (99121,99122) and id_sucursal=19"))
         Assert.Equal("50.0000", CStr(Valor("select preciounitario from compraprecioarticulo where id_articulo=99122")))
+    End Sub
+
+    <Fact>
+    Public Sub J103_ConversionPorCompuestoSobreElMaximoConHuellaYTicket()
+        Dato("insert into unidad (id_unidad,unidad,status) values (99130,'KG COMP',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,compuesto,esprodconv,status) values (99131,'MILANESA COMP',99130,1,1,1),(99132,'PECHUGA COMP',99130,0,0,1),(99133,'PAN COMP',99130,0,0,1)")
+        Dato("insert into articuloconversion (id_articulo,id_articuloconvertir,status) values (99132,99131,1)")
+        Dato("insert into compuestodetalle (id_articulocompuesto,id_articulo,cantidad,status) values (99131,99133,0.1,1)")
+        Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99132,16,60,now()-interval 1 day,1),(99133,16,5,now()-interval 1 day,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,maximo,status) values (99131,16,0,5,1),(99132,16,20,50,1),(99133,16,3,50,1)")
+        Dato("insert into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,status) values (2475,1,'superplanta','SUPER','PLANTA',5,1)")
+        Dato("insert into configuracionesauditoria (configuracion,valor) values ('LECTOR_HUELLA_PLANTA','1')")
+        Dim muestra = IO.Path.GetTempFileName()
+        IO.File.WriteAllBytes(muestra, {1, 2, 3, 103})
+        Dato("insert into usuario_huella (id_usuario,id_usuariosucursal,dedo,imagen,status) values (2475,1,1,@0,1)", Security.Cryptography.SHA256.Create().ComputeHash(IO.File.ReadAllBytes(muestra)))
+        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
+        Environment.SetEnvironmentVariable("DPFP_SAMPLE", muestra)
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormConversionPorCompuesto
+                                   f.Show()
+                                   f.cmbArea.SelectedValue = 16
+                                   f.btnBusquedaArticuloFinal.PerformClick()
+                                   f.btnBusquedaMateriaPrima.PerformClick()
+                                   f.txtTotalArticuloFinal.Text = "10" : f.txtTotalMateriaPrima.Text = "8"
+                                   f.grdCompuestos.Rows(0).Cells("CANTIDAD").Value = "1"
+                                   f.TSInsertar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.OK, Sub(d)
+                                                             If TypeOf d Is FormAutorizacionesSimples Then
+                                                                 CType(d, FormAutorizacionesSimples).txtUsuario.Text = "superplanta"
+                                                                 CType(d, FormAutorizacionesSimples).btnAceptar.PerformClick()
+                                                             Else
+                                                                 Dialogos(99131, 99132)(d)
+                                                             End If
+                                                         End Sub)
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+        Environment.SetEnvironmentVariable("DPFP_SAMPLE", Nothing)
+        Assert.Equal("Conversión Por Compuesto Exitosa", textos.Last())
+        Assert.Equal("10.0000 2475", Valor("select concat(cantidad,' ',id_usuariomaximo) from conversionporcompuesto where id_articulofinal=99131"))
+        Assert.Equal("10.0000 12.0000 2.0000", Valor("select group_concat(existencia order by id_articulo separator ' ') from inventario where id_articulo in (99131,99132,99133) and id_sucursal=16"))
+        Assert.Equal("48.5000", CStr(Valor("select preciounitario from compraprecioarticulo where id_articulo=99131")))
+        Assert.Contains("MILANESA COMP", IO.File.ReadAllText(IO.Directory.GetFiles(spool).Single()))
     End Sub
 
     <Fact>
