@@ -207,6 +207,7 @@ Public Class FormTesoreriaCaja
                     total += r.GetValue(10)
                 End While
             End If
+            r.Close()
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "MontoInicial()")
         End Try

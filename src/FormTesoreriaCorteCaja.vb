@@ -59,13 +59,13 @@ Public Class FormTesoreriaCorteCaja
                 inicialCaja = ventas.inicialCaja(fechaconv)
             ' Cash payments of type 2 for that day with id_remoto = 0 and no codigoout; this sum
             ' is subtracted from the total.
-            Dim corteCajaSucursal As Decimal = cnx.DevolverCAMPO(Me.Name, "SELECT SUM(IFNULL(importereal,0)) importereal" & vbCrLf & _
+            Dim corteCajaSucursal As Decimal = Val(cnx.DevolverCAMPO(Me.Name, "SELECT SUM(IFNULL(importereal,0)) importereal" & vbCrLf & _
                                          "FROM ventadetallepago" & vbCrLf & _
                                          "WHERE DATE(fechaalta) = '" & fechaconv & "'" & vbCrLf & _
                                          "AND ID_TIPOPAGOVENTA = 2 AND STATUS = 1" & vbCrLf & _
                                          "AND id_remoto = 0" & vbCrLf & _
                                          "AND (codigoout IS NULL" & vbCrLf & _
-                                         "OR codigoout = '');")
+                                         "OR codigoout = '');"))
             faltantesCobrado = ventas.faltantesCobrados(fechaconv)
             entradasEfectivo = ventas.entradasEfectivo(fechaconv)
             ' Only shortages that are neither collected (cobrado=0) nor surpluses (sobrante=0).

@@ -311,4 +311,21 @@ Public Class ComprasTesoreriaTests
         Assert.Equal(2, CInt(Valor("select status from compra where id_compra = " & compra)))
     End Sub
 
+    <Fact>
+    Public Sub J063_GastoDeCorteCancelado()
+        Dim gasto = Insertar("insert into gasto set gasto = 'LUZ J063', id_gastotipo = 1, status = 1")
+        Dim cgs = Insertar("insert into compragastosucursal set id_sucursal = 1, id_tipopagocompra = 1, folio = 'G063', fechaalta = curdate(), total = 50, status = 1")
+        Dim det = Insertar("insert into compragastosucursaldetalle set id_compragastosucursal = ?p0, id_sucursal = 1, id_gasto = ?p1, importe = 50, status = 1", cgs, gasto)
+        Menu(Ventanas.FormPrincipal.tFormCancelacionGastosMovtos,
+            Sub(f)
+                Dim c As FormCancelacionGastosMovtos = f
+                c.dtpFecha.Value = Today : c.bnBuscar.PerformClick()
+                Fila(c.DataGridCancelacion, "Folio", "G063").Cells("Seleccion").Value = True
+                c.TSEliminar.PerformClick()
+                c.btnAceptar.PerformClick()
+            End Sub, DialogResult.OK)
+        Assert.Equal(0, CInt(Valor("select status from compragastosucursaldetalle where id_compragastosucursaldetalle = " & det)))
+        Assert.Equal("Cancelación de Gastos", Valor("select procedimiento from sucesos where forma = 'FormCancelacionGastosMovtos' order by 1 desc limit 1"))
+    End Sub
+
 End Class
