@@ -149,6 +149,7 @@ Public Class ProduccionTests
                                                          End Sub)
         Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
         Environment.SetEnvironmentVariable("DPFP_SAMPLE", Nothing)
+        Dato("delete from configuracionesauditoria where configuracion = 'LECTOR_HUELLA_PLANTA'")
         Assert.Equal("Conversión Por Compuesto Exitosa", textos.Last())
         Assert.Equal("10.0000 2475", Valor("select concat(cantidad,' ',id_usuariomaximo) from conversionporcompuesto where id_articulofinal=99131"))
         Assert.Equal("10.0000 12.0000 2.0000", Valor("select group_concat(existencia order by id_articulo separator ' ') from inventario where id_articulo in (99131,99132,99133) and id_sucursal=16"))

@@ -68,13 +68,13 @@ Public Module Programa
                        Dim cajas As New Windows.Forms.Timer With {.Interval = 100}
                        Dim dialogos As New Windows.Forms.Timer With {.Interval = 100}
                        AddHandler cajas.Tick, Sub()
-                                                  For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name = "MessageBoxForm")
+                                                  For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name = "MessageBoxForm" AndAlso Not v.InvokeRequired)
                                                       textos.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                                                       f.DialogResult = respuesta
                                                   Next
                                               End Sub
                        AddHandler dialogos.Tick, Sub()
-                                                     For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name <> "MessageBoxForm" AndAlso v.Modal AndAlso vistos.Add(v))
+                                                     For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name <> "MessageBoxForm" AndAlso v.Modal AndAlso Not v.InvokeRequired AndAlso vistos.Add(v))
                                                          If ventana IsNot Nothing Then ventana(f)
                                                      Next
                                                  End Sub
