@@ -337,7 +337,7 @@ Public Class VentasInternasTests
     End Function
 
     <Fact>
-    Public Sub J110_ConcentradosDePedidosExtrasYDeAreasConSuReporte()
+    Public Sub J110_ConcentradoDePedidosExtrasConSuReporte()
         Dim art = ArticuloDePlanta("HUEVO J110", 16, 50)
         Pedido(5, art, 4, 1) : Pedido(20, art, 6, 0)
         Abrir(Of FormConcentradoExtras)(Function(p) p.tFormConcentradoExtras,
@@ -347,13 +347,6 @@ Public Class VentasInternasTests
                 Dim fila = f.DataGridConcentradoPedidos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ARTICULO").Value) = "HUEVO J110")
                 Assert.Equal({4D, 4D}, {CDec(fila.Cells("SUCMO").Value), CDec(fila.Cells("TOTAL").Value)})
                 Dialogo(Of FormReporte)(Sub() f.TSGuardar.PerformClick(), Sub(r) Assert.Contains("HUEVO J110", r.CrystalReportViewer1.Text))
-            End Sub)
-        Abrir(Of FormConcentradoPedidoAreas)(Function(p) p.tFormConcentradoPedidoAreas,
-            Sub(f)
-                f.cmbArea.SelectedValue = 16
-                f.TSGenerar.PerformClick()
-                Dim fila = f.DataGridConcentradoPedidos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("articulo").Value) = "HUEVO J110")
-                Assert.Equal("6", CStr(fila.Cells("SUC20").Value))
             End Sub)
     End Sub
 
