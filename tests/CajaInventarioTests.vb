@@ -9,18 +9,6 @@ Public Class CajaInventarioTests
                    End Sub)
     End Sub
 
-    ''' <summary>Runs a statement on the program's database, its values as parameters @0, @1, ...</summary>
-    Private Shared Sub Dato(ByVal sql As String, ParamArray valores() As Object)
-        EnPrograma(Sub()
-                       Dim cnx As New ClassConexion
-                       cnx.Conectar()
-                       Dim cmd = cnx.creadorSentencia(sql)
-                       For i = 0 To valores.Length - 1 : cmd.Parameters.AddWithValue("@" & i, valores(i)) : Next
-                       cmd.ExecuteNonQuery()
-                       cnx.Desconectar()
-                   End Sub)
-    End Sub
-
     ''' <summary>Runs accion on the window thread, answering its message boxes; any other dialog it opens is closed.</summary>
     Private Shared Function Correr(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.OK) As List(Of String)
         Return Responder(accion, respuesta, Sub(v) v.Close())

@@ -9,18 +9,6 @@ Public Class ProduccionTests
                    End Sub)
     End Sub
 
-    ''' <summary>Runs a statement on the program's database, its values as parameters @0, @1, ...</summary>
-    Private Shared Sub Dato(ByVal sql As String, ParamArray valores() As Object)
-        EnPrograma(Sub()
-                       Dim cnx As New ClassConexion
-                       cnx.Conectar()
-                       Dim cmd = cnx.creadorSentencia(sql)
-                       For i = 0 To valores.Length - 1 : cmd.Parameters.AddWithValue("@" & i, valores(i)) : Next
-                       cmd.ExecuteNonQuery()
-                       cnx.Desconectar()
-                   End Sub)
-    End Sub
-
     ''' <summary>Presses Enter on a control (a grid's current row, a box).</summary>
     Private Shared Sub Enter(ByVal control As Control)
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(Keys.Enter)})
@@ -34,11 +22,7 @@ Public Class ProduccionTests
                    ElseIf TypeOf d Is formMsgValidar Then
                        CType(d, formMsgValidar).btnAceptar.Enabled = True
                        CType(d, formMsgValidar).btnAceptar.PerformClick()
-                   ElseIf d.GetType().Name = "DialogForm" Then
-                       ' Mono lists no printers here: the printer TICKETS is chosen as the user would pick it in the list.
-                       Dim ajustes = CType(d.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), PrintDialog).PrinterSettings
-                       ajustes.GetType().GetField("printer_name", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(ajustes, "TICKETS")
-                       d.DialogResult = DialogResult.OK
+                   ElseIf Impresora(d) Then
                        Return
                    End If
                    d.Close()

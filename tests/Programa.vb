@@ -107,6 +107,30 @@ Public Module Programa
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(caja, {New KeyPressEventArgs(tecla)})
     End Sub
 
+    ''' <summary>Runs a statement on the program's database, its values as parameters @0, @1, ...</summary>
+    Public Sub Dato(ByVal sql As String, ParamArray valores() As Object)
+        EnPrograma(Sub()
+                       Dim cnx As New ClassConexion
+                       cnx.Conectar()
+                       Dim cmd = cnx.creadorSentencia(sql)
+                       For i = 0 To valores.Length - 1 : cmd.Parameters.AddWithValue("@" & i, valores(i)) : Next
+                       cmd.ExecuteNonQuery()
+                       cnx.Desconectar()
+                   End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' When d is the print dialog (Mono's DialogForm, which lists no printers here), picks the printer nombre in it as
+    ''' the user would and accepts it; returns whether d was that dialog.
+    ''' </summary>
+    Public Function Impresora(ByVal d As Form, Optional ByVal nombre As String = "TICKETS") As Boolean
+        If d.GetType().Name <> "DialogForm" Then Return False
+        Dim ajustes = CType(d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), PrintDialog).PrinterSettings
+        ajustes.GetType().GetField("printer_name", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(ajustes, nombre)
+        d.DialogResult = DialogResult.OK
+        Return True
+    End Function
+
     ''' <summary>First column of the first row of a query on the program's database.</summary>
     Public Function Valor(ByVal sql As String) As Object
         Dim resultado As Object = Nothing
