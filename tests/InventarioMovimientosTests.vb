@@ -1,0 +1,69 @@
+''' <summary>J072-J087: the daily cash cut, shortages and their charge, and inventory movements, each through its own window.</summary>
+Public Class InventarioMovimientosTests
+
+    ''' <summary>Signs in as the login would: user admin (5) of branch 1, profile 5, at the server.</summary>
+    Public Sub New()
+        EnPrograma(Sub()
+                       IDUsuario = 5 : IDSucursal = 1 : IDPerfil = 5 : Usuario = "admin" : Nombre = "ADMINISTRADOR"
+                       NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Now : IDUsuarioSucursal = 1 : Servidor = 1
+                   End Sub)
+    End Sub
+
+    ''' <summary>Answers the authorisation dialog as user admin, the print dialog with the ticket printer; closes any other.</summary>
+    Private Shared Sub Autorizar(ByVal d As Form)
+        If Impresora(d) Then Return
+        Dim a = TryCast(d, FormAutorizacionesSimples)
+        If a Is Nothing Then d.Close() : Return
+        a.txtUsuario.Text = "admin" : a.btnAceptar.PerformClick()
+    End Sub
+
+    ''' <summary>The type and quantity of the article's movement line.</summary>
+    Private Shared Function Movimiento(ByVal articulo As Integer) As Object
+        Return Valor("select concat(m.id_tipomovimientoinventario,' ',d.cantidad) from inventariomovimientodetalle d join inventariomovimiento m on m.id_inventariomovimiento=d.id_inventariomovimiento and m.id_sucursal=d.id_sucursal where d.id_articulo=" & articulo)
+    End Function
+
+    <Fact>
+    Public Sub J083_MermaAutorizadaDescuentaExistenciaEImprimeSuTicket()
+        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-j083-" & Now.Ticks)
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
+        Dato("insert into articulo (id_articulo,nombre,status) values (98083,'HIGADO MERMA',1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (98083,16,8,1)")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormMovimientoInventarioSalida
+                                   f.Show()
+                                   f.ComboSucursal.SelectedValue = 16
+                                   f.txtNombreArticulo.Text = "HIGADO MERMA" : f.lblIDArticulo.Text = "98083"
+                                   f.txtCantidad.Text = "2.5" : f.txtUnidad.Text = "KG"
+                                   f.btnAgregar.PerformClick()
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.OK, AddressOf Autorizar)
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+        Assert.Equal("SE CAPTURÓ LA MERMA CON ÉXITO.", textos.Last())
+        Assert.Equal(5.5D, CDec(Valor("select existencia from inventario where id_articulo=98083 and id_sucursal=16")))
+        Assert.Equal("10 2.5000", Movimiento(98083))
+        Assert.Contains("HIGADO MERMA", IO.File.ReadAllText(IO.Path.Combine(spool, "TICKETS.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub J084_AjusteAutorizadoSumaExistenciaDeUnArea()
+        Dato("insert into articulo (id_articulo,nombre,status) values (98084,'MOLLEJA AJUSTE',1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (98084,16,10,1)")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormAjusteInventarioArticulos
+                                   f.Show()
+                                   f.ComboArea.SelectedValue = 16
+                                   f.ComboTipoAjuste.SelectedValue = 14
+                                   f.txtNombreArticulo.Text = "MOLLEJA AJUSTE" : f.lblIDArticulo.Text = "98084"
+                                   f.txtCantidad.Text = "3" : f.txtUnidad.Text = "KG"
+                                   f.btnAgregar.PerformClick()
+                                   f.txtDetalles.Text = "CONTEO"
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.OK, AddressOf Autorizar)
+        Assert.Equal("LA INFROMACIÓN SE HA REGISTRADO EXITOSAMENTE.", textos.Last())
+        Assert.Equal(13D, CDec(Valor("select existencia from inventario where id_articulo=98084 and id_sucursal=16")))
+        Assert.Equal("14 3.0000", Movimiento(98084))
+    End Sub
+
+End Class
