@@ -23,6 +23,25 @@ Public Class InventarioMovimientosTests
     End Function
 
     <Fact>
+    Public Sub J082_InventarioInicialEntraConSuPrecio()
+        Dato("insert into articulo (id_articulo,nombre,status) values (98082,'PIERNA INICIAL',1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (98082,20,0,1)")
+        Responder(Sub()
+                      Dim f = Ventanas.FormMovimientoInventarioEntrada
+                      f.Show()
+                      f.ComboSucursal.SelectedValue = 20
+                      f.txtNombreArticulo.Text = "PIERNA INICIAL" : f.lblIDArticulo.Text = "98082"
+                      f.txtCantidad.Text = "12" : f.txtUnidad.Text = "KG" : f.txtPrecio.Text = "35.5"
+                      f.btnAgregar.PerformClick()
+                      f.TSGuardar.PerformClick()
+                      f.Close()
+                  End Sub, DialogResult.OK, Sub(d) d.Close())
+        Assert.Equal(12D, CDec(Valor("select existencia from inventario where id_articulo=98082 and id_sucursal=20")))
+        Assert.Equal("8 12.0000", Movimiento(98082))
+        Assert.Equal(35.5D, CDec(Valor("select preciounitario from compraprecioarticulo where id_articulo=98082 and id_sucursal=20")))
+    End Sub
+
+    <Fact>
     Public Sub J083_MermaAutorizadaDescuentaExistenciaEImprimeSuTicket()
         Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-j083-" & Now.Ticks)
         Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
