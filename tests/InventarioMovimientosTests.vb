@@ -85,4 +85,26 @@ Public Class InventarioMovimientosTests
         Assert.Equal("14 3.0000", Movimiento(98084))
     End Sub
 
+    <Fact>
+    Public Sub J085_AjusteDeSucursalSeGuardaEnLaBaseDeLaSucursal()
+        Dato("insert into articulo (id_articulo,nombre,status) values (98085,'ALA SUCURSAL',1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (98085,5,6,1)")
+        Dato("insert into compraprecioarticulo (id_compraprecioarticulo,id_articulo,id_sucursal,preciounitario,fechaalta,status) values (98085,98085,5,22,now(),1)")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormAjusteInventarioArticulosSucursal
+                                   f.Show()
+                                   f.ComboSucursal.SelectedValue = 5
+                                   f.ComboTipoAjuste.SelectedValue = 14
+                                   f.txtNombreArticulo.Text = "ALA SUCURSAL" : f.lblIDArticulo.Text = "98085"
+                                   f.txtCantidad.Text = "4" : f.txtUnidad.Text = "KG"
+                                   f.btnAgregar.PerformClick()
+                                   f.TSGuardar.PerformClick()
+                                   f.txtDetalles.Text = "CONTEO SUCURSAL"
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.OK, AddressOf Autorizar)
+        Assert.Equal({"DEBE AGREGAR EL MOTIVO DEL AJUSTE.", "LA INFROMACIÓN SE HA REGISTRADO EXITOSAMENTE."}, textos.Where(Function(t) Not t.StartsWith("¿")))
+        Assert.Equal("14 4.0000 CONTEO SUCURSAL", Valor("select concat(m.id_tipomovimientoinventario,' ',d.cantidad,' ',m.detalles) from lannenex.inventariomovimientodetalle d join lannenex.inventariomovimiento m on m.id_inventariomovimiento=d.id_inventariomovimiento and m.id_sucursal=d.id_sucursal where d.id_articulo=98085 and d.id_sucursal=5"))
+    End Sub
+
 End Class
