@@ -54,7 +54,7 @@ Public Class FormCuentasporPagar
 " left join proveedor p on (c.id_proveedor =p.id_proveedor) " &
 " left join compra co on (co.id_compra = c.id_compra and co.id_sucursal = c.id_sucursal) " &
 " left join compragasto cg on (cg.id_compragasto = c.id_compragasto and cg.id_sucursal = c.id_sucursal) " &
-" where pagado = 0  " & sentencia & " and c.status=1 order by c.id_cuentaporpagar;")
+" where pagado = 0  " & sentencia & " order by c.id_cuentaporpagar;")
         For Each Fila As DataGridViewRow In DataGridFacturas.Rows
             total = total + Fila.Cells("DEUDA").Value
         Next

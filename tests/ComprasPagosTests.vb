@@ -1,0 +1,117 @@
+''' <summary>J042-J051: suppliers, purchases, orders, credit notes, counter-receipts and payables, each through its own window.</summary>
+Public Class ComprasPagosTests
+
+    ''' <summary>The globals the login leaves: admin (5, profile 5) at branch 1.</summary>
+    Private Shared Sub Sesion()
+        IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1
+        Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
+    End Sub
+
+    ''' <summary>Clicks the main menu item; the window it opens goes to ventana (dialogs inside it go to otras), then closes.</summary>
+    Private Shared Function Menu(item As ToolStripItem, ventana As Action(Of Form), Optional respuesta As DialogResult = DialogResult.OK, Optional otras As Action(Of Form) = Nothing) As List(Of String)
+        Sesion()
+        Dim fallo As Exception = Nothing, tomada = False
+        Dim textos = Responder(Sub() item.PerformClick(), respuesta,
+            Sub(f)
+                If tomada Then
+                    If otras IsNot Nothing Then otras(f)
+                    Return
+                End If
+                tomada = True
+                Try
+                    ventana(f)
+                Catch ex As Exception
+                    fallo = ex
+                End Try
+                f.Close()
+            End Sub)
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return textos
+    End Function
+
+    ''' <summary>A supplier (id) and a treasury account (id) with a balance, for the payables.</summary>
+    Private Shared Sub Proveedor(id As Integer, nombre As String)
+        Dato("insert into proveedor set id_proveedor = @0, nombre = @1, razonsocial = @1, rfc = 'XAXX010101000', status = 1", id, nombre)
+    End Sub
+
+    Private Shared Sub Cuenta(id As Integer, nombre As String, saldo As Decimal)
+        Dato("insert into tesoreriabanco set id_tesoreriabanco = @0, banco = @1, status = 1", id, "BANCO " & nombre)
+        Dato("insert into tesoreriacuenta set id_tesoreriacuenta = @0, cuenta = @1, descripcion = @1, clave = @1, id_tesoreriabanco = @0, principal = 0, status = 1", id, nombre)
+        Dato("insert into tesoreriasaldo set id_sucursal = 1, id_tesoreriacuenta = @0, importe = @1, status = 1, corte = 0", id, saldo)
+    End Sub
+
+    Private Shared Function Fila(grid As DataGridView, col As Object, texto As String) As DataGridViewRow
+        Return grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(col).Value & "") = texto)
+    End Function
+
+    ''' <summary>Inside a window: runs accion, handing the dialog of type T that it opens to ventana.</summary>
+    Private Shared Function Dialogo(Of T As Form)(accion As Action, ventana As Action(Of T), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
+        Return Responder(accion, respuesta, Sub(f)
+                                                If TypeOf f Is T Then ventana(f) : f.Close()
+                                            End Sub)
+    End Function
+
+    ''' <summary>Picks the first row of a lookup list (BusquedaGrid) with Enter, as the user does.</summary>
+    Private Shared Sub Elegir(g As DataGridView)
+        g.CurrentCell = g.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    <Fact>
+    Public Sub J049_CuentaPorPagarPagadaCanceladaYReactivada()
+        Proveedor(96049, "PROV J049")
+        Cuenta(96049, "CTA J049", 1000)
+        Dato("insert into cuentaporpagar set id_cuentaporpagar = 96049, id_proveedor = 96049, id_sucursal = 1, factura = 'F049', total = 400, status = 1, pagado = 0")
+        Dato("insert into cuentaporpagar set id_cuentaporpagar = 96149, id_proveedor = 96049, id_sucursal = 1, factura = 'F149', total = 70, status = 1, pagado = 0")
+        Dim cancelada = -1
+        Menu(Ventanas.FormPrincipal.tFormCuentasporPagar,
+            Sub(f)
+                Dim c As FormCuentasporPagar = f
+                Dim marcar = Sub(id As String)
+                                 Dim r = Fila(c.DataGridFacturas, "ID_CUENTAPORPAGAR", id)
+                                 c.DataGridFacturas.CurrentCell = r.Cells("PAGADO")
+                                 r.Cells("PAGADO").Value = True
+                             End Sub
+                marcar("96049")
+                c.ComboCuenta.SelectedValue = 96049
+                c.TSInsertar.PerformClick()
+                marcar("96149")
+                Dialogo(Of FormMotivoSucesos)(Sub() c.TSEliminar.PerformClick(), Sub(m) m.btnAceptar.PerformClick())
+                cancelada = CInt(Valor("select status from cuentaporpagar where id_cuentaporpagar = 96149"))
+                c.RadioCancelados.Checked = True
+                marcar("96149")
+                c.TSExcel.PerformClick()
+                c.RadioActivos.Checked = True
+            End Sub)
+        Assert.Equal(1, CInt(Valor("select pagado from cuentaporpagar where id_cuentaporpagar = 96049")))
+        Assert.Equal(600D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96049")))
+        Assert.Equal(0, cancelada)
+        Assert.Equal(1, CInt(Valor("select status from cuentaporpagar where id_cuentaporpagar = 96149")))
+        Assert.Equal("CANCELACION DE CUENTAS POR PAGAR", Valor("select procedimiento from sucesos where forma = 'FormCuentasporPagar' order by 1 desc limit 1"))
+    End Sub
+
+    <Fact>
+    Public Sub J050_AbonoAProveedorDesdeUnaCuenta()
+        Proveedor(96050, "PROV J050")
+        Dato("update proveedor set insumo = 1 where id_proveedor = 96050")
+        Cuenta(96050, "CTA J050", 1000)
+        Dato("insert into compra set id_compra = 96050, id_proveedor = 96050, id_sucursal = 1, factura = 'F050', total = 300, status = 1")
+        Dato("insert into cuentaporpagar set id_cuentaporpagar = 96050, id_compra = 96050, id_proveedor = 96050, id_sucursal = 1, total = 300, status = 1, pagado = 0")
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormAbonosProveedor,
+            Sub(f)
+                Dim a As FormAbonosProveedor = f
+                a.txtProveedor.Text = "PROV J050"
+                Elegir(a.DataGridBusquedaProveedor)
+                a.ComboCuenta.SelectedValue = 96050
+                a.txtAbono.Text = "500"
+                a.btnAplicar.PerformClick()
+                a.txtAbono.Text = "100"
+                a.btnAplicar.PerformClick()
+                Dialogo(Of FormMotivoSucesos)(Sub() a.TSInsertar.PerformClick(), Sub(m) m.btnAceptar.PerformClick())
+            End Sub)
+        Assert.Equal("El abono no puede ser mayor a la deuda, favor de verificar", textos(0))
+        Assert.Equal(100D, CDec(Valor("select abono from cuentaporpagarabono where id_cuentaporpagar = 96050")))
+        Assert.Equal(900D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
+    End Sub
+
+End Class
