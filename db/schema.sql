@@ -1113,7 +1113,7 @@ CREATE TABLE descripciondetalle (
 CREATE TABLE dias_pronostico (
   id_pronostico INT NOT NULL AUTO_INCREMENT,
   id_sucursal INT,
-  diapronostico INT DEFAULT 0,
+  diapronostico DATE,
   diasincluye VARCHAR(255),
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   pedidoautomatico INT DEFAULT 0,

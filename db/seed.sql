@@ -353,6 +353,10 @@ INSERT INTO tipomovimientocaja (id_tipomovimientocaja, descripcion, status) VALU
 -- Treasury movement types: balances and reports take 1 as money out and 2, 3 as money in; payments look up clave 'SAL'.
 INSERT INTO tesoreriatipomovimiento (id_tesoreriatipomovimiento, clave, tipo, status) VALUES
  (1,'SAL','SALIDA DINERO',1), (2,'ENT','ENTRADA DINERO',1), (3,'INI','INICIAL',1);
+-- The cash-box (cut) account, principal = 2, that the treasury cash box, shortages and surpluses post to, with its
+-- open balance (FormCuentasCatalogo gives each account one).
+INSERT INTO tesoreriacuenta (id_tesoreriacuenta, cuenta, descripcion, principal, status) VALUES (1,'CAJA','CAJA',2,1);
+INSERT INTO tesoreriasaldo (id_sucursal, id_tesoreriacuenta, importe, corte, status) VALUES (1,1,0,0,1);
 INSERT INTO tipomedio (id_tipomedio, medio, status) VALUES (1,'TELEFONO',1), (2,'WHATSAPP',1), (3,'APLICACION',1), (5,'PLATAFORMA',1);
 INSERT INTO tipoetiqueta (id_tipoetiqueta, tipo) VALUES (1,'INDIVIDUAL'), (2,'CAJA');
 INSERT INTO tipopagocompra (id_tipopagocompra, tipo, contado, status) VALUES (1,'CONTADO',1,1), (2,'CREDITO',0,1);

@@ -281,8 +281,7 @@ Public Class CajaInventarioTests
         Empleado(902, "CARLA ABONO")
         Faltante(902, 60D, 1)
         Dato("insert into tipopagofaltante (id_tipopagofaltante,tipo,status) values (9076,'EFECTIVO ABONO',1)")
-        Dato("insert into tesoreriacuenta (id_tesoreriacuenta,cuenta,principal,status) values (9076,'CAJA CORTE',2,1)")
-        Dato("insert into tesoreriasaldo (id_sucursal,id_tesoreriacuenta,importe,corte,status) values (1,9076,0,0,1)")
+        Dim saldo = CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0"))
         Dato("insert into tesoreriacaja (id_sucursal,fechacaja,corte,status) values (1,curdate()-interval 15 day,0,1)")
         Dim textos = Correr(Sub()
                                 Dim f = Ventanas.FormAbonoFaltantes
@@ -302,7 +301,7 @@ Public Class CajaInventarioTests
                             End Sub, DialogResult.Yes)
         Assert.Contains("CARLA ABONO  se hará en EFECTIVO ABONO con un abono de 60", textos.Single())
         Assert.Equal("1 60.0000", Valor("select concat(f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902"))
-        Assert.Equal(60D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=9076")))
+        Assert.Equal(saldo + 60D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
     End Sub
 
 End Class

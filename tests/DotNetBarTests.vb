@@ -1,0 +1,150 @@
+Imports System.Threading
+Imports DevComponents.DotNetBar.SuperGrid
+
+''' <summary>
+''' The windows built on the DotNetBar replacement (issue 8): the lot traceability grid, the forecast calendar (J107)
+''' and the treasury cash box with its spinner (J068), each opened from its menu item.
+''' </summary>
+Public Class DotNetBarTests
+
+    ''' <summary>Clicks the main menu item as the user does; the modal window it opens goes to ventana, then closes.</summary>
+    Private Shared Function Menu(item As Func(Of ToolStripItem), ventana As Action(Of Form)) As List(Of String)
+        IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1
+        Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
+        Dim fallo As Exception = Nothing, tomada = False
+        Dim textos = Responder(Sub() item().PerformClick(), DialogResult.Yes,
+                               Sub(f)
+                                   If tomada Then Return
+                                   tomada = True
+                                   Try
+                                       ventana(f)
+                                   Catch ex As Exception
+                                       fallo = ex
+                                   End Try
+                                   f.Close()
+                               End Sub)
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return textos
+    End Function
+
+    ''' <summary>Inside a window: lets it run (its worker thread hands back through Invoke) until listo holds.</summary>
+    Private Shared Sub Esperar(listo As Func(Of Boolean))
+        Dim fin = Now.AddSeconds(30)
+        While Not listo() AndAlso Now < fin
+            System.Windows.Forms.Application.DoEvents() : Thread.Sleep(20)
+        End While
+        Assert.True(listo())
+    End Sub
+
+    <Fact>
+    Public Sub Trazabilidad_UnLoteConSusArticulosYLosMovimientosDeSusCodigos()
+        Dato("insert into familia (id_familia, familia, status) values (95001, 'POLLO TRAZA', 1)")
+        Dato("insert into articulo (id_articulo, nombre, id_familia, status) values (95001, 'PECHUGA TRAZA', 95001, 1)")
+        Dato("insert into lote (id_lote, num_lote, status) values (95001, 'L-95001', 1)")
+        Dato("insert into codigobarra (id_codigobarra, id_articulo, id_lote, codigo, status) values (95001, 95001, 95001, 'C-95001', 1), (95002, 95001, 95001, 'C-95002', 1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento, id_sucursal, id_sucursalreferencia, id_tipomovimientoinventario, tabla, status) values (95001, 1, 5, 1, 'TRASPASO', 1), (95002, 5, null, 15, 'VENTA', 1)")
+        Dato("insert into inventariomovimientodetalle (id_inventariomovimientodetalle, id_sucursal, id_inventariomovimiento, id_inventariomovimientosucursal, id_articulo, cantidad, id_codigobarra, id_lote, status) values " &
+             "(95001, 1, 95001, 1, 95001, 2, 95001, 95001, 1), (95002, 5, 95002, 5, 95001, 1.5, 95001, 95001, 1), (95003, 1, 95001, 1, 95001, 3, 95002, 95001, 1)")
+        Dim arbol As TreeView = Nothing, giro = False
+        Menu(Function() Ventanas.FormPrincipal.SeguimientoDeCódigosToolStripMenuItem,
+             Sub(f)
+                 Dim d As SuperGridDemo.DemoMasterDetail = f
+                 d.rbLote.Checked = True
+                 d.txtLote.Text = "L-95001" : d.lblID_lote.Text = "95001"
+                 d.TSGenerar.PerformClick()
+                 giro = d.CircularProgress.IsRunning
+                 Esperar(Function() Not d.CircularProgress.IsRunning AndAlso d.TSExcel.Visible)
+                 Dim lote = CType(d.Controls.OfType(Of SuperGridControl)().Single().PrimaryGrid.Rows.Single(), GridRow)
+                 Dim articulo = CType(CType(lote.Rows.Single(), GridPanel).Rows.Single(), GridRow)
+                 Dim codigos = CType(articulo.Rows.Single(), GridPanel).Rows.Cast(Of GridRow)()
+                 Assert.Equal({"L-95001", "PECHUGA TRAZA"}, {lote(1).Value, articulo(2).Value})
+                 Assert.Equal({"C-95001 PEDIDO NACIONAL 2.0000", "C-95001 SUCURSAL 5 1.5000", "C-95002 PEDIDO NACIONAL 3.0000"},
+                              codigos.Select(Function(r) r(2).Value & " " & r(3).Value & " " & r(6).Value).OrderBy(Function(s) s).ToArray())
+                 arbol = d.Controls.OfType(Of SuperGridControl)().Single().Controls.OfType(Of TreeView)().Single()
+                 Dim nodos As New List(Of String)
+                 Dim recorrer As Action(Of TreeNodeCollection) = Sub(ns)
+                                                                     For Each n As TreeNode In ns : nodos.Add(n.Text) : recorrer(n.Nodes) : Next
+                                                                 End Sub
+                 recorrer(arbol.Nodes)
+                 Assert.Contains(nodos, Function(t) t.StartsWith("95001 | L-95001"))
+                 Assert.Contains(nodos, Function(t) t.Contains("C-95002 | PEDIDO NACIONAL") AndAlso t.Contains("3.0000"))
+             End Sub)
+        Assert.True(giro)
+    End Sub
+
+    <Fact>
+    Public Sub J068_CajaDeTesoreriaAbiertaConEntradaYSalidaYCortada()
+        ' One box is open at a time (the menu's gate): boxes that other tests leave open are closed first.
+        Dato("update tesoreriacaja set corte = 1 where corte = 0")
+        Dato("insert into tesoreriacuenta (id_tesoreriacuenta, cuenta, descripcion, principal, status) select 95068, 'TESORERIA', 'TESORERIA', 1, 1 from dual where not exists (select 1 from tesoreriacuenta where principal = 1 and status = 1)")
+        Dim banco = CInt(Valor("select id_tesoreriacuenta from tesoreriacuenta where principal = 1 and status = 1 limit 1"))
+        Dato("insert into tesoreriasaldo (id_sucursal, id_tesoreriacuenta, importe, corte, status) select 1, @0, 0, 0, 1 from dual where not exists (select 1 from tesoreriasaldo where id_tesoreriacuenta = @0 and corte = 0 and status = 1)", banco)
+        Dim saldo = "select importe from tesoreriasaldo where corte = 0 and status = 1 and id_tesoreriacuenta = "
+        Dim antes = CDec(Valor(saldo & banco)), dia = Today.AddDays(-95), giro = False
+        Dim alMostrar As EventHandler = Sub(o, e) giro = Ventanas.FormTesoreriaCaja.CircularProgress.IsRunning
+        EnPrograma(Sub() AddHandler Ventanas.FormTesoreriaCaja.Shown, alMostrar)
+        Dim textos = Menu(Function() Ventanas.FormPrincipal.tFormTesoreriaCaja,
+                          Sub(f)
+                              Dim c As FormTesoreriaCaja = f
+                              RemoveHandler c.Shown, alMostrar
+                              Esperar(Function() c.TSAceptar.Enabled AndAlso Not c.CircularProgress.IsRunning)
+                              c.date1.Value = dia : c.txtCantidad.Text = "1000"
+                              c.TSAceptar.PerformClick()
+                          End Sub)
+        Assert.True(giro)
+        Assert.Contains("SE INICIÓ CAJA CORRECTAMENTE.", textos)
+        Assert.Equal(1000D, CDec(Valor(saldo & 1)))
+        Menu(Function() Ventanas.FormPrincipal.tFormTesoreriaMovimientosCaja,
+             Sub(f)
+                 Dim m As FormTesoreriaMovimientosCaja = f
+                 m.cmbTipoMovimiento.SelectedValue = 2 : m.txtImporte.Text = "200" : m.txtDetalle.Text = "fondo"
+                 m.TSGuardar.PerformClick()
+                 m.cmbTipoMovimiento.SelectedValue = 1 : m.txtImporte.Text = "50" : m.txtDetalle.Text = "pago"
+                 m.TSGuardar.PerformClick()
+             End Sub)
+        textos = Menu(Function() Ventanas.FormPrincipal.tFormTesoreriaCorteCaja,
+                      Sub(f)
+                          Dim c As FormTesoreriaCorteCaja = f
+                          Assert.Equal(1150D, CDec(c.txtTotal.Text))
+                          c.CmbCuenta.SelectedValue = banco : c.txtdetalle.Text = "corte j068"
+                          c.TSGuardar.PerformClick()
+                      End Sub)
+        Assert.Contains("Se realizó correctamente el corte.", textos)
+        Assert.Equal(antes + 1150D, CDec(Valor(saldo & banco)))
+        Assert.Equal(0D, CDec(Valor(saldo & 1)))
+        Assert.Equal("1 1150.0000", Valor("select concat(corte, ' ', importe) from tesoreriacaja where date(fechacaja) = '" & dia.ToString("yyyy-MM-dd") & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub J107_CalendarioDePronosticoMuestraVentasYGuardaDiasDeMuestra()
+        Dim primero = New Date(Today.Year, Today.Month, 1), pronostico = Today.AddDays(95)
+        Dato("insert into articulo (id_articulo, nombre, mostrarpantalla, status) values (95107, 'ALITA PRONOSTICO', 1, 1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento, id_sucursal, id_tipomovimientoinventario, fechaalta, status) values (95107, 2, 15, @0, 1)", primero.AddHours(12))
+        Dato("insert into inventariomovimientodetalle (id_inventariomovimientodetalle, id_sucursal, id_inventariomovimiento, id_inventariomovimientosucursal, id_articulo, cantidad, status) values (95107, 2, 95107, 2, 95107, 12, 1)")
+        Dim textos = Menu(Function() Ventanas.FormPrincipal.tFormCalendarioProyeccion,
+                          Sub(f)
+                              Dim c As FormCalendarioProyeccion = f
+                              Dim citas = c.CalendarView1.CalendarModel.Appointments
+                              Dim dias = Date.DaysInMonth(primero.Year, primero.Month)
+                              Assert.Equal(2 * dias, citas.Count)
+                              Assert.Equal({"7", "0"}, {c.lblTotal.Text, c.lblSeleccionado.Text})
+                              c.dtpFecha.Value = pronostico
+                              ' Picking the first day's Detalles shows that day's sales; its Guardar takes the day as a sample.
+                              citas.First(Function(a) a.Subject = "Detalles" AndAlso a.StartTime = primero).IsSelected = True
+                              Assert.True(c.PanelPendiente.Visible)
+                              Assert.Equal({"ALITA PRONOSTICO", "12.0000"}, {c.gridPendientes(0, 0).Value, CStr(c.gridPendientes(1, 0).Value)})
+                              citas.First(Function(a) a.Subject = "Guardar" AndAlso a.StartTime = primero).IsSelected = True
+                              Assert.Equal("1", c.lblSeleccionado.Text)
+                              c.dtpFecha.Value = pronostico.AddDays(1)
+                              Assert.Equal("0", c.lblSeleccionado.Text)
+                              c.dtpFecha.Value = pronostico
+                              Assert.Equal("1", c.lblSeleccionado.Text)
+                              ' The navigator's next month adds that month's days.
+                              c.DateNavigator1.Controls.OfType(Of Button)().Single(Function(b) b.Text = ">").PerformClick()
+                              Assert.Equal(2 * (dias + Date.DaysInMonth(primero.AddMonths(1).Year, primero.AddMonths(1).Month)), citas.Count)
+                          End Sub)
+        Assert.Equal({"Es necesario completar el número de dias para el pronostico para poder cambiar el dia", "AÚN NO SE COMPLETA LA SELECCIÓN."}, textos.Select(Function(t) t.Split(ChrW(10))(0).Trim()).ToArray())
+        Assert.Equal(1, CInt(Valor("select count(*) from dias_pronostico where id_sucursal = 2 and diapronostico = '" & pronostico.ToString("yyyy-MM-dd") & "' and diasincluye = '" & primero.ToString("yyyy-MM-dd") & "'")))
+    End Sub
+
+End Class
