@@ -107,17 +107,20 @@ Public Module Programa
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(caja, {New KeyPressEventArgs(tecla)})
     End Sub
 
-    ''' <summary>Runs a statement on the program's database, its values as parameters @0, @1, ...</summary>
-    Public Sub Dato(ByVal sql As String, ParamArray valores() As Object)
+    ''' <summary>Runs a statement on the program's database, its values as parameters @0, @1, ...; returns the id it inserted.</summary>
+    Public Function Dato(ByVal sql As String, ParamArray valores() As Object) As Long
+        Dim id As Long
         EnPrograma(Sub()
                        Dim cnx As New ClassConexion
                        cnx.Conectar()
                        Dim cmd = cnx.creadorSentencia(sql)
                        For i = 0 To valores.Length - 1 : cmd.Parameters.AddWithValue("@" & i, valores(i)) : Next
                        cmd.ExecuteNonQuery()
+                       id = cmd.LastInsertedId
                        cnx.Desconectar()
                    End Sub)
-    End Sub
+        Return id
+    End Function
 
     ''' <summary>
     ''' When d is the print dialog (Mono's DialogForm, which lists no printers here), picks the printer nombre in it as
@@ -131,10 +134,18 @@ Public Module Programa
         Return True
     End Function
 
-    ''' <summary>First column of the first row of a query on the program's database.</summary>
-    Public Function Valor(ByVal sql As String) As Object
+    ''' <summary>First column of the first row of a query on the program's database, as text ("" for none), its values as parameters @0, @1, ...</summary>
+    Public Function Valor(ByVal sql As String, ParamArray valores() As Object) As Object
         Dim resultado As Object = Nothing
-        EnPrograma(Sub() resultado = New ClassConexion().DevolverCAMPO("Tests", sql))
+        EnPrograma(Sub()
+                       Dim cnx As New ClassConexion
+                       cnx.Conectar()
+                       Dim cmd = cnx.creadorSentencia(sql)
+                       For i = 0 To valores.Length - 1 : cmd.Parameters.AddWithValue("@" & i, valores(i)) : Next
+                       Dim v = cmd.ExecuteScalar()
+                       resultado = If(v Is Nothing OrElse IsDBNull(v), "", CStr(v))
+                       cnx.Desconectar()
+                   End Sub)
         Return resultado
     End Function
 
