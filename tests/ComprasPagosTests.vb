@@ -57,6 +57,35 @@ Public Class ComprasPagosTests
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
+    ''' <summary>Picks the value in the combo as the user does (SelectionChangeCommitted).</summary>
+    Private Shared Sub Escoger(c As ComboBox, valor As Object)
+        c.SelectedValue = valor
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub J042_AltaDeProveedorConSuDomicilioYTipoDeArticulo()
+        Dato("insert into ciudad set id_ciudad = 96042, ciudad = 'CIUDAD J042', status = 1")
+        Dato("insert into cp set id_cp = 96042, id_ciudad = 96042, cp = '96042', status = 1")
+        Dato("insert into colonia set id_colonia = 96042, id_cp = 96042, nombre = 'COLONIA J042', status = 1")
+        Dato("insert into tipoarticuloproveedor set id_tipoarticuloproveedor = 96042, tipo = 'TIPO J042', status = 1")
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaProveedores,
+            Sub(f)
+                Dim p As FormAltaProveedores = f
+                p.TSInsertar.PerformClick()
+                p.txtNombre.Text = "PROV J042" : p.txtRazon.Text = "RAZON J042" : p.txtHomoclave.Text = "H42"
+                p.txtCalle.Text = "HIDALGO" : p.txtNumEx.Text = "42" : p.txtTelefono.Text = "8142"
+                Escoger(p.comboCiudad, 96042) : Escoger(p.ComboCP, 96042) : p.ComboColonias.SelectedValue = 96042
+                p.RadioServicio.Checked = True : p.RadioInsumo.Checked = True
+                p.CheckedTipoArticuloProveedor.SetItemChecked(p.CheckedTipoArticuloProveedor.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CInt(r(0)) = 96042), True)
+                p.TSInsertar.PerformClick()
+            End Sub)
+        Assert.StartsWith("Este campo es requerido", textos(0))
+        Dim id = CInt(Valor("select id_proveedor from proveedor where nombre = 'PROV J042' and colonia = '96042' and insumo = 1"))
+        Assert.Equal(96042, CInt(Valor("select id_tipoarticuloproveedor from proveedortipoarticulo where id_proveedor = " & id)))
+        Assert.Equal("8142", Valor("select telefono from proveedor where id_proveedor = " & id))
+    End Sub
+
     <Fact>
     Public Sub J049_CuentaPorPagarPagadaCanceladaYReactivada()
         Proveedor(96049, "PROV J049")
