@@ -91,7 +91,7 @@ Public Class FormInventarioFisicoPlanta
                 End If
             Else
                 dt = cnx.DataTable("" &
-                                   " select i.id_articulo,nombre, 0 as cantidad, unidad, '$' as signo,  " &
+                                   " select i.id_articulo,nombre, 0.0 as cantidad, unidad, '$' as signo,  " &
                                    "ifnull((select preciounitario from compraprecioarticulo  where id_articulo=i.id_articulo and date(fechaalta)<='" & fecha & "' " &
                                    "and status=1 order by fechaalta desc limit 1),0) as costo, 0.0 as costo_total, " &
                                    " null as justificacion, 0 as modificado, 0 as sugerido, 0 as cantidadanterior " &

@@ -107,4 +107,28 @@ Public Class InventarioMovimientosTests
         Assert.Equal("14 4.0000 CONTEO SUCURSAL", Valor("select concat(m.id_tipomovimientoinventario,' ',d.cantidad,' ',m.detalles) from lannenex.inventariomovimientodetalle d join lannenex.inventariomovimiento m on m.id_inventariomovimiento=d.id_inventariomovimiento and m.id_sucursal=d.id_sucursal where d.id_articulo=98085 and d.id_sucursal=5"))
     End Sub
 
+    <Fact>
+    Public Sub J087_InventarioFisicoDePlantaSeGuardaAutorizado()
+        Dato("insert into unidad (id_unidad,unidad,status) values (98087,'KG FISICO',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,status) values (98087,'PECHUGA FISICO',98087,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,inventariable,status) values (98087,39,1,1)")
+        Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (98087,39,50,now()-interval 1 day,1)")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormInventarioFisicoPlanta
+                                   f.Show()
+                                   f.ComboArea.SelectedValue = 39
+                                   f.btnGenerar.PerformClick()
+                                   Dim g = f.DataGridModificarCosto
+                                   Assert.Equal({"PECHUGA FISICO", "VALOR DE INVENTARIO"}, {g(1, 0).Value, g(1, 1).Value})
+                                   g.CurrentCell = g(2, 0)
+                                   g.BeginEdit(True) : g.EditingControl.Text = "7.5" : g.CurrentCell = g(7, 0)
+                                   f.TSInsertar.PerformClick()
+                                   Assert.False(f.TSInsertar.Visible)
+                                   f.Close()
+                               End Sub, DialogResult.Yes, AddressOf Autorizar)
+        Assert.Equal("Se guardó con éxito", textos.Last())
+        Assert.Equal("7.5000 50.0000 1", Valor("select concat(fisico,' ',costo,' ',enviado) from inventariofisico where id_articulo=98087 and id_sucursal=39"))
+        Assert.Equal("20 7.5000", Movimiento(98087))
+    End Sub
+
 End Class
