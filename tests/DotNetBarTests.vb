@@ -145,6 +145,35 @@ Public Class DotNetBarTests
                           End Sub)
         Assert.Equal({"Es necesario completar el número de dias para el pronostico para poder cambiar el dia", "AÚN NO SE COMPLETA LA SELECCIÓN."}, textos.Select(Function(t) t.Split(ChrW(10))(0).Trim()).ToArray())
         Assert.Equal(1, CInt(Valor("select count(*) from dias_pronostico where id_sucursal = 2 and diapronostico = '" & pronostico.ToString("yyyy-MM-dd") & "' and diasincluye = '" & primero.ToString("yyyy-MM-dd") & "'")))
+        ' The projection of the article over that day: branch 2 sold 12, split 30/50/20 %, saved for the forecast day.
+        Responder(Sub()
+                      Ventanas.FormPrincipal.tFormProyeccionArticulos.PerformClick()
+                      Dim p = Ventanas.FormProyeccionArticulos
+                      p.txtArticulo.Text = "ALITA PRONOSTICO" : p.lbIDArticulo.Text = "95107"
+                      p.fecha1.Value = primero : p.fecha2.Value = primero
+                      p.TSReporte.PerformClick()
+                      Dim fila = p.gridProyeccion.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("sucursal").Value) = "SUCURSAL 2")
+                      Assert.Equal({12D, 4D, 6D, 2D}, {"proyeccion", "porcentaje30", "porcentaje50", "porcentaje20"}.Select(Function(c) CDec(fila.Cells(c).Value)).ToArray())
+                      p.fechaProyeccion.Value = pronostico
+                      p.TSGuardar.PerformClick()
+                      p.Close()
+                  End Sub, DialogResult.Yes)
+        Assert.Equal("12.0000 4.0000 6.0000 2.0000", Valor("select concat(proyeccion, ' ', p30, ' ', p50, ' ', p20) from proyeccionsucursal where id_articulo = 95107 and id_sucursal = 2 and date(fechaproyeccion) = '" & pronostico.ToString("yyyy-MM-dd") & "'"))
+        ' The forecast report a week later compares with that day: branch 2's tab shows its sale and the article.
+        Dato("insert into venta (id_venta, id_sucursal, id_tipoventa, pagototal, fechaalta, status) values (95107, 2, 1, 150, @0, 1)", primero.AddHours(12))
+        Dato("insert into tiempo (id_tiempo, id_venta, id_ventasucursal, id_usuariorepartidor, status) values (95107, 95107, 2, 5, 1)")
+        Dato("insert into filtroarticulos (id_filtroarticulo, id_articulo, id_tiporeporte, status) values (95107, 95107, 2, 1)")
+        Menu(Function() Ventanas.FormPrincipal.tFormPronosticoVentas,
+             Sub(f)
+                 Dim r As FormReportePronosticoVentas = f
+                 r.cmbZona.SelectedValue = 1 : r.dtpFecha.Value = primero.AddDays(7)
+                 r.TSGenerar.PerformClick()
+                 Dim filas = r.tbReporte.TabPages("SUCURSAL 2").Controls.OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow)() _
+                     .Select(Function(x) x.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value & "")).ToArray()).ToList()
+                 Assert.Equal("$150.00", filas.First(Function(x) x(0) = "VENTAS")(1))
+                 Dim alita = filas.First(Function(x) x(0) = "ALITA PRONOSTICO")
+                 Assert.Equal({"12.00", "12:00 - 13:00", "12.00"}, {alita(1), filas.First(Function(x) x(1) = "CANTIDAD")(5), alita(5)})
+             End Sub)
     End Sub
 
 End Class
