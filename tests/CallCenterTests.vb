@@ -26,8 +26,8 @@ Public Class CallCenterTests
     <Fact>
     Public Sub J128_Queja_SeRegistraSeFinalizaYSeReporta()
         fechaHora = Today
-        Dim tipo = ReportesVentasTests.Ejecutar("insert into tipoqueja set tipo = 'PRODUCTO " & Now.Ticks & "', status = 1")
-        Dim tiempo = ReportesVentasTests.Ejecutar("insert into tipotiempo set descripcion = 'INMEDIATA', status = 1")
+        Dim tipo = Dato("insert into tipoqueja set tipo = @0, status = 1", "PRODUCTO " & Now.Ticks)
+        Dim tiempo = Dato("insert into tipotiempo set descripcion = 'INMEDIATA', status = 1")
         Dim f As FormAltaQuejas = Nothing
         Dim textos = Responder(Sub()
                                    f = New FormAltaQuejas
@@ -65,10 +65,10 @@ Public Class CallCenterTests
     <Fact>
     Public Sub J130_ReporteVentasAtencionClientes_DaLasVentasPorMedio()
         fechaHora = Today
-        Dim art = ReportesVentasTests.Ejecutar("insert into articulo set nombre = 'POLLO AC " & Now.Ticks & "', status = 1")
-        Dim venta = ReportesVentasTests.Ejecutar("insert into ventatmp set id_sucursal = 30, id_sucursalenvia = 5, id_usuario = 5, id_usuariosucursal = 1, pagototal = 250, tabla = 'VENTA', status = 1")
-        ReportesVentasTests.Ejecutar("insert into ventatmpdetalle set id_venta = " & venta & ", id_ventasucursal = 30, id_articulo = " & art & ", cantidad = 2, costo = 125")
-        ReportesVentasTests.Ejecutar("insert into relacionventas set id_sucursal = 30, id_tipomedio = 2, id_usuario = 5, id_usuariosucursal = 1, id_venta = " & venta & ", id_ventasucursal = 30, status = 1")
+        Dim art = Dato("insert into articulo set nombre = @0, status = 1", "POLLO AC " & Now.Ticks)
+        Dim venta = Dato("insert into ventatmp set id_sucursal = 30, id_sucursalenvia = 5, id_usuario = 5, id_usuariosucursal = 1, pagototal = 250, tabla = 'VENTA', status = 1")
+        Dato("insert into ventatmpdetalle set id_venta = @0, id_ventasucursal = 30, id_articulo = @1, cantidad = 2, costo = 125", venta, art)
+        Dato("insert into relacionventas set id_sucursal = 30, id_tipomedio = 2, id_usuario = 5, id_usuariosucursal = 1, id_venta = @0, id_ventasucursal = 30, status = 1", venta)
         Dim filas As List(Of String) = Nothing, enviadas As Object = Nothing
         Responder(Sub()
                       Dim f As New FormReporteVentasAC
@@ -89,8 +89,8 @@ Public Class CallCenterTests
 
     <Fact>
     Public Sub J131_ReporteRepartidores_DaLosPedidosPorRepartidor()
-        Dim venta = ReportesVentasTests.Venta("DOMICILIO", 26, 1, 2, 90, "'2020-06-06 14:00:00'")
-        ReportesVentasTests.Ejecutar("insert into tiempo set id_sucursal = 26, id_venta = " & venta & ", id_ventasucursal = 26, id_usuariorepartidor = 5, id_usuariorepartidorsucursal = 1, horaventa = '2020-06-06 14:00:00', horavuelta = '2020-06-06 14:40:00'")
+        Dim venta = ReportesVentasTests.Venta("DOMICILIO", 26, 1, 2, 90, "2020-06-06 14:00:00")
+        Dato("insert into tiempo set id_sucursal = 26, id_venta = @0, id_ventasucursal = 26, id_usuariorepartidor = 5, id_usuariorepartidorsucursal = 1, horaventa = '2020-06-06 14:00:00', horavuelta = '2020-06-06 14:40:00'", venta)
         Dim fila As String = Nothing
         Responder(Sub()
                       Dim f As New FormReporteRepartidores
@@ -106,7 +106,7 @@ Public Class CallCenterTests
 
     <Fact>
     Public Sub J134_QuienEntrego_DaLosRollosPorSucursalYRepartidor()
-        ReportesVentasTests.Ejecutar("insert into historialenviorollos set id_sucursalenviar = 5, id_usuario = 5, id_usuariosucursal = 1, cantidad = 12, fechaalta = '2020-07-07 10:00:00', status = 1")
+        Dato("insert into historialenviorollos set id_sucursalenviar = 5, id_usuario = 5, id_usuariosucursal = 1, cantidad = 12, fechaalta = '2020-07-07 10:00:00', status = 1")
         Dim fila As String = Nothing
         Responder(Sub()
                       Dim f As New FormQuienEntregoPedidosEspeciales
@@ -121,8 +121,8 @@ Public Class CallCenterTests
 
     <Fact>
     Public Sub J135_SupervisionRollos_DaLosRollosPorSucursalYHorario()
-        Dim pedido = ReportesVentasTests.Ejecutar("insert into pedidoespecial set id_sucursal = 1, id_sucursalenviar = 26, fechaentrega = concat(curdate(), ' 14:00:00'), status = 1")
-        ReportesVentasTests.Ejecutar("insert into pedidoespecialdetalle set id_pedidoespecial = " & pedido & ", id_pedidoespecialsucursal = 1, id_sucursal = 1, id_articulo = 598, cantidad = 3, costo = 150, status = 1")
+        Dim pedido = Dato("insert into pedidoespecial set id_sucursal = 1, id_sucursalenviar = 26, fechaentrega = concat(curdate(), ' 14:00:00'), status = 1")
+        Dato("insert into pedidoespecialdetalle set id_pedidoespecial = @0, id_pedidoespecialsucursal = 1, id_sucursal = 1, id_articulo = 598, cantidad = 3, costo = 150, status = 1", pedido)
         Dim total As String = Nothing, botones As List(Of String) = Nothing
         Responder(Sub()
                       Dim f As New FormSupervisionRollos
@@ -139,9 +139,9 @@ Public Class CallCenterTests
 
     ''' <summary>A customer with phone and neighbourhood, registered at branch 1; returns its id.</summary>
     Friend Shared Function Cliente(ByVal telefono As String) As Long
-        Dim colonia = ReportesVentasTests.Ejecutar("insert into colonia set id_sucursal = 1, nombre = 'CENTRO', status = 1")
-        Dim tel = ReportesVentasTests.Ejecutar("insert into telefono set id_sucursal = 1, telefono = '" & telefono & "', status = 1")
-        Return ReportesVentasTests.Ejecutar("insert into cliente set id_sucursal = 1, nombre = 'ANA', apellido = 'LOPEZ', calle = 'JUAREZ', numero = '10', id_colonia = " & colonia & ", id_coloniasucursal = 1, id_telefono = " & tel & ", id_telefonosucursal = 1, status = 1")
+        Dim colonia = Dato("insert into colonia set id_sucursal = 1, nombre = 'CENTRO', status = 1")
+        Dim tel = Dato("insert into telefono set id_sucursal = 1, telefono = @0, status = 1", telefono)
+        Return Dato("insert into cliente set id_sucursal = 1, nombre = 'ANA', apellido = 'LOPEZ', calle = 'JUAREZ', numero = '10', id_colonia = @0, id_coloniasucursal = 1, id_telefono = @1, id_telefonosucursal = 1, status = 1", colonia, tel)
     End Function
 
     <Fact>
@@ -166,7 +166,7 @@ Public Class CallCenterTests
             Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
         End Try
         Assert.Equal({"PORFAVOR SELECCIONE EL TELÉFONO DEL CLIENTE", "GUARDAR EVENTO" & vbCrLf & "¿DESEA REGISTRAR EL EVENTO?", "EL EVENTO HA SIDO REGISTRADO"}, textos)
-        Dim evento = CStr(Valor("select concat(id_evento, '|', id_sucursalenviar, '|', cotizacion, '|', anticipo) from eventos where id_cliente = " & cli))
+        Dim evento = CStr(Valor("select concat(id_evento, '|', id_sucursalenviar, '|', cotizacion, '|', anticipo) from eventos where id_cliente = @0", cli))
         Assert.EndsWith("|5|1000.0000|500.0000", evento)
         Dim contrato = IO.File.ReadAllText(IO.Directory.GetFiles(spool).Single())
         Assert.Contains("txtFolio: " & evento.Split("|"c)(0) & "-1", contrato)
@@ -176,7 +176,7 @@ Public Class CallCenterTests
     <Fact>
     Public Sub J133_PedidoEspecial_SeGuardaConSuAnticipo()
         Dim cli = Cliente("44" & (Now.Ticks Mod 100000000))
-        Dim art = ReportesVentasTests.Ejecutar("insert into articulo set nombre = 'PAQUETE FIESTA " & Now.Ticks & "', precioventa = 150, venta = 1, status = 1")
+        Dim art = Dato("insert into articulo set nombre = @0, precioventa = 150, venta = 1, status = 1", "PAQUETE FIESTA " & Now.Ticks)
         Dim textos = Responder(ReportesVentasTests.ConListaDeBusqueda(Sub()
                                    Dim f = Ventanas.FormPedidosEspeciales
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
@@ -199,7 +199,7 @@ Public Class CallCenterTests
                                                            End Sub)
         Assert.Equal("PORFAVOR SELECCIONE LA SUCURSAL DONDE SE ENVIARA EL PEDIDO", textos(0))
         Assert.Equal("EL PEDIDO HA SIDO REGISTRADO", textos.Last())
-        Assert.Equal("300.0000|5|" & Today.AddDays(2).ToString("yyyy-MM-dd") & " 11:00:00|2.0000|150.0000|100.0000|1", CStr(Valor("select concat(p.pagototal, '|', p.id_sucursalenviar, '|', p.fechaentrega, '|', d.cantidad, '|', d.costo, '|', a.anticipo, '|', a.id_tipopagoventa) from pedidoespecial p inner join pedidoespecialdetalle d on d.id_pedidoespecial = p.id_pedidoespecial inner join anticipos a on a.id_pedidoespecial = p.id_pedidoespecial where p.id_cliente = " & cli)))
+        Assert.Equal("300.0000|5|" & Today.AddDays(2).ToString("yyyy-MM-dd") & " 11:00:00|2.0000|150.0000|100.0000|1", CStr(Valor("select concat(p.pagototal, '|', p.id_sucursalenviar, '|', p.fechaentrega, '|', d.cantidad, '|', d.costo, '|', a.anticipo, '|', a.id_tipopagoventa) from pedidoespecial p inner join pedidoespecialdetalle d on d.id_pedidoespecial = p.id_pedidoespecial inner join anticipos a on a.id_pedidoespecial = p.id_pedidoespecial where p.id_cliente = @0", cli)))
     End Sub
 
 End Class

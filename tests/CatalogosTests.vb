@@ -55,27 +55,13 @@ Public Class CatalogosTests
         Return Nothing
     End Function
 
-    ''' <summary>Writes a prerequisite row; values go as ?p0, ?p1...; returns the new id.</summary>
-    Private Shared Function Insertar(sql As String, ParamArray valores() As Object) As Integer
-        Dim id As Integer
-        EnPrograma(Sub()
-                       Dim cnx As New ClassConexion
-                       cnx.Conectar()
-                       Dim cmd = cnx.creadorSentencia(sql)
-                       For i = 0 To valores.Length - 1 : cmd.Parameters.AddWithValue("?p" & i, valores(i)) : Next
-                       cmd.ExecuteNonQuery()
-                       id = cnx.GetLastInsertId()
-                   End Sub)
-        Return id
-    End Function
-
     ''' <summary>An article of type PRODUCTO with a new unit, inventory type, family and line; returns its id.</summary>
     Private Shared Function Articulo(nombre As String) As Integer
-        Dim u = Insertar("insert into unidad set unidad = 'PZA', contenedor = 1, status = 1")
-        Dim t = Insertar("insert into tipoinventario set tipo = 'INVENTARIO', status = 1")
-        Dim fa = Insertar("insert into familia set familia = ?p0, status = 1", "FAMILIA " & nombre)
-        Dim l = Insertar("insert into linea set linea = ?p0, status = 1", "LINEA " & nombre)
-        Return Insertar("insert into articulo set nombre = ?p0, clave = ?p0, id_unidad = ?p1, id_tipoinventario = ?p2, id_familia = ?p3, id_linea = ?p4, id_tipoarticulo = 1, status = 1", nombre, u, t, fa, l)
+        Dim u = Dato("insert into unidad set unidad = 'PZA', contenedor = 1, status = 1")
+        Dim t = Dato("insert into tipoinventario set tipo = 'INVENTARIO', status = 1")
+        Dim fa = Dato("insert into familia set familia = @0, status = 1", "FAMILIA " & nombre)
+        Dim l = Dato("insert into linea set linea = @0, status = 1", "LINEA " & nombre)
+        Return Dato("insert into articulo set nombre = @0, clave = @0, id_unidad = @1, id_tipoinventario = @2, id_familia = @3, id_linea = @4, id_tipoarticulo = 1, status = 1", nombre, u, t, fa, l)
     End Function
 
     <Fact>
@@ -109,14 +95,14 @@ Public Class CatalogosTests
                                                                            t.TSGuardar.PerformClick()
                                                                        End Sub)
         Assert.Equal({"Es necesario capturar el articulo.", "Información guardada correctamente."}, textos)
-        Assert.Equal("01:30:00", Valor("select tiempo_produccion from tiempoproduccion where status = 1 and id_articulo = " & id))
+        Assert.Equal("01:30:00", Valor("select tiempo_produccion from tiempoproduccion where status = 1 and id_articulo = @0", id))
     End Sub
 
     <Fact>
     Public Sub J037_PrecioPactadoAutorizado()
         Dim id = Articulo("POLLO J037")
-        Insertar("insert into inventario set id_articulo = ?p0, id_sucursal = 16, existencia = 0, status = 1", id)
-        Insertar("insert into usuario set id_usuario = 152, id_sucursal = 1, usuario = 'autoriza', password = md5('a'), nombre = 'AUTORIZA', id_perfil = 5, status = 1")
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = 16, existencia = 0, status = 1", id)
+        Dato("insert into usuario set id_usuario = 152, id_sucursal = 1, usuario = 'autoriza', password = md5('a'), nombre = 'AUTORIZA', id_perfil = 5, status = 1")
         Dim dentro As New List(Of String)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormCompraPrecioProveedor,
             Sub(f)
@@ -129,7 +115,7 @@ Public Class CatalogosTests
                                                               End Sub)
             End Sub)
         Assert.Contains("Modificación Exitosa", textos.Union(dentro))
-        Assert.Equal(25.5D, CDec(Valor("select costopactoprov from articulo where id_articulo = " & id)))
+        Assert.Equal(25.5D, CDec(Valor("select costopactoprov from articulo where id_articulo = @0", id)))
     End Sub
 
     <Fact>
@@ -145,13 +131,13 @@ Public Class CatalogosTests
                 c.TSInsertar.PerformClick()
             End Sub)
         Assert.Equal({"Favor de seleccionar", "¿Desea guardar los articulos?"}, textos)
-        Assert.Equal("1", Valor("select count(*) from articuloconversion where status = 1 and id_articulo = " & a & " and id_articuloconvertir = " & b))
+        Assert.Equal("1", Valor("select count(*) from articuloconversion where status = 1 and id_articulo = @0 and id_articuloconvertir = @1", a, b))
     End Sub
 
     <Fact>
     Public Sub J040_LoteDeUnaFamiliaYSuMerma()
         Dim art = Articulo("PIERNA J040")
-        Dim fam = CInt(Valor("select id_familia from articulo where id_articulo = " & art))
+        Dim fam = CInt(Valor("select id_familia from articulo where id_articulo = @0", art))
         Dim textos = Menu(Ventanas.FormPrincipal.GeneraciónDeLotesToolStripMenuItem,
             Sub(f)
                 Dim l As FormLotes = f
@@ -161,8 +147,8 @@ Public Class CatalogosTests
                 l.TSInsertar.PerformClick()
             End Sub)
         Assert.Equal({"Es necesario capturar el número de lote. Favor de Verificar", "Información Guardada Correctamente."}, textos)
-        Dim lote = CInt(Valor("select id_lote from lote where status = 1 and num_lote = '7' and date(fechacaduca) = curdate() + interval 10 day and id_familia = " & fam))
-        Insertar("insert into existencialote set id_lote = ?p0, id_articulo = ?p1, existencia = 10, status = 1", lote, art)
+        Dim lote = CInt(Valor("select id_lote from lote where status = 1 and num_lote = '7' and date(fechacaduca) = curdate() + interval 10 day and id_familia = @0", fam))
+        Dato("insert into existencialote set id_lote = @0, id_articulo = @1, existencia = 10, status = 1", lote, art)
         textos = Menu(Ventanas.FormPrincipal.tFormCapturaMermaLote,
             Sub(f)
                 Dim m As FormCapturaMermaLote = f
@@ -173,15 +159,15 @@ Public Class CatalogosTests
                 m.TSGuardar.PerformClick()
             End Sub)
         Assert.Equal("SE CAPTURÓ LA MERMA CON ÉXITO.", textos.Last())
-        Assert.Equal(8D, CDec(Valor("select existencia from existencialote where id_lote = " & lote & " and id_articulo = " & art)))
-        Assert.Equal("10", Valor("select m.id_tipomovimientoinventario from inventariomovimientodetalle d join inventariomovimiento m on m.id_inventariomovimiento = d.id_inventariomovimiento where d.id_lote = " & lote))
+        Assert.Equal(8D, CDec(Valor("select existencia from existencialote where id_lote = @0 and id_articulo = @1", lote, art)))
+        Assert.Equal("10", Valor("select m.id_tipomovimientoinventario from inventariomovimientodetalle d join inventariomovimiento m on m.id_inventariomovimiento = d.id_inventariomovimiento where d.id_lote = @0", lote))
     End Sub
 
     <Fact>
     Public Sub J038_RangoDeEtiquetaMasterYSusCodigos()
         Dim id = Articulo("POLLO J038")
-        Insertar("insert into filtroarticulos set id_articulo = ?p0, id_sucursal = 16, status = 1", id)
-        Insertar("insert into articulorango set id_articulo = ?p0, rango = 12, status = 1", id)
+        Dato("insert into filtroarticulos set id_articulo = @0, id_sucursal = 16, status = 1", id)
+        Dato("insert into articulorango set id_articulo = @0, rango = 12, status = 1", id)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaCodeBar,
             Sub(f)
                 Dim c As FormAltaCodeBar = f
@@ -192,11 +178,11 @@ Public Class CatalogosTests
                 c.TSAlta.PerformClick()
             End Sub)
         Assert.Equal({"No se ha seleccionado ningún articulo. Favor de Verificar", "Información Guardada Correctamente"}, textos)
-        Assert.Equal("12.0000", Valor("select rango from rangoetiqueta where status = 1 and id_tipoetiqueta = 2 and cantidad = 2 and id_articulo = " & id))
-        Assert.Equal("1", Valor("select etiqueta from filtroarticulos where id_sucursal = 16 and id_articulo = " & id))
-        Dim master = Insertar("insert into codigobarra set id_articulo = ?p0, id_tipoetiqueta = 2, codigo = 'M038', status = 1", id)
+        Assert.Equal("12.0000", Valor("select rango from rangoetiqueta where status = 1 and id_tipoetiqueta = 2 and cantidad = 2 and id_articulo = @0", id))
+        Assert.Equal("1", Valor("select etiqueta from filtroarticulos where id_sucursal = 16 and id_articulo = @0", id))
+        Dim master = Dato("insert into codigobarra set id_articulo = @0, id_tipoetiqueta = 2, codigo = 'M038', status = 1", id)
         For Each codigo In {"U0381", "U0382"}
-            Insertar("insert into codigobarra set id_articulo = ?p0, id_tipoetiqueta = 1, codigo = ?p1, status = 1", id, codigo)
+            Dato("insert into codigobarra set id_articulo = @0, id_tipoetiqueta = 1, codigo = @1, status = 1", id, codigo)
         Next
         textos = Menu(Ventanas.FormPrincipal.tFormCodigosMaster,
             Sub(f)
@@ -208,13 +194,13 @@ Public Class CatalogosTests
                 m.TSGuardar.PerformClick()
             End Sub)
         Assert.Equal({"No se ha seleccionado ningún Master", "Información Guardada Correctamente"}, textos)
-        Assert.Equal("U0381,U0382", Valor("select group_concat(codigobarracompone order by codigobarracompone) from codigobarra_detalle where id_codigobarra = " & master))
+        Assert.Equal("U0381,U0382", Valor("select group_concat(codigobarracompone order by codigobarracompone) from codigobarra_detalle where id_codigobarra = @0", master))
     End Sub
 
     <Fact>
     Public Sub J039_ReimpresionDeEtiquetasMarcadas()
         Dim id = Articulo("ALAS J039")
-        Insertar("insert into codigobarra set id_articulo = ?p0, id_tipoetiqueta = 1, codigo = '0390391', status = 1", id)
+        Dato("insert into codigobarra set id_articulo = @0, id_tipoetiqueta = 1, codigo = '0390391', status = 1", id)
         Dim archivo = IO.Path.Combine(Application.StartupPath, "etiquetas.txt"), escrito = ""
         Menu(Ventanas.FormPrincipal.tFormReimpresionCodigos,
             Sub(f)
@@ -233,8 +219,8 @@ Public Class CatalogosTests
     <Fact>
     Public Sub J032_ArticuloFiltradoParaUnReporteYExcluidoDeAuditorias()
         Dim id = Articulo("MOLLEJA J032")
-        Insertar("insert into inventario set id_articulo = ?p0, id_sucursal = 16, existencia = 0, status = 1", id)
-        Dim reporte = Insertar("insert into tiporeporte set nombre = 'REPORTE J032', status = 1")
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = 16, existencia = 0, status = 1", id)
+        Dim reporte As Integer = Dato("insert into tiporeporte set nombre = 'REPORTE J032', status = 1")
         Dim textos = Menu(Ventanas.FormPrincipal.tFormFiltroArticulos,
             Sub(f)
                 Dim r As FormFiltroArticulos = f
@@ -245,7 +231,7 @@ Public Class CatalogosTests
                 r.TSGuardar.PerformClick()
             End Sub)
         Assert.Equal({"LOS CAMBIOS SE HAN REALIZADO"}, textos)
-        Assert.Equal("1", Valor("select status from filtroarticulos where id_sucursal = 16 and id_tiporeporte = " & reporte & " and id_articulo = " & id))
+        Assert.Equal("1", Valor("select status from filtroarticulos where id_sucursal = 16 and id_tiporeporte = @0 and id_articulo = @1", reporte, id))
         textos = Menu(Ventanas.FormPrincipal.tFormArticulosExluidos,
             Sub(f)
                 Dim x As FormArticulosExluidos = f
@@ -263,9 +249,9 @@ Public Class CatalogosTests
     <Fact>
     Public Sub J030_NuevoCostoDeUnArticuloDeLaLinea()
         Dim id = Articulo("PECHUGA J030")
-        Dim linea = CInt(Valor("select id_linea from articulo where id_articulo = " & id))
-        Insertar("insert into compraprecioarticulo set id_sucursal = 1, id_articulo = ?p0, cantidad = 1, preciounitario = 10, fechaalta = now() - interval 1 day, status = 1", id)
-        Insertar("insert into inventariomovimiento set id_sucursal = 16, id_tipomovimientoinventario = 20, fechaalta = now() - interval 2 day, status = 1")
+        Dim linea = CInt(Valor("select id_linea from articulo where id_articulo = @0", id))
+        Dato("insert into compraprecioarticulo set id_sucursal = 1, id_articulo = @0, cantidad = 1, preciounitario = 10, fechaalta = now() - interval 1 day, status = 1", id)
+        Dato("insert into inventariomovimiento set id_sucursal = 16, id_tipomovimientoinventario = 20, fechaalta = now() - interval 2 day, status = 1")
         Dim textos = Menu(Ventanas.FormPrincipal.tFormModificarCostoArticulo,
             Sub(f)
                 Dim m As FormModificarCostoArticulo = f
@@ -281,7 +267,7 @@ Public Class CatalogosTests
                 m.btnAceptar.PerformClick()
             End Sub, DialogResult.Yes)
         Assert.Equal({"Elija primero una linea", "¿Desea modificar los costos de los articulos?"}, textos)
-        Assert.Equal(12.5D, CDec(Valor("select preciounitario from compraprecioarticulo where status = 1 and id_articulo = " & id & " order by fechaalta desc limit 1")))
+        Assert.Equal(12.5D, CDec(Valor("select preciounitario from compraprecioarticulo where status = 1 and id_articulo = @0 order by fechaalta desc limit 1", id)))
     End Sub
 
     <Fact>
@@ -293,19 +279,19 @@ Public Class CatalogosTests
                 r.btnAgregar.PerformClick()
                 Elegir(Sub() r.btnBuscarProveedor.PerformClick(), id)
                 r.txtCantidadSalida.Text = "1" : r.txtRangoSalida.Text = "20"
-                r.ComboUnidadSalida.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = " & id))
+                r.ComboUnidadSalida.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = @0", id))
                 r.btnAgregar.PerformClick()
                 r.TSInsertar.PerformClick()
             End Sub)
         Assert.StartsWith("Este campo es requerido", textos(0))
         Assert.Equal("¿Desea dar de alta los rangos de articulos?", textos.Last())
-        Assert.Equal(20D, CDec(Valor("select rango from articulorango where status = 1 and id_articulo = " & id)))
+        Assert.Equal(20D, CDec(Valor("select rango from articulorango where status = 1 and id_articulo = @0", id)))
     End Sub
 
     <Fact>
     Public Sub J028_TextosDelTicketDeArticuloYSucursal()
         Dim id = Articulo("COMBO J028")
-        Insertar("update articulo set venta = 1 where id_articulo = ?p0", id)
+        Dato("update articulo set venta = 1 where id_articulo = @0", id)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormDescripcionTicket,
             Sub(f)
                 Dim d As FormDescripcionTicket = f
@@ -316,7 +302,7 @@ Public Class CatalogosTests
                 d.TSGuardar.PerformClick()
             End Sub)
         Assert.Equal({"Es necesario capturar la cantidad. Favor de verificar", "Información Guardada Correctamente."}, textos)
-        Assert.Equal("PIEZAS DE POLLO", Valor("select descripcion from descripciondetalle where status = 1 and cantidad = 2 and id_articulo = " & id))
+        Assert.Equal("PIEZAS DE POLLO", Valor("select descripcion from descripciondetalle where status = 1 and cantidad = 2 and id_articulo = @0", id))
         textos = Menu(Ventanas.FormPrincipal.tFormAltaMensajeTicket,
             Sub(f)
                 Dim m As FormAltaMensajeTicket = f
@@ -342,8 +328,8 @@ Public Class CatalogosTests
                 nombres = a.gridArticulos.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToList()
             End Sub)
         Assert.Contains("HIGADO J026", nombres)
-        Assert.Equal("1", Valor("select reporte from articuloinventariosucursal where status = 1 and id_articulo = " & id))
-        Insertar("update articulo set venta = 1 where id_articulo = ?p0", id)
+        Assert.Equal("1", Valor("select reporte from articuloinventariosucursal where status = 1 and id_articulo = @0", id))
+        Dato("update articulo set venta = 1 where id_articulo = @0", id)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormArticuloporSucursal,
             Sub(f)
                 Dim a As FormArticuloporSucursal = f
@@ -355,13 +341,13 @@ Public Class CatalogosTests
                 a.TSGuardar.PerformClick()
             End Sub)
         Assert.Equal({"Se actualizarón los registros con éxito"}, textos)
-        Assert.Equal("1", Valor("select status from articuloporsucursal where id_sucursal = 2 and id_articulo = " & id))
+        Assert.Equal("1", Valor("select status from articuloporsucursal where id_sucursal = 2 and id_articulo = @0", id))
     End Sub
 
     <Fact>
     Public Sub J031_BajaDeArticuloSinMovimientos()
         Dim id = Articulo("PATA J031")
-        Insertar("insert into inventario set id_articulo = ?p0, id_sucursal = 16, existencia = 0, status = 1", id)
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = 16, existencia = 0, status = 1", id)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormBajaArticulosxMovimientos,
             Sub(f)
                 Dim b As FormBajaArticulosxMovimientos = f
@@ -379,8 +365,8 @@ Public Class CatalogosTests
                 b.btnCancelar.PerformClick()
             End Sub, DialogResult.Yes)
         Assert.Equal("ESPECIFICA EL ARTÍCULO QUE DESEAS BUSCAR, POR FAVOR", textos(0))
-        Assert.Equal("0", Valor("select status from articulo where id_articulo = " & id))
-        Assert.Equal("0", Valor("select status from inventario where id_articulo = " & id))
+        Assert.Equal("0", Valor("select status from articulo where id_articulo = @0", id))
+        Assert.Equal("0", Valor("select status from inventario where id_articulo = @0", id))
     End Sub
 
     <Fact>
@@ -392,20 +378,20 @@ Public Class CatalogosTests
                 c.TSGuardar.PerformClick()
                 Elegir(Sub() c.btnBuscar.PerformClick(), id)
                 c.txtCodigo.Text = "7501234567890" : c.txtCantidad.Text = "1" : c.chkVentaExterna.Checked = True
-                c.cmbUnidad.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = " & id))
+                c.cmbUnidad.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = @0", id))
                 c.btnAgregar.PerformClick()
                 c.TSGuardar.PerformClick()
             End Sub)
         Assert.Equal({"ES NECESARIO SELECCIONAR UN ARTÍCULO", "INFORMACIÓN REGISTRADA CORRECTAMENTE"}, textos)
-        Assert.Equal("1", Valor("select ventaexterna from articulocodigobarra where status = 1 and codigobarra = '7501234567890' and id_articulo = " & id))
+        Assert.Equal("1", Valor("select ventaexterna from articulocodigobarra where status = 1 and codigobarra = '7501234567890' and id_articulo = @0", id))
     End Sub
 
     <Fact>
     Public Sub J035_ArticulosQueDescuentaUnaVenta()
         Dim combo = Articulo("COMBO J035"), pollo = Articulo("POLLO J035"), papas = Articulo("PAPAS J035")
-        Insertar("update articulo set venta = 1, compuesto = 1, produccion = 0 where id_articulo = ?p0", combo)
-        Insertar("insert into compuestodetalle set id_articulocompuesto = ?p0, id_articulo = ?p1, cantidad = 0.5, status = 1", combo, pollo)
-        Insertar("insert into compuestodetalle set id_articulocompuesto = ?p0, id_articulo = ?p1, cantidad = 2, status = 1", combo, papas)
+        Dato("update articulo set venta = 1, compuesto = 1, produccion = 0 where id_articulo = @0", combo)
+        Dato("insert into compuestodetalle set id_articulocompuesto = @0, id_articulo = @1, cantidad = 0.5, status = 1", combo, pollo)
+        Dato("insert into compuestodetalle set id_articulocompuesto = @0, id_articulo = @1, cantidad = 2, status = 1", combo, papas)
         Dim filas As New List(Of String)
         Menu(Ventanas.FormPrincipal.tFormPlataformaDescuentoInventario,
             Sub(f)
@@ -419,7 +405,7 @@ Public Class CatalogosTests
     <Fact>
     Public Sub J036_ArticuloDeUnProveedorConSuRango()
         Dim art = Articulo("POLLO J036")
-        Dim prov = Insertar("insert into proveedor set nombre = 'PROVEEDOR J036', status = 1")
+        Dim prov = Dato("insert into proveedor set nombre = 'PROVEEDOR J036', status = 1")
         Dim textos = Menu(Ventanas.FormPrincipal.tFormProveedorArticulo,
             Sub(f)
                 Dim p As FormProveedorArticulo = f
@@ -431,14 +417,14 @@ Public Class CatalogosTests
                 p.TSInsertar.PerformClick()
             End Sub)
         Assert.Equal({"Favor de poner un rango.", "¿Desea guardar los cambios?"}, textos)
-        Assert.Equal("1", Valor("select status from articuloproveedor where id_proveedor = " & prov & " and id_articulo = " & art))
-        Assert.Equal(10D, CDec(Valor("select rango from compraunidad where status = 1 and id_proveedor = " & prov & " and id_articulo = " & art)))
+        Assert.Equal("1", Valor("select status from articuloproveedor where id_proveedor = @0 and id_articulo = @1", prov, art))
+        Assert.Equal(10D, CDec(Valor("select rango from compraunidad where status = 1 and id_proveedor = @0 and id_articulo = @1", prov, art)))
     End Sub
 
     <Fact>
     Public Sub J033_PromocionDeUnArticuloEnUnaSucursal()
         Dim art = Articulo("ALAS J033")
-        Insertar("update articulo set venta = 1 where id_articulo = ?p0", art)
+        Dato("update articulo set venta = 1 where id_articulo = @0", art)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormPromociones,
             Sub(f)
                 Dim p As FormPromociones = f
@@ -453,14 +439,14 @@ Public Class CatalogosTests
         Assert.StartsWith("Este campo es requerido", textos(0))
         Assert.Equal("¿Desea guardar la promoción?", textos.Last())
         Dim promo = Valor("select id_promocion from promocion where status = 1 and nombre = 'PROMO J033'")
-        Assert.Equal(2D, CDec(Valor("select cantidad from promociondetalle where id_promocion = " & promo & " and id_articulo = " & art)))
-        Assert.Equal("2", Valor("select group_concat(id_sucursal) from promocionsucursal where id_promocion = " & promo))
+        Assert.Equal(2D, CDec(Valor("select cantidad from promociondetalle where id_promocion = @0 and id_articulo = @1", promo, art)))
+        Assert.Equal("2", Valor("select group_concat(id_sucursal) from promocionsucursal where id_promocion = @0", promo))
     End Sub
 
     <Fact>
     Public Sub J034_CortesiaDeUnArticuloImpresa()
         Dim art = Articulo("REFRESCO J034")
-        Insertar("update articulo set venta = 1 where id_articulo = ?p0", art)
+        Dato("update articulo set venta = 1 where id_articulo = @0", art)
         Dim reporte = "", dentro As New List(Of String)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormCortesias,
             Sub(f)
@@ -477,8 +463,8 @@ Public Class CatalogosTests
                                                                End Sub)
             End Sub)
         Assert.Equal({"¿Está seguro que ADMINISTRADOR  es responsable de la cortesía?", "¿Desea guardar la cortesia?"}, textos.Union(dentro))
-        Dim id = Valor("select id_cortesia from cortesia where empresa = 'EMPRESA J034' and cantidad = 3 and id_articulo = " & art)
-        Assert.Equal("2", Valor("select group_concat(id_sucursal) from cortesiasucursal where status = 1 and id_cortesia = " & id))
+        Dim id = Valor("select id_cortesia from cortesia where empresa = 'EMPRESA J034' and cantidad = 3 and id_articulo = @0", art)
+        Assert.Equal("2", Valor("select group_concat(id_sucursal) from cortesiasucursal where status = 1 and id_cortesia = @0", id))
         Assert.Contains("EMPRESA J034", reporte)
         Assert.Contains("REFRESCO J034", reporte)
     End Sub
@@ -486,10 +472,10 @@ Public Class CatalogosTests
     <Fact>
     Public Sub J041_TrazabilidadDeUnLote()
         Dim art = Articulo("POLLO J041")
-        Dim lote = Insertar("insert into lote set num_lote = 'L041', id_familia = (select id_familia from articulo where id_articulo = ?p0), status = 1", art)
-        Dim cb = Insertar("insert into codigobarra set id_articulo = ?p0, id_lote = ?p1, id_tipoetiqueta = 1, codigo = '0410411', status = 1", art, lote)
-        Dim mov = Insertar("insert into inventariomovimiento set id_sucursal = 16, id_tipomovimientoinventario = 2, id_sucursalreferencia = 17, tabla = 'traspaso', id_tabla = 7, status = 1")
-        Insertar("insert into inventariomovimientodetalle set id_sucursal = 16, id_inventariomovimiento = ?p0, id_inventariomovimientosucursal = 16, id_articulo = ?p1, id_codigobarra = ?p2, id_lote = ?p3, cantidad = 1, status = 1", mov, art, cb, lote)
+        Dim lote = Dato("insert into lote set num_lote = 'L041', id_familia = (select id_familia from articulo where id_articulo = @0), status = 1", art)
+        Dim cb = Dato("insert into codigobarra set id_articulo = @0, id_lote = @1, id_tipoetiqueta = 1, codigo = '0410411', status = 1", art, lote)
+        Dim mov = Dato("insert into inventariomovimiento set id_sucursal = 16, id_tipomovimientoinventario = 2, id_sucursalreferencia = 17, tabla = 'traspaso', id_tabla = 7, status = 1")
+        Dato("insert into inventariomovimientodetalle set id_sucursal = 16, id_inventariomovimiento = @0, id_inventariomovimientosucursal = 16, id_articulo = @1, id_codigobarra = @2, id_lote = @3, cantidad = 1, status = 1", mov, art, cb, lote)
         Dim codigos As DataTable = Nothing
         Menu(Ventanas.FormPrincipal.SeguimientoDeCódigosToolStripMenuItem,
             Sub(f)
@@ -510,11 +496,11 @@ Public Class CatalogosTests
 
     <Fact>
     Public Sub J022_AltaDeArticuloYDeFamiliaDeUnaLinea()
-        Dim unidad = Insertar("insert into unidad set unidad = 'KG J022', contenedor = 0, status = 1")
-        Dim linea = Insertar("insert into linea set linea = 'LINEA J022', status = 1")
-        Dim tipo = Insertar("insert into tipoinventario set tipo = 'TIPO J022', status = 1")
-        Dim iva = Insertar("insert into iva set iva = 0, status = 1")
-        Dim grupo = Insertar("insert into grupoarticulo set nombre = 'GRUPO J022', activo = 1")
+        Dim unidad As Integer = Dato("insert into unidad set unidad = 'KG J022', contenedor = 0, status = 1")
+        Dim linea As Integer = Dato("insert into linea set linea = 'LINEA J022', status = 1")
+        Dim tipo As Integer = Dato("insert into tipoinventario set tipo = 'TIPO J022', status = 1")
+        Dim iva As Integer = Dato("insert into iva set iva = 0, status = 1")
+        Dim grupo As Integer = Dato("insert into grupoarticulo set nombre = 'GRUPO J022', activo = 1")
         Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaArticulos,
             Sub(f)
                 Dim a As FormAltaArticulos = f
@@ -540,7 +526,7 @@ Public Class CatalogosTests
     <Fact>
     Public Sub J023_RecetaCambioDeComponenteYRangoDeProduccion()
         Dim combo = Articulo("COMBO J023"), pollo = Articulo("POLLO J023")
-        Insertar("update articulo set compuesto = 1, venta = 1 where id_articulo = ?p0", combo)
+        Dato("update articulo set compuesto = 1, venta = 1 where id_articulo = @0", combo)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormAltaCompuestos,
             Sub(f)
                 Dim c As FormAltaCompuestos = f
@@ -552,7 +538,7 @@ Public Class CatalogosTests
                 c.TSInsertar.PerformClick()
             End Sub)
         Assert.Equal({"Favor de escribir la cantidad", "¿Desea guardar el compuesto?"}, textos)
-        Assert.Equal(0.25D, CDec(Valor("select cantidad from compuestodetalle where status = 1 and id_articulocompuesto = " & combo & " and id_articulo = " & pollo)))
+        Assert.Equal(0.25D, CDec(Valor("select cantidad from compuestodetalle where status = 1 and id_articulocompuesto = @0 and id_articulo = @1", combo, pollo)))
         Dim muslo = Articulo("MUSLO J023")
         textos = Menu(Ventanas.FormPrincipal.tFormActualizarCompuestos,
             Sub(f)
@@ -564,17 +550,17 @@ Public Class CatalogosTests
             End Sub)
         Assert.Equal("SELECCIONE PRIMERO EL ARTÍCULO COMPUESTO QUE SE VA REEMPLAZAR", textos(0))
         Assert.Equal("SE GUARDÓ CORRECTAMENTE LA INFORMACIÓN", textos.Last())
-        Assert.Equal(CStr(muslo), Valor("select id_articulo from compuestodetalle where status = 1 and id_articulocompuesto = " & combo))
+        Assert.Equal(CStr(muslo), Valor("select id_articulo from compuestodetalle where status = 1 and id_articulocompuesto = @0", combo))
         Menu(Ventanas.FormPrincipal.tFormArticuloRangoProduccion,
             Sub(f)
                 Dim r As FormArticuloRangoProduccion = f
                 Elegir(Sub() r.btnBuscarProveedor.PerformClick(), muslo)
                 r.txtCantidadSalida.Text = "1" : r.txtRangoSalida.Text = "5"
-                r.ComboUnidadSalida.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = " & muslo))
+                r.ComboUnidadSalida.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = @0", muslo))
                 r.btnAgregar.PerformClick()
                 r.TSInsertar.PerformClick()
             End Sub)
-        Assert.Equal(5D, CDec(Valor("select rango from articulorangoproduccion where status = 1 and id_articulo = " & muslo)))
+        Assert.Equal(5D, CDec(Valor("select rango from articulorangoproduccion where status = 1 and id_articulo = @0", muslo)))
     End Sub
 
 End Class

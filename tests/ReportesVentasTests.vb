@@ -8,17 +8,11 @@ Public Class ReportesVentasTests
         IDSucursal = 1 : NombreSucursal = "PEDIDO NACIONAL" : Servidor = 1 : IDUsuario = 5 : IDUsuarioSucursal = 1
     End Sub
 
-    Friend Shared Function Ejecutar(ByVal sql As String) As Long
-        Dim id As Long
-        EnPrograma(Sub() id = New ClassConexion().manipuladorDatos(sql, True))
-        Return id
-    End Function
-
     ''' <summary>A sale of one article at a branch, with its status, type and total.</summary>
-    Friend Shared Function Venta(ByVal articulo As String, ByVal sucursal As Integer, ByVal status As Integer, Optional ByVal tipo As Integer = 1, Optional ByVal total As Decimal = 100, Optional ByVal fecha As String = "now()") As Long
-        Dim art = Ejecutar("insert into articulo set nombre = '" & articulo & "', clave = '" & articulo & "', venta = 1, status = 1")
-        Dim id = Ejecutar("insert into venta set id_sucursal = " & sucursal & ", id_tipoventa = " & tipo & ", id_usuario = 5, id_usuariosucursal = 1, pagototal = " & total & ", efectivo = " & total & ", observacion = 'PRUEBA " & articulo & "', fechaalta = " & fecha & ", actualizacion = now(), status = " & status)
-        Ejecutar("insert into ventadetalle set id_sucursal = " & sucursal & ", id_venta = " & id & ", id_ventasucursal = " & sucursal & ", id_articulo = " & art & ", cantidad = 2, costo = " & total / 2 & ", fechaalta = " & fecha)
+    Friend Shared Function Venta(ByVal articulo As String, ByVal sucursal As Integer, ByVal status As Integer, Optional ByVal tipo As Integer = 1, Optional ByVal total As Decimal = 100, Optional ByVal fecha As String = Nothing) As Long
+        Dim art = Dato("insert into articulo set nombre = @0, clave = @0, venta = 1, status = 1", articulo)
+        Dim id = Dato("insert into venta set id_sucursal = @0, id_tipoventa = @1, id_usuario = 5, id_usuariosucursal = 1, pagototal = @2, efectivo = @2, observacion = @3, fechaalta = ifnull(@4, now()), actualizacion = now(), status = @5", sucursal, tipo, total, "PRUEBA " & articulo, fecha, status)
+        Dato("insert into ventadetalle set id_sucursal = @0, id_venta = @1, id_ventasucursal = @0, id_articulo = @2, cantidad = 2, costo = @3, fechaalta = ifnull(@4, now())", sucursal, id, art, total / 2, fecha)
         Return id
     End Function
 
@@ -76,8 +70,8 @@ Public Class ReportesVentasTests
 
     <Fact>
     Public Sub J147_ChecadorEncargadosEIncidencias_SeVenPorSucursal()
-        Ejecutar("insert into asistencias_encargadoop set id_sucursal = 5, id_usuario = 5, hora_entrada = '2026-01-01 08:05:00'")
-        Ejecutar("insert into incidencias_sucursal set id_sucursal = 5, id_usuario = 5, id_usuariosucursal = 1")
+        Dato("insert into asistencias_encargadoop set id_sucursal = 5, id_usuario = 5, hora_entrada = '2026-01-01 08:05:00'")
+        Dato("insert into incidencias_sucursal set id_sucursal = 5, id_usuario = 5, id_usuariosucursal = 1")
         Dim entradas As List(Of String) = Nothing, incidencias As Object = Nothing
         Responder(Sub()
                       Dim f As New FormReporteChecadorEncargadosOP
@@ -99,7 +93,7 @@ Public Class ReportesVentasTests
     <Fact>
     Public Sub J142_ReporteAnual_DaLaVentaPorDesplazamientoDelAnio()
         Dim nombre = "ANUAL" & Now.Ticks
-        Venta(nombre, 2, 1, , , "'2017-03-01 10:00:00'")
+        Venta(nombre, 2, 1, , , "2017-03-01 10:00:00")
         Dim fila As DataGridViewRow = Nothing
         Responder(Sub()
                       Dim f As New FormReporteAnual
@@ -115,7 +109,7 @@ Public Class ReportesVentasTests
 
     <Fact>
     Public Sub J145_OrdenDeServicio_SeGuardaYSeVeEnElReporte()
-        Dim depto = Ejecutar("insert into departamentos set nombre = 'MANTENIMIENTO " & Now.Ticks & "', correo = 'mantenimiento@localhost', servicio = 1, status = 1")
+        Dim depto = Dato("insert into departamentos set nombre = @0, correo = 'mantenimiento@localhost', servicio = 1, status = 1", "MANTENIMIENTO " & Now.Ticks)
         Dim textos As New List(Of String)
         For Each trabajo In {"CORTO", "LA FREIDORA DOS NO CALIENTA DESDE AYER"}
             textos.AddRange(Responder(ConListaDeBusqueda(Sub()
@@ -145,7 +139,7 @@ Public Class ReportesVentasTests
 
     <Fact>
     Public Sub J146_Mediciones_SeConfiguranYSeReportan()
-        Ejecutar("insert into medicion set id_sucursal = 5, medicion_luz = '120', medicion_agua = '30', medicion_gas = '15', status = 1")
+        Dato("insert into medicion set id_sucursal = 5, medicion_luz = '120', medicion_agua = '30', medicion_gas = '15', status = 1")
         Dim luz As List(Of String) = Nothing
         Responder(Sub()
                       Dim f As New FormConfiguracionMediciones
@@ -173,8 +167,8 @@ Public Class ReportesVentasTests
     <Fact>
     Public Sub J139_ReporteCortesias_ListaLasNoCanjeadas()
         Dim empresa = "EMPRESA " & Now.Ticks
-        Dim art = Ejecutar("insert into articulo set nombre = 'CORTESIA', status = 1")
-        Ejecutar("insert into cortesia set id_articulo = " & art & ", id_sucursal = 1, cantidad = 3, empresa = '" & empresa & "', codigo = 'C1', canjeado = 0, status = 1")
+        Dim art = Dato("insert into articulo set nombre = 'CORTESIA', status = 1")
+        Dato("insert into cortesia set id_articulo = @0, id_sucursal = 1, cantidad = 3, empresa = @1, codigo = 'C1', canjeado = 0, status = 1", art, empresa)
         Dim empresas As List(Of String) = Nothing
         Responder(Sub()
                       Dim f As New FormReporteCortesias
@@ -205,13 +199,13 @@ Public Class ReportesVentasTests
                                End Sub, DialogResult.OK, Sub(d) d.DialogResult = DialogResult.OK)
         Assert.Contains(CStr(folio), folios)
         Assert.Contains("DEBE ESPECIFICAR EL MOTIVO DE LA REIMPRESIÓN, POR FAVOR", textos)
-        Assert.Equal("1", CStr(Valor("select count(*) from auditoria where movimiento like 'REIMPRIME TICKET: VENTA CON FOLIO: " & folio & " %EL CLIENTE LO PIDIO'")))
+        Assert.Equal("1", CStr(Valor("select count(*) from auditoria where movimiento like @0", "REIMPRIME TICKET: VENTA CON FOLIO: " & folio & " %EL CLIENTE LO PIDIO")))
     End Sub
 
     <Fact>
     Public Sub J138_ReporteVentaTicket_DaTicketsEImportesPorSucursal()
-        Venta("TICKET1", 26, 1, 1, 100, "'2020-05-05 12:00:00'")
-        Venta("TICKET2", 26, 1, 2, 60, "'2020-05-05 13:00:00'")
+        Venta("TICKET1", 26, 1, 1, 100, "2020-05-05 12:00:00")
+        Venta("TICKET2", 26, 1, 2, 60, "2020-05-05 13:00:00")
         Dim filas As List(Of String()) = Nothing
         Responder(EnMexico(Sub()
                                Dim f As New FormReporteVentaTicket
@@ -228,8 +222,8 @@ Public Class ReportesVentasTests
 
     <Fact>
     Public Sub J144_VentaExterna_SeCobraYDescuentaElInventario()
-        Dim art = Ejecutar("insert into articulo set nombre = 'CAJA POLLO EXT " & Now.Ticks & "', clave = 'EXT', precioventa = 50, ventaexterna = 1, status = 1")
-        Ejecutar("insert into inventario set id_articulo = " & art & ", id_sucursal = 17, id_tiposalida = 1, existencia = 10, status = 1")
+        Dim art = Dato("insert into articulo set nombre = @0, clave = 'EXT', precioventa = 50, ventaexterna = 1, status = 1", "CAJA POLLO EXT " & Now.Ticks)
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = 17, id_tiposalida = 1, existencia = 10, status = 1", art)
         Dim textos = Responder(ConListaDeBusqueda(Sub()
                                    Dim f = Ventanas.FormVentasExternas
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
@@ -246,16 +240,16 @@ Public Class ReportesVentasTests
                                                              d.Close()
                                                          End Sub)
         Assert.Equal({"AGREGUE ARTICULOS PARA PODER REALIZAR UNA VENTA", "LA VENTA SE HA REALIZADO CORRECTAMENTE"}, textos)
-        Assert.Equal("TIENDA LA ESQUINA|150.0000|3.0000|50.0000|200.0000", CStr(Valor("select concat(v.alias_cliente, '|', v.pagototal, '|', d.cantidad, '|', d.costo, '|', p.importe) from ventaexterna v inner join ventaexternadetalle d on d.id_ventaexterna = v.id_ventaexterna inner join ventaexternadetallepago p on p.id_ventaexterna = v.id_ventaexterna where d.id_articulo = " & art)))
-        Assert.Equal("3.0000", CStr(Valor("select d.cantidad from inventariomovimientodetalle d inner join inventariomovimiento m on m.id_inventariomovimiento = d.id_inventariomovimiento where m.tabla = 'VENTAEXTERNA' and d.id_articulo = " & art)))
+        Assert.Equal("TIENDA LA ESQUINA|150.0000|3.0000|50.0000|200.0000", CStr(Valor("select concat(v.alias_cliente, '|', v.pagototal, '|', d.cantidad, '|', d.costo, '|', p.importe) from ventaexterna v inner join ventaexternadetalle d on d.id_ventaexterna = v.id_ventaexterna inner join ventaexternadetallepago p on p.id_ventaexterna = v.id_ventaexterna where d.id_articulo = @0", art)))
+        Assert.Equal("3.0000", CStr(Valor("select d.cantidad from inventariomovimientodetalle d inner join inventariomovimiento m on m.id_inventariomovimiento = d.id_inventariomovimiento where m.tabla = 'VENTAEXTERNA' and d.id_articulo = @0", art)))
     End Sub
 
     <Fact>
     Public Sub J141_CancelarFolioVenta_CancelaLaVentaEnLaSucursal()
-        Dim caja = Ejecutar("insert into lannenex.caja set id_sucursal = 5, corte = 0, status = 1")
-        Dim turno = Ejecutar("insert into lannenex.cajaturno set id_caja = " & caja & ", id_cajasucursal = 5, id_sucursal = 5, finturno = 0, status = 1")
-        Dim folio = Ejecutar("insert into lannenex.venta set id_sucursal = 5, id_tipoventa = 2, id_usuario = 5, id_usuariosucursal = 1, id_cajaturno = " & turno & ", pagototal = 120, alias_cliente = 'LUIS', status = 1")
-        Ejecutar("insert into lannenex.ventadetallepago set id_sucursal = 5, id_venta = " & folio & ", id_ventasucursal = 5, id_tipopagoventa = 1, importereal = 120, status = 1")
+        Dim caja = Dato("insert into lannenex.caja set id_sucursal = 5, corte = 0, status = 1")
+        Dim turno = Dato("insert into lannenex.cajaturno set id_caja = @0, id_cajasucursal = 5, id_sucursal = 5, finturno = 0, status = 1", caja)
+        Dim folio = Dato("insert into lannenex.venta set id_sucursal = 5, id_tipoventa = 2, id_usuario = 5, id_usuariosucursal = 1, id_cajaturno = @0, pagototal = 120, alias_cliente = 'LUIS', status = 1", turno)
+        Dato("insert into lannenex.ventadetallepago set id_sucursal = 5, id_venta = @0, id_ventasucursal = 5, id_tipopagoventa = 1, importereal = 120, status = 1", folio)
         Dim textos = Responder(Sub()
                                    Dim f As New FormCancelarFolioVenta
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
@@ -268,14 +262,14 @@ Public Class ReportesVentasTests
                                End Sub, DialogResult.Yes, Sub(d) CType(d, FormMotivoSucesos).btnAceptar.PerformClick())
         Assert.Equal("NO SE HA ENCONTRADO EL FOLIO 99999999.", textos(0))
         Assert.Equal("SE CANCELÓ CORRECTAMENTE", textos.Last())
-        Assert.Equal("3", CStr(Valor("select status from lannenex.venta where id_sucursal = 5 and id_venta = " & folio)))
-        Assert.Equal("1", CStr(Valor("select count(*) from lannenex.sucesos where detalles like 'CANCELACION DE VENTA CON FOLIO: " & folio & "-%'")))
+        Assert.Equal("3", CStr(Valor("select status from lannenex.venta where id_sucursal = 5 and id_venta = @0", folio)))
+        Assert.Equal("1", CStr(Valor("select count(*) from lannenex.sucesos where detalles like @0", "CANCELACION DE VENTA CON FOLIO: " & folio & "-%")))
     End Sub
 
     <Fact>
     Public Sub J137_AnalisisDetalleVenta_DaLaVentaDeLaSucursal()
-        Dim folio = Venta("ANALISIS", 26, 1, 1, 100, "'2020-08-08 12:00:00'")
-        Ejecutar("insert into ventadetallepago set id_sucursal = 26, id_venta = " & folio & ", id_ventasucursal = 26, id_tipopagoventa = 1, importereal = 100, id_remoto = 0, fechaalta = '2020-08-08 12:00:00', status = 1")
+        Dim folio = Venta("ANALISIS", 26, 1, 1, 100, "2020-08-08 12:00:00")
+        Dato("insert into ventadetallepago set id_sucursal = 26, id_venta = @0, id_ventasucursal = 26, id_tipopagoventa = 1, importereal = 100, id_remoto = 0, fechaalta = '2020-08-08 12:00:00', status = 1", folio)
         Dim fila As String = Nothing
         Responder(EnMexico(Sub()
                       Dim f As New FormAnalisisDetalleVentaNuevo

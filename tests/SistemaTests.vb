@@ -8,12 +8,6 @@ Public Class SistemaTests
         IDSucursal = 1 : NombreSucursal = "PEDIDO NACIONAL" : Servidor = 1 : IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5
     End Sub
 
-    Private Shared Function Ejecutar(ByVal sql As String) As Long
-        Dim id As Long
-        EnPrograma(Sub() id = New ClassConexion().manipuladorDatos(sql, True))
-        Return id
-    End Function
-
     ''' <summary>
     ''' Clicks the menu item of the main window and runs trabajo on the window it opens (the window is closed
     ''' afterwards); the dialogs that window opens go to consulta. Message boxes are answered with respuesta; their
@@ -81,7 +75,7 @@ Public Class SistemaTests
     <Fact>
     Public Sub J002_MenusSegunLosPermisosDelPerfil()
         Dim habilitado = Function(permiso As Integer)
-                             Ejecutar("update perfildetalle set status = " & permiso & " where id_perfil = 5 and id_ventanadetalle is null and id_ventana = (select id_ventana from ventana where formname = 'FormAltaCiudad')")
+                             Dato("update perfildetalle set status = @0 where id_perfil = 5 and id_ventanadetalle is null and id_ventana = (select id_ventana from ventana where formname = 'FormAltaCiudad')", permiso)
                              Dim activo As Boolean
                              EnPrograma(Sub()
                                             Evento(Ventanas.FormPrincipal.TimerPermisos, "OnTick", EventArgs.Empty)
@@ -96,8 +90,8 @@ Public Class SistemaTests
     <Fact>
     Public Sub J003_RecordatorioDeEventosYVerEvento()
         Dim nombre = "EVENTO " & Now.Ticks
-        Dim cliente = Ejecutar("insert into cliente set id_sucursal = 1, nombre = '" & nombre & "', apellido = 'X', status = 1")
-        Dim programado = Ejecutar("insert into programacionevento set id_cliente = " & cliente & ", id_clientesucursal = 1, diaevento = now() + interval 1 day, informacion = 'INFO " & nombre & "', status = 1")
+        Dim cliente = Dato("insert into cliente set id_sucursal = 1, nombre = @0, apellido = 'X', status = 1", nombre)
+        Dim programado = Dato("insert into programacionevento set id_cliente = @0, id_clientesucursal = 1, diaevento = now() + interval 1 day, informacion = @1, status = 1", cliente, "INFO " & nombre)
         Dim visto As String = Nothing
         Responder(Sub()
                       Evento(Ventanas.FormPrincipal.timerEvento, "OnTick", EventArgs.Empty)
@@ -116,11 +110,11 @@ Public Class SistemaTests
         Dim horario = Now.AddHours(4)
         ' The program alerts only for today's slots: from 20:00 on, a slot four hours ahead is tomorrow's.
         If horario.Date <> Today Then Return
-        Dim pedido = Ejecutar("insert into pedidoespecial set id_sucursal = 17, fechaentrega = '" & horario.ToString("yyyy-MM-dd HH:mm:00") & "', status = 1, surtido = 0, entregado = 0")
-        Ejecutar("insert into pedidoespecialdetalle set id_pedidoespecial = " & pedido & ", id_articulo = 598, cantidad = 3, status = 1")
-        Ejecutar("update configuracionesauditoria set valor = '1' where configuracion = 'ALARMA PEDIDOS ESPECIALES ROLLO'")
+        Dim pedido = Dato("insert into pedidoespecial set id_sucursal = 17, fechaentrega = @0, status = 1, surtido = 0, entregado = 0", horario.ToString("yyyy-MM-dd HH:mm:00"))
+        Dato("insert into pedidoespecialdetalle set id_pedidoespecial = @0, id_articulo = 598, cantidad = 3, status = 1", pedido)
+        Dato("update configuracionesauditoria set valor = '1' where configuracion = 'ALARMA PEDIDOS ESPECIALES ROLLO'")
         Dim horarios = CStr(Valor("select valor from configuracionesauditoria where configuracion = 'HORARIOS VENTA'"))
-        Ejecutar("update configuracionesauditoria set valor = '" & horario.ToString("HH:mm:00") & "' where configuracion = 'HORARIOS VENTA'")
+        Dato("update configuracionesauditoria set valor = @0 where configuracion = 'HORARIOS VENTA'", horario.ToString("HH:mm:00"))
         IDSucursal = 17
         Dim alerta As Form = Nothing
         Try
@@ -129,8 +123,8 @@ Public Class SistemaTests
                                                                                                                   f.Close()
                                                                                                               End Sub)
         Finally
-            Ejecutar("update configuracionesauditoria set valor = '0' where configuracion = 'ALARMA PEDIDOS ESPECIALES ROLLO'")
-            Ejecutar("update configuracionesauditoria set valor = '" & horarios & "' where configuracion = 'HORARIOS VENTA'")
+            Dato("update configuracionesauditoria set valor = '0' where configuracion = 'ALARMA PEDIDOS ESPECIALES ROLLO'")
+            Dato("update configuracionesauditoria set valor = @0 where configuracion = 'HORARIOS VENTA'", horarios)
         End Try
         Assert.IsType(Of FormAlertaRollos)(alerta)
         Assert.True(DirectCast(alerta, FormAlertaRollos).PreguntarUsuario)
@@ -139,7 +133,7 @@ Public Class SistemaTests
     <Fact>
     Public Sub J005_BajaYAltaDeUnUsuario()
         Dim nombre = "BAJA" & Now.Ticks
-        Dim id = Ejecutar("insert into usuario set usuario = '" & nombre & "', id_sucursal = 1, nombre = '" & nombre & "', id_perfil = 5, id_tipousuario = 2, status = 1")
+        Dim id = Dato("insert into usuario set usuario = @0, id_sucursal = 1, nombre = @0, id_perfil = 5, id_tipousuario = 2, status = 1", nombre)
         Dim marcar = Sub(f As FormBajaUsuarios)
                          f.txtNombre.Text = nombre
                          f.btnBuscar.PerformClick()
@@ -149,13 +143,13 @@ Public Class SistemaTests
         Dim textos = Menu(Function(p) p.tFormBajaUsuarios, Sub(f As FormBajaUsuarios)
                                                                marcar(f)
                                                                f.TSBaja.PerformClick()
-                                                               Assert.Equal("BAJA-" & nombre, CStr(Valor("select usuario from usuario where status = 0 and id_usuario = " & id)))
+                                                               Assert.Equal("BAJA-" & nombre, CStr(Valor("select usuario from usuario where status = 0 and id_usuario = @0", id)))
                                                                f.checkBajas.Checked = True
                                                                marcar(f)
                                                                f.TSAlta.PerformClick()
                                                            End Sub)
         Assert.Equal({"Se dieron de baja correctamente los usuarios seleccionados", "Se dieron de alta correctamente los usuarios seleccionados"}, textos)
-        Assert.Equal("1", CStr(Valor("select status from usuario where id_usuario = " & id)))
+        Assert.Equal("1", CStr(Valor("select status from usuario where id_usuario = @0", id)))
     End Sub
 
     <Fact>
@@ -170,15 +164,15 @@ Public Class SistemaTests
                                                   filas = Todos(f.TabPermisos).OfType(Of DataGridView).Sum(Function(g) g.Rows.Count)
                                                   f.TSInsertar.PerformClick()
                                               End Sub)
-        Dim perfil = Valor("select id_perfil from perfil where id_tipousuario = 1 and perfil = '" & nombre & "'")
-        Assert.Equal(CStr(filas), CStr(Valor("select count(*) from perfildetalle where id_perfil = " & perfil)))
-        Assert.NotEqual("0", CStr(Valor("select sum(status) from perfildetalle where id_perfil = " & perfil)))
+        Dim perfil = Valor("select id_perfil from perfil where id_tipousuario = 1 and perfil = @0", nombre)
+        Assert.Equal(CStr(filas), CStr(Valor("select count(*) from perfildetalle where id_perfil = @0", perfil)))
+        Assert.NotEqual("0", CStr(Valor("select sum(status) from perfildetalle where id_perfil = @0", perfil)))
     End Sub
 
     <Fact>
     Public Sub J007_MiContrasenaYContrasenaTemporal()
         Dim usuario = "U" & Now.Ticks
-        Dim id = Ejecutar("insert into usuario set usuario = '" & usuario & "', id_sucursal = 1, password = md5('vieja'), nombre = 'PRUEBA', apellido = 'TEMPORAL', id_perfil = 5, status = 1")
+        Dim id = Dato("insert into usuario set usuario = @0, id_sucursal = 1, password = md5('vieja'), nombre = 'PRUEBA', apellido = 'TEMPORAL', id_perfil = 5, status = 1", usuario)
         IDUsuario = CInt(id)
         Dim textos = Menu(Function(p) p.tFormMiUsuario, Sub(f As FormMiUsuario)
                                                             f.txtContraActual.Text = "vieja" : f.txtContraNueva.Text = "nueva" : f.txtContraConfirmar.Text = "otra"
@@ -188,7 +182,7 @@ Public Class SistemaTests
                                                         End Sub, DialogResult.Yes)
         Assert.Equal("Las contraseñas no coinciden.", textos.First())
         Assert.Equal("Se actualizó correctamente.", textos.Last())
-        Assert.Equal("1", CStr(Valor("select count(*) from usuario where password = md5('nueva') and id_usuario = " & id)))
+        Assert.Equal("1", CStr(Valor("select count(*) from usuario where password = md5('nueva') and id_usuario = @0", id)))
         Dim temporal As String = Nothing
         Menu(Function(p) p.tFormClaveTemporal, Sub(f As FormClaveTemporal)
                                                    f.btnBusquedaArticulo.PerformClick()
@@ -198,13 +192,13 @@ Public Class SistemaTests
                                                    f.TSGuardar.PerformClick()
                                                End Sub, consulta:=Sub(c) Elegir(c, usuario))
         Assert.Equal(9, temporal.Length)
-        Assert.Equal(temporal, CStr(Valor("select temporal from usuario where activotemporal = 1 and id_usuario = " & id)))
+        Assert.Equal(temporal, CStr(Valor("select temporal from usuario where activotemporal = 1 and id_usuario = @0", id)))
     End Sub
 
     <Fact>
     Public Sub J009_PanelDeSincronizacion()
-        Ejecutar("insert into sync set id_sucursal = 2, fechaactualiza = now()")
-        Ejecutar("insert into sync set id_sucursal = 5, fechaactualiza = now() - interval 7 minute")
+        Dato("insert into sync set id_sucursal = 2, fechaactualiza = now()")
+        Dato("insert into sync set id_sucursal = 5, fechaactualiza = now() - interval 7 minute")
         Dim estados As New Dictionary(Of String, String)
         Menu(Function(p) p.tFormAdministracionSync, Sub(f As FormAdministracionSync)
                                                         Dim hasta = Now.AddSeconds(10)
@@ -229,7 +223,7 @@ Public Class SistemaTests
                                                            f.ComboTipoInforme.Text = "DIARIO"
                                                            f.TSInsertar.PerformClick()
                                                        End Sub)
-        Dim criterio = Valor("select id_criterioaceptacion from criterios_aceptacion where color = '" & color & "' and tipo_informe = 'DIARIO'")
+        Dim criterio = Valor("select id_criterioaceptacion from criterios_aceptacion where color = @0 and tipo_informe = 'DIARIO'", color)
         Dim textos = Menu(Function(p) p.tForm_CatalogoSucesos, Sub(f As Form_CatalogoSucesos)
                                                                    f.txtID.Text = color
                                                                    Teclear(f.txtID, ChrW(13))
@@ -244,22 +238,22 @@ Public Class SistemaTests
                                                                    f.TSInsertar.PerformClick()
                                                                End Sub)
         Assert.Equal({"Es necesario capturar el SUCESO", "Información guardada con éxito"}, textos)
-        Dim suceso = Valor("select id_tiposuceso from tipo_suceso where clave = '" & color & "' and id_criterioaceptacion = " & criterio & " and sistema = 'SISTEMA ADMINISTRATIVO'")
+        Dim suceso = Valor("select id_tiposuceso from tipo_suceso where clave = @0 and id_criterioaceptacion = @1 and sistema = 'SISTEMA ADMINISTRATIVO'", color, criterio)
         Menu(Function(p) p.tForm_CatalogoMotivos, Sub(f As Form_CatalogoMotivos)
                                                       f.btnNuevo.PerformClick()
                                                       f.ComboSuceso.SelectedValue = CInt(suceso)
                                                       f.txtMotivo.Text = "MOTIVO " & color
                                                       f.TSInsertar.PerformClick()
                                                   End Sub)
-        Assert.Equal(CStr(suceso), CStr(Valor("select id_tiposuceso from sucesos_motivos where motivo = 'MOTIVO " & color & "'")))
+        Assert.Equal(CStr(suceso), CStr(Valor("select id_tiposuceso from sucesos_motivos where motivo = @0", "MOTIVO " & color)))
     End Sub
 
     <Fact>
     Public Sub J011_ReporteDeSucesosPorTipo()
         Dim clave = "SUC" & Now.Ticks
-        Dim criterio = Ejecutar("insert into criterios_aceptacion set id_sucursal = 1, color = '" & clave & "', tipo_informe = 'DIARIO', status = 1")
-        Dim tipo = Ejecutar("insert into tipo_suceso set clave = '" & clave & "', id_criterioaceptacion = " & criterio & ", descripcion = 'TIPO " & clave & "', sistema = 'SISTEMA ADMINISTRATIVO', status = 1")
-        Dim motivo = Ejecutar("insert into sucesos_motivos set id_sucursal = 1, id_tiposuceso = " & tipo & ", motivo = 'MOTIVO " & clave & "', status = 1")
+        Dim criterio = Dato("insert into criterios_aceptacion set id_sucursal = 1, color = @0, tipo_informe = 'DIARIO', status = 1", clave)
+        Dim tipo = Dato("insert into tipo_suceso set clave = @0, id_criterioaceptacion = @1, descripcion = @2, sistema = 'SISTEMA ADMINISTRATIVO', status = 1", clave, criterio, "TIPO " & clave)
+        Dim motivo = Dato("insert into sucesos_motivos set id_sucursal = 1, id_tiposuceso = @0, motivo = @1, status = 1", tipo, "MOTIVO " & clave)
         EnPrograma(Sub() Call New ClassConexion().GuardarSuceso(2, "SISTEMA ADMINISTRATIVO", "FormPrueba", "Prueba", CInt(criterio), CInt(motivo), "DETALLE " & clave, 5, 1))
         Dim filas As New List(Of String)
         Menu(Function(p) p.tFormReporteSucesos, Sub(f As FormReporteSucesos)
@@ -275,7 +269,7 @@ Public Class SistemaTests
     <Fact>
     Public Sub J013_ConsultaEligeUnRegistro()
         Dim nombre = "CONSULTA " & Now.Ticks, elegido As String = Nothing
-        Dim id = Ejecutar("insert into tipocompra set tipo = '" & nombre & "', status = 1, fechaalta = now()")
+        Dim id = Dato("insert into tipocompra set tipo = @0, status = 1, fechaalta = now()", nombre)
         Menu(Function(p) p.tFormAltaTipoCompra, Sub(f As FormAltaTipoCompra)
                                                     f.btnBuscar.PerformClick()
                                                     elegido = f.txtID.Text & " " & f.txtCompra.Text & " " & f.TSEliminar.Text
@@ -289,10 +283,10 @@ Public Class SistemaTests
     <Fact>
     Public Sub J014_VistaPreviaDelReporteDeOtraVentana()
         Dim nombre = "PROVEEDOR " & Now.Ticks
-        Dim ciudad = Ejecutar("insert into ciudad set ciudad = 'CIUDAD " & nombre & "', id_estado = 1, status = 1")
-        Dim cp = Ejecutar("insert into cp set cp = '54321', id_ciudad = " & ciudad & ", status = 1")
-        Dim colonia = Ejecutar("insert into colonia set nombre = 'COLONIA " & nombre & "', id_cp = " & cp & ", id_sucursal = 1, status = 1")
-        Ejecutar("insert into proveedor set nombre = '" & nombre & "', razonsocial = 'RAZON', rfc = 'RFC', calle = 'CALLE', numeroext = '1', colonia = " & colonia & ", id_ciudad = " & ciudad & ", cp = " & cp & ", status = 1")
+        Dim ciudad = Dato("insert into ciudad set ciudad = @0, id_estado = 1, status = 1", "CIUDAD " & nombre)
+        Dim cp = Dato("insert into cp set cp = '54321', id_ciudad = @0, status = 1", ciudad)
+        Dim colonia = Dato("insert into colonia set nombre = @0, id_cp = @1, id_sucursal = 1, status = 1", "COLONIA " & nombre, cp)
+        Dato("insert into proveedor set nombre = @0, razonsocial = 'RAZON', rfc = 'RFC', calle = 'CALLE', numeroext = '1', colonia = @1, id_ciudad = @2, cp = @3, status = 1", nombre, colonia, ciudad, cp)
         Dim texto As String = Nothing
         Menu(Function(p) p.tFormReporteProveedores, Sub(f As FormProveedoresReporte)
                                                         f.txtBuscar.Text = nombre
@@ -305,7 +299,7 @@ Public Class SistemaTests
     <Fact>
     Public Sub J016_DatosDeFacturacionDeSucursal()
         Dim rfc = "RFC" & Now.Ticks Mod 10000000000
-        Dim ciudad = Ejecutar("insert into ciudad set ciudad = 'CIUDAD " & rfc & "', id_estado = 1, status = 1")
+        Dim ciudad = Dato("insert into ciudad set ciudad = @0, id_estado = 1, status = 1", "CIUDAD " & rfc)
         Dim textos = Menu(Function(p) p.tFormAltaSucursalFactura, Sub(f As FormAltaSucursalFactura)
                                                                       f.txtRFC.Text = rfc : f.txtRazon.Text = "RAZON " & rfc : f.txtCalle.Text = "CALLE"
                                                                       f.txtNumExt.Text = "10" : f.txtColonia.Text = "CENTRO" : f.txtCP.Text = "12345"
@@ -315,33 +309,33 @@ Public Class SistemaTests
                                                                       f.TSInsertar.PerformClick()
                                                                   End Sub)
         Assert.Equal("Favor de elegir al menos una sucursal", textos.First())
-        Dim id = Valor("select id_sucursalfactura from sucursalfactura where rfc = '" & rfc & "' and cp = '12345' and id_ciudad = " & ciudad)
-        Assert.Equal("2", CStr(Valor("select group_concat(id_sucursal) from sucursalfacturadetalle where status = 1 and id_sucursalfactura = " & id)))
+        Dim id = Valor("select id_sucursalfactura from sucursalfactura where rfc = @0 and cp = '12345' and id_ciudad = @1", rfc, ciudad)
+        Assert.Equal("2", CStr(Valor("select group_concat(id_sucursal) from sucursalfacturadetalle where status = 1 and id_sucursalfactura = @0", id)))
     End Sub
 
     <Fact>
     Public Sub J017_CiudadYCodigoPostal()
         Dim ciudad = "CIUDAD " & Now.Ticks, cp = CStr(Now.Ticks Mod 100000)
-        Dim estado = Ejecutar("insert into estado set estado = 'ESTADO " & ciudad & "', status = 1")
+        Dim estado = Dato("insert into estado set estado = @0, status = 1", "ESTADO " & ciudad)
         Menu(Function(p) p.tFormAltaCiudad, Sub(f As FormAltaCiudad)
                                     f.txtCiudad.Text = ciudad
                                     f.comboEstado.SelectedValue = CInt(estado)
                                     f.TSInsertar.PerformClick()
                                 End Sub)
-        Dim idCiudad = Valor("select id_ciudad from ciudad where ciudad = '" & ciudad & "' and id_estado = " & estado)
+        Dim idCiudad = Valor("select id_ciudad from ciudad where ciudad = @0 and id_estado = @1", ciudad, estado)
         Assert.NotNull(idCiudad)
         Menu(Function(p) p.tFormAltaCP, Sub(f As FormAltaCP)
                                 f.txtCP.Text = cp
                                 f.comboCiudad.SelectedValue = CInt(idCiudad)
                                 f.TSInsertar.PerformClick()
                             End Sub)
-        Assert.Equal(CStr(idCiudad), CStr(Valor("select id_ciudad from cp where cp = '" & cp & "'")))
+        Assert.Equal(CStr(idCiudad), CStr(Valor("select id_ciudad from cp where cp = @0", cp)))
     End Sub
 
     <Fact>
     Public Sub J018_ColoniaRepartidaPorLasSucursales()
         Dim nombre = "COLONIA " & Now.Ticks, cp = CStr(Now.Ticks Mod 100000)
-        Ejecutar("insert into cp set cp = '" & cp & "', id_ciudad = 1, id_sucursal = 1, id_sucursalalta = 1, status = 1")
+        Dato("insert into cp set cp = @0, id_ciudad = 1, id_sucursal = 1, id_sucursalalta = 1, status = 1", cp)
         Menu(Function(p) p.tFormAltaColonias, Sub(f As FormAltaColonias)
                                                   f.txtColonia.Text = nombre : f.txtCosto.Text = "15"
                                                   f.comboCP.Text = cp
@@ -349,17 +343,17 @@ Public Class SistemaTests
                                                   f.CheckTodas.Checked = True
                                                   f.TSInsertar.PerformClick()
                                               End Sub)
-        Dim colonia = Valor("select id_colonia from colonia where nombre = '" & nombre & "' and costoenvio = 15 and id_cpsucursal = 1")
+        Dim colonia = Valor("select id_colonia from colonia where nombre = @0 and costoenvio = 15 and id_cpsucursal = 1", nombre)
         Assert.NotNull(colonia)
-        Assert.Equal(Valor("select count(*) from sucursal where venta = 1 and status = 1"), Valor("select count(*) from coloniaporsucursal where status = 1 and id_colonia = " & colonia))
+        Assert.Equal(Valor("select count(*) from sucursal where venta = 1 and status = 1"), Valor("select count(*) from coloniaporsucursal where status = 1 and id_colonia = @0", colonia))
     End Sub
 
     <Fact>
     Public Sub J015_SucursalConColoniaYSusAjustesDeInventario()
         Dim nombre = "SUC " & Now.Ticks
-        Dim ciudad = Ejecutar("insert into ciudad set ciudad = 'CIUDAD " & nombre & "', id_estado = 1, status = 1")
-        Dim cp = Ejecutar("insert into cp set cp = '" & Now.Ticks Mod 100000 & "', id_ciudad = " & ciudad & ", status = 1")
-        Dim colonia = Ejecutar("insert into colonia set nombre = 'COLONIA " & nombre & "', id_cp = " & cp & ", id_sucursal = 1, status = 1")
+        Dim ciudad = Dato("insert into ciudad set ciudad = @0, id_estado = 1, status = 1", "CIUDAD " & nombre)
+        Dim cp = Dato("insert into cp set cp = @0, id_ciudad = @1, status = 1", CStr(Now.Ticks Mod 100000), ciudad)
+        Dim colonia = Dato("insert into colonia set nombre = @0, id_cp = @1, id_sucursal = 1, status = 1", "COLONIA " & nombre, cp)
         Menu(Function(p) p.tFormAltaSucursales, Sub(f As FormAltaSucursales)
                                                     f.comboCiudad.SelectedValue = CInt(ciudad)
                                                     ' The branches found by name show in a list under the box; Escape closes it.
@@ -371,19 +365,19 @@ Public Class SistemaTests
                                                     f.CheckSucursalVenta.Checked = False
                                                     f.TSInsertar.PerformClick()
                                                 End Sub, consulta:=Sub(c) Elegir(c, "COLONIA " & nombre))
-        Assert.Equal(CStr(colonia), CStr(Valor("select id_colonia from sucursal where nombre = '" & nombre & "' and ip = '127.0.0.1' and venta = 0")))
-        Assert.Equal("3", CStr(Valor("select count(*) from configuracionesauditoria where configuracion like '% " & nombre & "'")))
+        Assert.Equal(CStr(colonia), CStr(Valor("select id_colonia from sucursal where nombre = @0 and ip = '127.0.0.1' and venta = 0", nombre)))
+        Assert.Equal("3", CStr(Valor("select count(*) from configuracionesauditoria where configuracion like @0", "% " & nombre)))
     End Sub
 
     <Fact>
     Public Sub J019_ClientesPasanALaColoniaCorregida()
         Dim nombre = "COL" & Now.Ticks
-        Dim ciudad = Ejecutar("insert into ciudad set ciudad = 'CIUDAD " & nombre & "', id_estado = 1, status = 1")
-        Dim cp = Ejecutar("insert into cp set cp = '" & Now.Ticks Mod 100000 & "', id_ciudad = " & ciudad & ", id_sucursal = 1, id_sucursalalta = 1, status = 1")
-        Dim vieja = Ejecutar("insert into colonia set nombre = 'VIEJA " & nombre & "', id_cp = " & cp & ", id_cpsucursal = 1, id_sucursal = 1, status = 1")
-        Dim nueva = Ejecutar("insert into colonia set nombre = 'NUEVA " & nombre & "', id_cp = " & cp & ", id_cpsucursal = 1, id_sucursal = 1, status = 1")
-        Dim telefono = Ejecutar("insert into telefono set id_sucursal = 1, telefono = '" & Now.Ticks Mod 10000000 & "'")
-        Dim cliente = Ejecutar("insert into cliente set id_sucursal = 1, nombre = 'CLIENTE " & nombre & "', id_colonia = " & vieja & ", id_coloniasucursal = 1, id_telefono = " & telefono & ", id_telefonosucursal = 1, status = 1")
+        Dim ciudad = Dato("insert into ciudad set ciudad = @0, id_estado = 1, status = 1", "CIUDAD " & nombre)
+        Dim cp = Dato("insert into cp set cp = @0, id_ciudad = @1, id_sucursal = 1, id_sucursalalta = 1, status = 1", CStr(Now.Ticks Mod 100000), ciudad)
+        Dim vieja = Dato("insert into colonia set nombre = @0, id_cp = @1, id_cpsucursal = 1, id_sucursal = 1, status = 1", "VIEJA " & nombre, cp)
+        Dim nueva = Dato("insert into colonia set nombre = @0, id_cp = @1, id_cpsucursal = 1, id_sucursal = 1, status = 1", "NUEVA " & nombre, cp)
+        Dim telefono = Dato("insert into telefono set id_sucursal = 1, telefono = @0", CStr(Now.Ticks Mod 10000000))
+        Dim cliente = Dato("insert into cliente set id_sucursal = 1, nombre = @0, id_colonia = @1, id_coloniasucursal = 1, id_telefono = @2, id_telefonosucursal = 1, status = 1", "CLIENTE " & nombre, vieja, telefono)
         Dim total As String = Nothing
         ' Each neighbourhood is typed into its box and picked with Enter in the list that comes up under it.
         Dim elegirColonia = Sub(caja As TextBox, lista As DataGridView, colonia As String)
@@ -398,8 +392,8 @@ Public Class SistemaTests
                                                            f.TSActualizar.PerformClick()
                                                        End Sub)
         Assert.Equal("1", total)
-        Assert.Equal(CStr(nueva), CStr(Valor("select id_colonia from cliente where id_cliente = " & cliente)))
-        Assert.Equal("0", CStr(Valor("select status from colonia where id_colonia = " & vieja)))
+        Assert.Equal(CStr(nueva), CStr(Valor("select id_colonia from cliente where id_cliente = @0", cliente)))
+        Assert.Equal("0", CStr(Valor("select status from colonia where id_colonia = @0", vieja)))
     End Sub
 
     <Fact>
@@ -425,11 +419,11 @@ Public Class SistemaTests
                                            f.txtPago.Text = nombre
                                            f.TSInsertar.PerformClick()
                                        End Sub)
-        Assert.Equal("1", CStr(Valor("select status from tipocompra where tipo = '" & nombre & "'")))
-        Assert.Equal("1", CStr(Valor("select count(*) from tipopagocompra where tipo = '" & nombre & "'")))
-        Assert.Equal("1", CStr(Valor("select count(*) from tipoplazocompra where plazo = '" & nombre & "'")))
-        Assert.Equal("1", CStr(Valor("select count(*) from tipoventa where tipo = '" & nombre & "'")))
-        Assert.Equal("1", CStr(Valor("select count(*) from tipopagoventa where tipo = '" & nombre & "'")))
+        Assert.Equal("1", CStr(Valor("select status from tipocompra where tipo = @0", nombre)))
+        Assert.Equal("1", CStr(Valor("select count(*) from tipopagocompra where tipo = @0", nombre)))
+        Assert.Equal("1", CStr(Valor("select count(*) from tipoplazocompra where plazo = @0", nombre)))
+        Assert.Equal("1", CStr(Valor("select count(*) from tipoventa where tipo = @0", nombre)))
+        Assert.Equal("1", CStr(Valor("select count(*) from tipopagoventa where tipo = @0", nombre)))
     End Sub
 
 End Class

@@ -81,8 +81,8 @@ Public Class VentanasFaltantesTests
                                End Sub)
         Assert.Equal(2, avisos.Count)
         Assert.Equal("50.00", aplicado)
-        Assert.Equal("1", Valor("select status from ventatmp where id_venta = " & idVenta))
-        Assert.Equal(150D, CDec(Valor("select sum(importereal) from ventatmpdetallepago where id_ventatmp = " & idVenta)))
+        Assert.Equal("1", Valor("select status from ventatmp where id_venta = @0", idVenta))
+        Assert.Equal(150D, CDec(Valor("select sum(importereal) from ventatmpdetallepago where id_ventatmp = @0", idVenta)))
     End Sub
 
     <Fact>
@@ -127,7 +127,7 @@ Public Class VentanasFaltantesTests
                       r.btnGuardar.PerformClick()
                       r.Close()
                   End Sub)
-        Assert.Equal("1", Valor("select status from relacionventasucursal where id_sucursal = 1 and id_sucursalventa = " & destino))
+        Assert.Equal("1", Valor("select status from relacionventasucursal where id_sucursal = 1 and id_sucursalventa = @0", destino))
     End Sub
 
     <Fact>
@@ -140,7 +140,7 @@ Public Class VentanasFaltantesTests
                       f.dgvSucursales.Rows(0).Cells("ACTUALIZAR").Value = True
                       f.btnSubir.PerformClick()
                   End Sub)
-        Assert.Equal("1", Valor("select count(*) from actualizacion a inner join actualizacionsucursal s on s.id_actualizacion = a.id_actualizacion where a.tipo = 'P' and a.version = '" & version & "'"))
+        Assert.Equal("1", Valor("select count(*) from actualizacion a inner join actualizacionsucursal s on s.id_actualizacion = a.id_actualizacion where a.tipo = 'P' and a.version = @0", version))
     End Sub
 
     <Fact>
@@ -167,6 +167,6 @@ Public Class VentanasFaltantesTests
                       r.Close()
                   End Sub)
         Assert.True(filas >= 1)
-        Assert.Equal("1", Valor("select status from reunion where asunto = '" & asunto & "'"))
+        Assert.Equal("1", Valor("select status from reunion where asunto = @0", asunto))
     End Sub
 End Class

@@ -35,38 +35,24 @@ Public Class VentasInternasTests
         Return textos
     End Function
 
-    ''' <summary>Writes a prerequisite row; values go as ?p0, ?p1...; returns the new id.</summary>
-    Private Shared Function Insertar(sql As String, ParamArray valores() As Object) As Integer
-        Dim id As Integer
-        EnPrograma(Sub()
-                       Dim cnx As New ClassConexion
-                       cnx.Conectar()
-                       Dim cmd = cnx.creadorSentencia(sql)
-                       For i = 0 To valores.Length - 1 : cmd.Parameters.AddWithValue("?p" & i, valores(i)) : Next
-                       cmd.ExecuteNonQuery()
-                       id = cnx.GetLastInsertId()
-                   End Sub)
-        Return id
-    End Function
-
     ''' <summary>An article of unit KG, in the inventory of the branch (when given) with that stock; returns its id.</summary>
     Private Shared Function Articulo(nombre As String, Optional sucursal As Integer = 0, Optional existencia As Decimal = 0) As Integer
-        Dim unidad = Insertar("insert into unidad set unidad = 'KG', status = 1")
-        Dim familia = Insertar("insert into familia set familia = ?p0, status = 1", "FAMILIA " & nombre)
-        Dim id = Insertar("insert into articulo set nombre = ?p0, clave = ?p0, id_unidad = ?p1, id_familia = ?p2, cobro = 1, status = 1", nombre, unidad, familia)
-        If sucursal > 0 Then Insertar("insert into inventario set id_articulo = ?p0, id_sucursal = ?p1, id_tiposalida = 1, existencia = ?p2, status = 1", id, sucursal, existencia)
+        Dim unidad = Dato("insert into unidad set unidad = 'KG', status = 1")
+        Dim familia = Dato("insert into familia set familia = @0, status = 1", "FAMILIA " & nombre)
+        Dim id = Dato("insert into articulo set nombre = @0, clave = @0, id_unidad = @1, id_familia = @2, cobro = 1, status = 1", nombre, unidad, familia)
+        If sucursal > 0 Then Dato("insert into inventario set id_articulo = @0, id_sucursal = @1, id_tiposalida = 1, existencia = @2, status = 1", id, sucursal, existencia)
         Return id
     End Function
 
     ''' <summary>A call-centre sale taken by admin at branch 1 for branch 26, due minutos ago: 2 of a new article, for a customer with that phone.</summary>
     Private Shared Function VentaCallCenter(cliente As String, telefono As String, Optional minutos As Integer = 0) As Integer
         Dim art = Articulo("POLLO " & cliente)
-        Dim tel = Insertar("insert into telefono set id_sucursal = 1, telefono = ?p0", telefono)
-        Dim cli = Insertar("insert into cliente set id_sucursal = 1, id_telefono = ?p0, id_telefonosucursal = 1, nombre = ?p1", tel, cliente)
-        Dim venta = Insertar("insert into ventatmp set id_sucursal = 1, id_sucursalenvia = 26, id_cliente = ?p0, id_clientesucursal = 1, id_usuario = 5, id_usuariosucursal = 1, id_ventaweb = 0, id_remoto = 0, " &
-                             "fechaentrega = now() - interval ?p1 minute, pagototal = 250, recibido = 1, status = 1", cli, minutos)
-        Insertar("insert into ventatmpdetalle set id_sucursal = 1, id_venta = ?p0, id_ventasucursal = 1, id_articulo = ?p1, cantidad = 2, costo = 125", venta, art)
-        Insertar("insert into relacionventas set id_sucursal = 1, id_tipomedio = 1, id_usuario = 5, id_usuariosucursal = 1, id_venta = ?p0, id_ventasucursal = 1", venta)
+        Dim tel = Dato("insert into telefono set id_sucursal = 1, telefono = @0", telefono)
+        Dim cli = Dato("insert into cliente set id_sucursal = 1, id_telefono = @0, id_telefonosucursal = 1, nombre = @1", tel, cliente)
+        Dim venta = Dato("insert into ventatmp set id_sucursal = 1, id_sucursalenvia = 26, id_cliente = @0, id_clientesucursal = 1, id_usuario = 5, id_usuariosucursal = 1, id_ventaweb = 0, id_remoto = 0, " &
+                             "fechaentrega = now() - interval @1 minute, pagototal = 250, recibido = 1, status = 1", cli, minutos)
+        Dato("insert into ventatmpdetalle set id_sucursal = 1, id_venta = @0, id_ventasucursal = 1, id_articulo = @1, cantidad = 2, costo = 125", venta, art)
+        Dato("insert into relacionventas set id_sucursal = 1, id_tipomedio = 1, id_usuario = 5, id_usuariosucursal = 1, id_venta = @0, id_ventasucursal = 1", venta)
         Return venta
     End Function
 
@@ -88,8 +74,8 @@ Public Class VentasInternasTests
 
     <Fact>
     Public Sub J120_RutasDelDiaEnConsultaRepartoYCodigos()
-        Dim ruta = Insertar("insert into ruta set id_rutasucursal = 1, id_usuario = 5, id_usuariosucursal = 1, id_usuarioacepta = 5, id_usuarioaceptasucursal = 1, fechallegada = now() + interval 30 minute, status = 2")
-        Insertar("insert into rutadetalle set id_ruta = ?p0, id_rutasucursal = 1, id_sucursal = 26, codigo = 'C120', status = 1", ruta)
+        Dim ruta = Dato("insert into ruta set id_rutasucursal = 1, id_usuario = 5, id_usuariosucursal = 1, id_usuarioacepta = 5, id_usuarioaceptasucursal = 1, fechallegada = now() + interval 30 minute, status = 2")
+        Dato("insert into rutadetalle set id_ruta = @0, id_rutasucursal = 1, id_sucursal = 26, codigo = 'C120', status = 1", ruta)
         Abrir(Of FormConsultaRuta)(Function(p) p.tFormConsultaRuta, Sub(f)
                                                                   f.btnBuscar.PerformClick()
                                                                   Assert.Contains("FINALIZADA", Celdas(f.DataGridRuta, 2))
@@ -124,15 +110,15 @@ Public Class VentasInternasTests
 
     ''' <summary>An internal sale made today by area 16 (PLANTA) to branch 26: cantidad of a new article; returns its folio.</summary>
     Private Shared Function VentaInterna(articulo As Integer, cantidad As Decimal) As Integer
-        Dim venta = Insertar("insert into ventainterna set id_sucursal = 16, id_sucursalventa = 26, id_usuarioventa = 5, id_usuarioventasucursal = 1, surtido = 1, status = 1")
-        Insertar("insert into ventainternadetalle set id_sucursal = 16, id_ventainterna = ?p0, id_ventainternasucursal = 16, id_articulo = ?p1, cantidad = ?p2, cantidadtotal = ?p2, status = 1", venta, articulo, cantidad)
+        Dim venta = Dato("insert into ventainterna set id_sucursal = 16, id_sucursalventa = 26, id_usuarioventa = 5, id_usuarioventasucursal = 1, surtido = 1, status = 1")
+        Dato("insert into ventainternadetalle set id_sucursal = 16, id_ventainterna = @0, id_ventainternasucursal = 16, id_articulo = @1, cantidad = @2, cantidadtotal = @2, status = 1", venta, articulo, cantidad)
         Return venta
     End Function
 
     <Fact>
     Public Sub J118_VentasInternasEnMisVentasYEnElConcentrado()
         Dim art = Articulo("MUSLO J118"), venta = VentaInterna(art, 3)
-        Insertar("insert into categoriasarticulosdetalle set id_articulo = ?p0, id_categoriaarticulo = ?p1", art, Insertar("insert into categoriaarticulo set categoria = 'POLLO J118'"))
+        Dato("insert into categoriasarticulosdetalle set id_articulo = @0, id_categoriaarticulo = @1", art, Dato("insert into categoriaarticulo set categoria = 'POLLO J118'"))
         Abrir(Of FormVentasDiarias)(Function(p) p.tFormVentasDiarias,
             Sub(f)
                 f.ComboArea.SelectedValue = 16
@@ -160,11 +146,11 @@ Public Class VentasInternasTests
     <Fact>
     Public Sub J106_ExistenciasYNivelesDeProduccionHorneadosYProduccionDeSucursales()
         Dim art = Articulo("PIERNA J106", 2, 4)
-        Insertar("insert into filtroarticulos set id_articulo = ?p0, id_tiporeporte = 3", art)
-        Insertar("insert into nivelesproduccion set id_articulo = ?p0, id_sucursal = 2, cantidad = 10", art)
-        Insertar("insert into articulopronosticos set id_articulo = ?p0, id_sucursal = 2, total = 12, vendidos = 9, disponible = 3", art)
-        Dim mov = Insertar("insert into inventariomovimiento set id_sucursal = 2, id_tipomovimientoinventario = 15, id_usuario = 5, id_usuariosucursal = 1")
-        Insertar("insert into inventariomovimientodetalle set id_sucursal = 2, id_inventariomovimiento = ?p0, id_inventariomovimientosucursal = 2, id_articulo = ?p1, cantidad = 5", mov, art)
+        Dato("insert into filtroarticulos set id_articulo = @0, id_tiporeporte = 3", art)
+        Dato("insert into nivelesproduccion set id_articulo = @0, id_sucursal = 2, cantidad = 10", art)
+        Dato("insert into articulopronosticos set id_articulo = @0, id_sucursal = 2, total = 12, vendidos = 9, disponible = 3", art)
+        Dim mov = Dato("insert into inventariomovimiento set id_sucursal = 2, id_tipomovimientoinventario = 15, id_usuario = 5, id_usuariosucursal = 1")
+        Dato("insert into inventariomovimientodetalle set id_sucursal = 2, id_inventariomovimiento = @0, id_inventariomovimientosucursal = 2, id_articulo = @1, cantidad = 5", mov, art)
         Abrir(Of FormProducciones)(Function(p) p.TSProduccion,
             Sub(f)
                 Dim filas = f.gridReporte.Rows.Cast(Of DataGridViewRow).Where(Function(r) Convert.ToString(r.Cells("PRODUCTO").Value) = "PIERNA J106").ToList()
@@ -221,13 +207,13 @@ Public Class VentasInternasTests
                 Responder(Sub() f.TSInsertar.PerformClick(), DialogResult.Yes, Sub(c) If TypeOf c Is FormRutaConfirma Then Confirmar(c))
             End Sub)
         Assert.Equal("Seleccione al menos una sucursal", textos(0))
-        Dim ruta = Valor("select rd.id_ruta from rutadetalleventa v join rutadetalle rd using (id_rutadetalle) where v.id_ventainterna = " & venta)
-        Assert.Equal("1", CStr(Valor("select status from ruta where id_usuarioacepta = 5 and id_ruta = " & ruta)))
+        Dim ruta = Valor("select rd.id_ruta from rutadetalleventa v join rutadetalle rd using (id_rutadetalle) where v.id_ventainterna = @0", venta)
+        Assert.Equal("1", CStr(Valor("select status from ruta where id_usuarioacepta = 5 and id_ruta = @0", ruta)))
         Abrir(Of FormRutaConfirma)(Function(p) p.tFormRegresoRuta,
             Sub(c) Confirmar(c, Sub(r)
                                     If TypeOf r Is FormRegresoRuta Then CType(r, FormRegresoRuta).TSTerminar.PerformClick()
                                 End Sub))
-        Assert.Equal("2", CStr(Valor("select status from ruta where id_ruta = " & ruta)))
+        Assert.Equal("2", CStr(Valor("select status from ruta where id_ruta = @0", ruta)))
     End Sub
 
     <Fact>
@@ -246,8 +232,8 @@ Public Class VentasInternasTests
                         Dialogo(Of FormMotivoSucesos)(Sub() d.TSCancelar.PerformClick(), Sub(m) m.btnAceptar.PerformClick())
                     End Sub)
             End Sub, DialogResult.OK)
-        Assert.Equal("0 VENTA PENDIENTE CANCELADA CALL CENTER", CStr(Valor("select concat(status, ' ', detalle) from ventatmp where id_venta = " & venta)))
-        Assert.Equal("0", CStr(Valor("select status from relacionventas where id_venta = " & venta)))
+        Assert.Equal("0 VENTA PENDIENTE CANCELADA CALL CENTER", CStr(Valor("select concat(status, ' ', detalle) from ventatmp where id_venta = @0", venta)))
+        Assert.Equal("0", CStr(Valor("select status from relacionventas where id_venta = @0", venta)))
         Assert.Contains("CANCELACIÓN DE VENTA CON FOLIO EN OFICINA: " & venta, CStr(Valor("select group_concat(detalles) from sucesos")))
     End Sub
 
@@ -277,8 +263,8 @@ Public Class VentasInternasTests
                 f.TSGuardar.PerformClick()
             End Sub, DialogResult.OK, True)
         Assert.Equal("Es necesario agregar artículos al pedido", textos(0))
-        Dim pedido = Valor("select id_pedidosucursal from pedidosucursaldetalle where id_articulo = " & art)
-        Assert.Equal("5 16 3.0000", CStr(Valor("select concat(p.id_sucursal, ' ', p.id_sucursalpedido, ' ', d.cantidad) from pedidosucursal p join pedidosucursaldetalle d using (id_pedidosucursal) where p.id_pedidosucursal = " & pedido)))
+        Dim pedido = Valor("select id_pedidosucursal from pedidosucursaldetalle where id_articulo = @0", art)
+        Assert.Equal("5 16 3.0000", CStr(Valor("select concat(p.id_sucursal, ' ', p.id_sucursalpedido, ' ', d.cantidad) from pedidosucursal p join pedidosucursaldetalle d using (id_pedidosucursal) where p.id_pedidosucursal = @0", pedido)))
         Abrir(Of FormHistoricoPedidos)(Function(p) p.tFormHistoricoPedidos,
             Sub(f)
                 f.cmbArea.SelectedValue = 5
@@ -290,9 +276,9 @@ Public Class VentasInternasTests
 
     <Fact>
     Public Sub J122_AltaDeClienteConTelefonoYColoniaElegida()
-        Dim ciudad = Insertar("insert into ciudad set ciudad = 'CIUDAD J122'")
-        Dim cp = Insertar("insert into cp set id_ciudad = ?p0, id_sucursal = 1, id_sucursalalta = 1, cp = '45122'", ciudad)
-        Dim colonia = Insertar("insert into colonia set id_cp = ?p0, id_cpsucursal = 1, id_sucursal = 1, nombre = 'COLONIA J122'", cp)
+        Dim ciudad = Dato("insert into ciudad set ciudad = 'CIUDAD J122'")
+        Dim cp = Dato("insert into cp set id_ciudad = @0, id_sucursal = 1, id_sucursalalta = 1, cp = '45122'", ciudad)
+        Dim colonia = Dato("insert into colonia set id_cp = @0, id_cpsucursal = 1, id_sucursal = 1, nombre = 'COLONIA J122'", cp)
         Dim textos = Abrir(Of FormAltaClientesAdministrativo)(Function(p) p.tFormAltaClientesAdministrativo,
             Sub(f)
                 f.TSInsertar.PerformClick()
@@ -323,16 +309,16 @@ Public Class VentasInternasTests
 
     ''' <summary>An article of a line whose area the plant (16) supplies, with stock at that branch; returns its id.</summary>
     Private Shared Function ArticuloDePlanta(nombre As String, sucursal As Integer, existencia As Decimal) As Integer
-        Dim linea = Insertar("insert into linea set linea = ?p0, id_area = ?p1", "LINEA " & nombre, Insertar("insert into area set id_sucursalproveedor = 16, area = ?p0", "AREA " & nombre))
+        Dim linea = Dato("insert into linea set linea = @0, id_area = @1", "LINEA " & nombre, Dato("insert into area set id_sucursalproveedor = 16, area = @0", "AREA " & nombre))
         Dim art = Articulo(nombre, sucursal, existencia)
-        Insertar("update articulo set id_linea = ?p0 where id_articulo = ?p1", linea, art)
+        Dato("update articulo set id_linea = @0 where id_articulo = @1", linea, art)
         Return art
     End Function
 
     ''' <summary>A sent order of a branch to the plant (16) for cantidad of the article; extra 1 is an extra order.</summary>
     Private Shared Function Pedido(sucursal As Integer, articulo As Integer, cantidad As Decimal, extra As Integer) As Integer
-        Dim id = Insertar("insert into pedidosucursal set id_sucursal = ?p0, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, extra = ?p1, status = 1", sucursal, extra)
-        Insertar("insert into pedidosucursaldetalle set id_pedidosucursal = ?p0, id_pedidosucursalsucursal = ?p1, id_sucursal = ?p1, id_articulo = ?p2, cantidad = ?p3, rango = 1, total = ?p3, enviado = 1, status = 1", id, sucursal, articulo, cantidad)
+        Dim id = Dato("insert into pedidosucursal set id_sucursal = @0, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, extra = @1, status = 1", sucursal, extra)
+        Dato("insert into pedidosucursaldetalle set id_pedidosucursal = @0, id_pedidosucursalsucursal = @1, id_sucursal = @1, id_articulo = @2, cantidad = @3, rango = 1, total = @3, enviado = 1, status = 1", id, sucursal, articulo, cantidad)
         Return id
     End Function
 
@@ -360,8 +346,8 @@ Public Class VentasInternasTests
                 f.TSInsertar.PerformClick()
             End Sub, DialogResult.OK)
         Assert.StartsWith("Este campo es requerido", textos(0))
-        Dim tarjeta = Valor("select t.id_tarjetapuntos from tarjetapuntos t join cliente c on c.id_cliente = t.id_cliente where t.clave = '1' and c.apellido = 'J123' and t.numero = '" & numero & "'")
-        Insertar("insert into tarjetapuntosmovimiento set id_sucursal = 1, id_tarjetapuntos = ?p0, id_tarjetapuntossucursal = 1, id_venta = 77, puntosgenerados = 12", tarjeta)
+        Dim tarjeta = Valor("select t.id_tarjetapuntos from tarjetapuntos t join cliente c on c.id_cliente = t.id_cliente where t.clave = '1' and c.apellido = 'J123' and t.numero = @0", numero)
+        Dato("insert into tarjetapuntosmovimiento set id_sucursal = 1, id_tarjetapuntos = @0, id_tarjetapuntossucursal = 1, id_venta = 77, puntosgenerados = 12", tarjeta)
         Abrir(Of FormReporteTarjetaPuntos)(Function(p) p.tFormReporteTarjetaPuntos,
             Sub(f)
                 Dim fila = f.DataGridReporteTarjeta.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("tarjeta").Value) = numero)
@@ -384,7 +370,7 @@ Public Class VentasInternasTests
                         v.TSGuardar.PerformClick()
                     End Sub)
             End Sub, DialogResult.OK, True)
-        Assert.Equal("21 2.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', d.cantidad) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = v.id_sucursal where v.id_sucursal = 20 and d.id_articulo = " & art)))
+        Assert.Equal("21 2.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', d.cantidad) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = v.id_sucursal where v.id_sucursal = 20 and d.id_articulo = @0", art)))
     End Sub
 
 End Class
