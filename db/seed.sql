@@ -379,7 +379,8 @@ INSERT INTO tipo_suceso (id_tiposuceso, clave, id_criterioaceptacion, descripcio
  (26,'FormDetallesVentas',1,'MOVIMIENTO DETALLESVENTAS','SISTEMA ADMINISTRATIVO',1),
  (27,'FormProduccion',1,'MOVIMIENTO PRODUCCION','SISTEMA ADMINISTRATIVO',1),
  (28,'FormSobrantes',1,'MOVIMIENTO SOBRANTES','SISTEMA ADMINISTRATIVO',1),
- (29,'FormVentasInternas',1,'MOVIMIENTO VENTASINTERNAS','SISTEMA ADMINISTRATIVO',1);
+ (29,'FormVentasInternas',1,'MOVIMIENTO VENTASINTERNAS','SISTEMA ADMINISTRATIVO',1),
+ (30,'FormFaltantes',1,'MOVIMIENTO FALTANTES','SISTEMA ADMINISTRATIVO',1);
 INSERT INTO sucesos_motivos (id_sucursal, id_tiposuceso, motivo, status) SELECT 1, id_tiposuceso, 'OTRO', 1 FROM tipo_suceso;
 INSERT INTO color (id_color, nombre, fondo, fuente, status) VALUES (1,'ROJO',-65536,-1,1);
 -- Call-centre time limits in minutes; columnagrid is the column of FormReporteTiemposCallcenter's grid.

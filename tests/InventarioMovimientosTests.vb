@@ -23,6 +23,35 @@ Public Class InventarioMovimientosTests
     End Function
 
     <Fact>
+    Public Sub J075_FaltanteDeEmpleadoSeRegistraYSeCobra()
+        Dato("insert into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,id_tipousuario,status) values (98075,2,'dora','DORA FALTANTE','',5,2,1)")
+        Dato("insert into usuariosucursal (id_usuario,id_usuariosucursalalta,id_sucursal,id_sucursalalta,status) values (98075,2,2,2,1)")
+        Dato("insert into tesoreriacaja (id_sucursal,fechacaja,corte,status) values (1,curdate()-interval 21 day,0,1)")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormFaltantes
+                                   f.Show()
+                                   f.cmbSucursal.SelectedValue = 2
+                                   f.fechaFaltante.Value = Today.AddDays(-21)
+                                   f.txtIDUsuario.Text = "98075" : f.lbIDUsuarioSuc.Text = "2" : f.txtNombre.Text = "DORA FALTANTE"
+                                   f.cmbTipo.SelectedIndex = 0 : f.txtCantidad.Text = "120.5"
+                                   f.TSGuardar.PerformClick()
+                               End Sub, DialogResult.Yes, Sub(d) CType(d, FormMotivoSucesos).btnAceptar.PerformClick())
+        Responder(Sub()
+                      Ventanas.FormFaltantes.TSCobrarFaltantes.PerformClick()
+                      Ventanas.FormFaltantes.Close()
+                  End Sub, DialogResult.OK, Sub(d)
+                                                Dim c = CType(d, FormCobroFaltantes)
+                                                c.fechaCobro.Value = Today.AddDays(-21)
+                                                c.gridFaltantes.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("nombre").Value = "DORA FALTANTE ").Cells(0).Value = 1
+                                                c.TSCobrar.PerformClick()
+                                                c.Close()
+                                            End Sub)
+        Assert.StartsWith("Se registrará un faltante de CAJA" & vbCrLf & "a DORA FALTANTE de sucursal SUCURSAL 2", textos.Single())
+        Assert.Equal("120.5000 1 1 120.5000", Valor("select concat(f.cantidad,' ',f.tipofaltante,' ',f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante and p.id_faltantesucursal=f.id_sucursal where f.id_usuario=98075"))
+        Assert.Equal("FormFaltantes", Valor("select forma from sucesos where detalles like '%DORA FALTANTE%'"))
+    End Sub
+
+    <Fact>
     Public Sub J082_InventarioInicialEntraConSuPrecio()
         Dato("insert into articulo (id_articulo,nombre,status) values (98082,'PIERNA INICIAL',1)")
         Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (98082,20,0,1)")
