@@ -2942,6 +2942,7 @@ CREATE TABLE ventainterna (
   actualizacion DATETIME,
   detalle VARCHAR(500),
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
+  foliopedido INT,
   mananatarde INT DEFAULT 0,
   pagototal DECIMAL(18,4) DEFAULT 0,
   status INT DEFAULT 1,

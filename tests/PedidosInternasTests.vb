@@ -1,0 +1,83 @@
+''' <summary>J111-J126 (issue 18): filling branch orders, internal sales and purchases with their tickets, call centre.</summary>
+Public Class PedidosInternasTests
+
+    ''' <summary>The globals the login leaves: admin (5, profile 5) at branch 1.</summary>
+    Public Sub New()
+        EnPrograma(Sub()
+                       IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1 : Servidor = 1
+                       Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Now
+                   End Sub)
+    End Sub
+
+    ''' <summary>Runs accion answering its message boxes; the dialog of type T it opens goes to ventana and is closed after (a print dialog picks TICKETS).</summary>
+    Private Shared Function Dialogos(Of T As Form)(accion As Action, ventana As Action(Of T), Optional respuesta As DialogResult = DialogResult.Yes) As List(Of String)
+        Dim fallo As Exception = Nothing
+        Dim textos = Responder(accion, respuesta, Sub(d)
+                                                      If Impresora(d) OrElse TypeOf d IsNot T Then Return
+                                                      Try
+                                                          ventana(CType(d, T))
+                                                      Catch ex As Exception
+                                                          fallo = If(fallo, ex)
+                                                      End Try
+                                                      d.Close()
+                                                  End Sub)
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return textos
+    End Function
+
+    ''' <summary>Runs prueba with PRINT_SPOOL set to a new folder; returns what was printed there.</summary>
+    Private Shared Function Impreso(prueba As Action) As String
+        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
+        Try
+            prueba()
+        Finally
+            Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+        End Try
+        Return If(IO.Directory.Exists(spool), String.Join("", IO.Directory.GetFiles(spool).Select(AddressOf IO.File.ReadAllText)), "")
+    End Function
+
+    ''' <summary>Lets the window's messages run until listo holds (the wait splash over), at most 20 s.</summary>
+    Private Shared Sub Esperar(listo As Func(Of Boolean))
+        Dim fin = Now.AddSeconds(20)
+        Do Until listo() OrElse Now > fin
+            System.Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ''' <summary>Article id of unit KG, line and area id, in the inventory of the branch with that stock, bought at precio.</summary>
+    Private Shared Sub Articulo(id As Integer, nombre As String, sucursal As Integer, existencia As Decimal, Optional precio As Decimal = 10)
+        Dato("insert into unidad set id_unidad = @0, unidad = 'KG', status = 1", id)
+        Dato("insert into area set id_area = @0, area = @1, id_sucursalproveedor = 16, status = 1", id, "AREA " & nombre)
+        Dato("insert into linea set id_linea = @0, linea = @1, id_area = @0, status = 1", id, "LINEA " & nombre)
+        Dato("insert into articulo set id_articulo = @0, nombre = @1, clave = @1, id_unidad = @0, id_linea = @0, cobro = 1, venta = 1, status = 1", id, nombre)
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = @1, id_tiposalida = 1, existencia = @2, status = 1", id, sucursal, existencia)
+        Dato("insert into compraprecioarticulo set id_articulo = @0, preciounitario = @1, fechaalta = now() - interval 1 day, status = 1", id, precio)
+    End Sub
+
+    <Fact>
+    Public Sub J111_PedidoSurtidoConSuVentaInternaYTicket()
+        Articulo(94000, "PECHUGA J111", 16, 50)
+        Dato("insert into pedidosucursal set id_pedidosucursal = 94000, id_sucursal = 5, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, idunico = 0, status = 1")
+        Dato("insert into pedidosucursaldetalle set id_pedidosucursal = 94000, id_pedidosucursalsucursal = 5, id_sucursal = 5, id_articulo = 94000, cantidad = 3, rango = 1, total = 3, enviado = 1, idunico = 0, status = 1")
+        Dim textos = Dialogos(Of FormConsultaPedidoSucursal)(Sub() Ventanas.FormPrincipal.tFormConsultaPedidoSucursal.PerformClick(),
+            Sub(f)
+                f.DataGridPedidos.CurrentCell = f.DataGridPedidos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 94000).Cells(2)
+                Dialogos(Of FormSurtirPedido)(Sub() f.TSGuardar.PerformClick(),
+                    Sub(p)
+                        Esperar(Function() p.Enabled AndAlso Not Ventanas.FormPrincipal.bgwEspera.IsBusy)
+                        Assert.Equal("3", CStr(p.DataGridSurtirPedido.Rows(0).Cells("TOTAL").Value))
+                        p.TSGuardar.PerformClick()
+                    End Sub)
+            End Sub)
+        Dim ticket = ""
+        EnPrograma(Sub() ticket = Ventanas.FormReporte.CrystalReportViewer1.Text)
+        Dim venta = Valor("select id_ventainterna from ventainterna where id_sucursal = 16 and foliopedido = 94000")
+        Assert.Equal("5 1 3.0000 30.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', p.surtido, ' ', d.cantidadtotal, ' ', v.pagototal) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = 16 join pedidosucursal p on p.id_pedidosucursal = 94000 where v.id_sucursal = 16 and v.id_ventainterna = " & venta)))
+        ' Mono offers no default printer, so the code skips PrintToPrinter; the ticket is the report it set on the viewer.
+        Assert.Contains("PECHUGA J111 | 3.000", ticket)
+        Assert.StartsWith("Verifique que los datos de la venta sean correctos.", textos.Single())
+    End Sub
+
+End Class
