@@ -45,7 +45,7 @@ Public Class DotNetBarTests
         Dato("insert into inventariomovimiento (id_inventariomovimiento, id_sucursal, id_sucursalreferencia, id_tipomovimientoinventario, tabla, status) values (95001, 1, 5, 1, 'TRASPASO', 1), (95002, 5, null, 15, 'VENTA', 1)")
         Dato("insert into inventariomovimientodetalle (id_inventariomovimientodetalle, id_sucursal, id_inventariomovimiento, id_inventariomovimientosucursal, id_articulo, cantidad, id_codigobarra, id_lote, status) values " &
              "(95001, 1, 95001, 1, 95001, 2, 95001, 95001, 1), (95002, 5, 95002, 5, 95001, 1.5, 95001, 95001, 1), (95003, 1, 95001, 1, 95001, 3, 95002, 95001, 1)")
-        Dim arbol As TreeView = Nothing, giro = False
+        Dim giro = False
         Menu(Function() Ventanas.FormPrincipal.SeguimientoDeCódigosToolStripMenuItem,
              Sub(f)
                  Dim d As SuperGridDemo.DemoMasterDetail = f
@@ -54,18 +54,19 @@ Public Class DotNetBarTests
                  d.TSGenerar.PerformClick()
                  giro = d.CircularProgress.IsRunning
                  Esperar(Function() Not d.CircularProgress.IsRunning AndAlso d.TSExcel.Visible)
-                 Dim lote = CType(d.Controls.OfType(Of SuperGridControl)().Single().PrimaryGrid.Rows.Single(), GridRow)
+                 Dim grid = d.Controls.OfType(Of SuperGridControl)().Single()
+                 Dim lote = CType(grid.PrimaryGrid.Rows.Single(), GridRow)
                  Dim articulo = CType(CType(lote.Rows.Single(), GridPanel).Rows.Single(), GridRow)
                  Dim codigos = CType(articulo.Rows.Single(), GridPanel).Rows.Cast(Of GridRow)()
                  Assert.Equal({"L-95001", "PECHUGA TRAZA"}, {lote(1).Value, articulo(2).Value})
                  Assert.Equal({"C-95001 PEDIDO NACIONAL 2.0000", "C-95001 SUCURSAL 5 1.5000", "C-95002 PEDIDO NACIONAL 3.0000"},
                               codigos.Select(Function(r) r(2).Value & " " & r(3).Value & " " & r(6).Value).OrderBy(Function(s) s).ToArray())
-                 arbol = d.Controls.OfType(Of SuperGridControl)().Single().Controls.OfType(Of TreeView)().Single()
+                 ' As the user sees it: each row a line of the tree, the detail rows nested under their row.
                  Dim nodos As New List(Of String)
                  Dim recorrer As Action(Of TreeNodeCollection) = Sub(ns)
                                                                      For Each n As TreeNode In ns : nodos.Add(n.Text) : recorrer(n.Nodes) : Next
                                                                  End Sub
-                 recorrer(arbol.Nodes)
+                 recorrer(grid.Controls.OfType(Of TreeView)().Single().Nodes)
                  Assert.Contains(nodos, Function(t) t.StartsWith("95001 | L-95001"))
                  Assert.Contains(nodos, Function(t) t.Contains("C-95002 | PEDIDO NACIONAL") AndAlso t.Contains("3.0000"))
              End Sub)
