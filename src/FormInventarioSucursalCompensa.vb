@@ -49,7 +49,7 @@ Public Class FormInventarioSucursalCompensa
             imglogo = funciones.Bytes_Imagen(row(0))
         Next
         PictureBox2.Image = imglogo
-        gridInventarios.DataSource = ""
+        gridInventarios.DataSource = Nothing
         ' Only days up to the one before fechaHora can be chosen.
         inicioPeriodo.MaxDate = fechaHora.AddDays(-1)
         finPeriodo.MaxDate = fechaHora.AddDays(-1)
@@ -77,7 +77,7 @@ Public Class FormInventarioSucursalCompensa
 #Region "Botones: Salir,TecladoRapido"
 
     Private Sub TSSalir_Click(sender As System.Object, e As System.EventArgs) Handles TSSalir.Click
-        gridInventarios.DataSource = ""
+        gridInventarios.DataSource = Nothing
         Me.Close()
     End Sub
 
@@ -107,7 +107,7 @@ Public Class FormInventarioSucursalCompensa
                 signo = True
                 pvalor = 0
                 svalor = 0
-                gridInventarios.DataSource = ""
+                gridInventarios.DataSource = Nothing
                 ' Value 0 is the 'Seleccione una sucursal' row added in the Shown handler.
                 If cmbSucursales.SelectedValue <= 0 Then
                     ShowMsg("Selecciona la sucursal que deseas consultar", ShowMsgImage.Alert)
@@ -241,7 +241,7 @@ Public Class FormInventarioSucursalCompensa
     ''' saved nor printed.
     ''' </summary>
     Private Sub cmbSucursales_SelectionChangeCommitted(sender As System.Object, e As System.EventArgs) Handles cmbSucursales.SelectionChangeCommitted
-        gridInventarios.DataSource = ""
+        gridInventarios.DataSource = Nothing
     End Sub
 
     ''' <summary>
@@ -266,7 +266,7 @@ Public Class FormInventarioSucursalCompensa
     Public Sub LlenadoDeGrid()
         Dim filtros As String = ""
         Try
-            gridInventarios.DataSource = ""
+            gridInventarios.DataSource = Nothing
             ' Only articles flagged cobro = 1 are loaded, which is the same flag the cross groups
             ' are checked against.
             filtros += " and a.cobro = 1 "

@@ -90,10 +90,8 @@ Public Class FormReporteCompensaciones
             dtCompensaciones.Rows.Add()
             dtCompensaciones.Rows(dtCompensaciones.Rows.Count - 1).Item("NOMBRE") = "TOTALES"
 
-            gridInventarios.DataSource = dtCompensaciones
-
-            ' FALTANTES and COBRO are added after binding, so they land after the day columns as
-            ' the last two columns. The index arithmetic elsewhere depends on that position.
+            ' FALTANTES and COBRO are added after the day columns and before binding (so every row
+            ' has their cells) as the last two columns. The index arithmetic elsewhere depends on that position.
             If Not dtCompensaciones.Columns.Contains("FALTANTES") Then
                 dtCompensaciones.Columns.Add("FALTANTES", Type.GetType("System.Double"))
             End If
@@ -101,6 +99,7 @@ Public Class FormReporteCompensaciones
             If Not dtCompensaciones.Columns.Contains("COBRO") Then
                 dtCompensaciones.Columns.Add("COBRO", Type.GetType("System.Double"))
             End If
+            gridInventarios.DataSource = dtCompensaciones
             'CALCULO DE FALTANTES
             llenadoDeFaltantes()
             Dim contColumnas As Integer = 4 'Las columnas de articulo comienzan desde la columna 4
@@ -179,11 +178,11 @@ Public Class FormReporteCompensaciones
                 End If
             Next
             gridInventarios.Item("FALTANTES", r).Value = faltantes
-            If gridInventarios.Item("COSTO", r).Value IsNot DBNull.Value Then
+            If gridInventarios.Item("costo", r).Value IsNot DBNull.Value Then
                 ' The charge is missing units times cost, rounded to cents. For example, 3 units
                 ' at 12.50 give 37.50. Articles with no cost get no COBRO and add nothing to the
                 ' total.
-                gridInventarios.Item("COBRO", r).Value = Math.Round((faltantes * gridInventarios.Item("COSTO", r).Value), 2)
+                gridInventarios.Item("COBRO", r).Value = Math.Round((faltantes * gridInventarios.Item("costo", r).Value), 2)
                 costo += gridInventarios.Item("COBRO", r).Value
             End If
             ' Reset so each article's count starts from zero.

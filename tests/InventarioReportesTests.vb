@@ -55,4 +55,61 @@ Public Class InventarioReportesTests
         Assert.Contains("CORTE DEL DIA: " & Format(Today, "dd/MM/yyyy"), reporte)
     End Sub
 
+    ''' <summary>Runs accion on the window thread in the program's culture (es-MX, whose dates it writes and reads as dd/MM/yyyy).</summary>
+    Private Shared Sub EnMexico(ByVal accion As Action)
+        EnPrograma(Sub()
+                       Dim antes = Thread.CurrentThread.CurrentCulture
+                       Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+                       Try
+                           accion()
+                       Finally
+                           Thread.CurrentThread.CurrentCulture = antes
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J089_DiferenciasDeUnaSucursalSeImprimenYSuCompensacionSeReporta()
+        Dato("insert into articulo (id_articulo,clave,nombre,cobro,status) values (99510,'99510','ALA COMPENSA',1,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,status) values (99510,26,1)")
+        Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99510,1,15,now()-interval 30 day,1)")
+        Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99510,26,10,curdate()-interval 3 day,1),(99510,26,8,curdate()-interval 2 day,1)")
+        Dato("insert into compensacion (id_compensacion,id_sucursal,id_sucursalcompensacion,id_usuario,fechainicio,fechafinal,status) values (99510,1,26,5,curdate()-interval 20 day,curdate()-interval 19 day,1)")
+        Dato("insert into compensaciondetalle (id_articulo,id_compensacion,id_compensacionsucursal,cantidad,costo,fechacompensacion,status) values (99510,99510,1,2,15,curdate()-interval 20 day,1)")
+        Dim f As FormInventarioSucursalCompensa = Nothing
+        EnMexico(Sub()
+                     f = Ventanas.FormInventarioSucursalCompensa
+                     f.Show()
+                     f.cmbSucursales.SelectedValue = 26
+                     f.inicioPeriodo.Value = Today.AddDays(-2) : f.finPeriodo.Value = Today.AddDays(-2)
+                     f.btnBuscar.PerformClick()
+                 End Sub)
+        Espera()
+        Dim reporte = ""
+        Dim textos = Responder(Sub() EnMexico(Sub()
+                                                  Dim fila = f.gridInventarios.Rows.Cast(Of DataGridViewRow).Single(Function(x) Convert.ToString(x.Cells("ID_ARTICULO").Value) = "99510")
+                                                  Assert.Equal({-2D, 30D}, {CDec(fila.Cells("FALTANTES").Value), CDec(fila.Cells("COBRO").Value)})
+                                                  f.TSImprimir.PerformClick()
+                                                  f.Close()
+                                                  Dim r = Ventanas.FormReporteCompensaciones
+                                                  r.Show()
+                                                  r.cmbSucursales.SelectedValue = 26
+                                                  r.btnBuscarCompensacion.PerformClick()
+                                                  fila = r.gridInventarios.Rows.Cast(Of DataGridViewRow).Single(Function(x) Convert.ToString(x.Cells("id_articulo").Value) = "99510")
+                                                  Assert.Equal({2D, 2D, 30D}, {CDec(fila.Cells(Format(Today.AddDays(-20), "yyyy-MM-dd")).Value), CDec(fila.Cells("FALTANTES").Value), CDec(fila.Cells("COBRO").Value)})
+                                                  r.Close()
+                                              End Sub), DialogResult.OK, Sub(v)
+                                                                             If TypeOf v Is FormReporte Then reporte = DirectCast(v, FormReporte).CrystalReportViewer1.Text
+                                                                             If TypeOf v Is FormConsultaCompensaciones Then
+                                                                                 Dim g = CType(v.Controls.Find("gridBusqueda", True)(0), DataGridView)
+                                                                                 g.ClearSelection()
+                                                                                 g.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells(0).Value) = 99510).Selected = True
+                                                                             End If
+                                                                             v.Close()
+                                                                         End Sub)
+        Assert.Equal("COMPENSACIÓN IMPRESA CORRECTAMENTE", textos.Single())
+        Assert.Contains("SIN COMPENSAR", reporte)
+        Assert.Contains("ALA COMPENSA", reporte)
+    End Sub
+
 End Class
