@@ -56,6 +56,11 @@ Public Class PedidosInternasTests
         Dato("insert into compraprecioarticulo set id_articulo = @0, preciounitario = @1, fechaalta = now() - interval 1 day, status = 1", id, precio)
     End Sub
 
+    ''' <summary>Raises a control's event as the user's action would (e.g. "SelectionChangeCommitted", "Leave").</summary>
+    Private Shared Sub Evento(control As Control, nombre As String, Optional argumentos As EventArgs = Nothing)
+        control.GetType().GetMethod("On" & nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {If(argumentos, EventArgs.Empty).GetType()}, Nothing).Invoke(control, {If(argumentos, EventArgs.Empty)})
+    End Sub
+
     <Fact>
     Public Sub J111_PedidoSurtidoConSuVentaInternaYTicket()
         Articulo(94000, "PECHUGA J111", 16, 50)
@@ -78,6 +83,29 @@ Public Class PedidosInternasTests
         ' Mono offers no default printer, so the code skips PrintToPrinter; the ticket is the report it set on the viewer.
         Assert.Contains("PECHUGA J111 | 3.000", ticket)
         Assert.StartsWith("Verifique que los datos de la venta sean correctos.", textos.Single())
+    End Sub
+
+    <Fact>
+    Public Sub J114_VentaInternaDeUnAreaASucursalConTicket()
+        Articulo(94010, "MUSLO J114", 20, 50, 12)
+        Dato("update inventario set venta = 1 where id_articulo = 94010")
+        Dato("insert into inventario set id_articulo = 94010, id_sucursal = 26, id_tiposalida = 1, compra = 1, status = 1")
+        Dato("insert into relacionventasucursal set id_relacionventasucursal = 94010, id_sucursal = 20, id_sucursalventa = 26, status = 1")
+        Dim textos = Dialogos(Of FormVentasInternas)(Sub() Ventanas.FormPrincipal.tFormVentasInternas.PerformClick(),
+            Sub(f)
+                f.comboArea.SelectedValue = 20 : Evento(f.comboArea, "SelectionChangeCommitted")
+                f.ComboSucursal.SelectedValue = 26 : Evento(f.ComboSucursal, "SelectionChangeCommitted")
+                f.txtNombreArticulo.Text = "MUSLO J114"
+                Evento(f.DataGridBusquedaCodigo, "KeyDown", New KeyEventArgs(Keys.Enter))
+                f.txtCantidad.Text = "2" : Evento(f.txtCantidad, "Leave")
+                f.btnAgregar.PerformClick()
+                f.TSGuardar.PerformClick()
+            End Sub)
+        Dim ticket = ""
+        EnPrograma(Sub() ticket = Ventanas.FormReporte.CrystalReportViewer1.Text)
+        Assert.Equal("26 2.0000 24.0000 48.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', d.cantidadtotal, ' ', d.preciototal, ' ', i.existencia) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = 20 join inventario i on i.id_articulo = 94010 and i.id_sucursal = 20 where v.id_sucursal = 20 and d.id_articulo = 94010")))
+        Assert.Contains("MUSLO J114 | 2", ticket)
+        Assert.Equal("¿Desea guardar la Venta?", textos.Single())
     End Sub
 
 End Class
