@@ -36,7 +36,8 @@ INSERT INTO usuariosucursal (id_usuario, id_usuariosucursalalta, id_sucursal, id
  SELECT 5, 1, id_sucursal, 1, 1 FROM sucursal;
 
 -- Permissions (ClassPerfiles): one administrative catalogue, one ventana per menu item
--- (formname = item name without the leading t) and per window that calls PermisosVentana,
+-- (formname = item name without the leading t), per window that calls PermisosVentana or that a
+-- window opens after a tienePermisoForm check (FormAbonoFaltantes from FormCorteDiario),
 -- and a window-level perfildetalle row with status 1 for profile 5 on each.
 INSERT INTO catalogos (id_catalogos, nombre, administrativo, status) VALUES (1,'ADMINISTRATIVO',1,1);
 INSERT INTO ventana (id_ventana, id_catalogo, nombre, formname, principal, status) VALUES
@@ -289,7 +290,8 @@ INSERT INTO ventana (id_ventana, id_catalogo, nombre, formname, principal, statu
  (247,1,'FormAviso','FormAviso',0,1),
  (248,1,'FormComprasInterna','FormComprasInterna',0,1),
  (249,1,'FormPrincipal','FormPrincipal',0,1),
- (250,1,'FormVentasProcesos','FormVentasProcesos',0,1);
+ (250,1,'FormVentasProcesos','FormVentasProcesos',0,1),
+ (251,1,'FormAbonoFaltantes','FormAbonoFaltantes',0,1);
 INSERT INTO perfildetalle (id_perfil, id_ventana, id_ventanadetalle, status) SELECT 5, id_ventana, NULL, 1 FROM ventana;
 
 -- Settings read by fixed id or by name.

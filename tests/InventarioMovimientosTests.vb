@@ -1,3 +1,5 @@
+Imports System.Threading
+
 ''' <summary>J072-J087: the daily cash cut, shortages and their charge, and inventory movements, each through its own window.</summary>
 Public Class InventarioMovimientosTests
 
@@ -21,6 +23,51 @@ Public Class InventarioMovimientosTests
     Private Shared Function Movimiento(ByVal articulo As Integer) As Object
         Return Valor("select concat(m.id_tipomovimientoinventario,' ',d.cantidad) from inventariomovimientodetalle d join inventariomovimiento m on m.id_inventariomovimiento=d.id_inventariomovimiento and m.id_sucursal=d.id_sucursal where d.id_articulo=" & articulo)
     End Function
+
+    ''' <summary>Waits until the "please wait" splash worker that the cut started has ended.</summary>
+    Private Shared Sub Espera()
+        Dim ocupado = True
+        For i = 1 To 300
+            EnPrograma(Sub() ocupado = Ventanas.FormPrincipal.bgwEspera.IsBusy)
+            If Not ocupado Then Return
+            Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("bgwEspera still busy")
+    End Sub
+
+    <Fact>
+    Public Sub J072_CorteDiarioDeSucursalesYSusAtajos()
+        Dato("insert into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,id_tipousuario,status) values (98072,26,'elsa','ELSA CORTE','',5,2,1)")
+        Dato("insert into venta (id_venta,id_caja,id_cajasucursal,id_sucursal,pagototal,id_tipoventa,status,fechaalta) values (98072,1,26,26,500,1,1,curdate()-interval 27 day)")
+        Dato("insert into ventadetallepago (id_venta,id_ventasucursal,id_tipopagoventa,importereal,status) values (98072,26,2,100,1)")
+        Dato("insert into faltante (id_sucursal,id_usuario,id_usuariosucursal,id_sucursalfaltante,cantidad,tipofaltante,fechafaltante,observacionfaltante,cobrado,status,sobrante) values (1,98072,26,26,30,1,curdate()-interval 27 day,'CAJA CORTA',0,1,0)")
+        Dim f As FormCorteDiario = Nothing
+        EnPrograma(Sub()
+                       f = Ventanas.FormCorteDiario
+                       f.Show()
+                       f.fecha.Value = Today.AddDays(-27)
+                       f.btnBuscar.PerformClick()
+                   End Sub)
+        Espera()
+        Dim abiertas As New List(Of String)
+        EnPrograma(Sub()
+                       Dim fila = f.gridCorte.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("SUCURSAL").Value) = "SUCURSAL 26")
+                       Assert.Equal({"$500.00", "$30.00", "$100.00", "$370.00"}, {"VENTA", "FALTANTE", "TARJETA", "TOTAL"}.Select(Function(c) CStr(fila.Cells(c).Value)))
+                       Assert.Contains(f.gridCorte.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(16).Value) = "SUCURSAL 26 (ELSA CORTE ) CAJA CORTA" AndAlso CStr(r.Cells(15).Value) = "$30.00")
+                   End Sub)
+        For Each atajo In {"TSFaltante", "TSSobrantes", "TSCobrarFaltantes", "TSNominaSucursal"}
+            Responder(Sub() f.ToolStrip.Items(atajo).PerformClick(), DialogResult.OK, Sub(d)
+                                                                                      abiertas.Add(d.Name)
+                                                                                      d.Close()
+                                                                                  End Sub)
+            Espera()
+        Next
+        EnPrograma(Sub()
+                       Assert.True(f.Enabled)
+                       f.Close()
+                   End Sub)
+        Assert.Equal({"FormFaltantes", "FormSobrantes", "FormAbonoFaltantes", "FormNominaSucursal"}, abiertas)
+    End Sub
 
     <Fact>
     Public Sub J075_FaltanteDeEmpleadoSeRegistraYSeCobra()
