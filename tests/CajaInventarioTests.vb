@@ -273,7 +273,7 @@ Public Class CajaInventarioTests
         Assert.Equal("Información Guardada Correctamente", textos.Single())
         Dim ligado = CStr(Valor("select tabla from inventariomovimientodetalle where id_inventariomovimientodetalle=9099 and id_sucursal=5")).Split("-"c)
         Assert.Equal("16", ligado(1))
-        Assert.Equal("9098 1.5000", Valor("select concat(id_articulo,' ',cantidad) from inventariomovimientodetalle where id_inventariomovimientodetalle=" & ligado(0) & " and id_sucursal=16"))
+        Assert.Equal("9098 1.5000", Valor("select concat(id_articulo,' ',cantidad) from inventariomovimientodetalle where id_inventariomovimientodetalle=@0 and id_sucursal=16", ligado(0)))
     End Sub
 
     <Fact>

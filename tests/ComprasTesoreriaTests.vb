@@ -42,25 +42,11 @@ Public Class ComprasTesoreriaTests
                                             End Sub)
     End Function
 
-    ''' <summary>Writes a prerequisite row; values go as ?p0, ?p1...; returns the new id.</summary>
-    Private Shared Function Insertar(sql As String, ParamArray valores() As Object) As Integer
-        Dim id As Integer
-        EnPrograma(Sub()
-                       Dim cnx As New ClassConexion
-                       cnx.Conectar()
-                       Dim cmd = cnx.creadorSentencia(sql)
-                       For i = 0 To valores.Length - 1 : cmd.Parameters.AddWithValue("?p" & i, valores(i)) : Next
-                       cmd.ExecuteNonQuery()
-                       id = cnx.GetLastInsertId()
-                   End Sub)
-        Return id
-    End Function
-
     ''' <summary>A treasury account of a new bank with its zero balance row; returns its id.</summary>
     Private Shared Function Cuenta(nombre As String) As Integer
-        Dim banco = Insertar("insert into tesoreriabanco set banco = ?p0, status = 1", "BANCO " & nombre)
-        Dim id = Insertar("insert into tesoreriacuenta set cuenta = ?p0, descripcion = ?p0, clave = ?p0, id_tesoreriabanco = ?p1, principal = 0, status = 1", nombre, banco)
-        Insertar("insert into tesoreriasaldo set id_sucursal = 1, id_tesoreriacuenta = ?p0, importe = 0, status = 1, corte = 0", id)
+        Dim banco = Dato("insert into tesoreriabanco set banco = @0, status = 1", "BANCO " & nombre)
+        Dim id = Dato("insert into tesoreriacuenta set cuenta = @0, descripcion = @0, clave = @0, id_tesoreriabanco = @1, principal = 0, status = 1", nombre, banco)
+        Dato("insert into tesoreriasaldo set id_sucursal = 1, id_tesoreriacuenta = @0, importe = 0, status = 1, corte = 0", id)
         Return id
     End Function
 
@@ -121,15 +107,15 @@ Public Class ComprasTesoreriaTests
                 s.DataGridSaldos.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("id_tesoreriacuenta").Value) = id).Cells("INICIAL").Value = "750.50"
                 s.TSCorte.PerformClick()
             End Sub, DialogResult.OK)
-        Assert.Equal(750.5D, CDec(Valor("select importe from tesoreriamovimientocuenta where inicial = 1 and id_tesoreriatipomovimiento = 3 and id_tesoreriacuentamovimiento = " & id)))
-        Assert.Equal(750.5D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = " & id)))
+        Assert.Equal(750.5D, CDec(Valor("select importe from tesoreriamovimientocuenta where inicial = 1 and id_tesoreriatipomovimiento = 3 and id_tesoreriacuentamovimiento = @0", id)))
+        Assert.Equal(750.5D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = @0", id)))
     End Sub
 
     <Fact>
     Public Sub J066_MovimientosDeUnaCuentaConSuSaldo()
         Dim id = Cuenta("CTA J066")
-        Insertar("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 3, id_tesoreriacuentamovimiento = ?p0, importe = 300, status = 1, observacion = 'SALDO INICIAL', inicial = 1", id)
-        Insertar("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 1, id_tesoreriacuentamovimiento = ?p0, importe = 120, status = 1, observacion = 'PAGO'", id)
+        Dato("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 3, id_tesoreriacuentamovimiento = @0, importe = 300, status = 1, observacion = 'SALDO INICIAL', inicial = 1", id)
+        Dato("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 1, id_tesoreriacuentamovimiento = @0, importe = 120, status = 1, observacion = 'PAGO'", id)
         Dim saldo As Object = Nothing, filas As Integer
         Menu(Ventanas.FormPrincipal.tFormReporteMovimientodeCuentas,
             Sub(f)
@@ -145,11 +131,11 @@ Public Class ComprasTesoreriaTests
 
     ''' <summary>A supplier with its address (city, postal code, colony); returns its id.</summary>
     Private Shared Function Proveedor(nombre As String) As Integer
-        Dim ciudad = Insertar("insert into ciudad set ciudad = 'MONTERREY', status = 1")
-        Dim cp = Insertar("insert into cp set cp = '64000', id_ciudad = ?p0, status = 1", ciudad)
-        Dim colonia = Insertar("insert into colonia set nombre = 'CENTRO', id_cp = ?p0, status = 1", cp)
-        Return Insertar("insert into proveedor set nombre = ?p0, razonsocial = ?p0, rfc = 'XAXX010101000', email = 'p@x.mx', calle = 'JUAREZ', numeroext = '1', " &
-                        "id_ciudad = ?p1, cp = ?p2, colonia = ?p3, telefono = '8181', status = 1", nombre, ciudad, cp, colonia)
+        Dim ciudad = Dato("insert into ciudad set ciudad = 'MONTERREY', status = 1")
+        Dim cp = Dato("insert into cp set cp = '64000', id_ciudad = @0, status = 1", ciudad)
+        Dim colonia = Dato("insert into colonia set nombre = 'CENTRO', id_cp = @0, status = 1", cp)
+        Return Dato("insert into proveedor set nombre = @0, razonsocial = @0, rfc = 'XAXX010101000', email = 'p@x.mx', calle = 'JUAREZ', numeroext = '1', " &
+                        "id_ciudad = @1, cp = @2, colonia = @3, telefono = '8181', status = 1", nombre, ciudad, cp, colonia)
     End Function
 
     ''' <summary>The row of the grid whose cell col holds texto.</summary>
@@ -160,7 +146,7 @@ Public Class ComprasTesoreriaTests
     <Fact>
     Public Sub J052_CorteDeFacturasDeCompras()
         Dim prov = Proveedor("PROV J052")
-        Insertar("insert into compra set id_proveedor = ?p0, id_sucursal = 1, factura = 'F052', total = 250, status = 1", prov)
+        Dato("insert into compra set id_proveedor = @0, id_sucursal = 1, factura = 'F052', total = 250, status = 1", prov)
         Dim total As Object = Nothing
         Menu(Ventanas.FormPrincipal.tFormCorteFacturaCompras,
             Sub(f)
@@ -175,7 +161,7 @@ Public Class ComprasTesoreriaTests
     <Fact>
     Public Sub J053_ComprasDelDia()
         Dim prov = Proveedor("PROV J053")
-        Insertar("insert into compra set id_proveedor = ?p0, id_sucursal = 1, factura = 'F053', subtotal = 100, iva = 16, total = 116, status = 1", prov)
+        Dato("insert into compra set id_proveedor = @0, id_sucursal = 1, factura = 'F053', subtotal = 100, iva = 16, total = 116, status = 1", prov)
         Dim hallada As DataGridViewRow = Nothing
         Menu(Ventanas.FormPrincipal.tFormReporteCompraDia,
             Sub(f)
@@ -190,8 +176,8 @@ Public Class ComprasTesoreriaTests
     <Fact>
     Public Sub J054_CuentasPorPagarConSuDeuda()
         Dim prov = Proveedor("PROV J054")
-        Dim cxp = Insertar("insert into cuentaporpagar set id_proveedor = ?p0, id_sucursal = 1, factura = 'F054', total = 500, status = 1, pagado = 0", prov)
-        Insertar("insert into cuentaporpagarabono set id_cuentaporpagar = ?p0, id_cuentaporpagarsucursal = 1, abono = 200, status = 1", cxp)
+        Dim cxp = Dato("insert into cuentaporpagar set id_proveedor = @0, id_sucursal = 1, factura = 'F054', total = 500, status = 1, pagado = 0", prov)
+        Dato("insert into cuentaporpagarabono set id_cuentaporpagar = @0, id_cuentaporpagarsucursal = 1, abono = 200, status = 1", cxp)
         Dim deuda As Object = Nothing
         Dim textos = Menu(Ventanas.FormPrincipal.tFormReporteCxP,
             Sub(f)
@@ -223,8 +209,8 @@ Public Class ComprasTesoreriaTests
     <Fact>
     Public Sub J062_GastosDelDia()
         Dim prov = Proveedor("PROV J062")
-        Dim gasto = Insertar("insert into compragasto set id_proveedor = ?p0, id_sucursal = 1, id_tipopagocompra = 2, folio = 'G062', subtotal = 100, iva = 16, total = 116, status = 1", prov)
-        Insertar("insert into cuentaporpagar set id_compragasto = ?p0, id_compragastosucursal = 1, id_proveedor = ?p1, id_sucursal = 1, total = 116, status = 1", gasto, prov)
+        Dim gasto = Dato("insert into compragasto set id_proveedor = @0, id_sucursal = 1, id_tipopagocompra = 2, folio = 'G062', subtotal = 100, iva = 16, total = 116, status = 1", prov)
+        Dato("insert into cuentaporpagar set id_compragasto = @0, id_compragastosucursal = 1, id_proveedor = @1, id_sucursal = 1, total = 116, status = 1", gasto, prov)
         Dim hallada As DataGridViewRow = Nothing
         Menu(Ventanas.FormPrincipal.tFormReporteGastoDiario,
             Sub(f)
@@ -240,8 +226,8 @@ Public Class ComprasTesoreriaTests
     <Fact>
     Public Sub J067_CorteDeCuentaConsultadoYCancelado()
         Dim id = Cuenta("CTA J067")
-        Dim corte = Insertar("insert into tesoreriacorte set id_sucursal = 1, id_usuario = 5, id_usuariosucursal = 1, status = 1, fechaalta = curdate() - interval 1 day")
-        Insertar("update tesoreriasaldo set corte = ?p0, importe = 900, id_usuario = 5, id_usuariosucursal = 1 where id_tesoreriacuenta = ?p1", corte, id)
+        Dim corte = Dato("insert into tesoreriacorte set id_sucursal = 1, id_usuario = 5, id_usuariosucursal = 1, status = 1, fechaalta = curdate() - interval 1 day")
+        Dato("update tesoreriasaldo set corte = @0, importe = 900, id_usuario = 5, id_usuariosucursal = 1 where id_tesoreriacuenta = @1", corte, id)
         Dim saldo As Object = Nothing
         Dim textos = Menu(Ventanas.FormPrincipal.tFormReporteCorteCuenta,
             Sub(f)
@@ -262,14 +248,14 @@ Public Class ComprasTesoreriaTests
             End Sub)
         Assert.Equal("Es necesario seleccionar un corte", textos(0))
         Assert.Equal(900D, CDec(saldo))
-        Assert.Equal(0, CInt(Valor("select status from tesoreriasaldo where id_tesoreriacuenta = " & id)))
+        Assert.Equal(0, CInt(Valor("select status from tesoreriasaldo where id_tesoreriacuenta = @0", id)))
     End Sub
 
     <Fact>
     Public Sub J046_FacturaAsignadaAUnaCuentaDeProveedorDeSucursal()
         Dim prov = Proveedor("PROV J046")
-        Insertar("update proveedor set proveedorsucursal = 1 where id_proveedor = ?p0", prov)
-        Dim cxp = Insertar("insert into cuentaporpagar set id_proveedor = ?p0, id_sucursal = 2, total = 80, status = 1, pagado = 0", prov)
+        Dato("update proveedor set proveedorsucursal = 1 where id_proveedor = @0", prov)
+        Dim cxp = Dato("insert into cuentaporpagar set id_proveedor = @0, id_sucursal = 2, total = 80, status = 1, pagado = 0", prov)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormAsignarFactura,
             Sub(f)
                 Dim a As FormAsignarFactura = f
@@ -279,7 +265,7 @@ Public Class ComprasTesoreriaTests
                 a.TSInsertar.PerformClick()
             End Sub, DialogResult.OK)
         Assert.Equal("Es necesario especificar la factura", textos(0))
-        Assert.Equal("FAC046", Valor("select factura from cuentaporpagar where id_cuentaporpagar = " & cxp))
+        Assert.Equal("FAC046", Valor("select factura from cuentaporpagar where id_cuentaporpagar = @0", cxp))
     End Sub
 
     <Fact>
@@ -299,7 +285,7 @@ Public Class ComprasTesoreriaTests
 
     <Fact>
     Public Sub J045_CompraRevisadaYAutorizada()
-        Dim compra = Insertar("insert into compra set id_proveedor = ?p0, id_sucursal = 1, factura = 'F045', total = 90, status = 3", Proveedor("PROV J045"))
+        Dim compra = Dato("insert into compra set id_proveedor = @0, id_sucursal = 1, factura = 'F045', total = 90, status = 3", Proveedor("PROV J045"))
         Menu(Ventanas.FormPrincipal.tFormRevisionCompras,
             Sub(f)
                 Dim r As FormRevisionCompras = f
@@ -308,14 +294,14 @@ Public Class ComprasTesoreriaTests
                 c.Value = True
                 r.TSInsertar.PerformClick()
             End Sub, DialogResult.OK)
-        Assert.Equal(2, CInt(Valor("select status from compra where id_compra = " & compra)))
+        Assert.Equal(2, CInt(Valor("select status from compra where id_compra = @0", compra)))
     End Sub
 
     <Fact>
     Public Sub J063_GastoDeCorteCancelado()
-        Dim gasto = Insertar("insert into gasto set gasto = 'LUZ J063', id_gastotipo = 1, status = 1")
-        Dim cgs = Insertar("insert into compragastosucursal set id_sucursal = 1, id_tipopagocompra = 1, folio = 'G063', fechaalta = curdate(), total = 50, status = 1")
-        Dim det = Insertar("insert into compragastosucursaldetalle set id_compragastosucursal = ?p0, id_sucursal = 1, id_gasto = ?p1, importe = 50, status = 1", cgs, gasto)
+        Dim gasto = Dato("insert into gasto set gasto = 'LUZ J063', id_gastotipo = 1, status = 1")
+        Dim cgs = Dato("insert into compragastosucursal set id_sucursal = 1, id_tipopagocompra = 1, folio = 'G063', fechaalta = curdate(), total = 50, status = 1")
+        Dim det = Dato("insert into compragastosucursaldetalle set id_compragastosucursal = @0, id_sucursal = 1, id_gasto = @1, importe = 50, status = 1", cgs, gasto)
         Menu(Ventanas.FormPrincipal.tFormCancelacionGastosMovtos,
             Sub(f)
                 Dim c As FormCancelacionGastosMovtos = f
@@ -324,7 +310,7 @@ Public Class ComprasTesoreriaTests
                 c.TSEliminar.PerformClick()
                 c.btnAceptar.PerformClick()
             End Sub, DialogResult.OK)
-        Assert.Equal(0, CInt(Valor("select status from compragastosucursaldetalle where id_compragastosucursaldetalle = " & det)))
+        Assert.Equal(0, CInt(Valor("select status from compragastosucursaldetalle where id_compragastosucursaldetalle = @0", det)))
         Assert.Equal("Cancelación de Gastos", Valor("select procedimiento from sucesos where forma = 'FormCancelacionGastosMovtos' order by 1 desc limit 1"))
     End Sub
 

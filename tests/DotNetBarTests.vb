@@ -80,8 +80,8 @@ Public Class DotNetBarTests
         Dato("insert into tesoreriacuenta (id_tesoreriacuenta, cuenta, descripcion, principal, status) select 95068, 'TESORERIA', 'TESORERIA', 1, 1 from dual where not exists (select 1 from tesoreriacuenta where principal = 1 and status = 1)")
         Dim banco = CInt(Valor("select id_tesoreriacuenta from tesoreriacuenta where principal = 1 and status = 1 limit 1"))
         Dato("insert into tesoreriasaldo (id_sucursal, id_tesoreriacuenta, importe, corte, status) select 1, @0, 0, 0, 1 from dual where not exists (select 1 from tesoreriasaldo where id_tesoreriacuenta = @0 and corte = 0 and status = 1)", banco)
-        Dim saldo = "select importe from tesoreriasaldo where corte = 0 and status = 1 and id_tesoreriacuenta = "
-        Dim antes = CDec(Valor(saldo & banco)), dia = Today.AddDays(-95), giro = False
+        Dim saldo = "select importe from tesoreriasaldo where corte = 0 and status = 1 and id_tesoreriacuenta = @0"
+        Dim antes = CDec(Valor(saldo, banco)), dia = Today.AddDays(-95), giro = False
         Dim alMostrar As EventHandler = Sub(o, e) giro = Ventanas.FormTesoreriaCaja.CircularProgress.IsRunning
         EnPrograma(Sub() AddHandler Ventanas.FormTesoreriaCaja.Shown, alMostrar)
         Dim textos = Menu(Function() Ventanas.FormPrincipal.tFormTesoreriaCaja,
@@ -94,7 +94,7 @@ Public Class DotNetBarTests
                           End Sub)
         Assert.True(giro)
         Assert.Contains("SE INICIÓ CAJA CORRECTAMENTE.", textos)
-        Assert.Equal(1000D, CDec(Valor(saldo & 1)))
+        Assert.Equal(1000D, CDec(Valor(saldo, 1)))
         Menu(Function() Ventanas.FormPrincipal.tFormTesoreriaMovimientosCaja,
              Sub(f)
                  Dim m As FormTesoreriaMovimientosCaja = f
@@ -111,9 +111,9 @@ Public Class DotNetBarTests
                           c.TSGuardar.PerformClick()
                       End Sub)
         Assert.Contains("Se realizó correctamente el corte.", textos)
-        Assert.Equal(antes + 1150D, CDec(Valor(saldo & banco)))
-        Assert.Equal(0D, CDec(Valor(saldo & 1)))
-        Assert.Equal("1 1150.0000", Valor("select concat(corte, ' ', importe) from tesoreriacaja where date(fechacaja) = '" & dia.ToString("yyyy-MM-dd") & "'"))
+        Assert.Equal(antes + 1150D, CDec(Valor(saldo, banco)))
+        Assert.Equal(0D, CDec(Valor(saldo, 1)))
+        Assert.Equal("1 1150.0000", Valor("select concat(corte, ' ', importe) from tesoreriacaja where date(fechacaja) = @0", dia.ToString("yyyy-MM-dd")))
     End Sub
 
     <Fact>
@@ -145,7 +145,7 @@ Public Class DotNetBarTests
                               Assert.Equal(2 * (dias + Date.DaysInMonth(primero.AddMonths(1).Year, primero.AddMonths(1).Month)), citas.Count)
                           End Sub)
         Assert.Equal({"Es necesario completar el número de dias para el pronostico para poder cambiar el dia", "AÚN NO SE COMPLETA LA SELECCIÓN."}, textos.Select(Function(t) t.Split(ChrW(10))(0).Trim()).ToArray())
-        Assert.Equal(1, CInt(Valor("select count(*) from dias_pronostico where id_sucursal = 2 and diapronostico = '" & pronostico.ToString("yyyy-MM-dd") & "' and diasincluye = '" & primero.ToString("yyyy-MM-dd") & "'")))
+        Assert.Equal(1, CInt(Valor("select count(*) from dias_pronostico where id_sucursal = 2 and diapronostico = @0 and diasincluye = @1", pronostico.ToString("yyyy-MM-dd"), primero.ToString("yyyy-MM-dd"))))
         ' The projection of the article over that day: branch 2 sold 12, split 30/50/20 %, saved for the forecast day.
         Responder(Sub()
                       Ventanas.FormPrincipal.tFormProyeccionArticulos.PerformClick()
@@ -159,7 +159,7 @@ Public Class DotNetBarTests
                       p.TSGuardar.PerformClick()
                       p.Close()
                   End Sub, DialogResult.Yes)
-        Assert.Equal("12.0000 4.0000 6.0000 2.0000", Valor("select concat(proyeccion, ' ', p30, ' ', p50, ' ', p20) from proyeccionsucursal where id_articulo = 95107 and id_sucursal = 2 and date(fechaproyeccion) = '" & pronostico.ToString("yyyy-MM-dd") & "'"))
+        Assert.Equal("12.0000 4.0000 6.0000 2.0000", Valor("select concat(proyeccion, ' ', p30, ' ', p50, ' ', p20) from proyeccionsucursal where id_articulo = 95107 and id_sucursal = 2 and date(fechaproyeccion) = @0", pronostico.ToString("yyyy-MM-dd")))
         ' The forecast report a week later compares with that day: branch 2's tab shows its sale and the article.
         Dato("insert into venta (id_venta, id_sucursal, id_tipoventa, pagototal, fechaalta, status) values (95107, 2, 1, 150, @0, 1)", primero.AddHours(12))
         Dato("insert into tiempo (id_tiempo, id_venta, id_ventasucursal, id_usuariorepartidor, status) values (95107, 95107, 2, 5, 1)")

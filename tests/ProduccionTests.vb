@@ -159,7 +159,7 @@ Public Class ProduccionTests
                                    f.Close()
                                End Sub, DialogResult.Yes, Sub(m) CType(m, FormMotivoSucesos).btnAceptar.PerformClick())
         Assert.Equal("CANCELACION EXITOSA DEL FOLIO: " & folio, textos.Last())
-        Assert.Equal("0 2.0000 0.0000", Valor("select concat(im.status,' ',group_concat(i.existencia order by i.id_articulo separator ' ')) from inventariomovimiento im, inventario i where im.id_inventariomovimiento=" & folio & " and i.id_articulo in (99104,99105) and i.id_sucursal=16"))
+        Assert.Equal("0 2.0000 0.0000", Valor("select concat(im.status,' ',group_concat(i.existencia order by i.id_articulo separator ' ')) from inventariomovimiento im, inventario i where im.id_inventariomovimiento=@0 and i.id_articulo in (99104,99105) and i.id_sucursal=16", folio))
         Assert.Contains("CON FOLIO: " & folio, CStr(Valor("select group_concat(detalles) from sucesos")))
     End Sub
 

@@ -98,7 +98,7 @@ Public Class ServiciosWebTests
         End Using
         Assert.Contains("565719" & vbTab & "n=ANA LOPEZ", File.ReadAllText(Path.Combine(carpeta, "encuestas.txt")))
         EnPrograma(Sub() Ventanas.FormEncuestas.btnFinalizada.PerformClick())
-        Assert.Equal(1, CInt(Valor("SELECT count(*) FROM callcenterencuesta WHERE status = 1 AND id_clientesucursal = 2 AND id_cliente = " & cliente)))
+        Assert.Equal(1, CInt(Valor("SELECT count(*) FROM callcenterencuesta WHERE status = 1 AND id_clientesucursal = 2 AND id_cliente = @0", cliente)))
     End Sub
 
 End Class

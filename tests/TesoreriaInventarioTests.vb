@@ -13,28 +13,22 @@ Public Class TesoreriaInventarioTests
         Responder(accion, DialogResult.Yes, Sub(f) f.Close())
     End Sub
 
-    Private Shared Function Ejecutar(ByVal sql As String) As Long
-        Dim id As Long
-        EnPrograma(Sub() id = New ClassConexion().manipuladorDatos(sql, True))
-        Return id
-    End Function
-
     ''' <summary>A treasury account with its open balance and SALDO INICIAL; principal 1 is TESORERIA.</summary>
     Private Shared Function Cuenta(ByVal descripcion As String, ByVal inicial As Decimal, Optional ByVal principal As Integer = 0) As Long
-        If principal = 1 Then Ejecutar("update tesoreriacuenta set principal = 0 where principal = 1")
-        Dim banco = Ejecutar("insert into tesoreriabanco set banco = 'BANCO " & descripcion & "', status = 1")
-        Dim id = Ejecutar("insert into tesoreriacuenta set cuenta = '" & Now.Ticks & "', descripcion = '" & descripcion & "', id_tesoreriabanco = " & If(principal = 1, "null", banco) & ", principal = " & principal & ", status = 1")
-        Ejecutar("insert into tesoreriasaldo set id_tesoreriacuenta = " & id & ", importe = " & inicial & ", corte = 0, status = 1")
-        Ejecutar("insert into tesoreriamovimientocuenta set id_tesoreriacuentamovimiento = " & id & ", id_tesoreriatipomovimiento = 3, importe = " & inicial & ", observacion = 'SALDO INICIAL', inicial = 1, status = 1")
+        If principal = 1 Then Dato("update tesoreriacuenta set principal = 0 where principal = 1")
+        Dim banco = Dato("insert into tesoreriabanco set banco = @0, status = 1", "BANCO " & descripcion)
+        Dim id = Dato("insert into tesoreriacuenta set cuenta = @0, descripcion = @1, id_tesoreriabanco = @2, principal = @3, status = 1", CStr(Now.Ticks), descripcion, If(principal = 1, Nothing, CObj(banco)), principal)
+        Dato("insert into tesoreriasaldo set id_tesoreriacuenta = @0, importe = @1, corte = 0, status = 1", id, inicial)
+        Dato("insert into tesoreriamovimientocuenta set id_tesoreriacuentamovimiento = @0, id_tesoreriatipomovimiento = 3, importe = @1, observacion = 'SALDO INICIAL', inicial = 1, status = 1", id, inicial)
         Return id
     End Function
 
     ''' <summary>An article with unit and family, in the inventory of the branch with that stock.</summary>
     Private Shared Function Articulo(ByVal nombre As String, ByVal sucursal As Integer, ByVal existencia As Decimal) As Long
-        Dim unidad = Ejecutar("insert into unidad set unidad = 'KG', status = 1")
-        Dim familia = Ejecutar("insert into familia set familia = 'FAMILIA " & nombre & "', status = 1")
-        Dim id = Ejecutar("insert into articulo set nombre = '" & nombre & "', clave = '" & nombre & "', id_unidad = " & unidad & ", id_familia = " & familia & ", cobro = 1, status = 1")
-        If sucursal > 0 Then Ejecutar("insert into inventario set id_articulo = " & id & ", id_sucursal = " & sucursal & ", id_tiposalida = 1, existencia = " & existencia & ", status = 1")
+        Dim unidad = Dato("insert into unidad set unidad = 'KG', status = 1")
+        Dim familia = Dato("insert into familia set familia = @0, status = 1", "FAMILIA " & nombre)
+        Dim id = Dato("insert into articulo set nombre = @0, clave = @0, id_unidad = @1, id_familia = @2, cobro = 1, status = 1", nombre, unidad, familia)
+        If sucursal > 0 Then Dato("insert into inventario set id_articulo = @0, id_sucursal = @1, id_tiposalida = 1, existencia = @2, status = 1", id, sucursal, existencia)
         Return id
     End Function
 
@@ -53,7 +47,7 @@ Public Class TesoreriaInventarioTests
                       Fila(b.DataGridBancos, "BANCO", banco)
                       b.Close()
                   End Sub)
-        Assert.Equal("1", Valor("select status from tesoreriabanco where banco = '" & banco & "'"))
+        Assert.Equal("1", Valor("select status from tesoreriabanco where banco = @0", banco))
     End Sub
 
     <Fact>
@@ -81,7 +75,7 @@ Public Class TesoreriaInventarioTests
                   End Sub)
         Assert.Contains(300D, importes)
         Assert.Contains(250D, importes)
-        Assert.Equal(1050D, CDec(Valor("select importe from tesoreriasaldo where corte = 0 and id_tesoreriacuenta = " & tesoreria)))
+        Assert.Equal(1050D, CDec(Valor("select importe from tesoreriasaldo where corte = 0 and id_tesoreriacuenta = @0", tesoreria)))
     End Sub
 
     <Fact>
@@ -118,7 +112,7 @@ Public Class TesoreriaInventarioTests
     <Fact>
     Public Sub RecalcularSaldos_DaLosSaldosDeLasCuentas()
         Dim cuentaId = Cuenta("RECALCULO " & Now.Ticks, 500)
-        Ejecutar("update tesoreriasaldo set importe = 1 where corte = 0 and id_tesoreriacuenta = " & cuentaId)
+        Dato("update tesoreriasaldo set importe = 1 where corte = 0 and id_tesoreriacuenta = @0", cuentaId)
         Correr(Sub()
                       Dim en As New FormEntradaCuenta
                       en.Show()
@@ -130,7 +124,7 @@ Public Class TesoreriaInventarioTests
                       r.TSGuardar.PerformClick()
                       r.Close()
                   End Sub)
-        Assert.Equal(570D, CDec(Valor("select importe from tesoreriasaldo where corte = 0 and id_tesoreriacuenta = " & cuentaId)))
+        Assert.Equal(570D, CDec(Valor("select importe from tesoreriasaldo where corte = 0 and id_tesoreriacuenta = @0", cuentaId)))
     End Sub
 
     <Fact>
@@ -146,8 +140,8 @@ Public Class TesoreriaInventarioTests
                       f.TSGuardar.PerformClick()
                       f.Close()
                   End Sub)
-        Assert.Equal(10D, CDec(Valor("select existencia from inventario where id_sucursal = 2 and id_articulo = " & art)))
-        Assert.Equal(2.5D, CDec(Valor("select preciounitario from compraprecioarticulo where id_sucursal = 2 and id_articulo = " & art)))
+        Assert.Equal(10D, CDec(Valor("select existencia from inventario where id_sucursal = 2 and id_articulo = @0", art)))
+        Assert.Equal(2.5D, CDec(Valor("select preciounitario from compraprecioarticulo where id_sucursal = 2 and id_articulo = @0", art)))
     End Sub
 
     <Fact>
@@ -162,7 +156,7 @@ Public Class TesoreriaInventarioTests
                       f.TSGuardar.PerformClick()
                       f.Close()
                   End Sub)
-        Assert.Equal(7D, CDec(Valor("select existencia from inventario where id_sucursal = 26 and id_articulo = " & art)))
+        Assert.Equal(7D, CDec(Valor("select existencia from inventario where id_sucursal = 26 and id_articulo = @0", art)))
     End Sub
 
     <Fact>
@@ -183,14 +177,14 @@ Public Class TesoreriaInventarioTests
                   End Sub)
         Assert.True(antes)
         Assert.False(despues)
-        Assert.Equal(6D, CDec(Valor("select fisico from inventariofisico where status = 2 and id_sucursal = 5 and id_articulo = " & art)))
+        Assert.Equal(6D, CDec(Valor("select fisico from inventariofisico where status = 2 and id_sucursal = 5 and id_articulo = @0", art)))
     End Sub
 
     <Fact>
     Public Sub InventarioFisico_PorAreaYGeneral()
         IDSucursal = 20 : NombreSucursal = "AREA 20"
         Dim art = Articulo("CONTEO" & Now.Ticks, 20, 0)
-        Ejecutar("insert into inventario set id_articulo = " & art & ", id_sucursal = 21, id_tiposalida = 1, status = 1")
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = 21, id_tiposalida = 1, status = 1", art)
         Correr(Sub()
                       Dim a As New FormInventarioFisicoPlantaArea
                       a.Show()
@@ -204,19 +198,19 @@ Public Class TesoreriaInventarioTests
                       g.TSGuardar.PerformClick()
                       g.Close()
                   End Sub)
-        Assert.Equal(4D, CDec(Valor("select fisico from inventariofisico where status = 1 and id_sucursal = 20 and id_articulo = " & art)))
+        Assert.Equal(4D, CDec(Valor("select fisico from inventariofisico where status = 1 and id_sucursal = 20 and id_articulo = @0", art)))
         Assert.Equal("1", Valor("select count(*) from inventariomovimiento where id_tipomovimientoinventario = 20 and id_sucursal = 20 and date(fechaalta) = curdate()"))
-        Assert.Equal(9D, CDec(Valor("select fisico from inventariofisico where status = 1 and id_sucursal = 21 and id_articulo = " & art)))
+        Assert.Equal(9D, CDec(Valor("select fisico from inventariofisico where status = 1 and id_sucursal = 21 and id_articulo = @0", art)))
     End Sub
 
     <Fact>
     Public Sub Diferencias_Valor_Y_Merma_DeLoCapturado()
         Dim nombre As String = "VALOR" & Now.Ticks
         Dim art = Articulo(nombre, 2, 10)
-        Ejecutar("insert into compraprecioarticulo set id_articulo = " & art & ", id_sucursal = 2, cantidad = 10, preciounitario = 3, status = 1")
-        Ejecutar("insert into inventariofisico set id_articulo = " & art & ", id_sucursal = 2, fisico = 8, fechaalta = now(), status = 1")
-        Dim mov = Ejecutar("insert into inventariomovimiento set id_tipomovimientoinventario = 10, id_sucursal = 2, fechaalta = now(), status = 1")
-        Ejecutar("insert into inventariomovimientodetalle set id_inventariomovimiento = " & mov & ", id_inventariomovimientosucursal = 2, id_sucursal = 2, id_articulo = " & art & ", cantidad = 1.5, status = 1")
+        Dato("insert into compraprecioarticulo set id_articulo = @0, id_sucursal = 2, cantidad = 10, preciounitario = 3, status = 1", art)
+        Dato("insert into inventariofisico set id_articulo = @0, id_sucursal = 2, fisico = 8, fechaalta = now(), status = 1", art)
+        Dim mov = Dato("insert into inventariomovimiento set id_tipomovimientoinventario = 10, id_sucursal = 2, fechaalta = now(), status = 1")
+        Dato("insert into inventariomovimientodetalle set id_inventariomovimiento = @0, id_inventariomovimientosucursal = 2, id_sucursal = 2, id_articulo = @1, cantidad = 1.5, status = 1", mov, art)
         Dim total As Decimal, merma As Decimal
         Correr(Sub()
                       Dim d As New FormDiferenciasInventario
@@ -238,7 +232,7 @@ Public Class TesoreriaInventarioTests
                       merma = CDec(Fila(m.DataGridMerma, "ARTICULO", nombre).Cells("CANTIDAD").Value)
                       m.Close()
                   End Sub)
-        Assert.Equal(8D, CDec(Valor("select fisico from inventariodiferencias where id_sucursal = 2 and id_articulo = " & art)))
+        Assert.Equal(8D, CDec(Valor("select fisico from inventariodiferencias where id_sucursal = 2 and id_articulo = @0", art)))
         Assert.Equal(30D, total)
         Assert.Equal(1.5D, merma)
     End Sub
@@ -247,11 +241,11 @@ Public Class TesoreriaInventarioTests
     Public Sub Impresion_LotesCodigosYContenidoMaster()
         Dim nombre As String = "ETIQUETA" & Now.Ticks
         Dim art = Articulo(nombre, 0, 0)
-        Dim familia = Valor("select id_familia from articulo where id_articulo = " & art)
-        Ejecutar("insert into lote set id_familia = " & familia & ", num_lote = 'L" & art & "', fechaalta = now(), status = 1")
-        Dim master = Ejecutar("insert into codigobarra set id_articulo = " & art & ", id_tipoetiqueta = 2, codigo = 'M" & art & "', status = 1")
-        Dim unitario = Ejecutar("insert into codigobarra set id_articulo = " & art & ", id_tipoetiqueta = 1, codigo = 'U" & art & "', status = 1")
-        Ejecutar("insert into codigobarra_detalle set id_codigobarra = " & master & ", id_codigobarracompone = " & unitario & ", codigobarracompone = 'U" & art & "', status = 1")
+        Dim familia = Valor("select id_familia from articulo where id_articulo = @0", art)
+        Dato("insert into lote set id_familia = @0, num_lote = @1, fechaalta = now(), status = 1", familia, "L" & art)
+        Dim master = Dato("insert into codigobarra set id_articulo = @0, id_tipoetiqueta = 2, codigo = @1, status = 1", art, "M" & art)
+        Dim unitario = Dato("insert into codigobarra set id_articulo = @0, id_tipoetiqueta = 1, codigo = @1, status = 1", art, "U" & art)
+        Dato("insert into codigobarra_detalle set id_codigobarra = @0, id_codigobarracompone = @1, codigobarracompone = @2, status = 1", master, unitario, "U" & art)
         Dim archivo As String = IO.Path.Combine(Application.StartupPath, "etiquetas.txt")
         Dim impresos As New List(Of String)
         Correr(Sub()
@@ -302,8 +296,8 @@ Public Class TesoreriaInventarioTests
                       a.Close()
                   End Sub)
         Assert.Equal(1, articulos)
-        Assert.Equal("1", Valor("select count(*) from categoriasarticulosdetalle d inner join categoriaarticulo c on c.id_categoriaarticulo = d.id_categoriaarticulo where c.categoria = '" & categoria & "' and d.id_articulo = " & art))
-        Assert.Equal("16", Valor("select id_sucursalproveedor from area where area = '" & area & "'"))
+        Assert.Equal("1", Valor("select count(*) from categoriasarticulosdetalle d inner join categoriaarticulo c on c.id_categoriaarticulo = d.id_categoriaarticulo where c.categoria = @0 and d.id_articulo = @1", categoria, art))
+        Assert.Equal("16", Valor("select id_sucursalproveedor from area where area = @0", area))
     End Sub
 
 End Class
