@@ -234,14 +234,14 @@ ORDER BY id_Sucursal) t;
 
 SET @PivotQueryResultado = CONCAT('
                            SELECT  T.ID_ARTICULO, T.NOMBRE, ', @PivotQuery1,'
-                           ' FROM (
+                            FROM (
 							SELECT i.ID_SUCURSAL, i.ID_ARTICULO, i.NOMBRE, ', @PivotQuery2,'
-                           ' FROM TMPINVENTARIO i
+                            FROM TMPINVENTARIO i
 							LEFT JOIN TMPINVENTARIOMOVIMIENTOFINAL fin ON fin.ID_SUCURSAL = i.ID_SUCURSAL AND fin.ID_ARTICULO = i.ID_ARTICULO
 							LEFT JOIN TMPINVENTARIOFISICO f ON f.ID_SUCURSAL = i.ID_SUCURSAL AND f.ID_ARTICULO = i.ID_ARTICULO
 							LEFT JOIN TMPFISICOCALCULADO f2 ON f2.ID_SUCURSAL = i.ID_SUCURSAL AND f2.ID_ARTICULO = i.ID_ARTICULO) T'
                             ,@Filtro,'
-                           ' GROUP BY  T.id_articulo
+                            GROUP BY  T.id_articulo
 							ORDER BY T.NOMBRE;
                            ');
 

@@ -112,4 +112,38 @@ Public Class InventarioReportesTests
         Assert.Contains("ALA COMPENSA", reporte)
     End Sub
 
+    <Fact>
+    Public Sub J092_InventarioDeUnaSucursalDetalladoYConcentrado()
+        Dato("insert into articulo (id_articulo,nombre,id_tipoarticulo,status) values (99520,'MUSLO SUCURSAL',1,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,status) values (99520,26,1)")
+        Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99520,26,12,curdate()-interval 7 day,1),(99520,26,12,curdate()-interval 6 day,1),(99520,26,7,curdate()-interval 5 day,1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (99520,26,15,curdate()-interval 5 day,1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (26,99520,26,99520,4,1)")
+        Dim d As FormReporteInventarioSucursales = Nothing, c As FormReporteInventarioSucursalesConcentrado = Nothing
+        EnPrograma(Sub()
+                       d = Ventanas.FormReporteInventarioSucursales
+                       d.Show()
+                       d.ComboSucursal.SelectedValue = 26
+                       d.DateTimeFecha.Value = Today.AddDays(-5)
+                       d.btnBuscar.PerformClick()
+                   End Sub)
+        Espera()
+        EnPrograma(Sub()
+                       Dim fila = d.DataGridAnalisisVenta.Rows.Cast(Of DataGridViewRow).Single(Function(x) CInt(x.Cells("id_articulo").Value) = 99520)
+                       Assert.Equal({12D, 4D, 8D, 7D, -1D}, {"INICIAL", "VENTAS", "FINAL", "FISICO", "DIFERENCIA"}.Select(Function(n) CDec(fila.Cells(n).Value)))
+                       d.Close()
+                       c = Ventanas.FormReporteInventarioSucursalesConcentrado
+                       c.Show()
+                       c.ComboSucursal.SelectedValue = 26
+                       c.DateTimeFecha.Value = Today.AddDays(-5)
+                       c.btnBuscar.PerformClick()
+                   End Sub)
+        Espera()
+        EnPrograma(Sub()
+                       Dim fila = c.DataGridAnalisisVenta.Rows.Cast(Of DataGridViewRow).Single(Function(x) CInt(x.Cells("ID_ARTICULO").Value) = 99520)
+                       Assert.Equal({8D, 7D, -1D}, {"FINAL26", "FISICO26", "DIFERENCIA26"}.Select(Function(n) CDec(fila.Cells(n).Value)))
+                       c.Close()
+                   End Sub)
+    End Sub
+
 End Class
