@@ -206,4 +206,34 @@ Public Class InventarioReportesTests
                    End Sub)
     End Sub
 
+    <Fact>
+    Public Sub J098_ConsumoEnUnAreaDescuentaExistenciaEImprimeSuTicket()
+        Dato("insert into unidad (id_unidad,unidad,status) values (99550,'PZA CONSUMO',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,status) values (99550,'REFRESCO CONSUMO',99550,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,venta,status) values (99550,25,1,1)")
+        Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99550,25,10,curdate()-interval 1 day,1)")
+        Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99550,1,12.5,now()-interval 1 day,1)")
+        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormConsumoArea
+                                   f.Show()
+                                   f.comboArea.SelectedValue = 25
+                                   f.BusquedaArt = True
+                                   f.btnBusquedaArticulo.PerformClick()
+                                   f.txtCantidad.Text = "3"
+                                   f.btnAgregar.PerformClick()
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.OK, Sub(d)
+                                                             If TypeOf d Is FormConsultaArticulos Then CType(d.Controls.Find("DataGridProveedores", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 99550).Selected = True
+                                                             If Not Impresora(d) Then d.Close()
+                                                         End Sub)
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+        Assert.Equal("Información Guardada Correctamente", textos.Single())
+        Assert.Equal("3.0000 37.5000", Valor("select concat(cantidad,' ',total) from ventaconsumodetalle where id_articulo=99550"))
+        Assert.Equal(7D, CDec(Valor("select Existencia(25,99550,curdate())")))
+        Assert.Contains("REFRESCO CONSUMO", IO.File.ReadAllText(IO.Directory.GetFiles(spool).Single()))
+    End Sub
+
 End Class
