@@ -120,18 +120,16 @@ Public Class ClassPerfiles
             DataGrid.CurrentRow.DefaultCellStyle.BackColor = Color.LightBlue
             i = i + 1
             ' One query per window. Its detail rows follow it directly in the grid, prefixed "-- "
-            ' and shaded differently. The reader is closed before the next window is queried.
-            myDataReader = cnx.consulta("select 0 as seleccion,vd.id_ventana,vd.id_ventanadetalles,v.nombre as ventana,vd.nombre from ventanadetalles vd " &
+            ' and shaded differently. They are read whole before they are added: a grid handler that
+            ' logs an error closes this connection.
+            For Each det As DataRow In cnx.DataTable("select 0 as seleccion,vd.id_ventana,vd.id_ventanadetalles,v.nombre as ventana,vd.nombre from ventanadetalles vd " &
                                            "  inner join ventana v on (v.id_ventana = vd.id_ventana) " &
-                                           "where id_catalogo=" & IDCATALOGO & " and vd.id_ventana=" & row(1) & ";")
-            If myDataReader.HasRows Then
-                Do While myDataReader.Read = True
-                    DataGrid.Rows.Add(myDataReader.GetValue(0), myDataReader.GetValue(1), myDataReader.GetValue(2), "-- " & myDataReader.GetValue(4), "", 0, 0)
-                    DataGrid.CurrentCell = DataGrid.Item(0, i)
-                    DataGrid.CurrentRow.DefaultCellStyle.BackColor = Color.LightGoldenrodYellow
-                    i = i + 1
-                Loop
-            End If : myDataReader.Close() : cnx.Desconectar()
+                                           "where id_catalogo=" & IDCATALOGO & " and vd.id_ventana=" & row(1) & ";").Rows
+                DataGrid.Rows.Add(det(0), det(1), det(2), "-- " & det(4), "", 0, 0)
+                DataGrid.CurrentCell = DataGrid.Item(0, i)
+                DataGrid.CurrentRow.DefaultCellStyle.BackColor = Color.LightGoldenrodYellow
+                i = i + 1
+            Next
         Next
     End Sub
     ''' <summary>
