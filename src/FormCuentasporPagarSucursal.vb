@@ -5,7 +5,7 @@ Public Class FormCuentasporPagarSucursal
     Dim funciones As New ClassFunciones
     Dim inventario As New ClassInventario
     Private Sub limpiar()
-        gridCompras.DataSource = ""
+        gridCompras.DataSource = Nothing
         txtTotal.Text = "0"
         txtDetalle.Text = ""
     End Sub

@@ -7,16 +7,13 @@ Public Class ComprasPagosTests
         Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
     End Sub
 
-    ''' <summary>Clicks the main menu item; the window it opens goes to ventana (dialogs inside it go to otras), then closes.</summary>
-    Private Shared Function Menu(item As ToolStripItem, ventana As Action(Of Form), Optional respuesta As DialogResult = DialogResult.OK, Optional otras As Action(Of Form) = Nothing) As List(Of String)
+    ''' <summary>Clicks the main menu item; the window it opens goes to ventana then closes; the dialogs inside it need a Dialogo of their own.</summary>
+    Private Shared Function Menu(item As ToolStripItem, ventana As Action(Of Form), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
         Sesion()
         Dim fallo As Exception = Nothing, tomada = False
         Dim textos = Responder(Sub() item.PerformClick(), respuesta,
             Sub(f)
-                If tomada Then
-                    If otras IsNot Nothing Then otras(f)
-                    Return
-                End If
+                If tomada Then Return
                 tomada = True
                 Try
                     ventana(f)
@@ -141,6 +138,33 @@ Public Class ComprasPagosTests
         Assert.Equal("El abono no puede ser mayor a la deuda, favor de verificar", textos(0))
         Assert.Equal(100D, CDec(Valor("select abono from cuentaporpagarabono where id_cuentaporpagar = 96050")))
         Assert.Equal(900D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
+    End Sub
+
+    <Fact>
+    Public Sub J051_ComprasDeSucursalACuentaPorPagar()
+        Proveedor(96051, "PROV J051")
+        Dato("update proveedor set insumo = 1, proveedorsucursal = 1 where id_proveedor = 96051")
+        Dato("insert into articulo set id_articulo = 96051, nombre = 'PAN J051', clave = 'PAN J051', costo = 5, status = 1")
+        Dato("insert into articuloproveedor set id_articuloproveedor = 96051, id_articulo = 96051, id_proveedor = 96051, status = 1")
+        Dato("insert into compra set id_compra = 96051, id_proveedor = 96051, id_sucursal = 2, total = 50, status = 1")
+        Dato("insert into compradetalle set id_compradetalle = 96051, id_compra = 96051, id_comprasucursal = 2, id_sucursal = 2, id_articulo = 96051, cantidadtotal = 10, preciounitario = 5, importe = 50, status = 1")
+        Dim detalle As New List(Of String)
+        Dim total = ""
+        Menu(Ventanas.FormPrincipal.tFormCuentasporPagarSucursal,
+            Sub(f)
+                Dim c As FormCuentasporPagarSucursal = f
+                Escoger(c.cmbProveedor, 96051)
+                c.fecha1.Value = Today : c.fecha2.Value = Today
+                c.TSGenerar.PerformClick()
+                total = c.txtTotal.Text
+                Dialogo(Of FormComprasSucursal)(Sub() c.TSDetalles.PerformClick(),
+                    Sub(d) detalle.AddRange(d.gridCompras.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells("PROVEEDOR").Value) = "PROV J051").Select(Function(r) CStr(r.Cells("ARTICULO").Value) & " " & CDec(r.Cells("CANTIDAD").Value))))
+                c.txtDetalle.Text = "PAN DE LA SEMANA"
+                c.TSGuardar.PerformClick()
+            End Sub, DialogResult.Yes)
+        Assert.Equal("50", total)
+        Assert.Equal({"PAN J051 10.0000"}, detalle)
+        Assert.Equal(50D, CDec(Valor("select total from cuentaporpagar where id_proveedor = 96051 and status = 3 and detalle = 'PAN DE LA SEMANA'")))
     End Sub
 
 End Class
