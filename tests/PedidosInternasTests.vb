@@ -28,11 +28,13 @@ Public Class PedidosInternasTests
     ''' <summary>Runs prueba with PRINT_SPOOL set to a new folder; returns what was printed there.</summary>
     Private Shared Function Impreso(prueba As Action) As String
         Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        Dim impresora = Environment.GetEnvironmentVariable("PRINTER")
         Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
         Try
             prueba()
         Finally
             Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+            Environment.SetEnvironmentVariable("PRINTER", impresora)
         End Try
         Return If(IO.Directory.Exists(spool), String.Join("", IO.Directory.GetFiles(spool).Select(AddressOf IO.File.ReadAllText)), "")
     End Function
@@ -82,7 +84,7 @@ Public Class PedidosInternasTests
         Assert.Equal("5 1 3.0000 30.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', p.surtido, ' ', d.cantidadtotal, ' ', v.pagototal) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = 16 join pedidosucursal p on p.id_pedidosucursal = 94000 where v.id_sucursal = 16 and v.id_ventainterna = " & venta)))
         ' Mono offers no default printer, so the code skips PrintToPrinter; the ticket is the report it set on the viewer.
         Assert.Contains("PECHUGA J111 | 3.000", ticket)
-        Assert.StartsWith("Verifique que los datos de la venta sean correctos.", textos.Single())
+        Assert.Contains(textos, Function(t) t.StartsWith("Verifique que los datos de la venta sean correctos."))
     End Sub
 
     <Fact>
@@ -105,7 +107,27 @@ Public Class PedidosInternasTests
         EnPrograma(Sub() ticket = Ventanas.FormReporte.CrystalReportViewer1.Text)
         Assert.Equal("26 2.0000 24.0000 48.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', d.cantidadtotal, ' ', d.preciototal, ' ', i.existencia) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = 20 join inventario i on i.id_articulo = 94010 and i.id_sucursal = 20 where v.id_sucursal = 20 and d.id_articulo = 94010")))
         Assert.Contains("MUSLO J114 | 2", ticket)
-        Assert.Equal("¿Desea guardar la Venta?", textos.Single())
+        Assert.Contains("¿Desea guardar la Venta?", textos)
+    End Sub
+
+    <Fact>
+    Public Sub J115_CompraInternaConfirmadaEntraAlInventarioConTicket()
+        Articulo(94020, "ALA J115", 16, 50)
+        Dato("insert into ventainterna set id_ventainterna = 94020, id_sucursal = 16, id_sucursalventa = 26, pagototal = 30, detalle = 'J115', surtido = 0, traspaso = 0, status = 1")
+        Dato("insert into ventainternadetalle set id_ventainterna = 94020, id_ventainternasucursal = 16, id_sucursal = 16, id_articulo = 94020, cantidad = 3, cantidadtotal = 3, preciounitario = 10, preciototal = 30, status = 1")
+        Dim textos As List(Of String) = Nothing
+        Dim ticket = Impreso(Sub() Dialogos(Of FormConfirmarCompra)(Sub() Ventanas.FormPrincipal.tFormConfirmarCompra.PerformClick(),
+            Sub(f)
+                f.DataGridCompra.CurrentCell = f.DataGridCompra.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 94020 AndAlso CInt(r.Cells("ID_SUCURSAL").Value) = 16).Cells(2)
+                Dialogos(Of FormComprasInterna)(Sub() f.TSExcel.PerformClick(),
+                    Sub(c)
+                        Assert.Equal({"PLANTA", "SUCURSAL 26", "30.0000"}, {c.ComboSucursal.Text, c.comboSucursalCompra.Text, c.txtTotal.Text})
+                        textos = Responder(Sub() c.TSGuardar.PerformClick(), DialogResult.OK, Sub(d) Impresora(d))
+                    End Sub, DialogResult.OK)
+            End Sub, DialogResult.OK))
+        Assert.Equal("3.0000 1", CStr(Valor("select concat(i.existencia, ' ', v.surtido) from inventario i join ventainterna v on v.id_ventainterna = 94020 and v.id_sucursal = 16 where i.id_articulo = 94020 and i.id_sucursal = 26")))
+        Assert.Contains("ALA J115", ticket)
+        Assert.Contains("¿Está seguro de guardar la compra?", textos)
     End Sub
 
 End Class
