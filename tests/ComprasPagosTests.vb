@@ -167,4 +167,27 @@ Public Class ComprasPagosTests
         Assert.Equal(50D, CDec(Valor("select total from cuentaporpagar where id_proveedor = 96051 and status = 3 and detalle = 'PAN DE LA SEMANA'")))
     End Sub
 
+    <Fact>
+    Public Sub J044_PedidoAProveedorPorDebajoDelReorden()
+        Proveedor(96044, "PROV J044")
+        Dato("update proveedor set insumo = 1 where id_proveedor = 96044")
+        Dato("insert into articulo set id_articulo = 96044, nombre = 'ACEITE J044', clave = 'ACEITE J044', status = 1")
+        Dato("insert into articuloproveedor set id_articuloproveedor = 96044, id_articulo = 96044, id_proveedor = 96044, status = 1")
+        Dato("insert into inventario set id_inventario = 96044, id_articulo = 96044, id_sucursal = 1, existencia = 2, reorden = 10, status = 1")
+        Dim pedido As Object = Nothing
+        Menu(Ventanas.FormPrincipal.tFormPedidos,
+            Sub(f)
+                Dim p As FormPedidos = f
+                p.txtBusqueda.Text = "PROV J044"
+                Elegir(p.DataGridBusquedaCodigo)
+                p.TSInsertar.PerformClick()
+                p.CheckBusquedaPedido.Checked = True
+                p.ComboFolio.SelectedIndex = p.ComboFolio.Items.Count - 1
+                p.btnBuscarPedido.PerformClick()
+                pedido = Fila(p.DataGridPedido, "ID_ARTICULO", "96044").Cells("PEDIDO").Value
+            End Sub)
+        Assert.Equal(8D, CDec(pedido))
+        Assert.Equal(8D, CDec(Valor("select cantidad from pedidoproveedordetalle where id_articulo = 96044 and id_proveedor = 96044 and status = 1")))
+    End Sub
+
 End Class
