@@ -43,6 +43,7 @@ Public Class frmControlInventarioAreas
             'Comprueba el rango de fechas
             If Format(Me.dtpFechaDesde.Value, "yyyy-MM-dd") > Format(Me.dtpFechaHasta.Value, "yyyy-MM-dd") Then
                 ShowMessage.ShowMsg("La fecha desde no puede ser mayor a la fecha hasta")
+                cnx.detenerEspera()
                 Exit Sub
             Else
                 Me.limpiar()

@@ -31,9 +31,18 @@ Public Class InventarioReportesTests
         Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,status) values (99500,34,10,1)")
         Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (34,99500,34,99500,3,1)")
         Dim f As frmControlInventarioAreas = Nothing
+        Dim aviso = Responder(Sub()
+                                  f = Ventanas.frmControlInventarioAreas
+                                  f.Show()
+                                  f.rbRango.Checked = True
+                                  f.dtpFechaDesde.Value = Today : f.dtpFechaHasta.Value = Today.AddDays(-1)
+                                  f.btnBuscar.PerformClick()
+                              End Sub)
+        Espera()
+        Assert.Equal("La fecha desde no puede ser mayor a la fecha hasta", aviso.Single())
         EnPrograma(Sub()
-                       f = Ventanas.frmControlInventarioAreas
-                       f.Show()
+                       Assert.True(f.Enabled)
+                       f.rbEspecifica.Checked = True
                        f.cmbArea.SelectedValue = 34
                        f.btnBuscar.PerformClick()
                    End Sub)
