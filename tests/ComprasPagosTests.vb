@@ -51,13 +51,62 @@ Public Class ComprasPagosTests
     ''' <summary>Picks the first row of a lookup list (BusquedaGrid) with Enter, as the user does.</summary>
     Private Shared Sub Elegir(g As DataGridView)
         g.CurrentCell = g.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New KeyEventArgs(Keys.Enter)})
+        Enter(g)
+    End Sub
+
+    ''' <summary>Presses Enter on the control.</summary>
+    Private Shared Sub Enter(c As Control)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
     ''' <summary>Picks the value in the combo as the user does (SelectionChangeCommitted).</summary>
     Private Shared Sub Escoger(c As ComboBox, valor As Object)
         c.SelectedValue = valor
         GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs accion in the program's locale (es-MX), printing each ticket on TICKETS into a fresh spool; returns what was printed.</summary>
+    Private Shared Function Imprimiendo(accion As Action) As String
+        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
+        Dim antes = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Try
+            Responder(accion, DialogResult.OK, Sub(d) Impresora(d))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = antes
+            Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+        End Try
+        Return String.Concat(If(IO.Directory.Exists(spool), IO.Directory.GetFiles(spool).Select(AddressOf IO.File.ReadAllText), {}))
+    End Function
+
+    <Fact>
+    Public Sub J048_ContraReciboImpresoYPagado()
+        Proveedor(96048, "PROV J048")
+        Cuenta(96048, "CTA J048", 1000)
+        Dato("insert into sucursalfactura set id_sucursalfactura = 96048, razonsocial = 'RAZON J048', status = 1")
+        Dato("insert into cuentaporpagar set id_cuentaporpagar = 96048, id_proveedor = 96048, id_sucursal = 1, factura = 'F048', total = 250, status = 1, pagado = 0")
+        Dim ticket = "", folio = ""
+        Menu(Ventanas.FormPrincipal.tFormContraRecibos,
+            Sub(f)
+                Dim c As FormContraRecibos = f
+                c.txtProveedor.Text = "PROV J048"
+                Elegir(c.DataGridBusquedaProveedor)
+                Fila(c.DataGridFacturas, "ID_CUENTAPORPAGAR", "96048").Cells("CONTRARECIBO").Value = True
+                c.ComboFacturacion.SelectedValue = 96048
+                folio = c.txtID.Text
+                ticket = Imprimiendo(Sub() c.TSInsertar.PerformClick())
+                c.txtID.Text = folio
+                Enter(c.txtID)
+                c.CheckTodos.Checked = True
+                c.ComboCuenta.SelectedValue = 96048
+                c.TSPagar.PerformClick()
+            End Sub)
+        Assert.Contains("RAZON J048", ticket)
+        Assert.Contains("F048", ticket)
+        Assert.Equal(folio, CStr(Valor("select id_contrarecibo from contrarecibodetalles where id_cuentaporpagar = 96048")))
+        Assert.Equal(1, CInt(Valor("select pagado from cuentaporpagar where id_cuentaporpagar = 96048")))
+        Assert.Equal(250D, CDec(Valor("select importe from tesoreriamovimientocuenta where id_cuentaporpagar = 96048")))
     End Sub
 
     <Fact>
