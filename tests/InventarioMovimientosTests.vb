@@ -40,7 +40,7 @@ Public Class InventarioMovimientosTests
         Dato("insert into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,id_tipousuario,status) values (98072,26,'elsa','ELSA CORTE','',5,2,1)")
         Dato("insert into venta (id_venta,id_caja,id_cajasucursal,id_sucursal,pagototal,id_tipoventa,status,fechaalta) values (98072,1,26,26,500,1,1,curdate()-interval 27 day)")
         Dato("insert into ventadetallepago (id_venta,id_ventasucursal,id_tipopagoventa,importereal,status) values (98072,26,2,100,1)")
-        Dato("insert into faltante (id_sucursal,id_usuario,id_usuariosucursal,id_sucursalfaltante,cantidad,tipofaltante,fechafaltante,observacionfaltante,cobrado,status,sobrante) values (1,98072,26,26,30,1,curdate()-interval 27 day,'CAJA CORTA',0,1,0)")
+        Dato("insert into faltante (id_sucursal,id_usuario,id_usuariosucursal,id_sucursalfaltante,cantidad,tipofaltante,fechafaltante,observacionfaltante,cobrado,status,sobrante) values (1,98072,26,26,30,1,curdate()-interval 27 day,'CAJA CORTA',1,1,0)")
         Dim f As FormCorteDiario = Nothing
         EnPrograma(Sub()
                        f = Ventanas.FormCorteDiario
