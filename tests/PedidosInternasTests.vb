@@ -115,19 +115,39 @@ Public Class PedidosInternasTests
         Articulo(94020, "ALA J115", 16, 50)
         Dato("insert into ventainterna set id_ventainterna = 94020, id_sucursal = 16, id_sucursalventa = 26, pagototal = 30, detalle = 'J115', surtido = 0, traspaso = 0, status = 1")
         Dato("insert into ventainternadetalle set id_ventainterna = 94020, id_ventainternasucursal = 16, id_sucursal = 16, id_articulo = 94020, cantidad = 3, cantidadtotal = 3, preciounitario = 10, preciototal = 30, status = 1")
-        Dim textos As List(Of String) = Nothing
-        Dim ticket = Impreso(Sub() Dialogos(Of FormConfirmarCompra)(Sub() Ventanas.FormPrincipal.tFormConfirmarCompra.PerformClick(),
+        Dim textos As New List(Of String)
+        Dim ticket = Impreso(Sub() textos.AddRange(Dialogos(Of FormConfirmarCompra)(Sub() Ventanas.FormPrincipal.tFormConfirmarCompra.PerformClick(),
             Sub(f)
                 f.DataGridCompra.CurrentCell = f.DataGridCompra.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 94020 AndAlso CInt(r.Cells("ID_SUCURSAL").Value) = 16).Cells(2)
-                Dialogos(Of FormComprasInterna)(Sub() f.TSExcel.PerformClick(),
+                textos.AddRange(Dialogos(Of FormComprasInterna)(Sub() f.TSExcel.PerformClick(),
                     Sub(c)
                         Assert.Equal({"PLANTA", "SUCURSAL 26", "30.0000"}, {c.ComboSucursal.Text, c.comboSucursalCompra.Text, c.txtTotal.Text})
-                        textos = Responder(Sub() c.TSGuardar.PerformClick(), DialogResult.OK, Sub(d) Impresora(d))
-                    End Sub, DialogResult.OK)
-            End Sub, DialogResult.OK))
+                        textos.AddRange(Responder(Sub() c.TSGuardar.PerformClick(), DialogResult.OK, Sub(d) Impresora(d)))
+                    End Sub, DialogResult.OK))
+            End Sub, DialogResult.OK)))
         Assert.Equal("3.0000 1", CStr(Valor("select concat(i.existencia, ' ', v.surtido) from inventario i join ventainterna v on v.id_ventainterna = 94020 and v.id_sucursal = 16 where i.id_articulo = 94020 and i.id_sucursal = 26")))
         Assert.Contains("ALA J115", ticket)
-        Assert.Contains("¿Está seguro de guardar la compra?", textos)
+        Assert.Equal({"¿Está seguro de guardar la compra?", "COMPRA GUARDADA CORRECTAMENTE"}, textos.Distinct().OrderBy(Function(t) t))
+    End Sub
+
+    <Fact>
+    Public Sub J116_CompraManualDeUnAreaConTicket()
+        Articulo(94030, "HIGADO J116", 16, 50, 8)
+        Dato("insert into inventario set id_articulo = 94030, id_sucursal = 20, id_tiposalida = 1, compra = 1, status = 1")
+        Dim textos As New List(Of String)
+        Dim ticket = Impreso(Sub() textos.AddRange(Dialogos(Of FormCompraManual)(Sub() Ventanas.FormPrincipal.tFormCompraManual.PerformClick(),
+            Sub(f)
+                f.ComboSucursal.SelectedValue = 20 : Evento(f.ComboSucursal, "SelectionChangeCommitted")
+                f.ComboSucursalCompra.SelectedValue = 16
+                f.txtNombreArticulo.Text = "HIGADO J116"
+                Evento(f.DataGridBusquedaCodigo, "KeyDown", New KeyEventArgs(Keys.Enter))
+                f.txtCantidad.Text = "4"
+                f.btnAgregar.PerformClick()
+                textos.AddRange(Responder(Sub() f.TSGuardar.PerformClick(), DialogResult.Yes, Sub(d) Impresora(d)))
+            End Sub)))
+        Assert.Equal("4.0000 46.0000 32.0000", CStr(Valor("select concat(i.existencia, ' ', p.existencia, ' ', c.pagototal) from inventario i join inventario p on p.id_articulo = 94030 and p.id_sucursal = 16 join comprainterna c on c.id_sucursal = 20 and c.id_ventainternasucursal = 16 where i.id_articulo = 94030 and i.id_sucursal = 20")))
+        Assert.Contains("HIGADO J116", ticket)
+        Assert.Contains("Compra Exitosa", textos)
     End Sub
 
 End Class
