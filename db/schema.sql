@@ -657,14 +657,14 @@ CREATE TABLE compradetalle (
   id_unidadcantidad INT,
   id_unidadpieza INT,
   actualizacion DATETIME,
-  cantidad DECIMAL(18,4) DEFAULT 0,
+  cantidad DECIMAL(18,4),
   cantidadtotal DECIMAL(18,4) DEFAULT 0,
   descuento DECIMAL(18,4) DEFAULT 0,
   importe DECIMAL(18,4) DEFAULT 0,
   iva DECIMAL(18,4) DEFAULT 0,
-  pieza DECIMAL(18,4) DEFAULT 0,
+  pieza DECIMAL(18,4),
   preciounitario DECIMAL(18,4) DEFAULT 0,
-  rango DECIMAL(18,4) DEFAULT 0,
+  rango DECIMAL(18,4),
   status INT DEFAULT 1,
   PRIMARY KEY (id_compradetalle, id_sucursal)
 );
@@ -2534,6 +2534,7 @@ CREATE TABLE tipocompra (
 CREATE TABLE tipodescuento (
   id_tipodescuento INT NOT NULL AUTO_INCREMENT,
   dinero INT DEFAULT 0,
+  simbolo VARCHAR(10),
   status INT DEFAULT 1,
   PRIMARY KEY (id_tipodescuento)
 );

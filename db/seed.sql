@@ -365,6 +365,9 @@ INSERT INTO tesoreriasaldo (id_sucursal, id_tesoreriacuenta, importe, corte, sta
 INSERT INTO tipomedio (id_tipomedio, medio, status) VALUES (1,'TELEFONO',1), (2,'WHATSAPP',1), (3,'APLICACION',1), (5,'PLATAFORMA',1);
 INSERT INTO tipoetiqueta (id_tipoetiqueta, tipo) VALUES (1,'INDIVIDUAL'), (2,'CAJA');
 INSERT INTO tipopagocompra (id_tipopagocompra, tipo, contado, status) VALUES (1,'CONTADO',1,1), (2,'CREDITO',0,1);
+-- VAT rates and discount types of the purchase windows (their combos show iva and simbolo; dinero 1 is an amount, 0 a percentage).
+INSERT INTO iva (id_iva, iva, status) VALUES (1,16,1), (2,0,1);
+INSERT INTO tipodescuento (id_tipodescuento, simbolo, dinero, status) VALUES (1,'$',1,1), (2,'%',0,1);
 INSERT INTO gastotipo (id_gastotipo, gastotipo, status) VALUES (1,'FIJO',1), (2,'VARIABLE',1);
 INSERT INTO tiposalida (id_tiposalida, tipo) VALUES (1,'PEPS');
 INSERT INTO tipoarticulo (id_tipoarticulo, tipo, costo, gasto, status) VALUES (1,'PRODUCTO',1,0,1);

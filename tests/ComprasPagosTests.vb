@@ -239,4 +239,30 @@ Public Class ComprasPagosTests
         Assert.Equal(8D, CDec(Valor("select cantidad from pedidoproveedordetalle where id_articulo = 96044 and id_proveedor = 96044 and status = 1")))
     End Sub
 
+    <Fact>
+    Public Sub J047_NotaDeCreditoPorDevolucionImpresa()
+        Proveedor(96047, "PROV J047")
+        Dato("insert into articulo set id_articulo = 96047, nombre = 'HARINA J047', clave = 'HARINA J047', status = 1")
+        Dato("insert into compra set id_compra = 96047, id_proveedor = 96047, id_sucursal = 1, factura = 'F047', subtotal = 100, total = 100, facturado = 1, status = 1")
+        Dato("insert into compradetalle set id_compradetalle = 96047, id_compra = 96047, id_comprasucursal = 1, id_sucursal = 1, id_articulo = 96047, id_iva = 2, id_tipodescuento = 1, cantidad = 10, cantidadtotal = 10, preciounitario = 10, importe = 100, status = 1")
+        Dato("insert into cuentaporpagar set id_cuentaporpagar = 96047, id_compra = 96047, id_comprasucursal = 1, id_proveedor = 96047, id_sucursal = 1, factura = 'F047', importe = 100, total = 100, status = 1, pagado = 0")
+        Dim ticket = ""
+        Menu(Ventanas.FormPrincipal.tFormNotaCredito,
+            Sub(f)
+                Dim n As FormNotaCredito = f
+                Dialogo(Of FormConsultaArticulos)(Sub() n.btnBuscarCompra.PerformClick(),
+                    Sub(d) Fila(d.DataGridProveedores, 0, "96047").Selected = True)
+                Dim r = Fila(n.DataGridCompra, "id_compradetalle", "96047")
+                n.DataGridCompra.CurrentCell = r.Cells("DEVOLVER")
+                r.Cells("DEVOLVER").Value = 3
+                GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(n.DataGridCompra, {New DataGridViewCellEventArgs(20, r.Index)})
+                n.TSGuardar.PerformClick()
+                n.txtMotivo.Text = "CADUCADA"
+                ticket = Imprimiendo(Sub() n.btnGuardar.PerformClick())
+            End Sub)
+        Assert.Contains("HARINA J047", ticket)
+        Assert.Equal(30D, CDec(Valor("select importe from notacredito where id_compra = 96047 and justificacion = 'CADUCADA'")))
+        Assert.Equal(70D, CDec(Valor("select total from cuentaporpagar where id_cuentaporpagar = 96047")))
+    End Sub
+
 End Class
