@@ -1284,7 +1284,7 @@ CREATE TABLE gastodetalle (
   detalle VARCHAR(500),
   diapago INT DEFAULT 0,
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
-  inicia DECIMAL(18,4) DEFAULT 0,
+  inicia DATE,
   periodo DECIMAL(18,4) DEFAULT 0,
   status INT DEFAULT 1,
   PRIMARY KEY (id_gastodetalle)

@@ -850,7 +850,7 @@ Public Class FormCompraGastosProveedor
             Else
                 CheckFactura.Checked = False
             End If
-            DatePago.Text = .dFechaPago
+            DatePago.Value = If(.dFechaPago Is Nothing, Now, CDate(.dFechaPago))
             txtTotalCompra.Text = .dTotal
             txtSubtotalCompra.Text = .dSUBTOTAL
             txtDescuentoCompra.Text = .dDESCUENTO

@@ -354,7 +354,7 @@ Public Class FormGastosCorteDiario
                                     mensaje += row.Cells("GASTO").Value & ", "
                                 Next
                             End If
-                            mensaje = mensaje.TrimEnd(",")
+                            mensaje = mensaje.TrimEnd(" "c, ","c)
                             cnx.GuardarSuceso(IDSucursal, "ADMINISTRATIVO", Me.Name, "ALTA GASTO DE CORTE DIARIO", 1, 1, "GASTO " + mensaje, IDUsuario, IDUsuarioSucursal)
 
                             Nuevo()
