@@ -122,11 +122,11 @@ Public Class InventarioMovimientosTests
         Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-j083-" & Now.Ticks)
         Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
         Dato("insert into articulo (id_articulo,nombre,status) values (98083,'HIGADO MERMA',1)")
-        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (98083,16,8,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (98083,36,8,1)")
         Dim textos = Responder(Sub()
                                    Dim f = Ventanas.FormMovimientoInventarioSalida
                                    f.Show()
-                                   f.ComboSucursal.SelectedValue = 16
+                                   f.ComboSucursal.SelectedValue = 36
                                    f.txtNombreArticulo.Text = "HIGADO MERMA" : f.lblIDArticulo.Text = "98083"
                                    f.txtCantidad.Text = "2.5" : f.txtUnidad.Text = "KG"
                                    f.btnAgregar.PerformClick()
@@ -135,7 +135,7 @@ Public Class InventarioMovimientosTests
                                End Sub, DialogResult.OK, AddressOf Autorizar)
         Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
         Assert.Equal("SE CAPTURÓ LA MERMA CON ÉXITO.", textos.Last())
-        Assert.Equal(5.5D, CDec(Valor("select existencia from inventario where id_articulo=98083 and id_sucursal=16")))
+        Assert.Equal(5.5D, CDec(Valor("select existencia from inventario where id_articulo=98083 and id_sucursal=36")))
         Assert.Equal("10 2.5000", Movimiento(98083))
         Assert.Contains("HIGADO MERMA", IO.File.ReadAllText(IO.Path.Combine(spool, "TICKETS.txt")))
     End Sub
