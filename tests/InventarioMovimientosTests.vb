@@ -49,7 +49,7 @@ Public Class InventarioMovimientosTests
                        f.btnBuscar.PerformClick()
                    End Sub)
         Espera()
-        Dim abiertas As New List(Of String)
+        Dim abiertas As New List(Of Form)
         EnPrograma(Sub()
                        Dim fila = f.gridCorte.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("SUCURSAL").Value) = "SUCURSAL 26")
                        Assert.Equal({"$500.00", "$30.00", "$100.00", "$370.00"}, {"VENTA", "FALTANTE", "TARJETA", "TOTAL"}.Select(Function(c) CStr(fila.Cells(c).Value)))
@@ -57,7 +57,7 @@ Public Class InventarioMovimientosTests
                    End Sub)
         For Each atajo In {"TSFaltante", "TSSobrantes", "TSCobrarFaltantes", "TSNominaSucursal"}
             Responder(Sub() f.ToolStrip.Items(atajo).PerformClick(), DialogResult.OK, Sub(d)
-                                                                                      abiertas.Add(d.Name)
+                                                                                      abiertas.Add(d)
                                                                                       d.Close()
                                                                                   End Sub)
             Espera()
@@ -65,8 +65,9 @@ Public Class InventarioMovimientosTests
         EnPrograma(Sub()
                        Assert.True(f.Enabled)
                        f.Close()
+                       abiertas.ForEach(Sub(d) d.Dispose())
                    End Sub)
-        Assert.Equal({"FormFaltantes", "FormSobrantes", "FormAbonoFaltantes", "FormNominaSucursal"}, abiertas)
+        Assert.Equal({"FormFaltantes", "FormSobrantes", "FormAbonoFaltantes", "FormNominaSucursal"}, abiertas.Select(Function(d) d.Name))
     End Sub
 
     <Fact>
