@@ -2206,7 +2206,7 @@ CREATE TABLE sucursal (
   numero VARCHAR(100),
   numeroint VARCHAR(255),
   orden INT DEFAULT 0,
-  plataformareparto INT DEFAULT 0,
+  plataformareparto VARCHAR(255),
   restriccion INT DEFAULT 0,
   servidor INT DEFAULT 0,
   status INT DEFAULT 1,

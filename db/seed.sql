@@ -363,6 +363,8 @@ INSERT INTO tesoreriatipomovimiento (id_tesoreriatipomovimiento, clave, tipo, st
 INSERT INTO tesoreriacuenta (id_tesoreriacuenta, cuenta, descripcion, principal, status) VALUES (1,'CAJA','CAJA',2,1);
 INSERT INTO tesoreriasaldo (id_sucursal, id_tesoreriacuenta, importe, corte, status) VALUES (1,1,0,0,1);
 INSERT INTO tipomedio (id_tipomedio, medio, status) VALUES (1,'TELEFONO',1), (2,'WHATSAPP',1), (3,'APLICACION',1), (5,'PLATAFORMA',1);
+-- The call centre's own ordering platform, which its sale window selects (2) for every new order.
+INSERT INTO plataforma (id_plataforma, nombre, status) VALUES (2,'CALL CENTER',1);
 INSERT INTO tipoetiqueta (id_tipoetiqueta, tipo) VALUES (1,'INDIVIDUAL'), (2,'CAJA');
 INSERT INTO tipopagocompra (id_tipopagocompra, tipo, contado, status) VALUES (1,'CONTADO',1,1), (2,'CREDITO',0,1);
 -- VAT rates and discount types of the purchase windows (their combos show iva and simbolo; dinero 1 is an amount, 0 a percentage).

@@ -30,7 +30,7 @@ Partial Public Class FormVentaAtencionClientes
 
     End Function
 
-    Private Sub FormVenta_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormVenta_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ventas.CrearDataTableVenta()
 
         Dim DATEBD() As String
@@ -66,7 +66,7 @@ Partial Public Class FormVentaAtencionClientes
                             "Y PRESIONA ""ENTER"" PARA BUSCAR EL CLIENTE.")
     End Sub
 
-    Private Sub FormVenta_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormVenta_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
         mClassBuscaColonia = New BusquedaGrid
         mClassBuscaTel = New BusquedaGrid

@@ -91,7 +91,7 @@ Partial Public Class FormVentaAtencionClientes
             cnx.Log(ex.Message, Me.Name, "CrearBotonesPromociones")
         End Try
     End Sub
-    Private Sub FormVenta_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FormVenta_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             Select Case e.KeyCode
                 Case Keys.F1

@@ -35,13 +35,12 @@ Partial Public Class FormVentaAtencionClientes
     Friend WithEvents Label9 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' Dim at class level makes these Private. They stay Nothing until assigned, so calling a
-    ''' member on them before that raises a NullReferenceException.
+    ''' Dim at class level makes these Private; each form instance gets its own.
     ''' </summary>
-    Dim cnx As ClassConexion
+    Dim cnx As New ClassConexion
     Dim funciones As New ClassFunciones
-    Dim ventas As ClassVentaAC
-    Dim cliente As ClassClientesAC
+    Dim ventas As New ClassVentaAC
+    Dim cliente As New ClassClientesAC
 
     ''' <summary>
     ''' Each new button assigned to BOTON takes over the Handles-bound handlers, and the previous

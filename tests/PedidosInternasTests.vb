@@ -150,4 +150,31 @@ Public Class PedidosInternasTests
         Assert.Contains("Compra Exitosa", textos)
     End Sub
 
+    <Fact>
+    Public Sub J121_PedidoCallCenterDelClientePorTelefonoEnviadoASuSucursal()
+        Dato("insert into familia set id_familia = 94040, familia = 'FAMILIA J121', consumo = 0, status = 1")
+        Dato("insert into articulo set id_articulo = 94040, nombre = 'POLLO J121', id_familia = 94040, precioventa = 150, venta = 1, status = 1")
+        Dato("insert into articuloporsucursal set id_articulo = 94040, id_sucursal = 1, status = 1")
+        Dato("insert into colonia set id_colonia = 94040, id_sucursal = 1, nombre = 'COLONIA J121', status = 1")
+        Dato("insert into coloniaporsucursal set id_colonia = 94040, id_coloniasucursal = 1, id_sucursal = 26, status = 1")
+        Dato("insert into telefono set id_telefono = 94040, id_sucursal = 1, telefono = '5559412', status = 1")
+        Dato("insert into cliente set id_cliente = 94040, id_sucursal = 1, nombre = 'ANA', apellido = 'J121', calle = 'JUAREZ', numero = '10', id_colonia = 94040, id_coloniasucursal = 1, id_telefono = 94040, id_telefonosucursal = 1, status = 1")
+        Dialogos(Of FormVentaAtencionClientes)(Sub() Ventanas.FormPrincipal.tFormVentaAtencionClientes.PerformClick(),
+            Sub(f)
+                f.txtTelefono.Text = "5559412" : Teclear(f.txtTelefono, ChrW(13))
+                Assert.Equal({"ANA", "COLONIA J121"}, {f.txtNombre.Text, f.txtColonia.Text})
+                CType(f.PanelArticulos.Controls("94040"), Button).PerformClick()
+                CType(f.PanelArticulos.Controls("94040"), Button).PerformClick()
+                f.cmbSucursales.SelectedValue = 26 : f.cmbMedios.SelectedValue = 1 : f.checkPasoporel.Checked = True
+                Dialogos(Of FormPagoVenta)(Sub() f.btnPendiente.PerformClick(),
+                    Sub(p)
+                        p.cmbTipoPago.SelectedValue = 1 : p.txtImporte.Text = "200"
+                        p.btnAgregar.PerformClick()
+                        p.btnGuardar.PerformClick()
+                    End Sub)
+            End Sub)
+        Assert.Equal("26 1 150.0000 200.0000 1 1.0000 1", CStr(Valor("select concat(v.id_sucursalenvia, ' ', v.pasoporel, ' ', v.pagototal, ' ', v.efectivo, ' ', v.status, ' ', d.cantidad, ' ', r.id_tipomedio) from ventatmp v join ventatmpdetalle d on d.id_venta = v.id_venta and d.id_articulo = 94040 join relacionventas r on r.id_venta = v.id_venta where v.id_cliente = 94040")))
+        Assert.Contains("TELEFONO: 5559412", IO.File.ReadAllText("C:\CallCenter\telClientes" & Today.ToString("yyyy-MM-dd") & ".txt"))
+    End Sub
+
 End Class
