@@ -154,7 +154,7 @@ Partial Public Class FormCompraProveedores
                 ' branch set on Compra just above.
                 BuscarUnidadesRangos()
                 BuscarPrecioUnitarioBD()
-                ComboIVA.SelectedValue = sIVA
+                ComboIVA.SelectedValue = CInt(sIVA)
             End With
         Catch em As MySql.Data.MySqlClient.MySqlException
             cnx.Log(em.Message, Me.Name, "BuscarUnidadPrincipal")

@@ -195,7 +195,7 @@ Partial Public Class FormCompraProveedores
             btnBuscarCompra.Enabled = True
             txtProveedor.Focus()
             ' The date comes from the database server, not the local clock.
-            DateTimeAlta.Text = cnx.DevolverCAMPO(Me.Name, "select date(now());")
+            DateTimeAlta.Value = CDate(cnx.DevolverCAMPO(Me.Name, "select date(now());"))
             folioDeVentaInterna = "0"
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Limpiar")

@@ -164,7 +164,7 @@ Partial Public Class FormCompraProveedores
                     txtFolioFacturaProveedor.Text = .sFACTURA
                     proveedor = True
                     txtProveedor.Text = .sNOMBREPROVEEDOR
-                    DateTimeAlta.Text = .daFECHACOMPRA
+                    DateTimeAlta.Value = CDate(.daFECHACOMPRA)
                     If .iSTATUS = 0 Then
                         txtStatus.Text = "CANCELADA"
                         TSEliminar.Visible = False

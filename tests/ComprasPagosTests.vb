@@ -4,7 +4,7 @@ Public Class ComprasPagosTests
     ''' <summary>The globals the login leaves: admin (5, profile 5) at branch 1.</summary>
     Private Shared Sub Sesion()
         IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1
-        Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
+        Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today : Servidor = 1
     End Sub
 
     ''' <summary>Clicks the main menu item; the window it opens goes to ventana then closes; the dialogs inside it need a Dialogo of their own.</summary>
@@ -65,20 +65,35 @@ Public Class ComprasPagosTests
         GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Runs accion in the program's locale (es-MX), printing each ticket on TICKETS into a fresh spool; returns what was printed.</summary>
-    Private Shared Function Imprimiendo(accion As Action) As String
+    ''' <summary>Runs accion in the program's locale, printing each ticket on TICKETS into a fresh spool; accepting the summaries to check; returns what was printed.</summary>
+    Private Shared Function Imprimiendo(accion As Action, Optional respuesta As DialogResult = DialogResult.OK) As String
         Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
         Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
-        Dim antes = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
         Try
-            Responder(accion, DialogResult.OK, Sub(d) Impresora(d))
+            EnMexico(Sub() Responder(accion, respuesta, Sub(d)
+                                             If Impresora(d) OrElse Not TypeOf d Is formMsgValidar Then Return
+                                             CType(d, formMsgValidar).btnAceptar.Enabled = True
+                                             CType(d, formMsgValidar).btnAceptar.PerformClick()
+                                         End Sub))
         Finally
-            Threading.Thread.CurrentThread.CurrentCulture = antes
             Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
         End Try
         Return String.Concat(If(IO.Directory.Exists(spool), IO.Directory.GetFiles(spool).Select(AddressOf IO.File.ReadAllText), {}))
     End Function
+
+    ''' <summary>Runs accion with the program's window thread in the program's locale (es-MX, whose dates it writes and reads back).</summary>
+    Private Shared Sub EnMexico(accion As Action)
+        Dim antes As Globalization.CultureInfo = Nothing
+        EnPrograma(Sub()
+                       antes = Threading.Thread.CurrentThread.CurrentCulture
+                       Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+                   End Sub)
+        Try
+            accion()
+        Finally
+            EnPrograma(Sub() Threading.Thread.CurrentThread.CurrentCulture = antes)
+        End Try
+    End Sub
 
     <Fact>
     Public Sub J048_ContraReciboImpresoYPagado()
@@ -263,6 +278,48 @@ Public Class ComprasPagosTests
         Assert.Contains("HARINA J047", ticket)
         Assert.Equal(30D, CDec(Valor("select importe from notacredito where id_compra = 96047 and justificacion = 'CADUCADA'")))
         Assert.Equal(70D, CDec(Valor("select total from cuentaporpagar where id_cuentaporpagar = 96047")))
+    End Sub
+
+    <Fact>
+    Public Sub J043_CompraSinFacturaConTicketYFacturadaDespues()
+        Proveedor(96043, "PROV J043")
+        Dato("update proveedor set insumo = 1, factura = 1, homoclave = 'P43', folio = 1 where id_proveedor = 96043")
+        Dato("insert into unidad set id_unidad = 96043, unidad = 'KG J043', status = 1")
+        Dato("insert into articulo set id_articulo = 96043, nombre = 'POLLO J043', clave = 'POLLO J043', id_unidad = 96043, merma = 2, status = 1")
+        Dato("insert into inventario set id_inventario = 96043, id_articulo = 96043, id_sucursal = 16, compra = 1, status = 1")
+        Dim ticket = "", compra = ""
+        EnMexico(Sub()
+            Menu(Ventanas.FormPrincipal.tFormCompraProveedores,
+                Sub(f)
+                    Dim c As FormCompraProveedores = f
+                    c.TSNuevaCompra.PerformClick()
+                    c.txtCapturarImporte.Text = "100" : c.btnAceptar.PerformClick()
+                    c.txtProveedor.Text = "PROV J043"
+                    Elegir(c.DataGridBusquedaProveedor)
+                    c.CheckFactura.Checked = False
+                    c.txtCodigo.Text = "POLLO J043"
+                    Elegir(c.DataGridBusquedaCodigo)
+                    c.txtCantidad.Text = "10" : c.txtImporte.Text = "100"
+                    Enter(c.txtImporte)
+                    c.btnAgregar.PerformClick()
+                    ticket = Imprimiendo(Sub() c.TSInsertar.PerformClick(), DialogResult.Yes)
+                End Sub, DialogResult.Yes)
+            compra = CStr(Valor("select id_compra from compra where id_proveedor = 96043 and facturado = 0 and total = 100"))
+            Menu(Ventanas.FormPrincipal.tFormFacturarCompras,
+                Sub(f)
+                    Dim l As FormFacturarCompras = f
+                    l.DataGridCompras.CurrentCell = Fila(l.DataGridCompras, 0, compra).Cells(1)
+                    Dialogo(Of FormCompraProveedores)(Sub() l.TSExcel.PerformClick(),
+                        Sub(c)
+                            c.txtFolioFacturaProveedor.Text = "F043"
+                            c.TSExcel.PerformClick()
+                        End Sub, DialogResult.Yes)
+                End Sub, DialogResult.Yes)
+        End Sub)
+        Assert.Contains("POLLO J043", ticket)
+        Assert.Equal(10D, CDec(Valor("select cantidadtotal from compradetalle where id_articulo = 96043 and id_compra = " & compra)))
+        Assert.Equal(100D, CDec(Valor("select total from cuentaporpagar where id_compra = " & compra)))
+        Assert.Equal(1, CInt(Valor("select facturado from compra where id_compra = " & compra)))
     End Sub
 
 End Class
