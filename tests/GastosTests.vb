@@ -50,6 +50,11 @@ Public Class GastosTests
                                             End Sub)
     End Function
 
+    ''' <summary>Presses a key on a control, with its KeyDown.</summary>
+    Private Shared Sub Tecla(control As Control, tecla As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(tecla)})
+    End Sub
+
     ''' <summary>An expense concept and an expense company of the test, with id, and the 16% VAT rate 97000.</summary>
     Private Shared Sub Concepto(id As Integer, nombre As String)
         Dato("insert into gasto set id_gasto = @0, gasto = @1, id_gastotipo = 1, status = 1", id, nombre)
@@ -102,11 +107,6 @@ Public Class GastosTests
             End Sub)
         Assert.Contains("Debe agregar al menos 1 gasto para poder guardar", textos)
         Assert.Equal("FAC J058|1", Valor("select concat(factura, '|', facturado) from compragasto where id_compragasto = " & id))
-    End Sub
-
-    ''' <summary>Presses a key on a control, with its KeyDown.</summary>
-    Private Shared Sub Tecla(control As Control, tecla As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(tecla)})
     End Sub
 
     <Fact>
