@@ -26,7 +26,7 @@ Public Class ComprasPagosTests
         Return textos
     End Function
 
-    ''' <summary>A supplier (id) and a treasury account (id) with a balance, for the payables.</summary>
+    ''' <summary>A supplier, and below a treasury account with its balance, under ids of the tests.</summary>
     Private Shared Sub Proveedor(id As Integer, nombre As String)
         Dato("insert into proveedor set id_proveedor = @0, nombre = @1, razonsocial = @1, rfc = 'XAXX010101000', status = 1", id, nombre)
     End Sub
@@ -65,7 +65,7 @@ Public Class ComprasPagosTests
         GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Runs accion in the program's locale, printing each ticket on TICKETS into a fresh spool; accepting the summaries to check; returns what was printed.</summary>
+    ''' <summary>Runs accion in the program's locale, accepting its summaries to check and printing each ticket on TICKETS into a fresh spool; returns what was printed.</summary>
     Private Shared Function Imprimiendo(accion As Action, Optional respuesta As DialogResult = DialogResult.OK) As String
         Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
         Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
