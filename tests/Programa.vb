@@ -65,6 +65,8 @@ Public Module Programa
         Dim textos As New List(Of String)
         EnPrograma(Sub()
                        Dim vistos As New HashSet(Of Form)
+                       Dim antes = Abiertas()
+                       Dim falloVentana As Exception = Nothing
                        Dim cajas As New Windows.Forms.Timer With {.Interval = 100}
                        Dim dialogos As New Windows.Forms.Timer With {.Interval = 100}
                        AddHandler cajas.Tick, Sub()
@@ -75,7 +77,12 @@ Public Module Programa
                                               End Sub
                        AddHandler dialogos.Tick, Sub()
                                                      For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name <> "MessageBoxForm" AndAlso v.Modal AndAlso Not v.InvokeRequired AndAlso vistos.Add(v))
-                                                         If ventana IsNot Nothing Then ventana(f)
+                                                         Try
+                                                             If ventana IsNot Nothing Then ventana(f)
+                                                         Catch ex As Exception
+                                                             falloVentana = If(falloVentana, ex)
+                                                             f.Close()
+                                                         End Try
                                                      Next
                                                  End Sub
                        cajas.Start()
@@ -85,7 +92,12 @@ Public Module Programa
                        Finally
                            cajas.Dispose()
                            dialogos.Dispose()
+                           ' Under Mono an error in a dialog's Load or Shown leaves it shown and modal after ShowDialog threw.
+                           For Each f As Form In Abiertas().Where(Function(v) v.Modal AndAlso Not v.InvokeRequired AndAlso Not antes.Contains(v))
+                               f.Close()
+                           Next
                        End Try
+                       If falloVentana IsNot Nothing Then Throw New Exception(falloVentana.Message, falloVentana)
                    End Sub)
         Return textos
     End Function
