@@ -66,7 +66,7 @@ Public Class PedidosInternasTests
     <Fact>
     Public Sub J111_PedidoSurtidoConSuVentaInternaYTicket()
         Articulo(94000, "PECHUGA J111", 16, 50)
-        Dato("insert into pedidosucursal set id_pedidosucursal = 94000, id_sucursal = 5, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, idunico = 0, status = 1")
+        Dato("insert into pedidosucursal set id_pedidosucursal = 94000, id_sucursal = 5, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, extra = 1, idunico = 0, status = 1")
         Dato("insert into pedidosucursaldetalle set id_pedidosucursal = 94000, id_pedidosucursalsucursal = 5, id_sucursal = 5, id_articulo = 94000, cantidad = 3, rango = 1, total = 3, enviado = 1, idunico = 0, status = 1")
         Dim textos = Dialogos(Of FormConsultaPedidoSucursal)(Sub() Ventanas.FormPrincipal.tFormConsultaPedidoSucursal.PerformClick(),
             Sub(f)
@@ -80,11 +80,11 @@ Public Class PedidosInternasTests
             End Sub)
         Dim ticket = ""
         EnPrograma(Sub() ticket = Ventanas.FormReporte.CrystalReportViewer1.Text)
+        Assert.Contains(textos, Function(t) t.StartsWith("Verifique que los datos de la venta sean correctos."))
         Dim venta = Valor("select id_ventainterna from ventainterna where id_sucursal = 16 and foliopedido = 94000")
         Assert.Equal("5 1 3.0000 30.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', p.surtido, ' ', d.cantidadtotal, ' ', v.pagototal) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = 16 join pedidosucursal p on p.id_pedidosucursal = 94000 where v.id_sucursal = 16 and v.id_ventainterna = " & venta)))
         ' Mono offers no default printer, so the code skips PrintToPrinter; the ticket is the report it set on the viewer.
         Assert.Contains("PECHUGA J111 | 3.000", ticket)
-        Assert.Contains(textos, Function(t) t.StartsWith("Verifique que los datos de la venta sean correctos."))
     End Sub
 
     <Fact>
@@ -113,7 +113,7 @@ Public Class PedidosInternasTests
     <Fact>
     Public Sub J115_CompraInternaConfirmadaEntraAlInventarioConTicket()
         Articulo(94020, "ALA J115", 16, 50)
-        Dato("insert into ventainterna set id_ventainterna = 94020, id_sucursal = 16, id_sucursalventa = 26, pagototal = 30, detalle = 'J115', surtido = 0, traspaso = 0, status = 1")
+        Dato("insert into ventainterna set id_ventainterna = 94020, id_sucursal = 16, id_sucursalventa = 5, pagototal = 30, detalle = 'J115', surtido = 0, traspaso = 0, status = 1")
         Dato("insert into ventainternadetalle set id_ventainterna = 94020, id_ventainternasucursal = 16, id_sucursal = 16, id_articulo = 94020, cantidad = 3, cantidadtotal = 3, preciounitario = 10, preciototal = 30, status = 1")
         Dim textos As New List(Of String)
         Dim ticket = Impreso(Sub() textos.AddRange(Dialogos(Of FormConfirmarCompra)(Sub() Ventanas.FormPrincipal.tFormConfirmarCompra.PerformClick(),
@@ -121,11 +121,11 @@ Public Class PedidosInternasTests
                 f.DataGridCompra.CurrentCell = f.DataGridCompra.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 94020 AndAlso CInt(r.Cells("ID_SUCURSAL").Value) = 16).Cells(2)
                 textos.AddRange(Dialogos(Of FormComprasInterna)(Sub() f.TSExcel.PerformClick(),
                     Sub(c)
-                        Assert.Equal({"PLANTA", "SUCURSAL 26", "30.0000"}, {c.ComboSucursal.Text, c.comboSucursalCompra.Text, c.txtTotal.Text})
+                        Assert.Equal({"PLANTA", "SUCURSAL 5", "30.0000"}, {c.ComboSucursal.Text, c.comboSucursalCompra.Text, c.txtTotal.Text})
                         textos.AddRange(Responder(Sub() c.TSGuardar.PerformClick(), DialogResult.OK, Sub(d) Impresora(d)))
                     End Sub, DialogResult.OK))
             End Sub, DialogResult.OK)))
-        Assert.Equal("3.0000 1", CStr(Valor("select concat(i.existencia, ' ', v.surtido) from inventario i join ventainterna v on v.id_ventainterna = 94020 and v.id_sucursal = 16 where i.id_articulo = 94020 and i.id_sucursal = 26")))
+        Assert.Equal("3.0000 1", CStr(Valor("select concat(i.existencia, ' ', v.surtido) from inventario i join ventainterna v on v.id_ventainterna = 94020 and v.id_sucursal = 16 where i.id_articulo = 94020 and i.id_sucursal = 5")))
         Assert.Contains("ALA J115", ticket)
         Assert.Equal({"¿Está seguro de guardar la compra?", "COMPRA GUARDADA CORRECTAMENTE"}, textos.Distinct().OrderBy(Function(t) t))
     End Sub
@@ -173,6 +173,8 @@ Public Class PedidosInternasTests
                         p.btnGuardar.PerformClick()
                     End Sub)
             End Sub)
+        ' Saving leaves the payment window's default instance with its save button off (its caller turns it on).
+        EnPrograma(Sub() Ventanas.FormPagoVenta.Dispose())
         Assert.Equal("26 1 150.0000 200.0000 1 1.0000 1", CStr(Valor("select concat(v.id_sucursalenvia, ' ', v.pasoporel, ' ', v.pagototal, ' ', v.efectivo, ' ', v.status, ' ', d.cantidad, ' ', r.id_tipomedio) from ventatmp v join ventatmpdetalle d on d.id_venta = v.id_venta and d.id_articulo = 94040 join relacionventas r on r.id_venta = v.id_venta where v.id_cliente = 94040")))
         Assert.Contains("TELEFONO: 5559412", IO.File.ReadAllText("C:\CallCenter\telClientes" & Today.ToString("yyyy-MM-dd") & ".txt"))
     End Sub
