@@ -3021,7 +3021,7 @@ CREATE TABLE ventatmp (
   id_tipoventa INT,
   id_usuario INT,
   id_usuariosucursal INT,
-  id_ventaweb INT,
+  id_ventaweb INT DEFAULT 0,
   actualizacion DATETIME,
   alerta_30min INT DEFAULT 0,
   alias_cliente VARCHAR(255),

@@ -14,7 +14,7 @@ Public Class FormReporteGraficoVentasCallCenter
 
         'usuario
         cnx.LlenarCombo("select 0 as id_usuario,'VENTAS DE TODOS LOS USUARIOS' as nombre union select concat(id_usuario,'-',id_sucursal) as id_usuario, nombre from usuario where id_tipousuario=8 and status=1;", cmbUsuario, "nombre", "id_usuario")
-        cmbUsuario.SelectedValue = 0
+        cmbUsuario.SelectedValue = "0"
 
         Chart1.DataSource = Nothing
         Me.Location = New Point(0, 0)

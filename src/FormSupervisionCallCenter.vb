@@ -2,14 +2,14 @@ Imports MySql.Data.MySqlClient
 
 Public Class FormSupervisionCallCenter
 
-    Dim cnx As ClassConexion
+    Dim cnx As New ClassConexion
     Friend WithEvents BOTON As Button
     Dim Boton1(,) As String
     Dim Boton2(,) As String
     Dim Boton3(,) As String
     Dim Boton4(,) As String
     Dim Boton5(,) As String
-    Dim funciones As ClassFunciones
+    Dim funciones As New ClassFunciones
 
     Dim columna1 As Integer
     Dim columna2 As Integer
@@ -24,7 +24,7 @@ Public Class FormSupervisionCallCenter
     Dim colorRuta As Integer
     Dim colorFinalizado As Integer
     Dim colorBolsa As Integer
-    Dim dtVentas As DataTable
+    Dim dtVentas As New DataTable
 
     Dim panloc, curloc As Point
 
@@ -171,7 +171,7 @@ Public Class FormSupervisionCallCenter
                 cmbSucursal.SelectedValue = 0
 
                 cnx.LlenarCombo("select 0 as id_usuario,'SELECCIONE USUARIO DE CALL CENTER' as nombre union select concat(id_usuario,'-',id_sucursal) as id_usuario, nombre from usuario where id_tipousuario = (select id_tipousuario  from tipousuario where tipo='CALLCENTER' and status=1) and status=1;", cmbUsuario, "nombre", "id_usuario")
-                cmbUsuario.SelectedValue = 0
+                cmbUsuario.SelectedValue = "0"
             End If
 
             Dim dr As MySqlDataReader = cnx.consulta("select (columna1*60),color_cancelado,(columna2*60),color_proceso,(columna3*60), color_recibido,(columna4*60),color_cobrado,(columna5*60),color_ruta, timer,color_finalizado,color_bolsa from callcenter where status=1 order by idcallcenter desc limit 1;")
