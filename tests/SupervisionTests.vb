@@ -21,6 +21,8 @@ Public Class SupervisionTests
 
     <Fact>
     Public Sub J126_SupervisionCallCenter_PedidosPorTiempoGraficaYAlerta()
+        ' The window shows today's orders only: before 00:40 an order can't be 35 minutes late today.
+        If Now.TimeOfDay < TimeSpan.FromMinutes(40) Then Return
         Dato("insert into usuario set id_usuario = 92000, id_sucursal = 1, nombre = 'OPERADORA J126', id_tipousuario = 2, status = 1")
         Dim proceso = Color.Khaki.ToArgb(), cancelado = Color.Red.ToArgb(), ruta = Color.Orange.ToArgb()
         Dato("insert into callcenter set idcallcenter = 92000, columna1 = 10, columna2 = 20, columna3 = 30, columna4 = 40, timer = 600000, color_proceso = @0, color_cancelado = @1, color_ruta = @2, status = 1", proceso, cancelado, ruta)
