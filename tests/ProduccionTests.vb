@@ -1,4 +1,4 @@
-''' <summary>J100-J104: production and conversion, each run through its own window.</summary>
+''' <summary>J100-J105: production and conversion, each run through its own window.</summary>
 Public Class ProduccionTests
 
     ''' <summary>Signs in as the login would: user admin (5) of branch 1, profile 5.</summary>
@@ -9,9 +9,9 @@ Public Class ProduccionTests
                    End Sub)
     End Sub
 
-    ''' <summary>Presses Enter on a control (a grid's current row, a box).</summary>
-    Private Shared Sub Enter(ByVal control As Control)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(Keys.Enter)})
+    ''' <summary>Presses Enter (or the key given) on a control (a grid's current row, a box).</summary>
+    Private Shared Sub Enter(ByVal control As Control, Optional ByVal tecla As Keys = Keys.Enter)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(tecla)})
     End Sub
 
     ''' <summary>Answers a window's dialogs: picks one of the articles in the lookup, accepts the check (its wait over), prints on TICKETS.</summary>
@@ -161,6 +161,44 @@ Public Class ProduccionTests
         Assert.Equal("CANCELACION EXITOSA DEL FOLIO: " & folio, textos.Last())
         Assert.Equal("0 2.0000 0.0000", Valor("select concat(im.status,' ',group_concat(i.existencia order by i.id_articulo separator ' ')) from inventariomovimiento im, inventario i where im.id_inventariomovimiento=@0 and i.id_articulo in (99104,99105) and i.id_sucursal=16", folio))
         Assert.Contains("CON FOLIO: " & folio, CStr(Valor("select group_concat(detalles) from sucesos")))
+    End Sub
+
+    <Fact>
+    Public Sub J105_VentaInternaRapidaDesdeProduccionYMermaAInventario()
+        Dato("insert into unidad (id_unidad,unidad,status) values (99400,'PZA RAPIDA',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,status) values (99400,'POLLO RAPIDO',99400,1),(99401,'PAN RAPIDO',99400,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,venta,compra,status) values (99400,19,10,1,0,1),(99401,19,6,1,0,1),(99400,5,0,0,1,1),(99401,5,0,0,1,1)")
+        Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99400,19,40,now()-interval 1 day,1),(99401,19,5,now()-interval 1 day,1)")
+        Dato("insert into relacionventasucursal (id_relacionventasucursal,id_sucursal,id_sucursalventa,status) values (99400,19,5,1)")
+        Dato("insert into temporalventa (id_temporalventa,id_area,id_articulo,id_sucursal,id_usuario,id_usuariosucursal,cantidad,rango,tipoarticulo,status) values (99400,19,99400,1,5,1,4,1,1,1),(99401,19,99400,1,5,1,1,1,1,1)")
+        Dim elegir = Sub(c As ComboBox, v As Integer)
+                         c.SelectedValue = v
+                         GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+                     End Sub
+        Dim textos As New List(Of String)
+        textos.AddRange(Responder(Sub()
+                                      Ventanas.FormProduccion.Show()
+                                      Ventanas.FormProduccion.btnVentaInterna.PerformClick()
+                                  End Sub, DialogResult.Yes, Sub(d)
+                                                                 ' The sale window's own dialogs need a Responder inside it, which must leave that window itself alone.
+                                                                 Dim f = CType(d, frmVentasInternasV2), g = f.DataGridVentas
+                                                                 textos.AddRange(Responder(Sub()
+                                                                                               elegir(f.comboArea, 19) : elegir(f.ComboSucursal, 5)
+                                                                                               Dim merma = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID_TEMPORALVENTA").Value) = 99401)
+                                                                                               merma.Cells("MANDAR").Value = True
+                                                                                               g.CurrentCell = merma.Cells("NOMBRE")
+                                                                                               Enter(g, Keys.Delete)
+                                                                                               f.txtJustificacion.Text = "SOBRANTE" : f.btnAceptar.PerformClick()
+                                                                                               f.btnBusquedaArticulo.PerformClick()
+                                                                                               f.txtCantidad.Text = "2" : f.btnAgregar.PerformClick()
+                                                                                               f.TSGuardar.PerformClick()
+                                                                                           End Sub, DialogResult.Yes, Sub(x) If x IsNot f Then Dialogos(99401)(x)))
+                                                                 f.Close()
+                                                             End Sub))
+        Assert.Equal("¿Desea continuar con la venta?", textos.Last().Split(CChar(vbLf)).Last())
+        Assert.Equal("5 170.0000 4.0000 160.0000 2.0000 10.0000", Valor("select concat(v.id_sucursalventa,' ',v.pagototal,' ',group_concat(concat(d.cantidadtotal,' ',d.preciototal) order by d.id_articulo separator ' ')) from ventainterna v join ventainternadetalle d on d.id_ventainterna=v.id_ventainterna and d.id_ventainternasucursal=19 where v.id_sucursal=19 and d.id_articulo in (99400,99401) group by v.id_ventainterna"))
+        Assert.Equal("6.0000 4.0000", Valor("select group_concat(existencia order by id_articulo separator ' ') from inventario where id_articulo in (99400,99401) and id_sucursal=19"))
+        Assert.Equal("0.0000 0 1.0000 0 1", Valor("select concat(group_concat(cantidad,' ',status order by id_temporalventa separator ' '),' ',max(justificacion like '%por que: SOBRANTE')) from temporalventa where id_temporalventa in (99400,99401)"))
     End Sub
 
 End Class
