@@ -58,8 +58,8 @@ Public Module Programa
 
     ''' <summary>
     ''' Runs accion on the window thread, answering each message box it opens with respuesta, and handing each other
-    ''' dialog it opens to ventana (a dialog that ventana opens in turn needs a Responder of its own inside it). Returns
-    ''' the texts of the message boxes, in order.
+    ''' dialog it opens to ventana (a dialog that ventana opens in turn needs a Responder of its own inside it; windows
+    ''' shown before it began are left alone). Returns the texts of the message boxes, in order.
     ''' </summary>
     Public Function Responder(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.OK, Optional ByVal ventana As Action(Of Form) = Nothing) As List(Of String)
         Dim textos As New List(Of String)
@@ -76,7 +76,7 @@ Public Module Programa
                                                   Next
                                               End Sub
                        AddHandler dialogos.Tick, Sub()
-                                                     For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name <> "MessageBoxForm" AndAlso v.Modal AndAlso Not v.InvokeRequired AndAlso vistos.Add(v))
+                                                     For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name <> "MessageBoxForm" AndAlso v.Modal AndAlso Not v.InvokeRequired AndAlso Not antes.Contains(v) AndAlso vistos.Add(v))
                                                          Try
                                                              If ventana IsNot Nothing Then ventana(f)
                                                          Catch ex As Exception
