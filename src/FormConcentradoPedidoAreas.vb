@@ -56,12 +56,13 @@ Public Class FormConcentradoPedidoAreas
     End Function
     Private Sub quitarRegistros()
         If (DataGridConcentradoPedidos.RowCount > 0) Then
-            ' Rows are walked backwards so that RemoveAt does not shift rows not yet visited.
+            ' Rows are walked backwards so that a removal does not shift rows not yet visited. The row is
+            ' deleted from the bound table: Mono's RemoveAt on a bound grid dropped another row.
             For i = DataGridConcentradoPedidos.Rows.Count - 1 To 0 Step -1
                 ' Only items whose total is exactly "0" are removed. A NULL total keeps the row.
                 If (DataGridConcentradoPedidos.Rows(i).Cells("total").Value IsNot DBNull.Value) Then
                     If (Trim(DataGridConcentradoPedidos.Rows(i).Cells("total").Value.ToString) = "0") Then
-                        DataGridConcentradoPedidos.Rows.RemoveAt(i)
+                        CType(DataGridConcentradoPedidos.Rows(i).DataBoundItem, DataRowView).Delete()
                     End If
                 End If
             Next

@@ -70,7 +70,7 @@ Public Class VentanasFaltantesTests
         Dim idVenta As String = "", aplicado As String = ""
         Dim avisos = Responder(Sub()
                                    Dim p As FormPagoVenta = Ventanas.FormPagoVenta
-                                   p.form = "" : p.txtTotalVenta.Text = "150.00" : p.Show()
+                                   p.form = "" : p.btnGuardar.Enabled = True : p.txtTotalVenta.Text = "150.00" : p.Show()
                                    p.cmbTipoPago.SelectedValue = 2 : p.txtImporte.Text = "200" : p.btnAgregar.PerformClick()
                                    p.txtImporte.Text = "100" : p.btnAgregar.PerformClick()
                                    p.btnGuardar.PerformClick()

@@ -202,7 +202,8 @@ Public Class VentasInternasTests
             Sub(f)
                 f.TSInsertar.PerformClick()
                 Dim fila = f.DataGridRuta.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID_SUCURSAL").Value) = 26)
-                Assert.Equal(CStr(venta), fila.Cells("FOLIOALMACEN").Value)
+                ' The day's other unrouted sales of the plant to branch 26 (J118's) are listed beside it.
+                Assert.Contains(CStr(venta), CStr(fila.Cells("FOLIOALMACEN").Value).Split(","c))
                 fila.Cells("ACEPTAR").Value = True
                 Responder(Sub() f.TSInsertar.PerformClick(), DialogResult.Yes, Sub(c) If TypeOf c Is FormRutaConfirma Then Confirmar(c))
             End Sub)
@@ -251,10 +252,10 @@ Public Class VentasInternasTests
 
     <Fact>
     Public Sub J109_PedidoExtraDeSucursalGuardadoYEnElHistorico()
-        Dim art = ArticuloDePlanta("BOLSA J109", 5, 10)
+        Dim art = ArticuloDePlanta("BOLSA J109", 2, 10)
         Dim textos = Abrir(Of FormPedidosDeSucursal)(Function(p) p.tFormPedidosDeSucursal,
             Sub(f)
-                f.cmbSucursal.SelectedValue = 5 : f.cmbPedido.SelectedValue = 16
+                f.cmbSucursal.SelectedValue = 2 : f.cmbPedido.SelectedValue = 16
                 f.TSGuardar.PerformClick()
                 f.txtArticulo.Text = "BOLSA J109"
                 GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.gridArticulos, {New KeyEventArgs(Keys.Enter)})
@@ -264,13 +265,13 @@ Public Class VentasInternasTests
             End Sub, DialogResult.OK, True)
         Assert.Equal("Es necesario agregar artículos al pedido", textos(0))
         Dim pedido = Valor("select id_pedidosucursal from pedidosucursaldetalle where id_articulo = @0", art)
-        Assert.Equal("5 16 3.0000", CStr(Valor("select concat(p.id_sucursal, ' ', p.id_sucursalpedido, ' ', d.cantidad) from pedidosucursal p join pedidosucursaldetalle d using (id_pedidosucursal) where p.id_pedidosucursal = @0", pedido)))
+        Assert.Equal("2 16 3.0000", CStr(Valor("select concat(p.id_sucursal, ' ', p.id_sucursalpedido, ' ', d.cantidad) from pedidosucursal p join pedidosucursaldetalle d using (id_pedidosucursal) where p.id_pedidosucursal = @0", pedido)))
         Abrir(Of FormHistoricoPedidos)(Function(p) p.tFormHistoricoPedidos,
             Sub(f)
-                f.cmbArea.SelectedValue = 5
+                f.cmbArea.SelectedValue = 2
                 f.btnBuscar.PerformClick()
                 Dim i = Celdas(f.gridFolios, 0).IndexOf(CStr(pedido))
-                Assert.Equal({"SUCURSAL 5", "PLANTA", "NO"}, {CStr(f.gridFolios(2, i).Value), CStr(f.gridFolios(3, i).Value), CStr(f.gridFolios(6, i).Value)})
+                Assert.Equal({"SUCURSAL 2", "PLANTA", "NO"}, {CStr(f.gridFolios(2, i).Value), CStr(f.gridFolios(3, i).Value), CStr(f.gridFolios(6, i).Value)})
             End Sub)
     End Sub
 
@@ -323,7 +324,7 @@ Public Class VentasInternasTests
     End Function
 
     <Fact>
-    Public Sub J110_ConcentradoDePedidosExtrasConSuReporte()
+    Public Sub J110_ConcentradosDePedidosExtrasYDeAreasConSuReporte()
         Dim art = ArticuloDePlanta("HUEVO J110", 16, 50)
         Pedido(5, art, 4, 1) : Pedido(20, art, 6, 0)
         Abrir(Of FormConcentradoExtras)(Function(p) p.tFormConcentradoExtras,
@@ -333,6 +334,14 @@ Public Class VentasInternasTests
                 Dim fila = f.DataGridConcentradoPedidos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ARTICULO").Value) = "HUEVO J110")
                 Assert.Equal({4D, 4D}, {CDec(fila.Cells("SUCMO").Value), CDec(fila.Cells("TOTAL").Value)})
                 Dialogo(Of FormReporte)(Sub() f.TSGuardar.PerformClick(), Sub(r) Assert.Contains("HUEVO J110", r.CrystalReportViewer1.Text))
+            End Sub)
+        ' The plant's other articles, without orders, are taken off the grid around it.
+        Abrir(Of FormConcentradoPedidoAreas)(Function(p) p.tFormConcentradoPedidoAreas,
+            Sub(f)
+                f.cmbArea.SelectedValue = 16
+                f.TSGenerar.PerformClick()
+                Dim fila = f.DataGridConcentradoPedidos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("articulo").Value) = "HUEVO J110")
+                Assert.Equal("6", CStr(fila.Cells("SUC20").Value))
             End Sub)
     End Sub
 
