@@ -147,11 +147,8 @@ Public Class CallCenterTests
     <Fact>
     Public Sub J136_Evento_SeRegistraEImprimeSuContrato()
         Dim cli = Cliente("33" & (Now.Ticks Mod 100000000))
-        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
-        Dim textos As List(Of String)
-        Try
-            textos = Responder(Sub()
+        Dim textos As List(Of String) = Nothing
+        Dim spool = EnSpool(Sub() textos = Responder(Sub()
                                    Dim f As New FormEventos
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
                                    f.TSGuardar.PerformClick()
@@ -161,10 +158,7 @@ Public Class CallCenterTests
                                    f.txtDireccion.Text = "SALON LAS PALMAS" : f.txtPaquete.Text = "50 PIEZAS" : f.txtCotizacion.Text = "1000"
                                    f.TSGuardar.PerformClick()
                                    f.Close()
-                               End Sub, DialogResult.Yes)
-        Finally
-            Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
-        End Try
+                               End Sub, DialogResult.Yes))
         Assert.Equal({"PORFAVOR SELECCIONE EL TELÉFONO DEL CLIENTE", "GUARDAR EVENTO" & vbCrLf & "¿DESEA REGISTRAR EL EVENTO?", "EL EVENTO HA SIDO REGISTRADO"}, textos)
         Dim evento = CStr(Valor("select concat(id_evento, '|', id_sucursalenviar, '|', cotizacion, '|', anticipo) from eventos where id_cliente = @0", cli))
         Assert.EndsWith("|5|1000.0000|500.0000", evento)
@@ -177,7 +171,7 @@ Public Class CallCenterTests
     Public Sub J133_PedidoEspecial_SeGuardaConSuAnticipo()
         Dim cli = Cliente("44" & (Now.Ticks Mod 100000000))
         Dim art = Dato("insert into articulo set nombre = @0, precioventa = 150, venta = 1, status = 1", "PAQUETE FIESTA " & Now.Ticks)
-        Dim textos = Responder(ReportesVentasTests.ConListaDeBusqueda(Sub()
+        Dim textos = Responder(ConListaDeBusqueda(Sub()
                                    Dim f = Ventanas.FormPedidosEspeciales
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
                                    f.TSGuardar.PerformClick()

@@ -5,32 +5,7 @@ Public Class CatalogosTests
     Private Shared Function Menu(item As ToolStripItem, ventana As Action(Of Form), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
         IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1 : Servidor = 1
         Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
-        Dim fallo As Exception = Nothing, primera As Form = Nothing
-        Dim usar = Sub(f As Form)
-                       If primera IsNot Nothing Then Return
-                       primera = f
-                       Try
-                           ventana(f)
-                       Catch ex As Exception
-                           fallo = If(fallo, ex)
-                       End Try
-                       f.Close()
-                   End Sub
-        ' Mono's grid throws while painting a grid without columns that is narrower than its row headers (the program's
-        ' search lists); Windows paints it. Any other error on the window thread fails the test.
-        Dim errores As Threading.ThreadExceptionEventHandler = Sub(s, e) If Not e.Exception.StackTrace.Contains("DataGridView.RefreshScrollBars") Then fallo = If(fallo, e.Exception)
-        Dim textos = Responder(Sub()
-                                   AddHandler Application.ThreadException, errores
-                                   Try
-                                       Dim antes = Abiertas()
-                                       item.PerformClick()
-                                       If primera Is Nothing Then usar(Abiertas().Except(antes).Last())
-                                   Finally
-                                       RemoveHandler Application.ThreadException, errores
-                                   End Try
-                               End Sub, respuesta, usar)
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return textos
+        Return Abrir(Of Form)(AddressOf item.PerformClick, ventana, respuesta, True)
     End Function
 
     ''' <summary>Inside a window: runs accion and, in the picker it opens, selects the row holding valor and closes it.</summary>

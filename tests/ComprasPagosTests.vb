@@ -7,23 +7,10 @@ Public Class ComprasPagosTests
         Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today : Servidor = 1
     End Sub
 
-    ''' <summary>Clicks the main menu item; the window it opens goes to ventana then closes; the dialogs inside it need a Dialogo of their own.</summary>
+    ''' <summary>Clicks the main menu item after the login's globals; the window it opens goes to ventana then closes (Programa.Abrir).</summary>
     Private Shared Function Menu(item As ToolStripItem, ventana As Action(Of Form), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
         Sesion()
-        Dim fallo As Exception = Nothing, tomada = False
-        Dim textos = Responder(Sub() item.PerformClick(), respuesta,
-            Sub(f)
-                If tomada Then Return
-                tomada = True
-                Try
-                    ventana(f)
-                Catch ex As Exception
-                    fallo = ex
-                End Try
-                f.Close()
-            End Sub)
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return textos
+        Return Abrir(Of Form)(AddressOf item.PerformClick, ventana, respuesta)
     End Function
 
     ''' <summary>A supplier, and below a treasury account with its balance, under ids of the tests.</summary>
@@ -39,13 +26,6 @@ Public Class ComprasPagosTests
 
     Private Shared Function Fila(grid As DataGridView, col As Object, texto As String) As DataGridViewRow
         Return grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(col).Value & "") = texto)
-    End Function
-
-    ''' <summary>Inside a window: runs accion, handing the dialog of type T that it opens to ventana.</summary>
-    Private Shared Function Dialogo(Of T As Form)(accion As Action, ventana As Action(Of T), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
-        Return Responder(accion, respuesta, Sub(f)
-                                                If TypeOf f Is T Then ventana(f) : f.Close()
-                                            End Sub)
     End Function
 
     ''' <summary>Picks the first row of a lookup list (BusquedaGrid) with Enter, as the user does.</summary>
@@ -67,17 +47,11 @@ Public Class ComprasPagosTests
 
     ''' <summary>Runs accion in the program's locale, accepting its summaries to check and printing each ticket on TICKETS into a fresh spool; returns what was printed.</summary>
     Private Shared Function Imprimiendo(accion As Action, Optional respuesta As DialogResult = DialogResult.OK) As String
-        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
-        Try
-            EnMexico(Sub() Responder(accion, respuesta, Sub(d)
+        Dim spool = EnSpool(Sub() EnMexico(Sub() Responder(accion, respuesta, Sub(d)
                                              If Impresora(d) OrElse Not TypeOf d Is formMsgValidar Then Return
                                              CType(d, formMsgValidar).btnAceptar.Enabled = True
                                              CType(d, formMsgValidar).btnAceptar.PerformClick()
-                                         End Sub))
-        Finally
-            Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
-        End Try
+                                         End Sub)))
         Return String.Concat(If(IO.Directory.Exists(spool), IO.Directory.GetFiles(spool).Select(AddressOf IO.File.ReadAllText), {}))
     End Function
 

@@ -9,37 +9,10 @@ Public Class ComprasTesoreriaTests
         Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
     End Sub
 
-    ''' <summary>Clicks the main menu item as the user does; the window it opens goes to ventana.</summary>
+    ''' <summary>Clicks the main menu item as the user does; the window it opens (modal or shown) goes to ventana (Programa.Abrir).</summary>
     Private Shared Function Menu(item As ToolStripItem, ventana As Action(Of Form), Optional respuesta As DialogResult = DialogResult.Yes) As List(Of String)
         Sesion()
-        Dim fallo As Exception = Nothing, tomada = False
-        ' Only the window the item opens: the dialogs opened inside it go to their own Dialogo.
-        Dim manejar = Sub(f As Form)
-                          If tomada Then Return
-                          tomada = True
-                          Try
-                              ventana(f)
-                          Catch ex As Exception
-                              fallo = If(fallo, ex)
-                          End Try
-                          f.Close()
-                      End Sub
-        ' A window the item opens with Show() (not modal) is handled once it has shown.
-        Dim textos = Responder(Sub()
-                                   Dim antes = Abiertas()
-                                   item.PerformClick()
-                                   System.Windows.Forms.Application.DoEvents()
-                                   For Each f In Abiertas().Except(antes).Where(Function(v) Not v.Modal).ToList() : manejar(f) : Next
-                               End Sub, respuesta, manejar)
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return textos
-    End Function
-
-    ''' <summary>Inside a window: runs accion, handing the dialog of type T that it opens to ventana.</summary>
-    Private Shared Function Dialogo(Of T As Form)(accion As Action, ventana As Action(Of T), Optional respuesta As DialogResult = DialogResult.Yes) As List(Of String)
-        Return Responder(accion, respuesta, Sub(f)
-                                                If TypeOf f Is T Then ventana(f) : f.Close()
-                                            End Sub)
+        Return Abrir(Of Form)(AddressOf item.PerformClick, ventana, respuesta)
     End Function
 
     ''' <summary>A treasury account of a new bank with its zero balance row; returns its id.</summary>
@@ -58,7 +31,7 @@ Public Class ComprasTesoreriaTests
                 c.TSInsertar.PerformClick()
                 Dialogo(Of FormBancos)(Sub() c.btnAlta.PerformClick(), Sub(b)
                                                                       b.txtBanco.Text = "BANCO J064" : b.TSInsertar.PerformClick()
-                                                                  End Sub)
+                                                                  End Sub, DialogResult.Yes)
                 c.txtCuenta.Text = "640064" : c.txtSaldoInicial.Text = "500.00"
                 c.ComboBanco.SelectedValue = CInt(Valor("select id_tesoreriabanco from tesoreriabanco where banco='BANCO J064'"))
                 c.TSInsertar.PerformClick()
@@ -76,7 +49,7 @@ Public Class ComprasTesoreriaTests
                 p.btnBuscar.PerformClick()
                 p.grdPresupuestos.Rows(0).Cells(3).Value = 1234.5
                 p.TSGuardar.PerformClick()
-                Dialogo(Of FormReporte)(Sub() p.TSImprimir.PerformClick(), Sub(r) reporte = r.CrystalReportViewer1.Text)
+                Dialogo(Of FormReporte)(Sub() p.TSImprimir.PerformClick(), Sub(r) reporte = r.CrystalReportViewer1.Text, DialogResult.Yes)
             End Sub)
         Dim mes = "ENERO,FEBRERO,MARZO,ABRIL,MAYO,JUNIO,JULIO,AGOSTO,SEPTIEMBRE,OCTUBRE,NOVIEMBRE,DICIEMBRE".Split(","c)(Today.Month - 1)
         Assert.Equal(1234.5D, CDec(Valor("select sum(" & mes & ") from presupuestos where año = year(curdate()) and id_sucursal = 2")))
@@ -200,7 +173,7 @@ Public Class ComprasTesoreriaTests
             Sub(f)
                 Dim p As FormProveedoresReporte = f
                 p.txtBuscar.Text = "J056"
-                Dialogo(Of FormReporte)(Sub() p.TSImprimir.PerformClick(), Sub(r) reporte = r.CrystalReportViewer1.Text)
+                Dialogo(Of FormReporte)(Sub() p.TSImprimir.PerformClick(), Sub(r) reporte = r.CrystalReportViewer1.Text, DialogResult.Yes)
             End Sub)
         Assert.Contains("PROV J056", reporte)
         Assert.Contains("JUAREZ 1 CENTRO MONTERREY 64000", reporte)

@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports DevComponents.DotNetBar.SuperGrid
 
 ''' <summary>
@@ -11,30 +10,8 @@ Public Class DotNetBarTests
     Private Shared Function Menu(item As Func(Of ToolStripItem), ventana As Action(Of Form)) As List(Of String)
         IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1
         Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
-        Dim fallo As Exception = Nothing, tomada = False
-        Dim textos = Responder(Sub() item().PerformClick(), DialogResult.Yes,
-                               Sub(f)
-                                   If tomada Then Return
-                                   tomada = True
-                                   Try
-                                       ventana(f)
-                                   Catch ex As Exception
-                                       fallo = ex
-                                   End Try
-                                   f.Close()
-                               End Sub)
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return textos
+        Return Abrir(Of Form)(Sub() item().PerformClick(), ventana, DialogResult.Yes)
     End Function
-
-    ''' <summary>Inside a window: lets it run (its worker thread hands back through Invoke) until listo holds.</summary>
-    Private Shared Sub Esperar(listo As Func(Of Boolean))
-        Dim fin = Now.AddSeconds(30)
-        While Not listo() AndAlso Now < fin
-            System.Windows.Forms.Application.DoEvents() : Thread.Sleep(20)
-        End While
-        Assert.True(listo())
-    End Sub
 
     <Fact>
     Public Sub Trazabilidad_UnLoteConSusArticulosYLosMovimientosDeSusCodigos()

@@ -5,36 +5,7 @@ Public Class GastosTests
     Private Shared Function Menu(Of T As Form)(item As ToolStripItem, ventana As Action(Of T), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
         IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1
         Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
-        Dim fallo As Exception = Nothing, abierta = False
-        Dim textos = Responder(Sub() item.PerformClick(), respuesta,
-                               Sub(f)
-                                   If abierta OrElse TypeOf f IsNot T Then Return
-                                   abierta = True
-                                   Try
-                                       ventana(f)
-                                   Catch ex As Exception
-                                       fallo = ex
-                                   End Try
-                                   f.Close()
-                               End Sub)
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Assert.True(abierta, GetType(T).Name & " did not open")
-        Return textos
-    End Function
-
-    ''' <summary>
-    ''' Runs accion answering its boxes; the dialog of type T it opens goes to ventana, then closes (also when ventana
-    ''' fails: under Mono an error in a timer's tick leaves the modal loop and would leave the dialog open).
-    ''' </summary>
-    Private Shared Function Dialogo(Of T As Form)(accion As Action, ventana As Action(Of T), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
-        Return Responder(accion, respuesta, Sub(d)
-                                                If TypeOf d IsNot T Then Return
-                                                Try
-                                                    ventana(d)
-                                                Finally
-                                                    d.Close()
-                                                End Try
-                                            End Sub)
+        Return Abrir(Of T)(AddressOf item.PerformClick, ventana, respuesta)
     End Function
 
     ''' <summary>Runs accion answering its boxes; in the lookup it opens, picks the row whose first cell is id.</summary>
@@ -177,10 +148,7 @@ Public Class GastosTests
         Menu(Of FormReportePresupuestoVenta)(Ventanas.FormPrincipal.PresupuestoDeVentaToolStripMenuItem,
             Sub(p)
                 p.TSMostrarPresupuesto.PerformClick()
-                Dim fin = Now.AddSeconds(30)
-                Do While (Ventanas.FormPrincipal.bgwEspera.IsBusy OrElse Not p.Enabled) AndAlso Now < fin
-                    System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50)
-                Loop
+                Esperar(Function() Not Ventanas.FormPrincipal.bgwEspera.IsBusy AndAlso p.Enabled)
                 venta = p.grdPresupuesto.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("SUCURSAL").Value) = "SUCURSAL 5").Cells("VENTA_DIA").Value
                 Dialogo(Of FormReporte)(Sub() p.TSImprimir.PerformClick(), Sub(r) reporte = r.CrystalReportViewer1.Text, DialogResult.Yes)
             End Sub, DialogResult.Yes)

@@ -1,5 +1,3 @@
-Imports System.Threading
-
 ''' <summary>J072-J087: the daily cash cut, shortages and their charge, and inventory movements, each through its own window.</summary>
 Public Class InventarioMovimientosTests
 
@@ -23,17 +21,6 @@ Public Class InventarioMovimientosTests
     Private Shared Function Movimiento(ByVal articulo As Integer) As Object
         Return Valor("select concat(m.id_tipomovimientoinventario,' ',d.cantidad) from inventariomovimientodetalle d join inventariomovimiento m on m.id_inventariomovimiento=d.id_inventariomovimiento and m.id_sucursal=d.id_sucursal where d.id_articulo=" & articulo)
     End Function
-
-    ''' <summary>Waits until the "please wait" splash worker that the cut started has ended.</summary>
-    Private Shared Sub Espera()
-        Dim ocupado = True
-        For i = 1 To 300
-            EnPrograma(Sub() ocupado = Ventanas.FormPrincipal.bgwEspera.IsBusy)
-            If Not ocupado Then Return
-            Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("bgwEspera still busy")
-    End Sub
 
     <Fact>
     Public Sub J072_CorteDiarioDeSucursalesYSusAtajos()
@@ -120,11 +107,10 @@ Public Class InventarioMovimientosTests
 
     <Fact>
     Public Sub J083_MermaAutorizadaDescuentaExistenciaEImprimeSuTicket()
-        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-j083-" & Now.Ticks)
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
         Dato("insert into articulo (id_articulo,nombre,status) values (98083,'HIGADO MERMA',1)")
         Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (98083,36,8,1)")
-        Dim textos = Responder(Sub()
+        Dim textos As List(Of String) = Nothing
+        Dim spool = EnSpool(Sub() textos = Responder(Sub()
                                    Dim f = Ventanas.FormMovimientoInventarioSalida
                                    f.Show()
                                    f.ComboSucursal.SelectedValue = 36
@@ -133,8 +119,7 @@ Public Class InventarioMovimientosTests
                                    f.btnAgregar.PerformClick()
                                    f.TSGuardar.PerformClick()
                                    f.Close()
-                               End Sub, DialogResult.OK, AddressOf Autorizar)
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+                               End Sub, DialogResult.OK, AddressOf Autorizar))
         Assert.Equal("SE CAPTURÓ LA MERMA CON ÉXITO.", textos.Last())
         Assert.Equal(5.5D, CDec(Valor("select existencia from inventario where id_articulo=98083 and id_sucursal=36")))
         Assert.Equal("10 2.5000", Movimiento(98083))

@@ -11,17 +11,6 @@ Public Class InventarioReportesTests
                    End Sub)
     End Sub
 
-    ''' <summary>Waits until the "please wait" splash worker that the search started has ended.</summary>
-    Private Shared Sub Espera()
-        Dim ocupado = True
-        For i = 1 To 300
-            EnPrograma(Sub() ocupado = Ventanas.FormPrincipal.bgwEspera.IsBusy)
-            If Not ocupado Then Return
-            Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("bgwEspera still busy")
-    End Sub
-
     <Fact>
     Public Sub J088_ControlDiarioDeUnAreaTeoricoContraContadoYSuImpresion()
         Dato("insert into tipoinventario (id_tipoinventario,tipo,dias,status) values (99500,'DIARIO CONTROL',1,1)")
@@ -222,9 +211,8 @@ Public Class InventarioReportesTests
         Dato("insert into inventario (id_articulo,id_sucursal,venta,status) values (99550,25,1,1)")
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99550,25,10,curdate()-interval 1 day,1)")
         Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99550,1,12.5,now()-interval 1 day,1)")
-        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
-        Dim textos = Responder(Sub()
+        Dim textos As List(Of String) = Nothing
+        Dim spool = EnSpool(Sub() textos = Responder(Sub()
                                    Dim f = Ventanas.FormConsumoArea
                                    f.Show()
                                    f.comboArea.SelectedValue = 25
@@ -237,8 +225,7 @@ Public Class InventarioReportesTests
                                End Sub, DialogResult.OK, Sub(d)
                                                              If TypeOf d Is FormConsultaArticulos Then CType(d.Controls.Find("DataGridProveedores", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 99550).Selected = True
                                                              If Not Impresora(d) Then d.Close()
-                                                         End Sub)
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+                                                         End Sub))
         Assert.Equal("Información Guardada Correctamente", textos.Single())
         Assert.Equal("3.0000 37.5000", Valor("select concat(cantidad,' ',total) from ventaconsumodetalle where id_articulo=99550"))
         Assert.Equal(7D, CDec(Valor("select Existencia(25,99550,curdate())")))

@@ -11,42 +11,17 @@ Public Class PedidosInternasTests
 
     ''' <summary>Runs accion answering its message boxes; the dialog of type T it opens goes to ventana and is closed after (a print dialog picks TICKETS).</summary>
     Private Shared Function Dialogos(Of T As Form)(accion As Action, ventana As Action(Of T), Optional respuesta As DialogResult = DialogResult.Yes) As List(Of String)
-        Dim fallo As Exception = Nothing
-        Dim textos = Responder(accion, respuesta, Sub(d)
-                                                      If Impresora(d) OrElse TypeOf d IsNot T Then Return
-                                                      Try
-                                                          ventana(CType(d, T))
-                                                      Catch ex As Exception
-                                                          fallo = If(fallo, ex)
-                                                      End Try
-                                                      d.Close()
-                                                  End Sub)
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return textos
+        Return Responder(accion, respuesta, Sub(d)
+                                                If Impresora(d) OrElse TypeOf d IsNot T Then Return
+                                                ventana(CType(d, T)) : d.Close()
+                                            End Sub)
     End Function
 
     ''' <summary>Runs prueba with PRINT_SPOOL set to a new folder; returns what was printed there.</summary>
     Private Shared Function Impreso(prueba As Action) As String
-        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
-        Dim impresora = Environment.GetEnvironmentVariable("PRINTER")
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
-        Try
-            prueba()
-        Finally
-            Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
-            Environment.SetEnvironmentVariable("PRINTER", impresora)
-        End Try
+        Dim spool = EnSpool(prueba)
         Return If(IO.Directory.Exists(spool), String.Join("", IO.Directory.GetFiles(spool).Select(AddressOf IO.File.ReadAllText)), "")
     End Function
-
-    ''' <summary>Lets the window's messages run until listo holds (the wait splash over), at most 20 s.</summary>
-    Private Shared Sub Esperar(listo As Func(Of Boolean))
-        Dim fin = Now.AddSeconds(20)
-        Do Until listo() OrElse Now > fin
-            System.Windows.Forms.Application.DoEvents()
-            Threading.Thread.Sleep(50)
-        Loop
-    End Sub
 
     ''' <summary>Article id of unit KG, line and area id, in the inventory of the branch with that stock, bought at precio.</summary>
     Private Shared Sub Articulo(id As Integer, nombre As String, sucursal As Integer, existencia As Decimal, Optional precio As Decimal = 10)

@@ -35,9 +35,8 @@ Public Class ProduccionTests
         Dato("insert into articulo (id_articulo,nombre,id_unidad,compuesto,produccion,status) values (99100,'TORTA PLANTA',99100,1,1,1),(99103,'PAN PLANTA',99100,0,0,1)")
         Dato("insert into compuestodetalle (id_articulocompuesto,id_articulo,cantidad,status) values (99100,99103,1,1)")
         Dato("insert into inventario (id_articulo,id_sucursal,existencia,maximo,status) values (99100,16,0,50,1),(99103,16,20,50,1)")
-        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
-        Dim textos = Responder(Sub()
+        Dim textos As List(Of String) = Nothing
+        Dim spool = EnSpool(Sub() textos = Responder(Sub()
                                    Dim f = Ventanas.FormProduccion
                                    f.Show()
                                    f.ComboSucursal.SelectedValue = 16
@@ -47,8 +46,7 @@ Public Class ProduccionTests
                                    f.TSInsertar.PerformClick()
                                    f.TSCorte.PerformClick()
                                    f.Close()
-                               End Sub, DialogResult.Yes, Dialogos(99100))
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+                               End Sub, DialogResult.Yes, Dialogos(99100)))
         Assert.Equal("Producción Exitosa", textos.Last())
         Assert.Equal("5.0000 15.0000", Valor("select group_concat(existencia order by id_articulo separator ' ') from inventario where id_articulo in (99100,99103) and id_sucursal=16"))
         Assert.Contains("TORTA PLANTA", IO.File.ReadAllText(IO.Directory.GetFiles(spool).Single()))
@@ -110,10 +108,9 @@ Public Class ProduccionTests
         Dim muestra = IO.Path.GetTempFileName()
         IO.File.WriteAllBytes(muestra, {1, 2, 3, 103})
         Dato("insert into usuario_huella (id_usuario,id_usuariosucursal,dedo,imagen,status) values (2475,1,1,@0,1)", Security.Cryptography.SHA256.Create().ComputeHash(IO.File.ReadAllBytes(muestra)))
-        Dim spool = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", spool)
         Environment.SetEnvironmentVariable("DPFP_SAMPLE", muestra)
-        Dim textos = Responder(Sub()
+        Dim textos As List(Of String) = Nothing
+        Dim spool = EnSpool(Sub() textos = Responder(Sub()
                                    Dim f = Ventanas.FormConversionPorCompuesto
                                    f.Show()
                                    f.cmbArea.SelectedValue = 16
@@ -130,8 +127,7 @@ Public Class ProduccionTests
                                                              Else
                                                                  Dialogos(99131, 99132)(d)
                                                              End If
-                                                         End Sub)
-        Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+                                                         End Sub))
         Environment.SetEnvironmentVariable("DPFP_SAMPLE", Nothing)
         Dato("delete from configuracionesauditoria where configuracion = 'LECTOR_HUELLA_PLANTA'")
         Assert.Equal("Conversión Por Compuesto Exitosa", textos.Last())

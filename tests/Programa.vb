@@ -102,6 +102,92 @@ Public Module Programa
         Return textos
     End Function
 
+    ''' <summary>Runs accion as Responder does; the dialog of type T it opens goes to ventana and is closed after.</summary>
+    Public Function Dialogo(Of T As Form)(ByVal accion As Action, ByVal ventana As Action(Of T), Optional ByVal respuesta As DialogResult = DialogResult.OK) As List(Of String)
+        Return Responder(accion, respuesta, Sub(d)
+                                                If TypeOf d Is T Then ventana(CType(d, T)) : d.Close()
+                                            End Sub)
+    End Function
+
+    ''' <summary>
+    ''' Runs accion (a menu item's click) as Responder does; the first window of type T that it opens, modal or shown,
+    ''' goes to ventana and is closed after (the dialogs inside it need a Dialogo of their own). With lista, as ConListaDeBusqueda.
+    ''' </summary>
+    Public Function Abrir(Of T As Form)(ByVal accion As Action, ByVal ventana As Action(Of T), Optional ByVal respuesta As DialogResult = DialogResult.OK, Optional ByVal lista As Boolean = False) As List(Of String)
+        Dim primera As Form = Nothing
+        Dim usar = Sub(f As Form)
+                       If primera IsNot Nothing OrElse TypeOf f IsNot T Then Return
+                       primera = f
+                       Try
+                           ventana(CType(f, T))
+                       Finally
+                           f.Close()
+                       End Try
+                   End Sub
+        Dim abrirla As Action = Sub()
+                                    Dim antes = Abiertas()
+                                    accion()
+                                    System.Windows.Forms.Application.DoEvents()
+                                    For Each f In Abiertas().Except(antes).ToList() : usar(f) : Next
+                                End Sub
+        Dim textos = Responder(If(lista, ConListaDeBusqueda(abrirla), abrirla), respuesta, usar)
+        If primera Is Nothing Then Throw New Exception(GetType(T).Name & " did not open")
+        Return textos
+    End Function
+
+    ''' <summary>
+    ''' Runs accion taking the window thread's errors: Mono's DataGridView fails to paint the search list's grid
+    ''' (BusquedaGrid) while it has no columns (Windows paints it). That fault is let through; any other error of the
+    ''' window thread fails the test.
+    ''' </summary>
+    Public Function ConListaDeBusqueda(ByVal accion As Action) As Action
+        Dim fallo As Exception = Nothing
+        Dim errores As ThreadExceptionEventHandler = Sub(s, e) If Not e.Exception.StackTrace.Contains("DataGridView.RefreshScrollBars") Then fallo = If(fallo, e.Exception)
+        Return Sub()
+                   AddHandler System.Windows.Forms.Application.ThreadException, errores
+                   Try
+                       accion()
+                   Finally
+                       RemoveHandler System.Windows.Forms.Application.ThreadException, errores
+                   End Try
+                   If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+               End Sub
+    End Function
+
+    ''' <summary>Waits until the "please wait" splash worker (FormPrincipal.bgwEspera) that a window started has ended.</summary>
+    Public Sub Espera()
+        Dim ocupado = True
+        For i = 1 To 300
+            EnPrograma(Sub() ocupado = Ventanas.FormPrincipal.bgwEspera.IsBusy)
+            If Not ocupado Then Return
+            Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("bgwEspera still busy")
+    End Sub
+
+    ''' <summary>Inside a window: lets its messages run (a worker hands back through Invoke) until listo holds, at most 30 s.</summary>
+    Public Sub Esperar(ByVal listo As Func(Of Boolean))
+        Dim fin = Now.AddSeconds(30)
+        While Not listo() AndAlso Now < fin
+            System.Windows.Forms.Application.DoEvents() : Thread.Sleep(50)
+        End While
+        Assert.True(listo())
+    End Sub
+
+    ''' <summary>Runs prueba with PRINT_SPOOL set to a new folder (reset after, and PRINTER as it was); returns that folder.</summary>
+    Public Function EnSpool(ByVal prueba As Action) As String
+        Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        Dim impresora = Environment.GetEnvironmentVariable("PRINTER")
+        Environment.SetEnvironmentVariable("PRINT_SPOOL", carpeta)
+        Try
+            prueba()
+        Finally
+            Environment.SetEnvironmentVariable("PRINT_SPOOL", Nothing)
+            Environment.SetEnvironmentVariable("PRINTER", impresora)
+        End Try
+        Return carpeta
+    End Function
+
     ''' <summary>The visible windows of the program.</summary>
     Public Function Abiertas() As List(Of Form)
         Return System.Windows.Forms.Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).ToList()
@@ -113,6 +199,11 @@ Public Module Programa
             Return MyProject.Forms
         End Get
     End Property
+
+    ''' <summary>Raises the event the user's action raises (OnX of the control) with its arguments.</summary>
+    Public Sub Evento(ByVal c As Object, ByVal metodo As String, ByVal args As EventArgs)
+        c.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
+    End Sub
 
     ''' <summary>Types the key into the box as a user would, with its KeyPress.</summary>
     Public Sub Teclear(ByVal caja As Control, ByVal tecla As Char)

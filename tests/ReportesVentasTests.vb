@@ -16,25 +16,6 @@ Public Class ReportesVentasTests
         Return id
     End Function
 
-    ''' <summary>
-    ''' Runs accion taking the window thread's errors: Mono's DataGridView fails to paint the search list's grid
-    ''' (BusquedaGrid) while it has no columns, and with no handler Mono then ends the whole application. That fault
-    ''' is let through; any other error of the window thread fails the test.
-    ''' </summary>
-    Friend Shared Function ConListaDeBusqueda(ByVal accion As Action) As Action
-        Dim fallo As Exception = Nothing
-        Dim errores As System.Threading.ThreadExceptionEventHandler = Sub(s, e) If Not e.Exception.StackTrace.Contains("DataGridView.RefreshScrollBars") Then fallo = If(fallo, e.Exception)
-        Return Sub()
-                   AddHandler System.Windows.Forms.Application.ThreadException, errores
-                   Try
-                       accion()
-                   Finally
-                       RemoveHandler System.Windows.Forms.Application.ThreadException, errores
-                   End Try
-                   If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-               End Sub
-    End Function
-
     ''' <summary>Runs accion in the program's locale (es-MX: its amounts are written and read back with "$").</summary>
     Friend Shared Function EnMexico(ByVal accion As Action) As Action
         Return Sub()

@@ -8,30 +8,10 @@ Public Class SeguridadTests
         IDSucursal = 1 : NombreSucursal = "PEDIDO NACIONAL" : Servidor = 1 : IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5
     End Sub
 
-    ''' <summary>Runs accion answering its message boxes; the dialog of type T it opens goes to ventana and is closed after.</summary>
-    Private Shared Function Dialogo(Of T As Form)(accion As Action, ventana As Action(Of T), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
-        Dim fallo As Exception = Nothing
-        Dim textos = Responder(accion, respuesta, Sub(d)
-                                                      If TypeOf d IsNot T Then Return
-                                                      Try
-                                                          ventana(CType(d, T))
-                                                      Catch ex As Exception
-                                                          fallo = If(fallo, ex)
-                                                      End Try
-                                                      d.Close()
-                                                  End Sub)
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return textos
-    End Function
-
     ''' <summary>Runs the caller's own private routine that opens the dialog.</summary>
     Private Shared Function Llamar(f As Form, rutina As String, ParamArray args() As Object) As Object
         Return f.GetType().GetMethod(rutina, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, args)
     End Function
-
-    Private Shared Sub Evento(c As Object, metodo As String, args As EventArgs)
-        c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args})
-    End Sub
 
     <Fact>
     Public Sub J008_CatalogoVentanaYBotones()

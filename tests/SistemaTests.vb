@@ -13,8 +13,6 @@ Public Class SistemaTests
     ''' afterwards); the dialogs that window opens go to consulta. Message boxes are answered with respuesta; their
     ''' texts are returned.
     ''' </summary>
-    Private Shared conManejador As Boolean
-
     Private Shared Function Menu(ByVal item As Func(Of FormPrincipal, ToolStripItem), ByVal trabajo As Action(Of Form), Optional ByVal respuesta As DialogResult = DialogResult.OK, Optional ByVal consulta As Action(Of Form) = Nothing) As List(Of String)
         Dim fallo As Exception = Nothing, primera As Form = Nothing
         Dim vistos As New HashSet(Of Form)
@@ -29,12 +27,6 @@ Public Class SistemaTests
                             f.Close()
                         End Try
                     End Sub
-        ' Under Mono a grid whose leading columns are hidden can throw while painting; the error is written out so
-        ' that it does not end the window thread.
-        EnPrograma(Sub()
-                       If Not conManejador Then AddHandler System.Windows.Forms.Application.ThreadException, Sub(o, e) Console.WriteLine(e.Exception)
-                       conManejador = True
-                   End Sub)
         Dim textos = Responder(Sub() item(Ventanas.FormPrincipal).PerformClick(), respuesta,
                                Sub(f)
                                    If primera IsNot Nothing Then Return
@@ -61,11 +53,6 @@ Public Class SistemaTests
         grid.CurrentCell = fila.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
         fila.Selected = True
         f.Close()
-    End Sub
-
-    ''' <summary>Raises the event the user's action raises (OnX of the control) with its arguments.</summary>
-    Private Shared Sub Evento(ByVal c As Object, ByVal metodo As String, ByVal args As EventArgs)
-        c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args})
     End Sub
 
     Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)

@@ -27,7 +27,7 @@ Public Class VentasInternasTests
                                     Dim f = Abiertas().OfType(Of T).FirstOrDefault()
                                     If f IsNot Nothing Then usar(f)
                                 End Sub
-        Dim textos = Responder(If(lista, ReportesVentasTests.ConListaDeBusqueda(abrirla), abrirla), respuesta, Sub(f)
+        Dim textos = Responder(If(lista, ConListaDeBusqueda(abrirla), abrirla), respuesta, Sub(f)
                                                        If TypeOf f Is T Then usar(f)
                                                    End Sub)
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
@@ -172,22 +172,6 @@ Public Class VentasInternasTests
                 Assert.Equal({"PIERNA J106", "5", "5"}, {CStr(f.DataGridView1(0, 0).Value), CStr(f.DataGridView1(1, 0).Value), CStr(f.DataGridView1(3, 0).Value)})
             End Sub)
     End Sub
-
-    ''' <summary>Runs accion answering its message boxes; the dialog of type T it opens goes to ventana and is closed after.</summary>
-    Private Shared Function Dialogo(Of T As Form)(accion As Action, ventana As Action(Of T), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
-        Dim fallo As Exception = Nothing
-        Dim textos = Responder(accion, respuesta, Sub(d)
-                                                      If TypeOf d IsNot T Then Return
-                                                      Try
-                                                          ventana(CType(d, T))
-                                                      Catch ex As Exception
-                                                          fallo = If(fallo, ex)
-                                                      End Try
-                                                      d.Close()
-                                                  End Sub)
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return textos
-    End Function
 
     ''' <summary>In the driver's confirmation: types admin's user and password and accepts; the window it hands on goes to siguiente.</summary>
     Private Shared Sub Confirmar(c As FormRutaConfirma, Optional siguiente As Action(Of Form) = Nothing)
