@@ -117,8 +117,8 @@ Public Class ComprasPagosTests
             End Sub)
         Assert.StartsWith("Este campo es requerido", textos(0))
         Dim id = CInt(Valor("select id_proveedor from proveedor where nombre = 'PROV J042' and colonia = '96042' and insumo = 1"))
-        Assert.Equal(96042, CInt(Valor("select id_tipoarticuloproveedor from proveedortipoarticulo where id_proveedor = " & id)))
-        Assert.Equal("8142", Valor("select telefono from proveedor where id_proveedor = " & id))
+        Assert.Equal(96042, CInt(Valor("select id_tipoarticuloproveedor from proveedortipoarticulo where id_proveedor = @0", id)))
+        Assert.Equal("8142", Valor("select telefono from proveedor where id_proveedor = @0", id))
     End Sub
 
     <Fact>
@@ -291,9 +291,9 @@ Public Class ComprasPagosTests
                 End Sub, DialogResult.Yes)
         End Sub)
         Assert.Contains("POLLO J043", ticket)
-        Assert.Equal(10D, CDec(Valor("select cantidadtotal from compradetalle where id_articulo = 96043 and id_compra = " & compra)))
-        Assert.Equal(100D, CDec(Valor("select total from cuentaporpagar where id_compra = " & compra)))
-        Assert.Equal(1, CInt(Valor("select facturado from compra where id_compra = " & compra)))
+        Assert.Equal(10D, CDec(Valor("select cantidadtotal from compradetalle where id_articulo = 96043 and id_compra = @0", compra)))
+        Assert.Equal(100D, CDec(Valor("select total from cuentaporpagar where id_compra = @0", compra)))
+        Assert.Equal(1, CInt(Valor("select facturado from compra where id_compra = @0", compra)))
     End Sub
 
 End Class

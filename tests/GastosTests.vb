@@ -77,7 +77,7 @@ Public Class GastosTests
                     End Sub)
             End Sub)
         Assert.Contains("Debe agregar al menos 1 gasto para poder guardar", textos)
-        Assert.Equal("FAC J058|1", Valor("select concat(factura, '|', facturado) from compragasto where id_compragasto = " & id))
+        Assert.Equal("FAC J058|1", Valor("select concat(factura, '|', facturado) from compragasto where id_compragasto = @0", id))
     End Sub
 
     <Fact>

@@ -19,7 +19,7 @@ Public Class InventarioMovimientosTests
 
     ''' <summary>The type and quantity of the article's movement line.</summary>
     Private Shared Function Movimiento(ByVal articulo As Integer) As Object
-        Return Valor("select concat(m.id_tipomovimientoinventario,' ',d.cantidad) from inventariomovimientodetalle d join inventariomovimiento m on m.id_inventariomovimiento=d.id_inventariomovimiento and m.id_sucursal=d.id_sucursal where d.id_articulo=" & articulo)
+        Return Valor("select concat(m.id_tipomovimientoinventario,' ',d.cantidad) from inventariomovimientodetalle d join inventariomovimiento m on m.id_inventariomovimiento=d.id_inventariomovimiento and m.id_sucursal=d.id_sucursal where d.id_articulo=@0", articulo)
     End Function
 
     <Fact>
