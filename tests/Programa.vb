@@ -16,6 +16,10 @@ Public Module Programa
     ''' <summary>Runs accion on the program's window thread and waits for it; an exception in it fails the test.</summary>
     Public Sub EnPrograma(ByVal accion As Action)
         If hilo Is Nothing Then
+            ' No sound card here: ALSA gets a null device (without one, Mono's sound player hangs or corrupts memory).
+            Dim alsa = IO.Path.Combine(IO.Path.GetTempPath(), "asound-null.conf")
+            IO.File.WriteAllText(alsa, "pcm.!default { type null }" & vbLf)
+            Environment.SetEnvironmentVariable("ALSA_CONFIG_PATH", alsa)
             Dim listo As New ManualResetEvent(False)
             hilo = New Thread(Sub()
                                   control = New Control()
@@ -31,6 +35,12 @@ Public Module Programa
             hilo.IsBackground = True
             hilo.Start()
             listo.WaitOne()
+            ' Under Mono the unload of the tests' domain can wait for ever on a window thread still in its message loop.
+            Dim propio = control, suyo = hilo
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                               propio.BeginInvoke(New MethodInvoker(AddressOf System.Windows.Forms.Application.ExitThread))
+                                                               suyo.Join(5000)
+                                                           End Sub
             ModuloVariablesGlobales.IP_System = "127.0.0.1"
         End If
         If Thread.CurrentThread Is hilo Then
