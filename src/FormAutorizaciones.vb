@@ -23,7 +23,7 @@ Public Class FormAutorizaciones
 
     Private Sub btnAceptar_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
         Dim tesoreria As Boolean = opcion = "HOJACORTEVIRTUAL" Or opcion = "VALORESTESORERIA"
-        Dim dt As DataTable = New ClassConexion().DataTableParametros("SELECT u.id_usuario FROM usuario u INNER JOIN perfil p ON p.id_perfil = u.id_perfil INNER JOIN tipousuario t ON t.id_tipousuario = u.id_tipousuario " &
+        Dim dt As DataTable = cnx.DataTableParametros("SELECT u.id_usuario FROM usuario u INNER JOIN perfil p ON p.id_perfil = u.id_perfil INNER JOIN tipousuario t ON t.id_tipousuario = u.id_tipousuario " &
             "WHERE u.status = 1 AND u.usuario = ?p0 AND (?p2 OR u.password = md5(?p1)) AND IF(?p3, p.perfil LIKE '%TESORERIA%', t.administrativo = 1 OR t.supervisor = 1) LIMIT 1",
             Trim(txtUsuario.Text), Trim(txtPassword.Text), If(conHuella, 1, 0), If(tesoreria, 1, 0))
         Dim id As Integer = If(dt.Rows.Count > 0, dt.Rows(0)(0), 0)

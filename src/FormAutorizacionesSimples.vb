@@ -354,7 +354,7 @@ Public Class FormAutorizacionesSimples
                     End If
                 Case "ELIMINARPRODUCTOPEDIDO"
                     ' An administrative user, or a supervisor of the branch the order is for.
-                    Dim dtAut As DataTable = New ClassConexion().DataTableParametros("SELECT u.id_usuario FROM usuario u INNER JOIN tipousuario t ON t.id_tipousuario = u.id_tipousuario WHERE u.status = 1 AND u.usuario = ?p0 AND (t.administrativo = 1 OR (t.supervisor = 1 AND EXISTS (SELECT 1 FROM usuariosucursal us WHERE us.id_usuario = u.id_usuario AND us.status = 1 AND us.id_sucursal = ?p1))) LIMIT 1", Trim(txtUsuario.Text), id_sucursal)
+                    Dim dtAut As DataTable = cnx.DataTableParametros("SELECT u.id_usuario FROM usuario u INNER JOIN tipousuario t ON t.id_tipousuario = u.id_tipousuario WHERE u.status = 1 AND u.usuario = ?p0 AND (t.administrativo = 1 OR (t.supervisor = 1 AND EXISTS (SELECT 1 FROM usuariosucursal us WHERE us.id_usuario = u.id_usuario AND us.status = 1 AND us.id_sucursal = ?p1))) LIMIT 1", Trim(txtUsuario.Text), id_sucursal)
                     IDUsuarioAuditoria = If(dtAut.Rows.Count > 0, dtAut.Rows(0)(0), 0)
                     permiso = IDUsuarioAuditoria > 0 AndAlso (Not validarHuel OrElse huella.validarHuella(IDUsuarioAuditoria, IDSucursal))
                 Case Else

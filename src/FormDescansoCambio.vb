@@ -6,7 +6,7 @@ Public Class FormDescansoCambio
     Dim cnx As New ClassConexion
 
     Private Sub Cargar()
-        dgvCambios.DataSource = New ClassConexion().DataTableParametros("SELECT concat_ws(' ', u.nombre, u.apellido) AS EMPLEADO, d.fechadescanso AS DESCANSO, d.fechanueva AS 'NUEVO DESCANSO', d.motivo AS MOTIVO, d.fechaalta AS CAPTURA " &
+        dgvCambios.DataSource = cnx.DataTableParametros("SELECT concat_ws(' ', u.nombre, u.apellido) AS EMPLEADO, d.fechadescanso AS DESCANSO, d.fechanueva AS 'NUEVO DESCANSO', d.motivo AS MOTIVO, d.fechaalta AS CAPTURA " &
             "FROM descansocambio d INNER JOIN usuario u ON (u.id_usuario = d.id_usuario AND u.id_sucursal = d.id_usuariosucursal) WHERE d.status = 1 ORDER BY d.fechaalta DESC LIMIT 100;")
     End Sub
 
@@ -24,7 +24,7 @@ Public Class FormDescansoCambio
         FormAutorizacionesSimples.ShowDialog()
         If Not FormAutorizacionesSimples.permiso Then Exit Sub
         Dim usuario() As String = cmbUsuario.SelectedValue.ToString.Split("-"c)
-        Call New ClassConexion().manipuladorParametros("INSERT INTO descansocambio (id_usuario, id_usuariosucursal, fechadescanso, fechanueva, motivo, id_usuarioautoriza, id_usuarioalta, id_usuarioaltasucursal, id_sucursal, status, fechaalta) " &
+        cnx.manipuladorParametros("INSERT INTO descansocambio (id_usuario, id_usuariosucursal, fechadescanso, fechanueva, motivo, id_usuarioautoriza, id_usuarioalta, id_usuarioaltasucursal, id_sucursal, status, fechaalta) " &
                            "VALUES (?p0, ?p1, ?p2, ?p3, ?p4, ?p5, ?p6, ?p7, ?p8, 1, now());", usuario(0), usuario(1), dtpDescanso.Value.Date, dtpNuevo.Value.Date, Trim(txtMotivo.Text),
                            IDUsuarioCambioDescanso, IDUsuario, IDUsuarioSucursal, IDSucursal)
         txtMotivo.Clear()

@@ -10,7 +10,7 @@ Public Class FormPedidosEspecialesSucursal
     End Sub
 
     Private Sub btnMostrar_Click(sender As Object, e As EventArgs) Handles btnMostrar.Click
-        dgvPedidos.DataSource = New ClassConexion().DataTableParametros("SELECT p.id_pedidoespecial AS FOLIO, concat_ws(' ', c.nombre, c.apellido) AS CLIENTE, p.fechaentrega AS ENTREGA, p.pagototal AS TOTAL, " &
+        dgvPedidos.DataSource = cnx.DataTableParametros("SELECT p.id_pedidoespecial AS FOLIO, concat_ws(' ', c.nombre, c.apellido) AS CLIENTE, p.fechaentrega AS ENTREGA, p.pagototal AS TOTAL, " &
             "IF(p.pagado = 1, 'SI', 'NO') AS PAGADO, IF(p.entregado = 1, 'SI', 'NO') AS ENTREGADO, p.observaciones AS OBSERVACIONES FROM pedidoespecial p " &
             "LEFT JOIN cliente c ON (c.id_cliente = p.id_cliente AND c.id_sucursal = p.id_clientesucursal) " &
             "WHERE p.status = 1 AND p.id_sucursalenviar = ?p0 AND DATE(p.fechaentrega) = ?p1 ORDER BY p.fechaentrega;", cmbSucursal.SelectedValue, dtpFecha.Value.Date)

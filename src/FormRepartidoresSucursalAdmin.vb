@@ -13,7 +13,7 @@ Public Class FormRepartidoresSucursalAdmin
 
     Private Sub cmbSucursal_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSucursal.SelectedIndexChanged
         If Not IsNumeric(cmbSucursal.SelectedValue) Then Exit Sub
-        dt = New ClassConexion().TablaCasilla("ASIGNADO", "SELECT u.id_usuario, u.id_sucursal, concat_ws(' ', u.nombre, u.apellido) AS REPARTIDOR, EXISTS(SELECT 1 FROM usuariosucursal us WHERE us.id_usuario = u.id_usuario " &
+        dt = cnx.TablaCasilla("ASIGNADO", "SELECT u.id_usuario, u.id_sucursal, concat_ws(' ', u.nombre, u.apellido) AS REPARTIDOR, EXISTS(SELECT 1 FROM usuariosucursal us WHERE us.id_usuario = u.id_usuario " &
             "AND us.id_usuariosucursalalta = u.id_sucursal AND us.id_sucursal = ?p0 AND us.status = 1) AS ASIGNADO FROM usuario u INNER JOIN tipousuario t ON t.id_tipousuario = u.id_tipousuario " &
             "WHERE u.status = 1 AND t.repartidor = 1 ORDER BY REPARTIDOR;", cmbSucursal.SelectedValue)
         dgvRepartidores.DataSource = dt
@@ -26,9 +26,9 @@ Public Class FormRepartidoresSucursalAdmin
         dgvRepartidores.EndEdit()
         BindingContext(dt).EndCurrentEdit()
         For Each fila As DataRow In dt.Select("", "", DataViewRowState.ModifiedCurrent)
-            If New ClassConexion().manipuladorParametros("UPDATE usuariosucursal SET status = ?p0, actualizacion = now(), id_sucursalactualiza = ?p4 WHERE id_usuario = ?p1 AND id_usuariosucursalalta = ?p2 AND id_sucursal = ?p3;",
+            If cnx.manipuladorParametros("UPDATE usuariosucursal SET status = ?p0, actualizacion = now(), id_sucursalactualiza = ?p4 WHERE id_usuario = ?p1 AND id_usuariosucursalalta = ?p2 AND id_sucursal = ?p3;",
                                   If(fila("ASIGNADO"), 1, 0), fila("id_usuario"), fila("id_sucursal"), cmbSucursal.SelectedValue, IDSucursal) = 0 And fila("ASIGNADO") Then
-                Call New ClassConexion().manipuladorParametros("INSERT INTO usuariosucursal (id_sucursal, id_usuario, id_sucursalalta, id_usuariosucursalalta, fechaalta, status) VALUES (?p0, ?p1, ?p2, ?p3, now(), 1);",
+                cnx.manipuladorParametros("INSERT INTO usuariosucursal (id_sucursal, id_usuario, id_sucursalalta, id_usuariosucursalalta, fechaalta, status) VALUES (?p0, ?p1, ?p2, ?p3, now(), 1);",
                                    cmbSucursal.SelectedValue, fila("id_usuario"), IDSucursal, fila("id_sucursal"))
             End If
         Next

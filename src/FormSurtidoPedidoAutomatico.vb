@@ -110,8 +110,8 @@ Public Class FormSurtidoPedidoAutomatico
             Else
                 For i As Integer = 0 To dgvSurtido.Rows.Count - 1
 
-                    ' Only the value 1 counts as ticked here. New rows start at 0, and
-                    ' CellContentClick and chkTodo write 1.
+                    ' Both 1 and True mean ticked. New rows start at 0, and CellContentClick and
+                    ' chkTodo write 1.
                     If dgvSurtido.Rows(i).Cells("Lunes").Value = 1 Or dgvSurtido.Rows(i).Cells("Lunes").Value = True Then
                         Lunes = 1
                     Else

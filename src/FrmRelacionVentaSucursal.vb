@@ -13,7 +13,7 @@ Public Class FrmRelacionVentaSucursal
 
     Private Sub cmbSucursal_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSucursal.SelectedIndexChanged
         If Not IsNumeric(cmbSucursal.SelectedValue) Then Exit Sub
-        dt = New ClassConexion().TablaCasilla("VENDE", "SELECT s.id_sucursal, s.nombre AS SUCURSAL, EXISTS(SELECT 1 FROM relacionventasucursal r WHERE r.id_sucursal = ?p0 AND r.id_sucursalventa = s.id_sucursal AND r.status = 1) AS VENDE " &
+        dt = cnx.TablaCasilla("VENDE", "SELECT s.id_sucursal, s.nombre AS SUCURSAL, EXISTS(SELECT 1 FROM relacionventasucursal r WHERE r.id_sucursal = ?p0 AND r.id_sucursalventa = s.id_sucursal AND r.status = 1) AS VENDE " &
             "FROM sucursal s WHERE s.status = 1 AND s.id_sucursal <> ?p0 ORDER BY s.nombre;", cmbSucursal.SelectedValue)
         dgvSucursales.DataSource = dt
         dgvSucursales.Columns("id_sucursal").Visible = False
@@ -24,8 +24,8 @@ Public Class FrmRelacionVentaSucursal
         dgvSucursales.EndEdit()
         BindingContext(dt).EndCurrentEdit()
         For Each fila As DataRow In dt.Select("", "", DataViewRowState.ModifiedCurrent)
-            If New ClassConexion().manipuladorParametros("UPDATE relacionventasucursal SET status = ?p0 WHERE id_sucursal = ?p1 AND id_sucursalventa = ?p2;", If(fila("VENDE"), 1, 0), cmbSucursal.SelectedValue, fila("id_sucursal")) = 0 And fila("VENDE") Then
-                Call New ClassConexion().manipuladorParametros("INSERT INTO relacionventasucursal (id_sucursal, id_sucursalventa, status) VALUES (?p0, ?p1, 1);", cmbSucursal.SelectedValue, fila("id_sucursal"))
+            If cnx.manipuladorParametros("UPDATE relacionventasucursal SET status = ?p0 WHERE id_sucursal = ?p1 AND id_sucursalventa = ?p2;", If(fila("VENDE"), 1, 0), cmbSucursal.SelectedValue, fila("id_sucursal")) = 0 And fila("VENDE") Then
+                cnx.manipuladorParametros("INSERT INTO relacionventasucursal (id_sucursal, id_sucursalventa, status) VALUES (?p0, ?p1, 1);", cmbSucursal.SelectedValue, fila("id_sucursal"))
             End If
         Next
         dt.AcceptChanges()

@@ -21,8 +21,8 @@ Public Class Prueba
         If PictureBox1.Image Is Nothing Then Exit Sub
         Dim ms As New MemoryStream
         PictureBox1.Image.Save(ms, Imaging.ImageFormat.Png)
-        Call New ClassConexion().manipuladorParametros("UPDATE imagen SET status = 0 WHERE status = 1;")
-        Call New ClassConexion().manipuladorParametros("INSERT INTO imagen (img, status) VALUES (?p0, 1);", ms.ToArray())
+        cnx.manipuladorParametros("UPDATE imagen SET status = 0 WHERE status = 1;")
+        cnx.manipuladorParametros("INSERT INTO imagen (img, status) VALUES (?p0, 1);", ms.ToArray())
         ShowMsg("Se guardó la imagen.", ShowMsgImage.Info)
     End Sub
 End Class
