@@ -450,17 +450,18 @@ Public Class ClassFunciones
 
     ' Abre el splash y espera a que se cierre
     Public Sub invocarSplashEspera()
-        ' Cleared before the splash is shown, and quitarSplashEspera sets it back to True.
+        ' Runs on bgwEspera's worker thread, where FormPrincipal would be a second main window
+        ' built for that thread (default instances are per thread); the worker's flag is
+        ' FormPrincipal's own finProceso, which DoWork clears when it ends.
         ' DoEvents lets the splash paint before the caller's blocking work begins.
-        FormPrincipal.finProceso = False
         SplashScreen1.Show()
         Application.DoEvents()
     End Sub
 
     ' Quita el splash inmediatamente
     Public Sub quitarSplashEspera()
-        ' Set to True before the worker and the splash are disposed, matching the False set in
-        ' invocarSplashEspera.
+        ' Set to True before the worker and the splash are disposed; bgwEspera's DoWork sets it
+        ' back to False when it ends.
         FormPrincipal.finProceso = True
         FormPrincipal.bgwEspera.Dispose()
         SplashScreen1.Dispose()

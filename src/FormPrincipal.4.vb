@@ -73,7 +73,7 @@ Partial Public Class FormPrincipal
 
             If finProceso = True Then
                 SplashScreen1.ProgressBar1.Value = 1
-                Funciones.quitarSplashEspera()
+                SplashScreen1.Dispose()
                 e.Cancel = True
                 Exit Do
             End If
@@ -81,7 +81,7 @@ Partial Public Class FormPrincipal
             bgwEspera.WorkerSupportsCancellation = True
             If bgwEspera.CancellationPending Then
                 e.Cancel = True 'termina programa
-                Funciones.quitarSplashEspera() 'donde se invoco el bgwEspera se cierrar el splash
+                SplashScreen1.Dispose() 'donde se invoco el bgwEspera se cierrar el splash
                 Exit Do
             End If
 
