@@ -72,9 +72,10 @@ Public Class DispositivosTests
     <Fact>
     Public Sub Etiquetas_LosProgramasImprimenCadaCodigoConSuProducto()
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "libs-spool-" & Guid.NewGuid().ToString("N"))
+        Dim aqui = IO.Path.GetDirectoryName(GetType(DispositivosTests).Assembly.Location)
         Dim impreso = Function(programa As String, lineas As String)
-                          IO.File.WriteAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "etiquetas.txt"), lineas)
-                          Dim inicio As New ProcessStartInfo(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, programa)) With {.UseShellExecute = False}
+                          IO.File.WriteAllText(IO.Path.Combine(aqui, "etiquetas.txt"), lineas)
+                          Dim inicio As New ProcessStartInfo(IO.Path.Combine(aqui, programa)) With {.UseShellExecute = False}
                           inicio.EnvironmentVariables("PRINT_SPOOL") = carpeta
                           inicio.EnvironmentVariables("PRINTER") = "ETIQUETAS " & programa
                           Dim proceso = Process.Start(inicio)

@@ -35,12 +35,6 @@ Public Module Programa
             hilo.IsBackground = True
             hilo.Start()
             listo.WaitOne()
-            ' Under Mono the unload of the tests' domain can wait for ever on a window thread still in its message loop.
-            Dim propio = control, suyo = hilo
-            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
-                                                               propio.BeginInvoke(New MethodInvoker(AddressOf System.Windows.Forms.Application.ExitThread))
-                                                               suyo.Join(5000)
-                                                           End Sub
             ModuloVariablesGlobales.IP_System = "127.0.0.1"
         End If
         If Thread.CurrentThread Is hilo Then
