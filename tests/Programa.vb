@@ -74,7 +74,7 @@ Public Module Programa
                        Dim cajas As New Windows.Forms.Timer With {.Interval = 100}
                        Dim dialogos As New Windows.Forms.Timer With {.Interval = 100}
                        AddHandler cajas.Tick, Sub()
-                                                  For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name = "MessageBoxForm" AndAlso Not v.InvokeRequired)
+                                                  For Each f As Form In Abiertas().Where(Function(v) v.GetType().Name = "MessageBoxForm" AndAlso Not v.InvokeRequired AndAlso v.DialogResult = DialogResult.None)
                                                       textos.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                                                       f.DialogResult = respuesta
                                                   Next
