@@ -34,7 +34,7 @@ Public Module Programa
             hilo.SetApartmentState(ApartmentState.STA)
             hilo.IsBackground = True
             hilo.Start()
-            listo.WaitOne()
+            If Not listo.WaitOne(TimeSpan.FromMinutes(2)) Then hilo = Nothing : Throw New TimeoutException("The window thread did not start.")
             ModuloVariablesGlobales.IP_System = "127.0.0.1"
         End If
         If Thread.CurrentThread Is hilo Then
