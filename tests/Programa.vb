@@ -20,21 +20,27 @@ Public Module Programa
             Dim alsa = IO.Path.Combine(IO.Path.GetTempPath(), "asound-null.conf")
             IO.File.WriteAllText(alsa, "pcm.!default { type null }" & vbLf)
             Environment.SetEnvironmentVariable("ALSA_CONFIG_PATH", alsa)
-            Dim listo As New ManualResetEvent(False)
+            Dim listo As New ManualResetEvent(False), arranque As Exception = Nothing
             hilo = New Thread(Sub()
-                                  control = New Control()
-                                  control.CreateControl()
-                                  Dim h = control.Handle
-                                  ' Under Mono a grid whose leading columns are hidden can throw while painting (RefreshScrollBars);
-                                  ' the error is written out, so that it does not end the window thread of the tests that follow.
-                                  AddHandler System.Windows.Forms.Application.ThreadException, Sub(o, e) Console.WriteLine(e.Exception)
-                                  listo.Set()
-                                  System.Windows.Forms.Application.Run()
+                                  Try
+                                      control = New Control()
+                                      control.CreateControl()
+                                      Dim h = control.Handle
+                                      ' Under Mono a grid whose leading columns are hidden can throw while painting (RefreshScrollBars);
+                                      ' the error is written out, so that it does not end the window thread of the tests that follow.
+                                      AddHandler System.Windows.Forms.Application.ThreadException, Sub(o, e) Console.WriteLine(e.Exception)
+                                  Catch ex As Exception
+                                      arranque = ex
+                                  Finally
+                                      listo.Set()
+                                  End Try
+                                  If arranque Is Nothing Then System.Windows.Forms.Application.Run()
                               End Sub)
             hilo.SetApartmentState(ApartmentState.STA)
             hilo.IsBackground = True
             hilo.Start()
-            If Not listo.WaitOne(TimeSpan.FromMinutes(2)) Then hilo = Nothing : Throw New TimeoutException("The window thread did not start.")
+            ' The test host lets a thread's error end that thread quietly: the start's error, or its wait, fails the test.
+            If Not listo.WaitOne(TimeSpan.FromMinutes(2)) OrElse arranque IsNot Nothing Then hilo = Nothing : Throw New Exception("The window thread did not start.", arranque)
             ModuloVariablesGlobales.IP_System = "127.0.0.1"
         End If
         If Thread.CurrentThread Is hilo Then
