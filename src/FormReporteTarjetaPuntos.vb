@@ -283,9 +283,9 @@ Public Class FormReporteTarjetaPuntos
         Try
 
             ' Only a MySqlException is caught. Any other failure here propagates to the caller.
-            If DataGridReporteTarjeta.Item(1, DataGridReporteTarjeta.CurrentRow.Index).Value IsNot System.DBNull.Value Then
-                TarjetaSeleccionada = DataGridReporteTarjeta.Item(1, DataGridReporteTarjeta.CurrentRow.Index).Value
-                ClienteSeleccionado = DataGridReporteTarjeta.Item(0, DataGridReporteTarjeta.CurrentRow.Index).Value
+            If DataGridReporteTarjeta.Item(2, DataGridReporteTarjeta.CurrentRow.Index).Value IsNot System.DBNull.Value Then
+                TarjetaSeleccionada = DataGridReporteTarjeta.Item(2, DataGridReporteTarjeta.CurrentRow.Index).Value
+                ClienteSeleccionado = DataGridReporteTarjeta.Item(1, DataGridReporteTarjeta.CurrentRow.Index).Value
 
                 If TarjetaSeleccionada.Length > 0 Then
                     If funciones.MensajeRespuesta("¿Esta seguro de dar de baja la tarjeta '" & TarjetaSeleccionada & "' del cliente '" & ClienteSeleccionado & "' ?") = MsgBoxResult.Ok Then

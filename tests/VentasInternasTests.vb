@@ -341,11 +341,16 @@ Public Class VentasInternasTests
         Assert.StartsWith("Este campo es requerido", textos(0))
         Dim tarjeta = Valor("select t.id_tarjetapuntos from tarjetapuntos t join cliente c on c.id_cliente = t.id_cliente where t.clave = '1' and c.apellido = 'J123' and t.numero = @0", numero)
         Dato("insert into tarjetapuntosmovimiento set id_sucursal = 1, id_tarjetapuntos = @0, id_tarjetapuntossucursal = 1, id_venta = 77, puntosgenerados = 12", tarjeta)
-        Abrir(Of FormReporteTarjetaPuntos)(Function(p) p.tFormReporteTarjetaPuntos,
+        textos = Abrir(Of FormReporteTarjetaPuntos)(Function(p) p.tFormReporteTarjetaPuntos,
             Sub(f)
                 Dim fila = f.DataGridReporteTarjeta.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("tarjeta").Value) = numero)
                 Assert.Equal({"CLIENTE J123", "12.0000", "77"}, {CStr(fila.Cells("cliente").Value), CStr(fila.Cells("generados").Value), CStr(fila.Cells("folio").Value)})
-            End Sub)
+                f.DataGridReporteTarjeta.CurrentCell = fila.Cells("tarjeta")
+                f.TSEliminar.PerformClick()
+            End Sub, DialogResult.OK)
+        ' Baja Tarjeta cancels the chosen card.
+        Assert.Contains("la tarjeta '" & numero & "' del cliente 'CLIENTE J123'", textos.Last())
+        Assert.Equal("0", Valor("select status from tarjetapuntos where id_tarjetapuntos = @0", tarjeta))
     End Sub
 
     <Fact>
