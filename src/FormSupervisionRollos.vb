@@ -209,6 +209,11 @@ Public Class FormSupervisionRollos
         sbObtenerDatos()
     End Sub
 
+    Private Sub FormSupervisionRollos_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        sbObtenerDatos()
+        TimerActualizar.Start()
+    End Sub
+
     Private Sub TSMostrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMostrar.Click
         sbObtenerDatos()
     End Sub

@@ -127,14 +127,17 @@ Public Class CallCenterTests
         Responder(Sub()
                       Dim f As New FormSupervisionRollos
                       f.Show() : System.Windows.Forms.Application.DoEvents()
-                      f.TSMostrar.PerformClick()
                       total = f.pnlEtiquetas.Controls("02:00:00").Text
+                      ' The board refreshes itself (its timer, here every 100 ms) with the rolls ordered since.
+                      Dato("insert into pedidoespecialdetalle set id_pedidoespecial = @0, id_pedidoespecialsucursal = 1, id_sucursal = 1, id_articulo = 598, cantidad = 2, costo = 150, status = 1", pedido)
+                      f.TimerActualizar.Interval = 100
+                      Esperar(Function() f.pnlEtiquetas.Controls("02:00:00").Text = "TOTAL: 5")
                       botones = f.pnlSucursales.Controls.Cast(Of Control).Where(Function(b) CStr(b.Tag) = "26").Select(Function(b) b.Text).ToList()
                       f.Close()
                   End Sub)
         Assert.Equal("TOTAL: 3", total)
         Assert.Equal("SUCURSAL 26", botones(0))
-        Assert.Contains("3.0000", botones)
+        Assert.Contains("5.0000", botones)
     End Sub
 
     ''' <summary>A customer with phone and neighbourhood, registered at branch 1; returns its id.</summary>
