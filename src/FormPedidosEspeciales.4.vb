@@ -110,7 +110,7 @@ Partial Public Class FormPedidosEspeciales
                 'hay que buscar el efectivo y ponerlo en la tabla
                 index = funciones.regresarPosicion(1, "id_tipopagoventa", gridPagos)
                 If index >= 0 Then
-                    gridPagos.Item("importereal", index).Value = decTotal
+                    gridPagos.Item("IMPORTEREAL", index).Value = decTotal
                 End If
 
             Else

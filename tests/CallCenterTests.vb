@@ -174,6 +174,7 @@ Public Class CallCenterTests
     Public Sub J133_PedidoEspecial_SeGuardaConSuAnticipo()
         Dim cli = Cliente("44" & (Now.Ticks Mod 100000000))
         Dim art = Dato("insert into articulo set nombre = @0, precioventa = 150, venta = 1, status = 1", "PAQUETE FIESTA " & Now.Ticks)
+        Dim pago As String = Nothing
         Dim textos = Responder(ConListaDeBusqueda(Sub()
                                    Dim f = Ventanas.FormPedidosEspeciales
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
@@ -186,6 +187,9 @@ Public Class CallCenterTests
                                    f.cmbSucursal.SelectedValue = 5 : f.chkEntrega.Checked = True
                                    f.dtFechaEntrega.Value = Today.AddDays(2) : f.cmbHorarios.SelectedValue = "3"
                                    f.btnCobrar.PerformClick() : f.btnPagoEfectivo.PerformClick()
+                                   f.txtEfectivo.Text = "345" : f.btnEfectivo.PerformClick()
+                                   pago = f.txtFaltante.Text & "|" & f.txtCambio.Text
+                                   f.btnLimpiarPago.PerformClick()
                                    f.txtEfectivo.Text = "100" : f.btnEfectivo.PerformClick() : f.btnGuardar.PerformClick()
                                    f.TSGuardar.PerformClick()
                                    f.Close()
@@ -194,6 +198,8 @@ Public Class CallCenterTests
                                                                g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(art)).Selected = True
                                                                d.Close()
                                                            End Sub)
+        ' Cash covering the total leaves nothing owed and gives the change.
+        Assert.Equal("0.00|45.00", pago)
         Assert.Equal("PORFAVOR SELECCIONE LA SUCURSAL DONDE SE ENVIARA EL PEDIDO", textos(0))
         Assert.Equal("EL PEDIDO HA SIDO REGISTRADO", textos.Last())
         Assert.Equal("300.0000|5|" & Today.AddDays(2).ToString("yyyy-MM-dd") & " 11:00:00|2.0000|150.0000|100.0000|1", CStr(Valor("select concat(p.pagototal, '|', p.id_sucursalenviar, '|', p.fechaentrega, '|', d.cantidad, '|', d.costo, '|', a.anticipo, '|', a.id_tipopagoventa) from pedidoespecial p inner join pedidoespecialdetalle d on d.id_pedidoespecial = p.id_pedidoespecial inner join anticipos a on a.id_pedidoespecial = p.id_pedidoespecial where p.id_cliente = @0", cli)))
