@@ -213,6 +213,7 @@ Public Class FormReporteVentasDeSucursalPorPiezas
             If gridConcentrado.RowCount > 0 Then
                 ' Rows whose TOTAL is zero are hidden through a filtered view, so the Excel export
                 ' only sees articles that sold.
+                Me.BindingContext(gridConcentrado.DataSource).EndCurrentEdit()
                 Dim dat As New DataView(gridConcentrado.DataSource, "total <> '0' ", "", DataViewRowState.CurrentRows)
                 gridConcentrado.DataSource = dat
             End If

@@ -199,6 +199,22 @@ Public Class ReportesVentasTests
         Assert.Equal({"SUCURSAL 26", "1", "$100.00", "$100.00"}, filas(0).Take(4))
         Assert.Equal({"1", "$60.00"}, filas(0).Skip(5).Take(2))
         Assert.Equal({"TOTALES:", "1.00", "$100.00"}, filas(1).Take(3))
+        ' Sales by pieces, one article chosen: the report lists the 2 pieces sold at branch 26.
+        Dim pz = "PIEZAS J138 " & Now.Ticks, folio = Venta(pz, 26, 1)
+        Dim art = Valor("select id_articulo from articulo where nombre = @0", pz)
+        Dato("update articulo set id_unidad = @0 where id_articulo = @1", Dato("insert into unidad set unidad = 'PZA J138', status = 1"), art)
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = 26, status = 1", art)
+        Dim mov = Dato("insert into inventariomovimiento set id_sucursal = 26, id_tabla = @0, id_tipomovimientoinventario = 15, status = 1", folio)
+        Dato("insert into inventariomovimientodetalle set id_sucursal = 26, id_inventariomovimiento = @0, id_inventariomovimientosucursal = 26, id_articulo = @1, cantidad = 2", mov, art)
+        Responder(Sub()
+                      Dim f As New FormReporteVentasDeSucursalPorPiezas
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.checkTodos.Checked = False : f.lblIDArticulo.Text = CStr(art)
+                      f.TSGenerar.PerformClick()
+                      filas = f.gridConcentrado.Rows.Cast(Of DataGridViewRow).Select(Function(r) {CStr(r.Cells("ARTICULO").Value), CStr(r.Cells("SUC26").Value), CStr(r.Cells("TOTAL").Value)}).ToList()
+                      f.Close()
+                  End Sub)
+        Assert.Equal({pz, "2.000", "2.000"}, filas.Single())
     End Sub
 
     <Fact>
