@@ -107,13 +107,21 @@ Public Class DotNetBarTests
                               Assert.Equal(2 * dias, citas.Count)
                               Assert.Equal({"7", "0"}, {c.lblTotal.Text, c.lblSeleccionado.Text})
                               c.dtpFecha.Value = pronostico
+                              ' A click on a day's appointment: Guardar is drawn first in the day, Detalles below it.
+                              Dim clic = Sub(asunto As String, dia As Date)
+                                             Dim v = c.CalendarView1, i = (dia - primero.AddDays(-CInt(primero.DayOfWeek))).Days, lh = v.Font.Height + 4
+                                             Dim w = (v.ClientSize.Width - 1) \ 7, h = (v.ClientSize.Height - 21) \ 6
+                                             Evento(v, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, (i Mod 7) * w + 5, 20 + (i \ 7) * h + lh * If(asunto = "Guardar", 1, 2) + 3, 0))
+                                         End Sub
                               ' Picking the first day's Detalles shows that day's sales; its Guardar takes the day as a sample.
-                              citas.First(Function(a) a.Subject = "Detalles" AndAlso a.StartTime = primero).IsSelected = True
+                              clic("Detalles", primero)
                               Assert.True(c.PanelPendiente.Visible)
                               Assert.Equal({"ALITA PRONOSTICO", "12.0000"}, {c.gridPendientes(0, 0).Value, CStr(c.gridPendientes(1, 0).Value)})
-                              citas.First(Function(a) a.Subject = "Guardar" AndAlso a.StartTime = primero).IsSelected = True
+                              clic("Guardar", primero)
                               Assert.Equal("1", c.lblSeleccionado.Text)
                               c.dtpFecha.Value = pronostico.AddDays(1)
+                              ' Another day's Detalles, clicked after, saves no day for the new forecast date.
+                              clic("Detalles", primero.AddDays(1))
                               Assert.Equal("0", c.lblSeleccionado.Text)
                               c.dtpFecha.Value = pronostico
                               Assert.Equal("1", c.lblSeleccionado.Text)

@@ -1,6 +1,7 @@
 ' Replacement for DevComponents DotNetBar built on WinForms: the month calendar, the month navigator and
 ' the appointment model the program uses. The calendar draws each appointment in its day, selects one on
-' a click (raising the appointments' PropertyChanged) and colours it by its category.
+' a click (raising that appointment's PropertyChanged, the others' selection cleared unannounced) and colours
+' it by its category.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
@@ -78,6 +79,10 @@ Namespace DevComponents.Schedule.Model
                 SetValue(_selected, value, "IsSelected")
             End Set
         End Property
+        ''' <summary>Clears the selection without raising PropertyChanged (a click elsewhere is no change of this appointment).</summary>
+        Friend Sub Deselect()
+            _selected = False
+        End Sub
     End Class
 
     Public Class CalendarModel
@@ -263,13 +268,13 @@ Namespace DevComponents.DotNetBar.Schedule
             Next
         End Sub
 
-        ''' <summary>A click selects the appointment under the mouse and clears the others' selection.</summary>
+        ''' <summary>A click selects the appointment under the mouse, raising its PropertyChanged even when it was selected, and clears the others' selection quietly.</summary>
         Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
             MyBase.OnMouseClick(e)
             Dim hit = HitTest(e.Location)
             If hit Is Nothing Then Return
-            For Each a In _model.Appointments.ToList()
-                If a IsNot hit AndAlso a.IsSelected Then a.IsSelected = False
+            For Each a In _model.Appointments
+                a.Deselect()
             Next
             hit.IsSelected = True
         End Sub
