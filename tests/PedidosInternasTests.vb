@@ -41,8 +41,9 @@ Public Class PedidosInternasTests
     <Fact>
     Public Sub J111_PedidoSurtidoConSuVentaInternaYTicket()
         Articulo(94000, "PECHUGA J111", 16, 50)
-        Dato("insert into pedidosucursal set id_pedidosucursal = 94000, id_sucursal = 2, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, extra = 1, idunico = 0, status = 1")
-        Dato("insert into pedidosucursaldetalle set id_pedidosucursal = 94000, id_pedidosucursalsucursal = 2, id_sucursal = 2, id_articulo = 94000, cantidad = 3, rango = 1, total = 3, enviado = 1, idunico = 0, status = 1")
+        ' The order as Pedidos De Sucursal writes it: neither idunico nor supervisor given.
+        Dato("insert into pedidosucursal set id_pedidosucursal = 94000, id_sucursal = 2, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, extra = 1, status = 1")
+        Dato("insert into pedidosucursaldetalle set id_pedidosucursal = 94000, id_pedidosucursalsucursal = 2, id_sucursal = 2, id_articulo = 94000, cantidad = 3, rango = 1, total = 3, enviado = 1, status = 1")
         Dim textos = Dialogos(Of FormConsultaPedidoSucursal)(Sub() Ventanas.FormPrincipal.tFormConsultaPedidoSucursal.PerformClick(),
             Sub(f)
                 f.DataGridPedidos.CurrentCell = f.DataGridPedidos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 94000).Cells(2)
