@@ -2810,7 +2810,7 @@ CREATE TABLE venta (
   id_usuariosucursal INT,
   id_ventaweb INT,
   actualizacion DATETIME,
-  alias_cliente VARCHAR(255),
+  alias_cliente VARCHAR(255) DEFAULT '',
   direccion VARCHAR(500),
   efectivo DECIMAL(18,4) DEFAULT 0,
   esrappi INT DEFAULT 0,

@@ -191,6 +191,21 @@ Public Class CajaInventarioTests
                    Assert.Equal({900D, 880D}, {CDec(fila.Cells("ENTREGADOS EN SUC").Value), CDec(fila.Cells("RECIBIDO POR VALORES").Value)})
                    f.Close()
                End Sub)
+        ' Sales against withdrawals: two counter sales (no customer alias, as the branches write them) before a withdrawal.
+        Dim dia = Today.AddDays(-11).ToString("yyyy-MM-dd")
+        Dim ventas = {ReportesVentasTests.Venta("ALITAS J080", 5, 1, 1, 50, dia & " 10:00:00"), ReportesVentasTests.Venta("MUSLOS J080", 5, 1, 1, 70, dia & " 11:00:00")}
+        Dato("insert into cajamovimiento (id_sucursal,id_tipomovimientocaja,id_tipoventa,id_usuario,id_usuariosucursal,cantidad,fechaalta) values (5,1,1,5,1,100,@0)", dia & " 20:00:00")
+        Dim folios As New List(Of String)
+        Correr(Sub()
+                   Dim f = Ventanas.FormVentasVsRetiros
+                   f.Show()
+                   f.cmbSucursal.SelectedIndex = f.cmbSucursal.FindStringExact("SUCURSAL 5") : f.cmbVenta.SelectedIndex = f.cmbVenta.FindStringExact("MOSTRADOR")
+                   f.dateFecha.Value = Today.AddDays(-11)
+                   f.TSGenerar.PerformClick()
+                   folios.AddRange(f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+                   f.Close()
+               End Sub)
+        Assert.Equal(ventas.Select(Function(v) CStr(v)), folios.Intersect(ventas.Select(Function(v) CStr(v))))
     End Sub
 
     <Fact>
