@@ -278,11 +278,23 @@ BEGIN
   WHERE ac.status = 1 AND b.status = 1 AND (linea = 0 OR b.id_linea = linea) ORDER BY b.nombre, c.nombre;
 END$$
 
--- Movements of bar-coded units by lot (tipo 1: the given lot, otherwise every lot), keyed (id_lote, id_articulo).
+-- Movements of bar-coded units by lot (tipo 1: the given lot, otherwise every lot), in two result sets.
+-- codigos (the grid's rows under each article, keyed by columns 0 and 1 = id_lote, id_articulo; the Excel export
+-- takes column 5 as the lot, columns 2 and 3 as the code's fields, column 6 is the quantity summed) and the
+-- movements that the export writes beside each code (matched on column 0 with codigos' column 0: 2 from, 3 to,
+-- 4 date, 6 quantity, 7 movement).
 CREATE PROCEDURE RTrazabilidad(IN lote INT, IN tipo INT)
 BEGIN
-  SELECT cb.id_lote, cb.id_articulo, cb.codigo AS CODIGO, s.nombre AS SUCURSAL, s2.nombre AS REFERENCIA, d.fechaalta AS FECHA,
-    d.cantidad AS CANTIDAD, t.tipo AS MOVIMIENTO, m.tabla AS TABLA, m.id_tabla AS FOLIO
+  SELECT cb.id_lote, cb.id_articulo, cb.codigo AS CODIGO, s.nombre AS SUCURSAL, d.id_codigobarra, cb.id_lote AS LOTE,
+    d.cantidad AS CANTIDAD, t.tipo AS MOVIMIENTO, s2.nombre AS REFERENCIA, d.fechaalta AS FECHA, m.tabla AS TABLA, m.id_tabla AS FOLIO
+  FROM inventariomovimientodetalle d
+  JOIN inventariomovimiento m ON m.id_inventariomovimiento = d.id_inventariomovimiento AND m.id_sucursal = d.id_inventariomovimientosucursal
+  JOIN tipomovimientoinventario t ON t.id_tipomovimientoinventario = m.id_tipomovimientoinventario
+  JOIN codigobarra cb ON cb.id_codigobarra = d.id_codigobarra
+  JOIN sucursal s ON s.id_sucursal = m.id_sucursal LEFT JOIN sucursal s2 ON s2.id_sucursal = m.id_sucursalreferencia
+  WHERE d.status = 1 AND cb.id_lote IS NOT NULL AND (tipo <> 1 OR cb.id_lote = lote) ORDER BY d.fechaalta;
+  SELECT cb.id_lote, d.id_codigobarra, s.nombre AS SALIDA, s2.nombre AS DESTINO, d.fechaalta AS FECHA, d.id_articulo,
+    d.cantidad AS CANTIDAD, t.tipo AS MOVIMIENTO, m.id_tabla AS FOLIO
   FROM inventariomovimientodetalle d
   JOIN inventariomovimiento m ON m.id_inventariomovimiento = d.id_inventariomovimiento AND m.id_sucursal = d.id_inventariomovimientosucursal
   JOIN tipomovimientoinventario t ON t.id_tipomovimientoinventario = m.id_tipomovimientoinventario

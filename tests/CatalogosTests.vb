@@ -451,7 +451,8 @@ Public Class CatalogosTests
         Dim cb = Dato("insert into codigobarra set id_articulo = @0, id_lote = @1, id_tipoetiqueta = 1, codigo = '0410411', status = 1", art, lote)
         Dim mov = Dato("insert into inventariomovimiento set id_sucursal = 16, id_tipomovimientoinventario = 2, id_sucursalreferencia = 17, tabla = 'traspaso', id_tabla = 7, status = 1")
         Dato("insert into inventariomovimientodetalle set id_sucursal = 16, id_inventariomovimiento = @0, id_inventariomovimientosucursal = 16, id_articulo = @1, id_codigobarra = @2, id_lote = @3, cantidad = 1, status = 1", mov, art, cb, lote)
-        Dim codigos As DataTable = Nothing
+        Dim codigos As DataTable = Nothing, ruta = IO.Path.Combine(IO.Path.GetTempPath(), "trazabilidad-J041.xlsx")
+        IO.File.Delete(ruta)
         Menu(Ventanas.FormPrincipal.SeguimientoDeCódigosToolStripMenuItem,
             Sub(f)
                 Dim d As SuperGridDemo.DemoMasterDetail = f
@@ -464,9 +465,19 @@ Public Class CatalogosTests
                     Application.DoEvents() : Threading.Thread.Sleep(50)
                 End While
                 codigos = DirectCast(grid.PrimaryGrid.DataSource, DataSet).Tables("codigos")
+                ' The Excel export, saved where the save dialog is pointed.
+                Responder(Sub() d.TSExcel.PerformClick(), DialogResult.No, Sub(g)
+                                                                               CType(g.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(g), SaveFileDialog).FileName = ruta
+                                                                               g.DialogResult = DialogResult.OK
+                                                                           End Sub)
             End Sub)
         Dim fila = codigos.Rows.Cast(Of DataRow).Single()
         Assert.Equal({"0410411", "PLANTA", "ALMACEN", "TRASPASO ENTRADA"}, {fila("CODIGO"), fila("SUCURSAL"), fila("REFERENCIA"), fila("MOVIMIENTO")})
+        Using libro As New ClosedXML.Excel.XLWorkbook(ruta)
+            Dim hoja = libro.Worksheet(1)
+            Assert.Equal({"L041", "POLLO J041", "0410411", "PLANTA", "PLANTA", "ALMACEN", "TRASPASO ENTRADA"},
+                         {hoja.Cell(2, 1).GetString(), hoja.Cell(2, 2).GetString(), hoja.Cell(2, 3).GetString(), hoja.Cell(2, 4).GetString(), hoja.Cell(3, 5).GetString(), hoja.Cell(3, 6).GetString(), hoja.Cell(3, 9).GetString()})
+        End Using
     End Sub
 
     <Fact>
