@@ -83,12 +83,11 @@ CREATE TABLE articulo (
   PRIMARY KEY (id_articulo)
 );
 CREATE TABLE articulo_no_inventario (
-  id_articulo_no_inventario INT NOT NULL AUTO_INCREMENT,
-  id_articulo INT,
+  id_articulo INT NOT NULL AUTO_INCREMENT,
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   nombre VARCHAR(255),
   status INT DEFAULT 1,
-  PRIMARY KEY (id_articulo_no_inventario)
+  PRIMARY KEY (id_articulo)
 );
 CREATE TABLE articulocodigobarra (
   id_articulocodigobarra INT NOT NULL AUTO_INCREMENT,

@@ -408,3 +408,19 @@ INSERT INTO lannenex.criterios_aceptacion SELECT * FROM criterios_aceptacion;
 INSERT INTO tipofaltante (id_tipofaltante, tipo, status) VALUES (1,'CAJA',1), (2,'INVENTARIO',1), (3,'DEPOSITO',1);
 -- Articles the bread and tortilla orders name by id (FormAumentoPedidoPan, FormReportePedidoPan, FormSupervisorHorneados).
 INSERT INTO articulo (id_articulo, nombre, clave, status) VALUES (61,'TORTILLA','TORTILLA',1), (217,'PAN COLCHON','PAN COLCHON',1), (309,'PAN BAGUETTE','PAN BAGUETTE',1);
+
+-- Issue 23 and 27.3: rows the jobs found missing.
+-- The selling branches 2-15 that the per-branch reports name (FormAnalisisDetalleVentaNuevo: 2 SUCLO ... 15 SUCGA):
+-- with 26 and 30 they are the sixteen that FormReporteVentaPromocion maps to its sixteen columns, and with branches 1-16
+-- all present, index 16 of FormTransferenciaInterna's area list (SELECCIONA AREA, then the branches by id) is PLANTA,
+-- the area that holds the non-inventory articles it transfers.
+INSERT INTO sucursal (id_sucursal, nombre, clave, ip, id_zona, servidor, venta, administrativo, invperpetuo, usaescaner, status, orden) VALUES
+ (3,'SUCURSAL 3','SUCCE','127.0.0.1',1,0,1,0,1,0,1,3), (4,'SUCURSAL 4','SUCJU','127.0.0.1',1,0,1,0,1,0,1,4),
+ (6,'SUCURSAL 6','SUCCA','127.0.0.1',1,0,1,0,1,0,1,6), (7,'SUCURSAL 7','SUCZD','127.0.0.1',1,0,1,0,1,0,1,7),
+ (8,'SUCURSAL 8','SUCSR','127.0.0.1',1,0,1,0,1,0,1,8), (9,'SUCURSAL 9','SUCBI','127.0.0.1',1,0,1,0,1,0,1,9),
+ (10,'SUCURSAL 10','SUCVG','127.0.0.1',1,0,1,0,1,0,1,10), (11,'SUCURSAL 11','SUCVU','127.0.0.1',1,0,1,0,1,0,1,11),
+ (12,'SUCURSAL 12','SUCAL','127.0.0.1',1,0,1,0,1,0,1,12), (13,'SUCURSAL 13','SUCPS','127.0.0.1',1,0,1,0,1,0,1,13),
+ (14,'SUCURSAL 14','SUCGP','127.0.0.1',1,0,1,0,1,0,1,14), (15,'SUCURSAL 15','SUCGA','127.0.0.1',1,0,1,0,1,0,1,15);
+INSERT INTO usuariosucursal (id_usuario, id_usuariosucursalalta, id_sucursal, id_sucursalalta, status)
+ SELECT 5, 1, id_sucursal, 1, 1 FROM sucursal WHERE id_sucursal BETWEEN 3 AND 15 AND id_sucursal <> 5;
+INSERT INTO lannenex.sucursal SELECT * FROM sucursal WHERE id_sucursal BETWEEN 3 AND 15 AND id_sucursal <> 5;

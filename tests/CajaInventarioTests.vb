@@ -233,20 +233,38 @@ Public Class CajaInventarioTests
 
     <Fact>
     Public Sub J097_ArticuloSinInventarioDadoDeAltaEnUnArea()
-        Dato("insert into articulo_no_inventario (id_articulo,nombre,status) values (9097,'SERVILLETA TRANSFER',1)")
+        Dim articulo = "SELECT id_articulo FROM articulo_no_inventario WHERE nombre = 'SERVILLETA TRANSFER'"
         Dim textos = Correr(Sub()
                                 Dim f = Ventanas.FormAltaInventarioTransferencia
                                 f.Show()
+                                f.btnArticuloNuevo.PerformClick()
+                                f.txtArticuloAgregar.Text = "servilleta transfer" : f.btnAgregarAgregar.PerformClick()
                                 f.cmbArea.SelectedValue = 16
                                 f.btnAgregar.PerformClick()
-                                f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = "9097"
+                                f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = CStr(Valor(articulo))
                                 f.txtCantidad.Text = "25"
                                 f.btnAgregar.PerformClick()
                                 f.TSInsertar.PerformClick()
                                 f.Close()
                             End Sub)
         Assert.Equal({"PORFAVOR SELECCIONE UNA ARTICULO PARA AGREGAR", "CAMBIOS REALIZADOS"}, textos)
-        Assert.Equal(25D, CDec(Valor("select existencia from articuloinventariotransferencia where id_articulo=9097 and id_sucursal=16")))
+        Dim id = CInt(Valor(articulo))
+        Assert.Equal(25D, CDec(Valor("select existencia from articuloinventariotransferencia where id_articulo=@0 and id_sucursal=16", id)))
+        ' Transferred from the area the window opens on (the plant, which holds it) to the warehouse, with its ticket.
+        Dim spool = EnSpool(Sub() textos = Responder(Sub()
+                                                         Dim f = Ventanas.FormTransferenciaInterna
+                                                         f.Show()
+                                                         Assert.Equal("PLANTA", f.cmbArea.Text)
+                                                         f.cmbTransferencia.SelectedValue = 17
+                                                         f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = CStr(id)
+                                                         f.txtCantidad.Text = "5"
+                                                         f.btnAgregar.PerformClick()
+                                                         f.TSGuardar.PerformClick()
+                                                         f.Close()
+                                                     End Sub, DialogResult.OK, Sub(d) Impresora(d)))
+        Assert.Equal({"LA INFORMACION HA SIDO GUARDAR", "IMPRESION EXITOSA"}, textos)
+        Assert.Equal("17 5 20.0000", Valor("select concat(t.id_sucursaltransferenciainterna,' ',d.pidio,' ',i.existencia) from transferenciainterna t join transferenciainternadetalle d on d.id_transferenciainterna=t.id_transferenciainterna and d.id_transferenciainternasucursal=t.id_sucursal join articuloinventariotransferencia i on i.id_articulo=d.id_articulo where t.id_sucursal=16 and d.id_articulo=@0", id))
+        Assert.Contains("SERVILLETA TRANSFER", String.Join("", IO.Directory.GetFiles(spool).Select(AddressOf IO.File.ReadAllText)))
     End Sub
 
     <Fact>

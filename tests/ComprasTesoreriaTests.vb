@@ -253,7 +253,7 @@ Public Class ComprasTesoreriaTests
                 columnas.AddRange(r.DataGridComprasVentas.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
             End Sub)
         Assert.Equal("DEBE SELECCIONAR UN VENDEDOR", textos(0))
-        Assert.Equal({"ID_ARTICULO", "ARTICULO", "SUC16", "SUC02", "SUC16", "SUCMO", "SUC16", "SUC30", "ACUMULADO", "ACUMULADOSUC"}, columnas)
+        Assert.Equal({"ID_ARTICULO", "ARTICULO"}.Concat({"SUC02", "SUCCE", "SUCJU", "SUCMO", "SUCCA", "SUCZD", "SUCSR", "SUCBI", "SUCVG", "SUCVU", "SUCAL", "SUCPS", "SUCGP", "SUCGA", "SUC30"}.SelectMany(Function(c) {"SUC16", c})).Concat({"ACUMULADO", "ACUMULADOSUC"}), columnas)
     End Sub
 
     <Fact>
