@@ -424,3 +424,5 @@ INSERT INTO sucursal (id_sucursal, nombre, clave, ip, id_zona, servidor, venta, 
 INSERT INTO usuariosucursal (id_usuario, id_usuariosucursalalta, id_sucursal, id_sucursalalta, status)
  SELECT 5, 1, id_sucursal, 1, 1 FROM sucursal WHERE id_sucursal BETWEEN 3 AND 15 AND id_sucursal <> 5;
 INSERT INTO lannenex.sucursal SELECT * FROM sucursal WHERE id_sucursal BETWEEN 3 AND 15 AND id_sucursal <> 5;
+-- Payment types of a shortage (Cobro Faltantes; FormCobroFaltantes pays with 1).
+INSERT INTO tipopagofaltante (id_tipopagofaltante, tipo, status) VALUES (1,'EFECTIVO',1), (2,'DESCUENTO NOMINA',1);

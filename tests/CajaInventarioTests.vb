@@ -313,7 +313,6 @@ Public Class CajaInventarioTests
     Public Sub J076_AbonoQueSaldaUnFaltanteLoDaPorCobrado()
         Empleado(902, "CARLA ABONO")
         Faltante(902, 60D, 1)
-        Dato("insert into tipopagofaltante (id_tipopagofaltante,tipo,status) values (9076,'EFECTIVO ABONO',1)")
         Dim saldo = CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0"))
         Dato("insert into tesoreriacaja (id_sucursal,fechacaja,corte,status) values (1,curdate()-interval 15 day,0,1)")
         Dim textos = Correr(Sub()
@@ -325,14 +324,14 @@ Public Class CajaInventarioTests
                                 f.lblIDUsuario.Text = "902" : f.lbIDUsuarioSuc.Text = "2"
                                 f.BuscarUsuario()
                                 Dim g = f.DataGridAbonos
-                                g.Rows(0).Cells("TIPO").Value = 9076
+                                g.Rows(0).Cells("TIPO").Value = 1
                                 g.CurrentCell = g.Rows(0).Cells("APLICAR")
                                 g.BeginEdit(True) : g.EditingControl.Text = "60" : g.CurrentCell = g.Rows(0).Cells("TIPO")
                                 Assert.Equal("0.00", f.txtResto.Text)
                                 f.TSInsertar.PerformClick()
                                 f.Close()
                             End Sub, DialogResult.Yes)
-        Assert.Contains("CARLA ABONO  se hará en EFECTIVO ABONO con un abono de 60", textos.Single())
+        Assert.Contains("CARLA ABONO  se hará en EFECTIVO con un abono de 60", textos.Single())
         Assert.Equal("1 60.0000", Valor("select concat(f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902"))
         Assert.Equal(saldo + 60D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
     End Sub
