@@ -426,3 +426,11 @@ INSERT INTO usuariosucursal (id_usuario, id_usuariosucursalalta, id_sucursal, id
 INSERT INTO lannenex.sucursal SELECT * FROM sucursal WHERE id_sucursal BETWEEN 3 AND 15 AND id_sucursal <> 5;
 -- Payment types of a shortage (Cobro Faltantes; FormCobroFaltantes pays with 1).
 INSERT INTO tipopagofaltante (id_tipopagofaltante, tipo, status) VALUES (1,'EFECTIVO',1), (2,'DESCUENTO NOMINA',1);
+-- The states of Mexico (Alta Ciudad).
+INSERT INTO estado (id_estado, estado, status) VALUES
+ (1,'AGUASCALIENTES',1), (2,'BAJA CALIFORNIA',1), (3,'BAJA CALIFORNIA SUR',1), (4,'CAMPECHE',1), (5,'COAHUILA',1),
+ (6,'COLIMA',1), (7,'CHIAPAS',1), (8,'CHIHUAHUA',1), (9,'CIUDAD DE MEXICO',1), (10,'DURANGO',1), (11,'GUANAJUATO',1),
+ (12,'GUERRERO',1), (13,'HIDALGO',1), (14,'JALISCO',1), (15,'ESTADO DE MEXICO',1), (16,'MICHOACAN',1), (17,'MORELOS',1),
+ (18,'NAYARIT',1), (19,'NUEVO LEON',1), (20,'OAXACA',1), (21,'PUEBLA',1), (22,'QUERETARO',1), (23,'QUINTANA ROO',1),
+ (24,'SAN LUIS POTOSI',1), (25,'SINALOA',1), (26,'SONORA',1), (27,'TABASCO',1), (28,'TAMAULIPAS',1), (29,'TLAXCALA',1),
+ (30,'VERACRUZ',1), (31,'YUCATAN',1), (32,'ZACATECAS',1);

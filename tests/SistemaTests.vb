@@ -303,10 +303,11 @@ Public Class SistemaTests
     <Fact>
     Public Sub J017_CiudadYCodigoPostal()
         Dim ciudad = "CIUDAD " & Now.Ticks, cp = CStr(Now.Ticks Mod 100000)
-        Dim estado = Dato("insert into estado set estado = @0, status = 1", "ESTADO " & ciudad)
+        Dim estado = 14
         Menu(Function(p) p.tFormAltaCiudad, Sub(f As FormAltaCiudad)
                                     f.txtCiudad.Text = ciudad
-                                    f.comboEstado.SelectedValue = CInt(estado)
+                                    f.comboEstado.SelectedValue = estado
+                                    Assert.Equal("JALISCO", f.comboEstado.Text)
                                     f.TSInsertar.PerformClick()
                                 End Sub)
         Dim idCiudad = Valor("select id_ciudad from ciudad where ciudad = @0 and id_estado = @1", ciudad, estado)
