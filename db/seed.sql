@@ -434,3 +434,5 @@ INSERT INTO estado (id_estado, estado, status) VALUES
  (18,'NAYARIT',1), (19,'NUEVO LEON',1), (20,'OAXACA',1), (21,'PUEBLA',1), (22,'QUERETARO',1), (23,'QUINTANA ROO',1),
  (24,'SAN LUIS POTOSI',1), (25,'SINALOA',1), (26,'SONORA',1), (27,'TABASCO',1), (28,'TAMAULIPAS',1), (29,'TLAXCALA',1),
  (30,'VERACRUZ',1), (31,'YUCATAN',1), (32,'ZACATECAS',1);
+-- Measure types of the sale articles (promotion report, Alta Articulos).
+INSERT INTO tipomedidaarticulo (id_tipomedidaarticulo, tipo, status) VALUES (1,'PIEZA',1), (2,'KILO',1);

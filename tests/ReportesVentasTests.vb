@@ -159,6 +159,22 @@ Public Class ReportesVentasTests
                       f.Close()
                   End Sub)
         Assert.Contains(empresa, empresas)
+        ' The promotion report: an article of measure PIEZA in a promotion, 2 sold at branch 2, the first of the sixteen
+        ' selling branches (column SUCLO).
+        Dim promo = Dato("insert into promocion set nombre = @0, status = 1", "PROMO " & empresa)
+        Venta("PIEZA " & empresa, 2, 1)
+        Dato("insert into promocionaplica set id_promocion = @0, id_articulo = (select id_articulo from articulo where nombre = @1)", promo, "PIEZA " & empresa)
+        Dato("update articulo set id_tipomedidaarticulo = 1 where nombre = @0", "PIEZA " & empresa)
+        Dim fila As String() = Nothing
+        Responder(Sub()
+                      Dim f As New FormReporteVentaPromocion
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.ComboPromocion.SelectedValue = CInt(promo) : f.ComboMedida.SelectedValue = 1
+                      f.btnBuscar.PerformClick()
+                      fila = {CStr(f.DataGridConcentradoPedidos("MEDIDA", 0).Value), CStr(f.DataGridConcentradoPedidos("SUCLO", 0).Value)}
+                      f.Close()
+                  End Sub)
+        Assert.Equal({"PIEZA SIN PROMO", "100.00% - 2"}, fila)
     End Sub
 
     <Fact>
