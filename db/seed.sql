@@ -436,3 +436,10 @@ INSERT INTO estado (id_estado, estado, status) VALUES
  (30,'VERACRUZ',1), (31,'YUCATAN',1), (32,'ZACATECAS',1);
 -- Measure types of the sale articles (promotion report, Alta Articulos).
 INSERT INTO tipomedidaarticulo (id_tipomedidaarticulo, tipo, status) VALUES (1,'PIEZA',1), (2,'KILO',1);
+-- Buttons that a designer disables and only a permission enables (ClassPerfiles.PermisosVentana), granted to profile 5.
+INSERT INTO ventanadetalles (id_ventanadetalles, id_ventana, nombre, nombreobjeto, tipoobjeto, status) VALUES
+ (1,42,'HUELLA','TSHuella','ToolStripButton',1), (2,157,'REIMPRIMIR','TSReimprimir','ToolStripButton',1),
+ (3,78,'CONTRARECIBOS','TSContrarecibos','ToolStripButton',1), (4,80,'DINERO','rbDinero','RadioButton',1),
+ (5,89,'GUARDAR','TSGuardar','ToolStripButton',1), (6,99,'GUARDAR','TSGuardar','ToolStripButton',1),
+ (7,234,'ELIMINAR','TSEliminar','ToolStripButton',1), (8,234,'MODIFICAR','TSModificar','ToolStripButton',1);
+INSERT INTO perfildetalle (id_perfil, id_ventana, id_ventanadetalle, status) SELECT 5, id_ventana, id_ventanadetalles, 1 FROM ventanadetalles;

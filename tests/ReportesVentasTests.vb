@@ -189,6 +189,7 @@ Public Class ReportesVentasTests
                                    f.TSBuscar.PerformClick()
                                    folios = Columna(f.DataGridView1, "FOLIO")
                                    f.DataGridView1.CurrentCell = f.DataGridView1.Rows(folios.IndexOf(CStr(folio))).Cells(0)
+                                   Assert.True(f.TSReimprimir.Enabled, "reprinting is granted to profile 5")
                                    f.TSReimprimir.PerformClick()
                                    f.txtMotivo.Text = "EL CLIENTE LO PIDIO"
                                    f.TSReimprimir.PerformClick()

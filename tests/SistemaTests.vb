@@ -137,6 +137,7 @@ Public Class SistemaTests
                                                            End Sub)
         Assert.Equal({"Se dieron de baja correctamente los usuarios seleccionados", "Se dieron de alta correctamente los usuarios seleccionados"}, textos)
         Assert.Equal("1", CStr(Valor("select status from usuario where id_usuario = @0", id)))
+        Menu(Function(p) p.tFormAltaUsuarios, Sub(f As FormAltaUsuarios) Assert.True(f.TSHuella.Enabled, "fingerprint enrolment is granted to profile 5"))
     End Sub
 
     <Fact>
