@@ -443,3 +443,12 @@ INSERT INTO ventanadetalles (id_ventanadetalles, id_ventana, nombre, nombreobjet
  (5,89,'GUARDAR','TSGuardar','ToolStripButton',1), (6,99,'GUARDAR','TSGuardar','ToolStripButton',1),
  (7,234,'ELIMINAR','TSEliminar','ToolStripButton',1), (8,234,'MODIFICAR','TSModificar','ToolStripButton',1);
 INSERT INTO perfildetalle (id_perfil, id_ventana, id_ventanadetalle, status) SELECT 5, id_ventana, id_ventanadetalles, 1 FROM ventanadetalles;
+-- Unit, line (of an area the plant supplies), inventory type, identificador and group of the seeded articles; group 1000
+-- is the one ClassArticulo.Alta gives every new article.
+INSERT INTO unidad (id_unidad, unidad, contenedor, status) VALUES (1,'PIEZA',0,1);
+INSERT INTO area (id_area, area, id_sucursalproveedor, status) VALUES (1,'PANADERIA',16,1);
+INSERT INTO linea (id_linea, linea, id_area, status) VALUES (1,'PANADERIA',1,1);
+INSERT INTO tipoinventario (id_tipoinventario, tipo, dias, status) VALUES (1,'PERECEDERO',1,1);
+INSERT INTO grupoarticulo (id_grupoarticulo, nombre, activo) VALUES (1000,'GENERAL',1);
+UPDATE articulo SET id_unidad = 1, id_linea = 1, id_tipoarticulo = 1, id_tipoinventario = 1, id_grupoarticulo = 1000,
+ identificador = LEFT(nombre, 1) WHERE id_articulo IN (61, 217, 309);

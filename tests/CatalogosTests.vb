@@ -499,6 +499,14 @@ Public Class CatalogosTests
         Assert.StartsWith("Este campo es requerido", textos(0))
         Assert.Equal("¿Desea guardar este registro?", textos.Last())
         Assert.Equal(linea & " " & unidad & " " & tipo, Valor("select concat_ws(' ', id_linea, id_unidad, id_tipoinventario) from articulo where status = 1 and nombre = 'PECHUGA J022'"))
+        ' A seeded article loads whole, with its group 1000: the group Alta gives every new article.
+        Menu(Ventanas.FormPrincipal.tFormAltaArticulos,
+            Sub(f)
+                Dim a As FormAltaArticulos = f
+                Elegir(Sub() a.btnBuscar.PerformClick(), 217)
+                Assert.Equal({"PAN COLCHON", "P", "PIEZA", "GENERAL"}, {a.txtNombre.Text, a.txtIdentificador.Text, a.ComboUnidad.Text, a.comboGrupos.Text})
+            End Sub)
+        Assert.Equal("GENERAL", Valor("select g.nombre from articulo a join grupoarticulo g on g.id_grupoarticulo = a.id_grupoarticulo where a.nombre = 'PECHUGA J022'"))
         textos = Menu(Ventanas.FormPrincipal.tFormAltaFamilia,
             Sub(f)
                 Dim fa As FormAltaFamilia = f
