@@ -452,3 +452,5 @@ INSERT INTO tipoinventario (id_tipoinventario, tipo, dias, status) VALUES (1,'PE
 INSERT INTO grupoarticulo (id_grupoarticulo, nombre, activo) VALUES (1000,'GENERAL',1);
 UPDATE articulo SET id_unidad = 1, id_linea = 1, id_tipoarticulo = 1, id_tipoinventario = 1, id_grupoarticulo = 1000,
  identificador = LEFT(nombre, 1) WHERE id_articulo IN (61, 217, 309);
+-- Every selling branch holds article 61 (TORTILLA) in its inventory (FormSupervisorHorneados' branch list).
+INSERT INTO inventario (id_articulo, id_sucursal, id_tiposalida, status) SELECT 61, id_sucursal, 1, 1 FROM sucursal WHERE venta = 1;

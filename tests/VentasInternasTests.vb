@@ -164,6 +164,11 @@ Public Class VentasInternasTests
                 Dim fila = f.dgvProyeccionSucursales.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID_ARTICULO").Value) = art)
                 Assert.Equal("SUCURSAL 2", fila.Cells("SUCURSAL").Value)
                 Assert.Equal(3D, CDec(fila.Cells("DISPONIBLE").Value))
+                ' One branch, chosen from those that sell tortilla (article 61 in their inventory).
+                f.rdbSucursalEspecifica.Checked = True : f.cmbSucursales.SelectedValue = 2
+                Assert.Equal("SUCURSAL 2", f.cmbSucursales.Text)
+                f.btnBuscar.PerformClick()
+                Assert.Equal({"2"}, f.dgvProyeccionSucursales.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ID_SUCURSAL").Value)).Distinct())
             End Sub)
         Abrir(Of FormReporteProduccionSucursales)(Function(p) p.tFormReporteProduccionSucursales,
             Sub(f)
