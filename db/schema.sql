@@ -83,12 +83,11 @@ CREATE TABLE articulo (
   PRIMARY KEY (id_articulo)
 );
 CREATE TABLE articulo_no_inventario (
-  id_articulo_no_inventario INT NOT NULL AUTO_INCREMENT,
-  id_articulo INT,
+  id_articulo INT NOT NULL AUTO_INCREMENT,
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   nombre VARCHAR(255),
   status INT DEFAULT 1,
-  PRIMARY KEY (id_articulo_no_inventario)
+  PRIMARY KEY (id_articulo)
 );
 CREATE TABLE articulocodigobarra (
   id_articulocodigobarra INT NOT NULL AUTO_INCREMENT,
@@ -1782,7 +1781,7 @@ CREATE TABLE pedidosucursal (
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   fechaautorizacion DATETIME,
   fechasurtido DATETIME,
-  idunico INT,
+  idunico INT DEFAULT 0,
   status INT DEFAULT 1,
   supervisor INT DEFAULT 0,
   surtido INT DEFAULT 0,
@@ -1802,7 +1801,7 @@ CREATE TABLE pedidosucursaldetalle (
   enviado INT DEFAULT 0,
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   fechaautorizacion DATETIME,
-  idunico INT,
+  idunico INT DEFAULT 0,
   rango DECIMAL(18,4) DEFAULT 0,
   status INT DEFAULT 1,
   supervisor INT DEFAULT 0,
@@ -2810,7 +2809,7 @@ CREATE TABLE venta (
   id_usuariosucursal INT,
   id_ventaweb INT,
   actualizacion DATETIME,
-  alias_cliente VARCHAR(255),
+  alias_cliente VARCHAR(255) DEFAULT '',
   direccion VARCHAR(500),
   efectivo DECIMAL(18,4) DEFAULT 0,
   esrappi INT DEFAULT 0,

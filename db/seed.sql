@@ -408,3 +408,49 @@ INSERT INTO lannenex.criterios_aceptacion SELECT * FROM criterios_aceptacion;
 INSERT INTO tipofaltante (id_tipofaltante, tipo, status) VALUES (1,'CAJA',1), (2,'INVENTARIO',1), (3,'DEPOSITO',1);
 -- Articles the bread and tortilla orders name by id (FormAumentoPedidoPan, FormReportePedidoPan, FormSupervisorHorneados).
 INSERT INTO articulo (id_articulo, nombre, clave, status) VALUES (61,'TORTILLA','TORTILLA',1), (217,'PAN COLCHON','PAN COLCHON',1), (309,'PAN BAGUETTE','PAN BAGUETTE',1);
+
+-- Issue 23 and 27.3: rows the jobs found missing.
+-- The selling branches 2-15 that the per-branch reports name (FormAnalisisDetalleVentaNuevo: 2 SUCLO ... 15 SUCGA):
+-- with 26 and 30 they are the sixteen that FormReporteVentaPromocion maps to its sixteen columns, and with branches 1-16
+-- all present, index 16 of FormTransferenciaInterna's area list (SELECCIONA AREA, then the branches by id) is PLANTA,
+-- the area that holds the non-inventory articles it transfers.
+INSERT INTO sucursal (id_sucursal, nombre, clave, ip, id_zona, servidor, venta, administrativo, invperpetuo, usaescaner, status, orden) VALUES
+ (3,'SUCURSAL 3','SUCCE','127.0.0.1',1,0,1,0,1,0,1,3), (4,'SUCURSAL 4','SUCJU','127.0.0.1',1,0,1,0,1,0,1,4),
+ (6,'SUCURSAL 6','SUCCA','127.0.0.1',1,0,1,0,1,0,1,6), (7,'SUCURSAL 7','SUCZD','127.0.0.1',1,0,1,0,1,0,1,7),
+ (8,'SUCURSAL 8','SUCSR','127.0.0.1',1,0,1,0,1,0,1,8), (9,'SUCURSAL 9','SUCBI','127.0.0.1',1,0,1,0,1,0,1,9),
+ (10,'SUCURSAL 10','SUCVG','127.0.0.1',1,0,1,0,1,0,1,10), (11,'SUCURSAL 11','SUCVU','127.0.0.1',1,0,1,0,1,0,1,11),
+ (12,'SUCURSAL 12','SUCAL','127.0.0.1',1,0,1,0,1,0,1,12), (13,'SUCURSAL 13','SUCPS','127.0.0.1',1,0,1,0,1,0,1,13),
+ (14,'SUCURSAL 14','SUCGP','127.0.0.1',1,0,1,0,1,0,1,14), (15,'SUCURSAL 15','SUCGA','127.0.0.1',1,0,1,0,1,0,1,15);
+INSERT INTO usuariosucursal (id_usuario, id_usuariosucursalalta, id_sucursal, id_sucursalalta, status)
+ SELECT 5, 1, id_sucursal, 1, 1 FROM sucursal WHERE id_sucursal BETWEEN 3 AND 15 AND id_sucursal <> 5;
+INSERT INTO lannenex.sucursal SELECT * FROM sucursal WHERE id_sucursal BETWEEN 3 AND 15 AND id_sucursal <> 5;
+-- Payment types of a shortage (Cobro Faltantes; FormCobroFaltantes pays with 1).
+INSERT INTO tipopagofaltante (id_tipopagofaltante, tipo, status) VALUES (1,'EFECTIVO',1), (2,'DESCUENTO NOMINA',1);
+-- The states of Mexico (Alta Ciudad).
+INSERT INTO estado (id_estado, estado, status) VALUES
+ (1,'AGUASCALIENTES',1), (2,'BAJA CALIFORNIA',1), (3,'BAJA CALIFORNIA SUR',1), (4,'CAMPECHE',1), (5,'COAHUILA',1),
+ (6,'COLIMA',1), (7,'CHIAPAS',1), (8,'CHIHUAHUA',1), (9,'CIUDAD DE MEXICO',1), (10,'DURANGO',1), (11,'GUANAJUATO',1),
+ (12,'GUERRERO',1), (13,'HIDALGO',1), (14,'JALISCO',1), (15,'ESTADO DE MEXICO',1), (16,'MICHOACAN',1), (17,'MORELOS',1),
+ (18,'NAYARIT',1), (19,'NUEVO LEON',1), (20,'OAXACA',1), (21,'PUEBLA',1), (22,'QUERETARO',1), (23,'QUINTANA ROO',1),
+ (24,'SAN LUIS POTOSI',1), (25,'SINALOA',1), (26,'SONORA',1), (27,'TABASCO',1), (28,'TAMAULIPAS',1), (29,'TLAXCALA',1),
+ (30,'VERACRUZ',1), (31,'YUCATAN',1), (32,'ZACATECAS',1);
+-- Measure types of the sale articles (promotion report, Alta Articulos).
+INSERT INTO tipomedidaarticulo (id_tipomedidaarticulo, tipo, status) VALUES (1,'PIEZA',1), (2,'KILO',1);
+-- Buttons that a designer disables and only a permission enables (ClassPerfiles.PermisosVentana), granted to profile 5.
+INSERT INTO ventanadetalles (id_ventanadetalles, id_ventana, nombre, nombreobjeto, tipoobjeto, status) VALUES
+ (1,42,'HUELLA','TSHuella','ToolStripButton',1), (2,157,'REIMPRIMIR','TSReimprimir','ToolStripButton',1),
+ (3,78,'CONTRARECIBOS','TSContrarecibos','ToolStripButton',1), (4,80,'DINERO','rbDinero','RadioButton',1),
+ (5,89,'GUARDAR','TSGuardar','ToolStripButton',1), (6,99,'GUARDAR','TSGuardar','ToolStripButton',1),
+ (7,234,'ELIMINAR','TSEliminar','ToolStripButton',1), (8,234,'MODIFICAR','TSModificar','ToolStripButton',1);
+INSERT INTO perfildetalle (id_perfil, id_ventana, id_ventanadetalle, status) SELECT 5, id_ventana, id_ventanadetalles, 1 FROM ventanadetalles;
+-- Unit, line (of an area the plant supplies), inventory type, identificador and group of the seeded articles; group 1000
+-- is the one ClassArticulo.Alta gives every new article.
+INSERT INTO unidad (id_unidad, unidad, contenedor, status) VALUES (1,'PIEZA',0,1);
+INSERT INTO area (id_area, area, id_sucursalproveedor, status) VALUES (1,'PANADERIA',16,1);
+INSERT INTO linea (id_linea, linea, id_area, status) VALUES (1,'PANADERIA',1,1);
+INSERT INTO tipoinventario (id_tipoinventario, tipo, dias, status) VALUES (1,'PERECEDERO',1,1);
+INSERT INTO grupoarticulo (id_grupoarticulo, nombre, activo) VALUES (1000,'GENERAL',1);
+UPDATE articulo SET id_unidad = 1, id_linea = 1, id_tipoarticulo = 1, id_tipoinventario = 1, id_grupoarticulo = 1000,
+ identificador = LEFT(nombre, 1) WHERE id_articulo IN (61, 217, 309);
+-- Every selling branch holds article 61 (TORTILLA) in its inventory (FormSupervisorHorneados' branch list).
+INSERT INTO inventario (id_articulo, id_sucursal, id_tiposalida, status) SELECT 61, id_sucursal, 1, 1 FROM sucursal WHERE venta = 1;

@@ -191,6 +191,21 @@ Public Class CajaInventarioTests
                    Assert.Equal({900D, 880D}, {CDec(fila.Cells("ENTREGADOS EN SUC").Value), CDec(fila.Cells("RECIBIDO POR VALORES").Value)})
                    f.Close()
                End Sub)
+        ' Sales against withdrawals: two counter sales (no customer alias, as the branches write them) before a withdrawal.
+        Dim dia = Today.AddDays(-11).ToString("yyyy-MM-dd")
+        Dim ventas = {ReportesVentasTests.Venta("ALITAS J080", 5, 1, 1, 50, dia & " 10:00:00"), ReportesVentasTests.Venta("MUSLOS J080", 5, 1, 1, 70, dia & " 11:00:00")}
+        Dato("insert into cajamovimiento (id_sucursal,id_tipomovimientocaja,id_tipoventa,id_usuario,id_usuariosucursal,cantidad,fechaalta) values (5,1,1,5,1,100,@0)", dia & " 20:00:00")
+        Dim folios As New List(Of String)
+        Correr(Sub()
+                   Dim f = Ventanas.FormVentasVsRetiros
+                   f.Show()
+                   f.cmbSucursal.SelectedIndex = f.cmbSucursal.FindStringExact("SUCURSAL 5") : f.cmbVenta.SelectedIndex = f.cmbVenta.FindStringExact("MOSTRADOR")
+                   f.dateFecha.Value = Today.AddDays(-11)
+                   f.TSGenerar.PerformClick()
+                   folios.AddRange(f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+                   f.Close()
+               End Sub)
+        Assert.Equal(ventas.Select(Function(v) CStr(v)), folios.Intersect(ventas.Select(Function(v) CStr(v))))
     End Sub
 
     <Fact>
@@ -218,20 +233,38 @@ Public Class CajaInventarioTests
 
     <Fact>
     Public Sub J097_ArticuloSinInventarioDadoDeAltaEnUnArea()
-        Dato("insert into articulo_no_inventario (id_articulo,nombre,status) values (9097,'SERVILLETA TRANSFER',1)")
+        Dim articulo = "SELECT id_articulo FROM articulo_no_inventario WHERE nombre = 'SERVILLETA TRANSFER'"
         Dim textos = Correr(Sub()
                                 Dim f = Ventanas.FormAltaInventarioTransferencia
                                 f.Show()
+                                f.btnArticuloNuevo.PerformClick()
+                                f.txtArticuloAgregar.Text = "servilleta transfer" : f.btnAgregarAgregar.PerformClick()
                                 f.cmbArea.SelectedValue = 16
                                 f.btnAgregar.PerformClick()
-                                f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = "9097"
+                                f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = CStr(Valor(articulo))
                                 f.txtCantidad.Text = "25"
                                 f.btnAgregar.PerformClick()
                                 f.TSInsertar.PerformClick()
                                 f.Close()
                             End Sub)
         Assert.Equal({"PORFAVOR SELECCIONE UNA ARTICULO PARA AGREGAR", "CAMBIOS REALIZADOS"}, textos)
-        Assert.Equal(25D, CDec(Valor("select existencia from articuloinventariotransferencia where id_articulo=9097 and id_sucursal=16")))
+        Dim id = CInt(Valor(articulo))
+        Assert.Equal(25D, CDec(Valor("select existencia from articuloinventariotransferencia where id_articulo=@0 and id_sucursal=16", id)))
+        ' Transferred from the area the window opens on (the plant, which holds it) to the warehouse, with its ticket.
+        Dim spool = EnSpool(Sub() textos = Responder(Sub()
+                                                         Dim f = Ventanas.FormTransferenciaInterna
+                                                         f.Show()
+                                                         Assert.Equal("PLANTA", f.cmbArea.Text)
+                                                         f.cmbTransferencia.SelectedValue = 17
+                                                         f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = CStr(id)
+                                                         f.txtCantidad.Text = "5"
+                                                         f.btnAgregar.PerformClick()
+                                                         f.TSGuardar.PerformClick()
+                                                         f.Close()
+                                                     End Sub, DialogResult.OK, Sub(d) Impresora(d)))
+        Assert.Equal({"LA INFORMACION HA SIDO GUARDAR", "IMPRESION EXITOSA"}, textos)
+        Assert.Equal("17 5 20.0000", Valor("select concat(t.id_sucursaltransferenciainterna,' ',d.pidio,' ',i.existencia) from transferenciainterna t join transferenciainternadetalle d on d.id_transferenciainterna=t.id_transferenciainterna and d.id_transferenciainternasucursal=t.id_sucursal join articuloinventariotransferencia i on i.id_articulo=d.id_articulo where t.id_sucursal=16 and d.id_articulo=@0", id))
+        Assert.Contains("SERVILLETA TRANSFER", String.Join("", IO.Directory.GetFiles(spool).Select(AddressOf IO.File.ReadAllText)))
     End Sub
 
     <Fact>
@@ -280,7 +313,6 @@ Public Class CajaInventarioTests
     Public Sub J076_AbonoQueSaldaUnFaltanteLoDaPorCobrado()
         Empleado(902, "CARLA ABONO")
         Faltante(902, 60D, 1)
-        Dato("insert into tipopagofaltante (id_tipopagofaltante,tipo,status) values (9076,'EFECTIVO ABONO',1)")
         Dim saldo = CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0"))
         Dato("insert into tesoreriacaja (id_sucursal,fechacaja,corte,status) values (1,curdate()-interval 15 day,0,1)")
         Dim textos = Correr(Sub()
@@ -292,14 +324,14 @@ Public Class CajaInventarioTests
                                 f.lblIDUsuario.Text = "902" : f.lbIDUsuarioSuc.Text = "2"
                                 f.BuscarUsuario()
                                 Dim g = f.DataGridAbonos
-                                g.Rows(0).Cells("TIPO").Value = 9076
+                                g.Rows(0).Cells("TIPO").Value = 1
                                 g.CurrentCell = g.Rows(0).Cells("APLICAR")
                                 g.BeginEdit(True) : g.EditingControl.Text = "60" : g.CurrentCell = g.Rows(0).Cells("TIPO")
                                 Assert.Equal("0.00", f.txtResto.Text)
                                 f.TSInsertar.PerformClick()
                                 f.Close()
                             End Sub, DialogResult.Yes)
-        Assert.Contains("CARLA ABONO  se hará en EFECTIVO ABONO con un abono de 60", textos.Single())
+        Assert.Contains("CARLA ABONO  se hará en EFECTIVO con un abono de 60", textos.Single())
         Assert.Equal("1 60.0000", Valor("select concat(f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902"))
         Assert.Equal(saldo + 60D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
     End Sub

@@ -137,6 +137,7 @@ Public Class SistemaTests
                                                            End Sub)
         Assert.Equal({"Se dieron de baja correctamente los usuarios seleccionados", "Se dieron de alta correctamente los usuarios seleccionados"}, textos)
         Assert.Equal("1", CStr(Valor("select status from usuario where id_usuario = @0", id)))
+        Menu(Function(p) p.tFormAltaUsuarios, Sub(f As FormAltaUsuarios) Assert.True(f.TSHuella.Enabled, "fingerprint enrolment is granted to profile 5"))
     End Sub
 
     <Fact>
@@ -303,10 +304,11 @@ Public Class SistemaTests
     <Fact>
     Public Sub J017_CiudadYCodigoPostal()
         Dim ciudad = "CIUDAD " & Now.Ticks, cp = CStr(Now.Ticks Mod 100000)
-        Dim estado = Dato("insert into estado set estado = @0, status = 1", "ESTADO " & ciudad)
+        Dim estado = 14
         Menu(Function(p) p.tFormAltaCiudad, Sub(f As FormAltaCiudad)
                                     f.txtCiudad.Text = ciudad
-                                    f.comboEstado.SelectedValue = CInt(estado)
+                                    f.comboEstado.SelectedValue = estado
+                                    Assert.Equal("JALISCO", f.comboEstado.Text)
                                     f.TSInsertar.PerformClick()
                                 End Sub)
         Dim idCiudad = Valor("select id_ciudad from ciudad where ciudad = @0 and id_estado = @1", ciudad, estado)
