@@ -396,6 +396,9 @@ INSERT INTO color (id_color, nombre, fondo, fuente, status) VALUES (1,'ROJO',-65
 -- Call-centre time limits in minutes; columnagrid is the column of FormReporteTiemposCallcenter's grid.
 INSERT INTO diferencia_tiempo (clave, id_color, columnagrid, minutos, status) VALUES
  ('DIF1',1,3,5,1), ('DIF2',1,5,5,1), ('DIF3',1,7,10,1), ('DIF4',1,9,20,1), ('DIF5',1,12,45,1);
+-- Mail addresses: the call-centre complaint report (correosync) and zone 1's timed call-centre times report.
+INSERT INTO correosync (callcenter, correo) VALUES (1,'admin@localhost');
+UPDATE zona SET correo = 'admin@localhost' WHERE id_zona = 1;
 
 -- The branch database holds its own copies of the shared catalogues.
 INSERT INTO lannenex.sucursal SELECT * FROM sucursal;
