@@ -51,15 +51,21 @@ Public Class CallCenterTests
                            End Sub)
         Assert.Contains("Respuesta a la queja concluida con éxito. Gracias.", textos)
         Dim quejas As List(Of String) = Nothing
-        Responder(Sub()
-                      Dim r As New FormReporteQuejas
-                      r.Show() : System.Windows.Forms.Application.DoEvents()
-                      r.cmbSucursal.SelectedValue = 2
-                      r.TSGenerar.PerformClick()
-                      quejas = r.gridQuejas.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(5).Value) & "|" & CStr(x.Cells(6).Value)).ToList()
-                      r.Close()
-                  End Sub)
+        Dim correos = Enviados(Sub() textos = Responder(Sub()
+                                                            Dim r As New FormReporteQuejas
+                                                            r.Show() : System.Windows.Forms.Application.DoEvents()
+                                                            r.cmbSucursal.SelectedValue = 2
+                                                            r.TSGenerar.PerformClick()
+                                                            quejas = r.gridQuejas.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(5).Value) & "|" & CStr(x.Cells(6).Value)).ToList()
+                                                            r.TSCorreo.PerformClick()
+                                                            r.Close()
+                                                        End Sub))
         Assert.Contains("EL POLLO LLEGO FRIO|SE REPUSO EL PEDIDO", quejas)
+        ' The report goes by mail to the call-centre addresses of correosync.
+        Assert.Equal({"CORREO ENVIADO CON ÉXITO"}, textos)
+        Dim reporte = correos.Single(Function(c) c.Contains("Subject: Reporte de Quejas y/o Sugerencias Call Center."))
+        Assert.Contains("Destinatarios: admin@localhost", reporte)
+        Assert.Contains(">EL POLLO LLEGO FRIO</td>", reporte)
     End Sub
 
     <Fact>
@@ -165,6 +171,21 @@ Public Class CallCenterTests
         Dim contrato = IO.File.ReadAllText(IO.Directory.GetFiles(spool).Single())
         Assert.Contains("txtFolio: " & evento.Split("|"c)(0) & "-1", contrato)
         Assert.Contains("txtCliente: ANA LOPEZ", contrato)
+        ' A customer's event scheduled in FormProgramacionEvento goes out as a notice to the addresses of setting 18.
+        Dim correos = Enviados(Sub() textos = Responder(Sub()
+                                                            Dim p = Ventanas.FormProgramacionEvento
+                                                            p.Show() : System.Windows.Forms.Application.DoEvents()
+                                                            p.lblIdCliente.Text = CStr(cli) : p.txtSucursal.Text = "1" : p.txtCliente.Text = "ANA LOPEZ"
+                                                            p.txtDireccion.Text = "JARDIN EL ROBLE" : p.txtPaquete.Text = "80 PIEZAS" : p.dtDia.Value = Today.AddDays(20)
+                                                            p.TSGenerar.PerformClick()
+                                                            p.Close()
+                                                        End Sub, DialogResult.Yes))
+        Assert.Equal({"GUARDAR EVENTO" & vbCrLf & "¿DESEA GUARDAR LA ALTA DEL EVENTO?", "EL EVENTO HA SIDO REGISTRADO"}, textos)
+        Dim aviso = correos.Single(Function(c) c.Contains("Subject: PROGRAMACION DE EVENTO PARA EL FOODTRUCK"))
+        Assert.Contains("Destinatarios: admin@localhost", aviso)
+        Assert.Contains("SE HA PROGRAMADO UN EVENTO", aviso)
+        Assert.Contains("JARDIN EL ROBLE", aviso)
+        Assert.Contains("80 PIEZAS", aviso)
     End Sub
 
     <Fact>

@@ -92,20 +92,26 @@ Public Class ReportesVentasTests
     Public Sub J145_OrdenDeServicio_SeGuardaYSeVeEnElReporte()
         Dim depto = Dato("insert into departamentos set nombre = @0, correo = 'mantenimiento@localhost', servicio = 1, status = 1", "MANTENIMIENTO " & Now.Ticks)
         Dim textos As New List(Of String)
-        For Each trabajo In {"CORTO", "LA FREIDORA DOS NO CALIENTA DESDE AYER"}
-            textos.AddRange(Responder(ConListaDeBusqueda(Sub()
-                                          Dim f As New FormOrdenServicio
-                                          f.Show() : System.Windows.Forms.Application.DoEvents()
-                                          f.BusquedaArt = True
-                                          f.txtProblema.Text = "SUCURSAL 5" : f.lblIdSucursal.Text = "5"
-                                          f.cmbDepartamento.SelectedValue = CInt(depto)
-                                          f.txtTrabajoSolicitado.Text = trabajo
-                                          f.TSGenerar.PerformClick()
-                                          f.Close()
-                                      End Sub), DialogResult.Yes))
-        Next
+        Dim correos = Enviados(Sub()
+                                   For Each trabajo In {"CORTO", "LA FREIDORA DOS NO CALIENTA DESDE AYER"}
+                                       textos.AddRange(Responder(ConListaDeBusqueda(Sub()
+                                                                     Dim f As New FormOrdenServicio
+                                                                     f.Show() : System.Windows.Forms.Application.DoEvents()
+                                                                     f.BusquedaArt = True
+                                                                     f.txtProblema.Text = "SUCURSAL 5" : f.lblIdSucursal.Text = "5"
+                                                                     f.cmbDepartamento.SelectedValue = CInt(depto)
+                                                                     f.txtTrabajoSolicitado.Text = trabajo
+                                                                     f.TSGenerar.PerformClick()
+                                                                     f.Close()
+                                                                 End Sub), DialogResult.Yes))
+                                   Next
+                               End Sub)
         Assert.Contains("SE DEBE ESCRIBIR MINIMO 25 CARACTERES", textos)
         Assert.Contains("LA ORDEN DE SERVICIO HA SIDO REGISTRADA", textos)
+        ' The order goes by mail to the department, with a copy to the addresses of setting 15.
+        Dim orden = correos.Single(Function(c) c.Contains("Subject: Orden de servicio"))
+        Assert.Contains("Destinatarios: mantenimiento@localhost, admin@localhost", orden)
+        Assert.Contains("LA FREIDORA DOS NO CALIENTA DESDE AYER", orden)
         Dim areas As List(Of String) = Nothing
         Responder(Sub()
                       Dim r As New FormReporteOrdenesServicio

@@ -75,6 +75,34 @@ Public Class SistemaTests
     End Sub
 
     <Fact>
+    Public Sub J002_LosTemporizadoresEnvianSusCorreos()
+        ' The call-centre times go by mail to each zone with an address, once a day from HORA_CORREO_TCC on.
+        Dim zona = "ZONA " & Now.Ticks
+        Dato("insert into zona set descripcion = @0, correo = 'zona@localhost', status = 1", zona)
+        Dim hora = CStr(Valor("select valor from configuracionesauditoria where configuracion = 'HORA_CORREO_TCC'"))
+        Dato("update configuracionesauditoria set valor = '00:00' where configuracion = 'HORA_CORREO_TCC'")
+        Dim correos As List(Of String)
+        Try
+            correos = Enviados(Sub() EnPrograma(Sub() Evento(Ventanas.FormPrincipal.timerReporteAutomatico, "OnTick", EventArgs.Empty)))
+        Finally
+            Dato("update configuracionesauditoria set valor = @0 where configuracion = 'HORA_CORREO_TCC'", hora)
+        End Try
+        Dim tiempos = correos.Single(Function(c) c.Contains("REPORTE TIEMPOS DE CALLCENTER " & zona & " FECHA: " & Today.ToString("dd/MM/yyyy")))
+        Assert.Contains("Destinatarios: zona@localhost", tiempos)
+        Assert.Contains("Subject: Reporte de Tiempos Call Center por Zona.", tiempos)
+        Assert.Equal(1L, Valor("select count(*) from zona where descripcion = @0 and date(fechaenvio) = curdate()", zona))
+        ' The day's incidents go by mail to CORREO INCIDENCIAS from 17:00 on, and are marked sent; no box is shown.
+        Dim clave = "SUC" & Now.Ticks
+        Dim criterio = Dato("insert into criterios_aceptacion set id_sucursal = 1, color = @0, tipo_informe = 'DIARIO', status = 1", clave)
+        Dim suceso = Dato("insert into sucesos set id_sucursal = 2, sistema = 'SISTEMA ADMINISTRATIVO', procedimiento = 'Prueba', id_criterioaceptacion = @0, detalles = @1, id_usuario = 5, id_usuariosucursal = 1", criterio, "DETALLE " & clave)
+        Dim tarde = Now.TimeOfDay >= New TimeSpan(17, 0, 0), textos As List(Of String) = Nothing
+        correos = Enviados(Sub() textos = Responder(Sub() Evento(Ventanas.FormPrincipal.TimerCorreoSucesos, "OnTick", EventArgs.Empty)))
+        Assert.Empty(textos)
+        Assert.Equal(tarde, correos.Any(Function(c) c.Contains("Destinatarios: admin@localhost") AndAlso c.Contains(">DETALLE " & clave & "</td>")))
+        Assert.Equal(If(tarde, 1, 0), CInt(Valor("select enviado from sucesos where id_suceso = @0", suceso)))
+    End Sub
+
+    <Fact>
     Public Sub J003_RecordatorioDeEventosYVerEvento()
         Dim nombre = "EVENTO " & Now.Ticks
         Dim cliente = Dato("insert into cliente set id_sucursal = 1, nombre = @0, apellido = 'X', status = 1", nombre)
@@ -242,15 +270,21 @@ Public Class SistemaTests
         Dim tipo = Dato("insert into tipo_suceso set clave = @0, id_criterioaceptacion = @1, descripcion = @2, sistema = 'SISTEMA ADMINISTRATIVO', status = 1", clave, criterio, "TIPO " & clave)
         Dim motivo = Dato("insert into sucesos_motivos set id_sucursal = 1, id_tiposuceso = @0, motivo = @1, status = 1", tipo, "MOTIVO " & clave)
         EnPrograma(Sub() Call New ClassConexion().GuardarSuceso(2, "SISTEMA ADMINISTRATIVO", "FormPrueba", "Prueba", CInt(criterio), CInt(motivo), "DETALLE " & clave, 5, 1))
-        Dim filas As New List(Of String)
-        Menu(Function(p) p.tFormReporteSucesos, Sub(f As FormReporteSucesos)
-                                                    f.ComboMotivo.SelectedValue = CInt(tipo)
-                                                    f.TSGenerar.PerformClick()
-                                                    For Each r As DataGridViewRow In f.dgvSucesos.Rows
-                                                        filas.Add(String.Join("|", r.Cells.Cast(Of DataGridViewCell).Take(6).Select(Function(c) CStr(c.Value))))
-                                                    Next
-                                                End Sub)
+        Dim filas As New List(Of String), textos As List(Of String) = Nothing
+        Dim correos = Enviados(Sub() textos = Menu(Function(p) p.tFormReporteSucesos, Sub(f As FormReporteSucesos)
+                                                                                       f.ComboMotivo.SelectedValue = CInt(tipo)
+                                                                                       f.TSGenerar.PerformClick()
+                                                                                       For Each r As DataGridViewRow In f.dgvSucesos.Rows
+                                                                                           filas.Add(String.Join("|", r.Cells.Cast(Of DataGridViewCell).Take(6).Select(Function(c) CStr(c.Value))))
+                                                                                       Next
+                                                                                       f.TSCorreo.PerformClick()
+                                                                                   End Sub))
         Assert.Equal({"SUCURSAL 2|SISTEMA ADMINISTRATIVO|TIPO " & clave & "|ADMINISTRADOR|MOTIVO " & clave & "|DETALLE " & clave}, filas)
+        ' The list goes by mail to the address of CORREO INCIDENCIAS.
+        Assert.Equal({"CORREO ENVIADO"}, textos)
+        Dim lista = correos.Single(Function(c) c.Contains("Subject: INFORMACION DE SUCESOS"))
+        Assert.Contains("Destinatarios: admin@localhost", lista)
+        Assert.Contains("<td align='center' style='padding: 5px;'>DETALLE " & clave & "</td>", lista)
     End Sub
 
     <Fact>
