@@ -29,7 +29,7 @@ Public Class FormAutorizacionesSimples
                 If validar() Then
                     P1.Visible = False
                     P2.Visible = True
-                    Me.Hide()
+                    Me.Close()
 
                 Else
                     txtUsuario.Focus()

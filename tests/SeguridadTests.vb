@@ -40,14 +40,17 @@ Public Class SeguridadTests
 
     <Fact>
     Public Sub J012_AutorizacionMotivoYResumen()
-        ' A stock adjustment asks for a supervisor: a user without the right is refused, admin is returned.
-        Dim ajuste As New FormAjusteInventarioArticulos, autorizado As Object = Nothing
-        Dim textos = Dialogo(Of FormAutorizacionesSimples)(Sub() autorizado = Llamar(ajuste, "Autorizar", "AUTORIZAAJUSTE"),
-            Sub(a)
+        ' A stock adjustment asks for a supervisor: a user without the right is refused, admin is returned and the adjustment window takes input again.
+        Dim ajuste As New FormAjusteInventarioArticulos, autorizado As Object = Nothing, usable As Boolean
+        EnPrograma(Sub() ajuste.Show())
+        Dim textos = Responder(Sub() autorizado = Llamar(ajuste, "Autorizar", "AUTORIZAAJUSTE"), DialogResult.OK,
+            Sub(a As FormAutorizacionesSimples)
                 a.txtUsuario.Text = "NADIE" : a.btnAceptar.PerformClick()
                 a.txtUsuario.Text = "admin" : a.btnAceptar.PerformClick()
             End Sub)
+        EnPrograma(Sub() usable = ajuste.Enabled)
         EnPrograma(Sub() ajuste.Dispose())
+        Assert.True(usable)
         Assert.Equal({"EL USUARIO QUE INGRESO NO TIENE PERMISOS " & vbNewLine & "PARA LA ACCIÓN QUE QUIERE REALIZAR"}, textos)
         Assert.True(CBool(autorizado))
         Assert.Equal(5, IDUsuarioAjuste)
