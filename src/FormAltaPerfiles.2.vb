@@ -338,7 +338,7 @@ Partial Public Class FormAltaPerfiles
         If Trim(txtNombre.Text.Length) > 0 Then
             ' Val turns a non-numeric id into 0, so only a number is placed in the query.
             TIPOUSUARIO = (cnx.DevolverCAMPO(Me.Name, "select ID_TIPOUSUARIO from perfil where id_perfil=" & Val(txtID.Text) & ";"))
-            If Trim(TIPOUSUARIO.Length) > 0 Then comboTipoUsuario.SelectedValue = Trim(TIPOUSUARIO)
+            If Trim(TIPOUSUARIO.Length) > 0 Then comboTipoUsuario.SelectedValue = CInt(TIPOUSUARIO)
             ' Display mode overlays the stored permissions on the grids' current rows without
             ' unchecking them first.
             RecorrerControles(, txtID.Text, True)

@@ -504,7 +504,7 @@ Public Class FormDetallesVentas
     Private Sub FormDetallesVentas_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         gridDetalles.Focus()
         colorearGrid()
-        cmbSucursal.SelectedValue = suc
+        cmbSucursal.SelectedValue = CInt(suc)
     End Sub
 
     Private Sub TSSalir_Click(sender As Object, e As EventArgs) Handles TSSalir.Click

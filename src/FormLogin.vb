@@ -92,7 +92,7 @@ Public Class FormLogin
                                     If login.IDSuc > 0 Then
                                         SucursalCombobox.SelectedValue = login.IDSuc
                                     Else
-                                        SucursalCombobox.SelectedValue = IDSucursalServer
+                                        SucursalCombobox.SelectedValue = CInt(IDSucursalServer)
                                     End If
                                 Else
                                     cnx.LlenarCombo("select id_sucursal,nombre from sucursal where ip= '" + MySql.Data.MySqlClient.MySqlHelper.EscapeString(ServerTextBox.Text) + "' order by nombre asc", SucursalCombobox, "nombre", "id_sucursal")

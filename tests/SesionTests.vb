@@ -1,11 +1,11 @@
-''' <summary>J001: signing in at a branch opens the main window; a wrong password keeps the login window.</summary>
+''' <summary>J001: signing in at the preselected server branch opens the main window; a wrong password keeps the login window.</summary>
 Public Class SesionTests
 
     Private Sub Entrar(ByVal clave As String)
         Dim login = Ventanas.FormLogin
         login.ServerTextBox.Text = "127.0.0.1"
         login.Show()
-        login.SucursalCombobox.SelectedValue = 1
+        Assert.Equal(1, CInt(login.SucursalCombobox.SelectedValue))
         login.UsernameTextBox.Text = "admin"
         login.PasswordTextBox.Text = clave
         Teclear(login.PasswordTextBox, ChrW(13))

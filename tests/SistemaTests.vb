@@ -150,7 +150,9 @@ Public Class SistemaTests
                                                   grid.Rows(0).Cells(0).Value = True
                                                   filas = Todos(f.TabPermisos).OfType(Of DataGridView).Sum(Function(g) g.Rows.Count)
                                                   f.TSInsertar.PerformClick()
-                                              End Sub)
+                                                  f.btnBuscar.PerformClick()
+                                                  f.TSGuardar.PerformClick()
+                                              End Sub, consulta:=Sub(c) Elegir(c, nombre))
         Dim perfil = Valor("select id_perfil from perfil where id_tipousuario = 1 and perfil = @0", nombre)
         Assert.Equal(CStr(filas), CStr(Valor("select count(*) from perfildetalle where id_perfil = @0", perfil)))
         Assert.NotEqual("0", CStr(Valor("select sum(status) from perfildetalle where id_perfil = @0", perfil)))

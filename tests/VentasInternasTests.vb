@@ -214,6 +214,7 @@ Public Class VentasInternasTests
                 Dialogo(Of FormDetallesVentas)(Sub() boton.PerformClick(),
                     Sub(d)
                         Assert.Equal(CStr(venta), d.txtFolio.Text)
+                        Assert.Equal("SUCURSAL 26", d.cmbSucursal.Text)
                         Dialogo(Of FormMotivoSucesos)(Sub() d.TSCancelar.PerformClick(), Sub(m) m.btnAceptar.PerformClick())
                     End Sub)
             End Sub, DialogResult.OK)
