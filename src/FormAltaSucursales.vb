@@ -316,7 +316,7 @@ Public Class FormAltaSucursales
                 End If
 
                 If Not res.GetValue(6) Is DBNull.Value Then
-                    DateSucursal.Text = res.GetValue(6)
+                    DateSucursal.Value = res.GetValue(6)
                 Else
                     DateSucursal.Text = ""
                 End If
@@ -368,7 +368,7 @@ Public Class FormAltaSucursales
                     lblIDColonia.Text = res.GetValue(12)
                 End If
                 If Not res.GetValue(13) Is DBNull.Value Then
-                    DateTimeHoraSalida.Text = res.GetValue(13)
+                    DateTimeHoraSalida.Value = Date.Parse(res.GetValue(13))
 
                 End If
                 If Not res.GetValue(14) Is DBNull.Value Then

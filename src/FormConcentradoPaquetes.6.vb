@@ -354,8 +354,8 @@ Partial Public Class FormConcentradoPaquetes
         cnx.LlenarCombo("select 0 as id_sucursal,'MOSTRAR TODAS' as nombre union select id_sucursal,nombre from sucursal where venta=1 and status=1;", cmbSucursal, "nombre", "id_sucursal")
         cnx.LlenarCombo("select 0 as id_familia,'MOSTRAR TODAS' as familia  union select id_familia,familia from familia where status=1;", cmbFamilia, "familia", "id_familia")
         cnx.LlenarCombo("SELECT 'MOSTRAR TODOS' AS TIPO, 0 AS ID_TIPOVENTA UNION SELECT tipo,id_tipoventa FROM tipoventa WHERE mostrador = 1 OR domicilio = 1 OR consumo = 1 OR cortesia = 1;", cmbTipoVenta, "tipo", "id_tipoventa")
-        hora1.Text = "08:00:00"
-        hora2.Text = "21:00:00"
+        hora1.Value = Date.Parse("08:00:00")
+        hora2.Value = Date.Parse("21:00:00")
     End Sub
 
     Private Sub TSExcel_Click(sender As Object, e As EventArgs) Handles TSExcel.Click

@@ -145,14 +145,12 @@ Public Class FormReporteGraficoVentasCallCenter
         'Formatos de Hora
 
         hora1.CustomFormat = "hh:mm tt"
-        ' Format must be Custom before Text is set, so "10:00 am" is parsed with the hh:mm tt
-        ' pattern.
         hora1.Format = DateTimePickerFormat.Custom
-        hora1.Text = "10:00 am"
+        hora1.Value = Date.Parse("10:00 am")
 
         hora2.CustomFormat = "hh:mm tt"
         hora2.Format = DateTimePickerFormat.Custom
-        hora2.Text = "07:00 pm"
+        hora2.Value = Date.Parse("07:00 pm")
 
     End Sub
 

@@ -150,15 +150,20 @@ Public Class ReportesVentasTests
         Dim empresa = "EMPRESA " & Now.Ticks
         Dim art = Dato("insert into articulo set nombre = 'CORTESIA', status = 1")
         Dato("insert into cortesia set id_articulo = @0, id_sucursal = 1, cantidad = 3, empresa = @1, codigo = 'C1', canjeado = 0, status = 1", art, empresa)
-        Dim empresas As List(Of String) = Nothing
-        Responder(Sub()
+        Dim empresas As List(Of String) = Nothing, horas As String = Nothing
+        Responder(EnMexico(Sub()
                       Dim f As New FormReporteCortesias
                       f.Show() : System.Windows.Forms.Application.DoEvents()
                       f.CheckNoCanjeado.Checked = True
                       empresas = Columna(f.DataGridCortesia, "empresa")
                       f.Close()
-                  End Sub)
+                      Dim p As New FormConcentradoPaquetes
+                      p.Show() : System.Windows.Forms.Application.DoEvents()
+                      horas = p.hora1.Value.ToString("HH:mm") & "-" & p.hora2.Value.ToString("HH:mm")
+                      p.Close()
+                  End Sub))
         Assert.Contains(empresa, empresas)
+        Assert.Equal("08:00-21:00", horas)
     End Sub
 
     <Fact>

@@ -341,9 +341,10 @@ Public Class SistemaTests
     Public Sub J015_SucursalConColoniaYSusAjustesDeInventario()
         Dim nombre = "SUC " & Now.Ticks
         Dim ciudad = Dato("insert into ciudad set ciudad = @0, id_estado = 1, status = 1", "CIUDAD " & nombre)
-        Dim cp = Dato("insert into cp set cp = @0, id_ciudad = @1, status = 1", CStr(Now.Ticks Mod 100000), ciudad)
-        Dim colonia = Dato("insert into colonia set nombre = @0, id_cp = @1, id_sucursal = 1, status = 1", "COLONIA " & nombre, cp)
-        Menu(Function(p) p.tFormAltaSucursales, Sub(f As FormAltaSucursales)
+        Dim cp = Dato("insert into cp set cp = @0, id_ciudad = @1, id_sucursalalta = 1, status = 1", CStr(Now.Ticks Mod 100000), ciudad)
+        Dim colonia = Dato("insert into colonia set nombre = @0, id_cp = @1, id_cpsucursal = 1, id_sucursal = 1, status = 1", "COLONIA " & nombre, cp)
+        Dim buscado = "COLONIA " & nombre
+        EnPrograma(ReportesVentasTests.EnMexico(Sub() Menu(Function(p) p.tFormAltaSucursales, Sub(f As FormAltaSucursales)
                                                     f.comboCiudad.SelectedValue = CInt(ciudad)
                                                     ' The branches found by name show in a list under the box; Escape closes it.
                                                     f.txtNombre.Text = nombre
@@ -353,8 +354,11 @@ Public Class SistemaTests
                                                     f.btnBuscarColonia.PerformClick()
                                                     f.CheckSucursalVenta.Checked = False
                                                     f.TSInsertar.PerformClick()
-                                                End Sub, consulta:=Sub(c) Elegir(c, "COLONIA " & nombre))
-        Assert.Equal(CStr(colonia), CStr(Valor("select id_colonia from sucursal where nombre = @0 and ip = '127.0.0.1' and venta = 0", nombre)))
+                                                    ' Reopened through the branch lookup and modified.
+                                                    buscado = nombre : f.btnBuscarSucursal.PerformClick()
+                                                    f.txtCalle.Text = "CALLE 2" : f.TSGuardar.PerformClick()
+                                                End Sub, consulta:=Sub(c) Elegir(c, buscado))))
+        Assert.Equal(CStr(colonia), CStr(Valor("select id_colonia from sucursal where nombre = @0 and ip = '127.0.0.1' and venta = 0 and calle = 'CALLE 2'", nombre)))
         Assert.Equal("3", CStr(Valor("select count(*) from configuracionesauditoria where configuracion like @0", "% " & nombre)))
     End Sub
 

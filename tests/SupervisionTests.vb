@@ -59,8 +59,9 @@ Public Class SupervisionTests
         Pedido(92010, 92001, #3/3/2021 12:00:00 PM#, #3/3/2021 1:00:00 PM#, 3, 1, 1, 100)
         Pedido(92011, 92001, #3/3/2021 3:00:00 PM#, #3/3/2021 4:00:00 PM#, 3, 1, 1, 150)
         Dim puntos As List(Of String) = Nothing, titulo As String = Nothing
-        Responder(Sub() Ventanas.FormPrincipal.tFormReporteGraficoVentasCallCenter.PerformClick(), ventana:=Sub(d)
+        Responder(ReportesVentasTests.EnMexico(Sub() Ventanas.FormPrincipal.tFormReporteGraficoVentasCallCenter.PerformClick()), ventana:=Sub(d)
                       Dim f = CType(d, FormReporteGraficoVentasCallCenter)
+                      Assert.Equal("10:00-19:00", f.hora1.Value.ToString("HH:mm") & "-" & f.hora2.Value.ToString("HH:mm"))
                       f.fecha1.Value = #3/3/2021# : f.fecha2.Value = #3/3/2021#
                       f.TSReporte.PerformClick()
                       puntos = f.Chart1.Series(0).Points.Select(Function(x) x.AxisLabel & "=" & x.YValues(0)).ToList()
