@@ -29,7 +29,7 @@ Public Class FormReporteTiempoReparto
             DgvDatos.DataSource = Nothing
             fechainicio = funciones.ConvertirFechaaMysql(dtpInicio.Value)
             fechafin = funciones.ConvertirFechaaMysql(dtpFin.Value)
-            If dtpInicio.Value > dtpFin.Value Then
+            If dtpInicio.Value.Date > dtpFin.Value.Date Then
                 ShowMessage.ShowMsg("La fecha de Inicio no puede ser mayor a la Final", ShowMsgImage.Alert)
                 dtpInicio.Focus()
                 Exit Sub

@@ -56,7 +56,7 @@ Public Class FormReporteTiemposMostrador
             Dim totalMinutos As Integer
             Dim TotalMinutosSucursal As Integer = 0
 
-            If dtInicio.Value > dtFin.Value Then
+            If dtInicio.Value.Date > dtFin.Value.Date Then
                 ShowMessage.ShowMsg("LA FECHA DE INICIO TIENE QUE SER MENOR QUE LA FINAL", ShowMsgImage.Alert)
                 dtInicio.Focus()
                 Exit Sub
@@ -65,7 +65,7 @@ Public Class FormReporteTiemposMostrador
 
             ' Checked even when ckHora is off, so the hour pickers must be in order before any
             ' report runs.
-            If dtHoraInicio.Value > dtHoraFin.Value Then
+            If dtHoraInicio.Value.ToString("HH:mm:ss") > dtHoraFin.Value.ToString("HH:mm:ss") Then
                 ShowMessage.ShowMsg("LA HORA DE INICIO TIENE QUE SER MAYOR QUE LA HORA FINAL", ShowMsgImage.Alert)
                 dtHoraInicio.Focus()
                 Exit Sub

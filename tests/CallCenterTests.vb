@@ -91,8 +91,14 @@ Public Class CallCenterTests
     Public Sub J131_ReporteRepartidores_DaLosPedidosPorRepartidor()
         Dim venta = ReportesVentasTests.Venta("DOMICILIO", 26, 1, 2, 90, "2020-06-06 14:00:00")
         Dato("insert into tiempo set id_sucursal = 26, id_venta = @0, id_ventasucursal = 26, id_usuariorepartidor = 5, id_usuariorepartidorsucursal = 1, horaventa = '2020-06-06 14:00:00', horavuelta = '2020-06-06 14:40:00'", venta)
-        Dim fila As String = Nothing
-        Responder(Sub()
+        ' Today's delivered call-centre order, for the delivery and counter time reports on their default range.
+        Dim hoy = ReportesVentasTests.Venta("DOMICILIO HOY", 26, 1, 2, 90, Today.ToString("yyyy-MM-dd 10:00:00"))
+        Dato("insert into tiempo set id_sucursal = 26, id_venta = @0, id_ventasucursal = 26, id_usuariorepartidor = 5, id_usuariorepartidorsucursal = 1, horaventa = curdate() + interval 600 minute, horapaquete = curdate() + interval 630 minute", hoy)
+        Dim tmp = Dato("insert into ventatmp set id_sucursal = 1, id_sucursalenvia = 26, pagototal = 90, status = 1")
+        Dato("insert into ventatmpdetalle set id_sucursal = 1, id_venta = @0, id_ventasucursal = 1, cantidad = 1", tmp)
+        Dato("insert into callcenter_status_pedidos set id_tipoventa = 2, id_venta = @0, id_ventasucursal = 26, id_ventatmp = @1, id_ventatmpsucursal = 1, fechaalta = curdate() + interval 600 minute, fecharegreso = curdate() + interval 640 minute", hoy, tmp)
+        Dim fila As String = Nothing, totales As String = Nothing
+        Dim textos = Responder(Sub()
                       Dim f As New FormReporteRepartidores
                       f.Show() : System.Windows.Forms.Application.DoEvents()
                       f.fecha1.Value = #6/6/2020# : f.fecha2.Value = #6/6/2020#
@@ -100,8 +106,18 @@ Public Class CallCenterTests
                       Dim r = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("SUCURSAL").Value) = "SUCURSAL 26")
                       fila = r.Cells("VENTAS DE DOMICILIO").Value & "|" & r.Cells("NUM. DE PEDIDOS POR REPARTIDOR").Value
                       f.Close()
+                      Dim t As New FormReporteTiempoReparto, m As New FormReporteTiemposMostrador
+                      t.Show() : m.Show() : System.Windows.Forms.Application.DoEvents()
+                      t.txtTiempo.Text = "00:40:00" : t.CheckListSucursales.SetItemChecked(t.CheckListSucursales.FindStringExact("SUCURSAL 26"), True)
+                      t.TSGenerar.PerformClick()
+                      m.rbDomicilio.Checked = True : m.txtMinutos.Text = "20"
+                      m.TSGenerar.PerformClick()
+                      totales = t.lblTotal.Text & "|" & m.txtRegistros.Text
+                      t.Close() : m.Close()
                   End Sub)
         Assert.Equal("1|(1) ADMINISTRADOR ", fila)
+        Assert.Empty(textos)
+        Assert.Equal("Total Pedidos: 1|1", totales)
     End Sub
 
     <Fact>
