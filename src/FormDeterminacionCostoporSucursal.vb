@@ -37,7 +37,7 @@ Public Class FormDeterminacionCostoporSucursal
                     "SELECT ID_ARTICULO,PRECIOUNITARIO,FECHAALTA " & _
                     "FROM compraprecioarticulo where status=1 " & _
                     "and date(fechaalta) <= date(date_add('" & FechaInicio & "', interval -1 day)) " & _
-                    "order by fechaalta desc) as ids " & _
+                    "order by fechaalta desc limit 18446744073709551615) as ids " & _
                     "group by id_articulo) " & _
                     "as c on c.id_articulo=a.id_articulo " & _
                     "where i.id_sucursal='" & row(0) & "' " & _
@@ -57,7 +57,7 @@ Public Class FormDeterminacionCostoporSucursal
                         "SELECT ID_ARTICULO,PRECIOUNITARIO,FECHAALTA " & _
                         "FROM compraprecioarticulo where status=1 " & _
                         "and date(fechaalta) <= date(date_add('" & FechaInicio & "', interval -1 day)) " & _
-                        "order by fechaalta desc) as ids " & _
+                        "order by fechaalta desc limit 18446744073709551615) as ids " & _
                         "group by id_articulo) " & _
                         "as c on c.id_articulo=a.id_articulo " & _
                         "where i.id_sucursal='" & row(0) & "' " & _
@@ -90,7 +90,7 @@ Public Class FormDeterminacionCostoporSucursal
                                 "SELECT id_articulo, preciounitario, fechaalta " & _
                                 "FROM compraprecioarticulo where status=1 " & _
                                 "and date(fechaalta) <= '" & FechaFin & "' " & _
-                                "order by fechaalta desc) as ids " & _
+                                "order by fechaalta desc limit 18446744073709551615) as ids " & _
                                 "group by id_articulo) as c on c.id_articulo=a.id_articulo " & _
                                 "where date(v.fechaalta) between '" & FechaInicio & "' and '" & FechaFin & "'  " & _
                                 "and v.id_sucursalventa='" & row(0) & "' and a.ID_TIPOARTICULO=1 and v.status=1 and vd.status=1;")
@@ -108,7 +108,7 @@ Public Class FormDeterminacionCostoporSucursal
                                 "SELECT id_articulo, preciounitario, fechaalta " & _
                                 "FROM compraprecioarticulo where status=1 " & _
                                 "and date(fechaalta) <= '" & FechaFin & "' " & _
-                                "order by fechaalta desc) as ids " & _
+                                "order by fechaalta desc limit 18446744073709551615) as ids " & _
                                 "group by id_articulo) as c on c.id_articulo=a.id_articulo " & _
                                 "where im.id_sucursal='" & row(0) & "' and date(im.fechaalta) between '" & FechaInicio & "' and '" & FechaFin & "' " & _
                                 "and im.status=1 and imd.status=1 " & _
@@ -133,7 +133,7 @@ Public Class FormDeterminacionCostoporSucursal
                                 "SELECT id_articulo, preciounitario, fechaalta " & _
                                 "FROM compraprecioarticulo where status=1 " & _
                                 "and date(fechaalta) <= '" & FechaFin & "' " & _
-                                "order by fechaalta desc) as ids " & _
+                                "order by fechaalta desc limit 18446744073709551615) as ids " & _
                                 "group by id_articulo) as c on c.id_articulo=a.id_articulo " & _
                                 "where im.id_sucursal='" & row(0) & "' and date(im.fechaalta) between '" & FechaInicio & "' and '" & FechaFin & "' " & _
                                 "and im.status=1 and imd.status=1 " & _
@@ -154,7 +154,7 @@ Public Class FormDeterminacionCostoporSucursal
                            "SELECT id_articulo, preciounitario, fechaalta " & _
                            "FROM compraprecioarticulo where status=1 " & _
                            "and date(fechaalta) <= '" & FechaFin & "' " & _
-                           "order by fechaalta desc) as ids " & _
+                           "order by fechaalta desc limit 18446744073709551615) as ids " & _
                            "group by id_articulo) as c on c.id_articulo=a.id_articulo " & _
                            "where i.id_sucursal='" & row(0) & "' " & _
                            "and date(i.fechaalta)='" & FechaFin & "' and i.status=1 and a.id_tipoarticulo=1;"

@@ -148,6 +148,7 @@ Public Class InventarioReportesTests
     Public Sub J094_CostoConsumidoGlobalYPorSucursal()
         Dato("insert into articulo (id_articulo,nombre,id_tipoarticulo,status) values (99530,'PECHUGA COSTO',1,1)")
         Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99530,1,20,curdate()-interval 410 day,1)")
+        Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99530,1,25,curdate()-interval 405 day,1)")
         Dato("insert into inventario (id_articulo,id_sucursal,status) values (99530,26,1)")
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99530,26,10,curdate()-interval 401 day,1),(99530,26,6,curdate()-interval 399 day,1)")
         Dato("insert into compra (id_compra,id_sucursal,status,fechaalta) values (99530,1,1,curdate()-interval 400 day)")
@@ -164,14 +165,14 @@ Public Class InventarioReportesTests
         Espera()
         EnMexico(Sub()
                      Dim celda = Function(concepto As String, c As Integer) g.DataGridCosto.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = concepto).Cells(c).Value
-                     Assert.Equal({"$200.00", "$100.00", "$120.00", "$180.00", "$400.00", "45.00"}, {celda("INVENTARIO INICIAL", 1), celda("TOTAL DE COMPRAS", 1), celda("INVENTARIO FINAL", 2), celda("COSTO CONSUMIDO: ", 1), celda("VENTAS DEL PERIODO", 2), celda("% DE COSTO: ", 1)})
+                     Assert.Equal({"$250.00", "$100.00", "$150.00", "$200.00", "$400.00", "50.00"}, {celda("INVENTARIO INICIAL", 1), celda("TOTAL DE COMPRAS", 1), celda("INVENTARIO FINAL", 2), celda("COSTO CONSUMIDO: ", 1), celda("VENTAS DEL PERIODO", 2), celda("% DE COSTO: ", 1)})
                      g.Close()
                      Dim s = Ventanas.FormDeterminacionCostoporSucursal
                      s.Show()
                      s.DateInicio.Value = Today.AddDays(-400) : s.DateFin.Value = Today.AddDays(-399)
                      s.btnBuscar.PerformClick()
                      Dim fila = s.DataGridCosto.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("SUCURSAL").Value) = "SUCURSAL 26")
-                     Assert.Equal({"$200.00", "$120.00", "$80.00", "$400.00", "20.00%"}, {"INVENTARIOINICIAL", "INVENTARIOFINAL", "INVENTARIOCONSUMIDO", "VENTASTOTALES", "COSTO"}.Select(Function(n) CStr(fila.Cells(n).Value)))
+                     Assert.Equal({"$250.00", "$150.00", "$100.00", "$400.00", "25.00%"}, {"INVENTARIOINICIAL", "INVENTARIOFINAL", "INVENTARIOCONSUMIDO", "VENTASTOTALES", "COSTO"}.Select(Function(n) CStr(fila.Cells(n).Value)))
                      s.Close()
                  End Sub)
     End Sub
