@@ -171,7 +171,7 @@ Public Class CallCenterTests
     Public Sub J133_PedidoEspecial_SeGuardaConSuAnticipo()
         Dim cli = Cliente("44" & (Now.Ticks Mod 100000000))
         Dim art = Dato("insert into articulo set nombre = @0, precioventa = 150, venta = 1, status = 1", "PAQUETE FIESTA " & Now.Ticks)
-        Dim textos = Responder(ConListaDeBusqueda(Sub()
+        Dim textos = Responder(Sub()
                                    Dim f = Ventanas.FormPedidosEspeciales
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
                                    f.TSGuardar.PerformClick()
@@ -186,7 +186,7 @@ Public Class CallCenterTests
                                    f.txtEfectivo.Text = "100" : f.btnEfectivo.PerformClick() : f.btnGuardar.PerformClick()
                                    f.TSGuardar.PerformClick()
                                    f.Close()
-                               End Sub), DialogResult.Yes, Sub(d)
+                               End Sub, DialogResult.Yes, Sub(d)
                                                                Dim g = CType(d, FormConsultaArticulos).DataGridProveedores
                                                                g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(art)).Selected = True
                                                                d.Close()

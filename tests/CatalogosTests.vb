@@ -5,7 +5,7 @@ Public Class CatalogosTests
     Private Shared Function Menu(item As ToolStripItem, ventana As Action(Of Form), Optional respuesta As DialogResult = DialogResult.OK) As List(Of String)
         IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1 : Servidor = 1
         Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
-        Return Abrir(Of Form)(AddressOf item.PerformClick, ventana, respuesta, True)
+        Return Abrir(Of Form)(AddressOf item.PerformClick, ventana, respuesta)
     End Function
 
     ''' <summary>Inside a window: runs accion and, in the picker it opens, selects the row holding valor and closes it.</summary>

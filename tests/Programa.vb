@@ -26,9 +26,8 @@ Public Module Programa
                                       control = New Control()
                                       control.CreateControl()
                                       Dim h = control.Handle
-                                      ' Under Mono a grid whose leading columns are hidden can throw while painting (RefreshScrollBars);
-                                      ' the error is written out, so that it does not end the window thread of the tests that follow.
-                                      AddHandler System.Windows.Forms.Application.ThreadException, Sub(o, e) Console.WriteLine(e.Exception)
+                                      ' The program's own start (My.Application's Startup) sets how the window thread's errors are handled.
+                                      Evento(MyProject.Application, "OnStartup", New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({})))
                                   Catch ex As Exception
                                       arranque = ex
                                   Finally
@@ -121,9 +120,9 @@ Public Module Programa
 
     ''' <summary>
     ''' Runs accion (a menu item's click) as Responder does; the first window of type T that it opens, modal or shown,
-    ''' goes to ventana and is closed after (the dialogs inside it need a Dialogo of their own). With lista, as ConListaDeBusqueda.
+    ''' goes to ventana and is closed after (the dialogs inside it need a Dialogo of their own).
     ''' </summary>
-    Public Function Abrir(Of T As Form)(ByVal accion As Action, ByVal ventana As Action(Of T), Optional ByVal respuesta As DialogResult = DialogResult.OK, Optional ByVal lista As Boolean = False) As List(Of String)
+    Public Function Abrir(Of T As Form)(ByVal accion As Action, ByVal ventana As Action(Of T), Optional ByVal respuesta As DialogResult = DialogResult.OK) As List(Of String)
         Dim primera As Form = Nothing
         Dim usar = Sub(f As Form)
                        If primera IsNot Nothing OrElse TypeOf f IsNot T Then Return
@@ -140,28 +139,9 @@ Public Module Programa
                                     System.Windows.Forms.Application.DoEvents()
                                     For Each f In Abiertas().Except(antes).ToList() : usar(f) : Next
                                 End Sub
-        Dim textos = Responder(If(lista, ConListaDeBusqueda(abrirla), abrirla), respuesta, usar)
+        Dim textos = Responder(abrirla, respuesta, usar)
         If primera Is Nothing Then Throw New Exception(GetType(T).Name & " did not open")
         Return textos
-    End Function
-
-    ''' <summary>
-    ''' Runs accion taking the window thread's errors: Mono's DataGridView fails to paint the search list's grid
-    ''' (BusquedaGrid) while it has no columns (Windows paints it). That fault is let through; any other error of the
-    ''' window thread fails the test.
-    ''' </summary>
-    Public Function ConListaDeBusqueda(ByVal accion As Action) As Action
-        Dim fallo As Exception = Nothing
-        Dim errores As ThreadExceptionEventHandler = Sub(s, e) If Not e.Exception.StackTrace.Contains("DataGridView.RefreshScrollBars") Then fallo = If(fallo, e.Exception)
-        Return Sub()
-                   AddHandler System.Windows.Forms.Application.ThreadException, errores
-                   Try
-                       accion()
-                   Finally
-                       RemoveHandler System.Windows.Forms.Application.ThreadException, errores
-                   End Try
-                   If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-               End Sub
     End Function
 
     ''' <summary>Waits until the "please wait" splash worker (FormPrincipal.bgwEspera) that a window started has ended.</summary>

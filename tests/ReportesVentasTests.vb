@@ -93,7 +93,7 @@ Public Class ReportesVentasTests
         Dim depto = Dato("insert into departamentos set nombre = @0, correo = 'mantenimiento@localhost', servicio = 1, status = 1", "MANTENIMIENTO " & Now.Ticks)
         Dim textos As New List(Of String)
         For Each trabajo In {"CORTO", "LA FREIDORA DOS NO CALIENTA DESDE AYER"}
-            textos.AddRange(Responder(ConListaDeBusqueda(Sub()
+            textos.AddRange(Responder(Sub()
                                           Dim f As New FormOrdenServicio
                                           f.Show() : System.Windows.Forms.Application.DoEvents()
                                           f.BusquedaArt = True
@@ -102,7 +102,7 @@ Public Class ReportesVentasTests
                                           f.txtTrabajoSolicitado.Text = trabajo
                                           f.TSGenerar.PerformClick()
                                           f.Close()
-                                      End Sub), DialogResult.Yes))
+                                      End Sub, DialogResult.Yes))
         Next
         Assert.Contains("SE DEBE ESCRIBIR MINIMO 25 CARACTERES", textos)
         Assert.Contains("LA ORDEN DE SERVICIO HA SIDO REGISTRADA", textos)
@@ -205,7 +205,7 @@ Public Class ReportesVentasTests
     Public Sub J144_VentaExterna_SeCobraYDescuentaElInventario()
         Dim art = Dato("insert into articulo set nombre = @0, clave = 'EXT', precioventa = 50, ventaexterna = 1, status = 1", "CAJA POLLO EXT " & Now.Ticks)
         Dato("insert into inventario set id_articulo = @0, id_sucursal = 17, id_tiposalida = 1, existencia = 10, status = 1", art)
-        Dim textos = Responder(ConListaDeBusqueda(Sub()
+        Dim textos = Responder(Sub()
                                    Dim f = Ventanas.FormVentasExternas
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
                                    f.TSGuardar.PerformClick()
@@ -215,7 +215,7 @@ Public Class ReportesVentasTests
                                    f.txtCliente.Text = "TIENDA LA ESQUINA" : f.txtPago.Text = "200"
                                    f.TSGuardar.PerformClick()
                                    f.Close()
-                               End Sub), DialogResult.OK, Sub(d)
+                               End Sub, DialogResult.OK, Sub(d)
                                                              Dim g = CType(d, FormConsultaArticulos).DataGridProveedores
                                                              g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(art)).Selected = True
                                                              d.Close()

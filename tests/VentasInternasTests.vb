@@ -10,7 +10,7 @@ Public Class VentasInternasTests
     End Sub
 
     ''' <summary>Clicks the main menu item; the window of type T it opens (shown or modal) goes to accion, then closes.</summary>
-    Private Shared Function Abrir(Of T As Form)(item As Func(Of FormPrincipal, ToolStripItem), accion As Action(Of T), Optional respuesta As DialogResult = DialogResult.Yes, Optional lista As Boolean = False) As List(Of String)
+    Private Shared Function Abrir(Of T As Form)(item As Func(Of FormPrincipal, ToolStripItem), accion As Action(Of T), Optional respuesta As DialogResult = DialogResult.Yes) As List(Of String)
         Sesion()
         Dim fallo As Exception = Nothing, abierta = False
         Dim usar = Sub(f As Form)
@@ -27,7 +27,7 @@ Public Class VentasInternasTests
                                     Dim f = Abiertas().OfType(Of T).FirstOrDefault()
                                     If f IsNot Nothing Then usar(f)
                                 End Sub
-        Dim textos = Responder(If(lista, ConListaDeBusqueda(abrirla), abrirla), respuesta, Sub(f)
+        Dim textos = Responder(abrirla, respuesta, Sub(f)
                                                        If TypeOf f Is T Then usar(f)
                                                    End Sub)
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
@@ -246,7 +246,7 @@ Public Class VentasInternasTests
                 f.txtCantidad.Text = "3"
                 f.btnAgregar.PerformClick()
                 f.TSGuardar.PerformClick()
-            End Sub, DialogResult.OK, True)
+            End Sub, DialogResult.OK)
         Assert.Equal("Es necesario agregar artículos al pedido", textos(0))
         Dim pedido = Valor("select id_pedidosucursal from pedidosucursaldetalle where id_articulo = @0", art)
         Assert.Equal("2 16 3.0000", CStr(Valor("select concat(p.id_sucursal, ' ', p.id_sucursalpedido, ' ', d.cantidad) from pedidosucursal p join pedidosucursaldetalle d using (id_pedidosucursal) where p.id_pedidosucursal = @0", pedido)))
@@ -272,7 +272,7 @@ Public Class VentasInternasTests
                 GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.DataGridBusquedaProveedor, {New KeyEventArgs(Keys.Enter)})
                 Assert.Equal({CStr(colonia), "45122"}, {f.lblIDColonia.Text, f.txtCP.Text})
                 f.TSInsertar.PerformClick()
-            End Sub, DialogResult.OK, True)
+            End Sub, DialogResult.OK)
         Assert.StartsWith("Este campo es requerido", textos(0))
         Assert.Equal("5550122 " & colonia, CStr(Valor("select concat(t.telefono, ' ', c.id_colonia) from cliente c join telefono t on t.id_telefono = c.id_telefono and t.id_sucursal = c.id_telefonosucursal where c.nombre = 'CLIENTE J122'")))
     End Sub
@@ -362,7 +362,7 @@ Public Class VentasInternasTests
                         v.btnAgregar.PerformClick()
                         v.TSGuardar.PerformClick()
                     End Sub)
-            End Sub, DialogResult.OK, True)
+            End Sub, DialogResult.OK)
         Assert.Equal("21 2.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', d.cantidad) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = v.id_sucursal where v.id_sucursal = 20 and d.id_articulo = @0", art)))
     End Sub
 
