@@ -127,6 +127,9 @@ Public Class BusquedaGrid
 
             Me.m_DataGridView = DataGridView
             With Me.m_DataGridView
+                ' The grids given are small placeholders, and Mono's DataGridView throws while painting a grid with
+                ' no columns that is narrower than its row headers (then hides it for good); showList sizes it again.
+                .Size = New Size(Me.m_Ancho_Lista, Me.m_Alto_Lista)
                 .Parent = Me.m_frm_Container
                 .Visible = True
                 .ReadOnly = True

@@ -341,6 +341,7 @@ Public Class SistemaTests
         Dim ciudad = Dato("insert into ciudad set ciudad = @0, id_estado = 1, status = 1", "CIUDAD " & nombre)
         Dim cp = Dato("insert into cp set cp = @0, id_ciudad = @1, status = 1", CStr(Now.Ticks Mod 100000), ciudad)
         Dim colonia = Dato("insert into colonia set nombre = @0, id_cp = @1, id_sucursal = 1, status = 1", "COLONIA " & nombre, cp)
+        Dim errores = Valor("select count(*) from log where forma = 'MyApplication'")
         Menu(Function(p) p.tFormAltaSucursales, Sub(f As FormAltaSucursales)
                                                     f.comboCiudad.SelectedValue = CInt(ciudad)
                                                     ' The branches found by name show in a list under the box; Escape closes it.
@@ -354,6 +355,8 @@ Public Class SistemaTests
                                                 End Sub, consulta:=Sub(c) Elegir(c, "COLONIA " & nombre))
         Assert.Equal(CStr(colonia), CStr(Valor("select id_colonia from sucursal where nombre = @0 and ip = '127.0.0.1' and venta = 0", nombre)))
         Assert.Equal("3", CStr(Valor("select count(*) from configuracionesauditoria where configuracion like @0", "% " & nombre)))
+        ' Its search lists paint without an error on the window thread (which the program logs).
+        Assert.Equal(errores, Valor("select count(*) from log where forma = 'MyApplication'"))
     End Sub
 
     <Fact>
