@@ -176,7 +176,7 @@ Public Class FormMovimientosInventarioFecha
 
     Private Sub DataGridMovimientos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridMovimientos.CellClick
         If DataGridMovimientos.CurrentRow Is Nothing Then Exit Sub
-        MostrarDetalles(DataGridMovimientos.Item(0, DataGridMovimientos.CurrentRow.Index).Value, DataGridMovimientos.Item(3, DataGridMovimientos.CurrentRow.Index).Value)
+        MostrarDetalles(DataGridMovimientos.Item(1, DataGridMovimientos.CurrentRow.Index).Value, DataGridMovimientos.Item(3, DataGridMovimientos.CurrentRow.Index).Value)
     End Sub
 
     Private Sub DataGridMovimientos_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles DataGridMovimientos.CurrentCellDirtyStateChanged
@@ -193,7 +193,7 @@ Public Class FormMovimientosInventarioFecha
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             If DataGridMovimientos.CurrentRow Is Nothing Then Exit Sub
-            MostrarDetalles(DataGridMovimientos.Item(0, DataGridMovimientos.CurrentRow.Index).Value, DataGridMovimientos.Item(3, DataGridMovimientos.CurrentRow.Index).Value)
+            MostrarDetalles(DataGridMovimientos.Item(1, DataGridMovimientos.CurrentRow.Index).Value, DataGridMovimientos.Item(3, DataGridMovimientos.CurrentRow.Index).Value)
         End If
     End Sub
 End Class

@@ -140,6 +140,8 @@ Public Class CajaInventarioTests
     <Fact>
     Public Sub J090_MovimientosDeInventarioPorFechaDeUnArea()
         Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (9090,16,10,curdate()-interval 9 day,1)")
+        Dato("insert into articulo (id_articulo,nombre,status) values (9090,'ALA MERMADA',1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (16,9090,16,9090,2.5,1)")
         Correr(Sub()
                    Servidor = 1
                    Dim f = Ventanas.FormMovimientosInventarioFecha
@@ -150,6 +152,9 @@ Public Class CajaInventarioTests
                    f.btnBuscar.PerformClick()
                    Dim fila = f.DataGridMovimientos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("FOLIO").Value) = 9090)
                    Assert.Equal("MERMA", fila.Cells("MOVIMIENTO").Value)
+                   f.DataGridMovimientos.CurrentCell = fila.Cells("FECHA")
+                   Evento(f.DataGridMovimientos, "OnCellClick", New DataGridViewCellEventArgs(0, fila.Index))
+                   Assert.Equal({"ALA MERMADA", "2.50"}, {CStr(f.DataGridDetalles.Rows(0).Cells("ARTICULO").Value), CStr(f.DataGridDetalles.Rows(0).Cells("CANTIDAD").Value)})
                    f.Close()
                End Sub)
     End Sub
