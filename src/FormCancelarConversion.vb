@@ -327,9 +327,6 @@ Public Class FormCancelarConversion
 
                                 bandera = False
 
-                            Else
-                                bandera = True
-                                Exit For
                             End If
                         Next
                     End If

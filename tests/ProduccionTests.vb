@@ -141,6 +141,8 @@ Public Class ProduccionTests
     Public Sub J104_CancelarConversionDevuelveLaExistencia()
         Dato("insert into articulo (id_articulo,nombre,status) values (99104,'POLLO CANCELA',1),(99105,'PIEZA CANCELA',1)")
         Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (99104,16,0,1),(99105,16,4,1)")
+        Dato("update inventario set venta=1 where id_articulo=99105 and id_sucursal=16")
+        Dato("insert into temporalventa (id_temporalventa,id_area,id_articulo,id_sucursal,id_usuario,cantidad,tipoarticulo,status) values (99104,16,99105,1,5,4,1,1)")
         Dato("insert into inventariomovimiento (id_sucursal,id_tipomovimientoinventario,detalles,fechaalta,status) values (16,11,'',now(),1)")
         Dim folio = CInt(Valor("select max(id_inventariomovimiento) from inventariomovimiento"))
         Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (16,@0,16,99104,2,1,1),(16,@0,16,99105,4,0,1)", folio)
@@ -156,6 +158,7 @@ Public Class ProduccionTests
                                End Sub, DialogResult.Yes, Sub(m) CType(m, FormMotivoSucesos).btnAceptar.PerformClick())
         Assert.Equal("CANCELACION EXITOSA DEL FOLIO: " & folio, textos.Last())
         Assert.Equal("0 2.0000 0.0000", Valor("select concat(im.status,' ',group_concat(i.existencia order by i.id_articulo separator ' ')) from inventariomovimiento im, inventario i where im.id_inventariomovimiento=@0 and i.id_articulo in (99104,99105) and i.id_sucursal=16", folio))
+        Assert.Equal("0.0000 0", Valor("select concat(cantidad,' ',status) from temporalventa where id_temporalventa=99104"))
         Assert.Contains("CON FOLIO: " & folio, CStr(Valor("select group_concat(detalles) from sucesos")))
     End Sub
 
