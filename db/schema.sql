@@ -1625,6 +1625,11 @@ CREATE TABLE minimoarticulo (
   seleccion INT DEFAULT 0,
   PRIMARY KEY (id_minimoarticulo)
 );
+-- FormMinimosInventarios only updates minimoarticulo rows and no window writes them: each article that enters
+-- the plant's inventory (branch 16, the articles that window lists) gets its row.
+CREATE TRIGGER minimoarticulo_planta AFTER INSERT ON inventario FOR EACH ROW
+  INSERT INTO minimoarticulo (id_articulo) SELECT NEW.id_articulo FROM DUAL
+  WHERE NEW.id_sucursal = 16 AND NOT EXISTS (SELECT 1 FROM minimoarticulo WHERE id_articulo = NEW.id_articulo);
 CREATE TABLE nivelesproduccion (
   id_nivelesproduccion INT NOT NULL AUTO_INCREMENT,
   id_articulo INT,

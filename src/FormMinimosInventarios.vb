@@ -4,7 +4,7 @@ Public Class FormMinimosInventarios
     Dim cnx As New ClassConexion
     Dim funciones As New ClassFunciones
     Private Sub FormMinimosInventarios_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-
+        llenarRegristros()
     End Sub
     ''' <summary>
     ''' Fills the grid with the articles in inventory, narrowed by name when busqueda is True. The
@@ -203,6 +203,7 @@ Public Class FormMinimosInventarios
     End Sub
 
     Private Sub txtArticulo_TextChanged(sender As Object, e As EventArgs) Handles txtArticulo.TextChanged
+        llenarRegristros(True)
     End Sub
 
     Private Sub gridArticulos_KeyDown(sender As Object, e As KeyEventArgs) Handles gridArticulos.KeyDown
