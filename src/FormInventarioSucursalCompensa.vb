@@ -62,7 +62,7 @@ Public Class FormInventarioSucursalCompensa
             ' Selects the placeholder row, which btnBuscar_Click treats as no branch chosen.
             cmbSucursales.SelectedValue = 0
             If IDUsuario = 152 Then
-                btnCompensar.Visible = False
+                btnCompensar.Visible = True
             Else
                 btnCompensar.Visible = False
             End If
@@ -100,6 +100,7 @@ Public Class FormInventarioSucursalCompensa
             'Validar que no se hayan hecho ya compensaciones en las mismas fechas seleccionadas anteriormente
             reader = cnx.consulta("SELECT fechainicio, fechafinal FROM compensacion WHERE id_sucursalcompensacion = '" & cmbSucursales.SelectedValue & "' AND ('" & funciones.ConvertirFechaaMysql(inicioPeriodo.Value) & "' BETWEEN fechainicio AND fechafinal OR '" & funciones.ConvertirFechaaMysql(finPeriodo.Value) & "' BETWEEN fechainicio AND fechafinal) and status=1 LIMIT 1;")
             If Not reader.HasRows Then
+                reader.Close()
                 ' Resets the manual offset state before a new load.
                 x = 0
                 y = 0

@@ -72,40 +72,53 @@ Public Class InventarioReportesTests
         Dato("insert into inventario (id_articulo,id_sucursal,status) values (99510,26,1)")
         Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99510,1,15,now()-interval 30 day,1)")
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99510,26,10,curdate()-interval 3 day,1),(99510,26,8,curdate()-interval 2 day,1)")
-        Dato("insert into compensacion (id_compensacion,id_sucursal,id_sucursalcompensacion,id_usuario,fechainicio,fechafinal,status) values (99510,1,26,5,curdate()-interval 20 day,curdate()-interval 19 day,1)")
-        Dato("insert into compensaciondetalle (id_articulo,id_compensacion,id_compensacionsucursal,cantidad,costo,fechacompensacion,status) values (99510,99510,1,2,15,curdate()-interval 20 day,1)")
+        Dato("update configuracionesauditoria set valor = '99510' where configuracion = 'ARTICULOS COMPENSACION CRUZADA'")
+        ' User 152 sees the Compensar button (J037 may have added that user already).
+        Dato("insert ignore into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,status) values (152,1,'compensa','COMPENSA','',5,1)")
         Dim f As FormInventarioSucursalCompensa = Nothing
+        Dim aviso = Responder(Sub() EnMexico(Sub()
+                                                 IDUsuario = 152
+                                                 f = Ventanas.FormInventarioSucursalCompensa
+                                                 f.Show()
+                                                 f.btnBuscar.PerformClick()
+                                             End Sub))
+        Assert.Equal("Selecciona la sucursal que deseas consultar", aviso.Single())
         EnMexico(Sub()
-                     f = Ventanas.FormInventarioSucursalCompensa
-                     f.Show()
                      f.cmbSucursales.SelectedValue = 26
                      f.inicioPeriodo.Value = Today.AddDays(-2) : f.finPeriodo.Value = Today.AddDays(-2)
                      f.btnBuscar.PerformClick()
                  End Sub)
         Espera()
-        Dim reporte = ""
+        Dim reporte = "", id = 0
         Dim textos = Responder(Sub() EnMexico(Sub()
                                                   Dim fila = f.gridInventarios.Rows.Cast(Of DataGridViewRow).Single(Function(x) Convert.ToString(x.Cells("ID_ARTICULO").Value) = "99510")
                                                   Assert.Equal({-2D, 30D}, {CDec(fila.Cells("FALTANTES").Value), CDec(fila.Cells("COBRO").Value)})
                                                   f.TSImprimir.PerformClick()
+                                                  Assert.True(f.btnCompensar.Visible)
+                                                  f.btnCompensar.PerformClick()
+                                                  f.TSGuardar.PerformClick()
                                                   f.Close()
+                                                  IDUsuario = 5
+                                                  id = CInt(Valor("select max(id_compensacion) from compensacion where id_sucursalcompensacion = 26 and id_usuario = 152"))
                                                   Dim r = Ventanas.FormReporteCompensaciones
                                                   r.Show()
                                                   r.cmbSucursales.SelectedValue = 26
                                                   r.btnBuscarCompensacion.PerformClick()
                                                   fila = r.gridInventarios.Rows.Cast(Of DataGridViewRow).Single(Function(x) Convert.ToString(x.Cells("id_articulo").Value) = "99510")
-                                                  Assert.Equal({2D, 2D, 30D}, {CDec(fila.Cells(Format(Today.AddDays(-20), "yyyy-MM-dd")).Value), CDec(fila.Cells("FALTANTES").Value), CDec(fila.Cells("COBRO").Value)})
+                                                  Assert.Equal({2D, 2D, 30D}, {CDec(fila.Cells(Format(Today.AddDays(-2), "yyyy-MM-dd")).Value), CDec(fila.Cells("FALTANTES").Value), CDec(fila.Cells("COBRO").Value)})
                                                   r.Close()
-                                              End Sub), DialogResult.OK, Sub(v)
+                                              End Sub), DialogResult.Yes, Sub(v)
                                                                              If TypeOf v Is FormReporte Then reporte = DirectCast(v, FormReporte).CrystalReportViewer1.Text
                                                                              If TypeOf v Is FormConsultaCompensaciones Then
                                                                                  Dim g = CType(v.Controls.Find("gridBusqueda", True)(0), DataGridView)
                                                                                  g.ClearSelection()
-                                                                                 g.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells(0).Value) = 99510).Selected = True
+                                                                                 g.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells(0).Value) = id).Selected = True
                                                                              End If
                                                                              v.Close()
                                                                          End Sub)
-        Assert.Equal("COMPENSACIÓN IMPRESA CORRECTAMENTE", textos.Single())
+        Dato("delete from usuario where id_usuario = 152 and usuario = 'compensa'")
+        Dato("update configuracionesauditoria set valor = '' where configuracion = 'ARTICULOS COMPENSACION CRUZADA'")
+        Assert.Equal({"COMPENSACIÓN IMPRESA CORRECTAMENTE", "LA COMPENSACION HA SIDO GUARDADA EXITOSAMENTE"}, textos.Where(Function(t) Not t.StartsWith("SE GUARDARAN")))
         Assert.Contains("SIN COMPENSAR", reporte)
         Assert.Contains("ALA COMPENSA", reporte)
     End Sub
