@@ -140,6 +140,8 @@ Public Class CajaInventarioTests
     <Fact>
     Public Sub J090_MovimientosDeInventarioPorFechaDeUnArea()
         Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (9090,16,10,curdate()-interval 9 day,1)")
+        Dato("insert into articulo (id_articulo,nombre,status) values (9090,'ALA MERMADA',1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (16,9090,16,9090,2.5,1)")
         Correr(Sub()
                    Servidor = 1
                    Dim f = Ventanas.FormMovimientosInventarioFecha
@@ -150,6 +152,9 @@ Public Class CajaInventarioTests
                    f.btnBuscar.PerformClick()
                    Dim fila = f.DataGridMovimientos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("FOLIO").Value) = 9090)
                    Assert.Equal("MERMA", fila.Cells("MOVIMIENTO").Value)
+                   f.DataGridMovimientos.CurrentCell = fila.Cells("FECHA")
+                   Evento(f.DataGridMovimientos, "OnCellClick", New DataGridViewCellEventArgs(0, fila.Index))
+                   Assert.Equal({"ALA MERMADA", "2.50"}, {CStr(f.DataGridDetalles.Rows(0).Cells("ARTICULO").Value), CStr(f.DataGridDetalles.Rows(0).Cells("CANTIDAD").Value)})
                    f.Close()
                End Sub)
     End Sub
@@ -174,6 +179,23 @@ Public Class CajaInventarioTests
                             End Sub)
         Assert.Equal("Información guardado correctamente", textos.Single())
         Assert.Equal("3 12", Valor("select concat(minimo_automatico,' ',maximo_automatico) from inventario where id_articulo=9096 and id_sucursal=5"))
+        ' The plant's minimum and maximum: all its articles listed on opening, one found by name and saved.
+        Dato("insert into inventario (id_articulo,id_sucursal,status) values (9096,16,1)")
+        Dato("insert into articulorango (id_articulo,id_unidad,rango,status) values (9096,9096,1,1)")
+        Correr(Sub()
+                   Dim m = Ventanas.FormMinimosInventarios
+                   m.Show()
+                   Dim g = m.gridArticulos, ids = Function() g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("id_articulo").Value)).ToList()
+                   Assert.Contains(9096, ids())
+                   m.txtArticulo.Text = "BOLSA STOCK"
+                   Assert.Equal({9096}, ids())
+                   g.Rows(0).Cells("RangoMinimo").Value = "2" : g.Rows(0).Cells("RangoMaximo").Value = "8"
+                   g.CurrentCell = g.Rows(0).Cells("RangoMaximo")
+                   Evento(g, "OnCellEndEdit", New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0))
+                   m.TSGuardar.PerformClick()
+                   m.Close()
+               End Sub)
+        Assert.Equal("2.0000 8.0000 1", Valor("select concat(rangominimo,' ',rangomaximo,' ',seleccion) from minimoarticulo where id_articulo=9096"))
     End Sub
 
     <Fact>
