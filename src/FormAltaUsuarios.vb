@@ -206,8 +206,8 @@ Public Class FormAltaUsuarios
                     " set" &
                     " id_sucursal = " & Row.Cells(1).Value & "  , " &
                     "id_usuario=" & idUsuario & ", " &
-                    " id_sucursalalta = " & IDSucursal & "," &
-                    "id_usuariosucursalalta=" & IDSucursal & " , " &
+                    " id_sucursalalta = " & ModuloVariablesGlobales.IDSucursal & "," &
+                    "id_usuariosucursalalta=" & ModuloVariablesGlobales.IDSucursal & " , " &
                     " fechaalta=now()" &
                     ", status=" & estatusCelda & " ;", False)
             Next
@@ -246,7 +246,7 @@ Public Class FormAltaUsuarios
                                         " caja= '" & Format(CDec(Trim(txtLimiteCaja.Text)), "###0.00") & "', " &
                                         " id_perfil = '" & ComboPerfil.SelectedValue & "', " &
                                         " id_tipousuario = '" & ComboTipoUsuario.SelectedValue & "', " &
-                                        " id_sucursalactualiza = '" & IDSucursal & "', " &
+                                        " id_sucursalactualiza = '" & ModuloVariablesGlobales.IDSucursal & "', " &
                                         " actualizacion=now() " & tipousuarioMensajeria & " where id_usuario = '" & txtID.Text & "' " &
                                         " and id_sucursal = '" & lblIDUsuarioSucursal.Text & "' ;"
 
@@ -275,7 +275,7 @@ Public Class FormAltaUsuarios
                     " set" &
                      " id_sucursal = '" & Row.Cells(1).Value & "', " &
                      " id_usuario='" & txtID.Text & "', " &
-                     " id_sucursalalta = '" & IDSucursal & "', " &
+                     " id_sucursalalta = '" & ModuloVariablesGlobales.IDSucursal & "', " &
                      " id_usuariosucursalalta='" & lblIDUsuarioSucursal.Text & "' , " &
                      " fechaalta=now(), status='" & estatusCelda & "' ;"
                     cnx.manipuladorDatos(consulta, False)

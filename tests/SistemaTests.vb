@@ -137,6 +137,25 @@ Public Class SistemaTests
                                                            End Sub)
         Assert.Equal({"Se dieron de baja correctamente los usuarios seleccionados", "Se dieron de alta correctamente los usuarios seleccionados"}, textos)
         Assert.Equal("1", CStr(Valor("select status from usuario where id_usuario = @0", id)))
+        ' A new user given branch 2 at Alta and branch 5 at Modificación signs in at both.
+        Dim usuario = "ALTA" & Now.Ticks
+        Dim aplicar = Sub(f As FormAltaUsuarios, sucursal As Integer)
+                          Dim r = f.DataGridSucursal.Rows.Cast(Of DataGridViewRow).First(Function(g) CInt(g.Cells(1).Value) = sucursal)
+                          f.DataGridSucursal.CurrentCell = r.Cells("APLICA")
+                          r.Cells("APLICA").Value = True
+                      End Sub
+        Menu(Function(p) p.tFormAltaUsuarios, Sub(f As FormAltaUsuarios)
+                                                  f.txtNombre.Text = usuario : f.txtApellido.Text = "X" : f.txtUsuario.Text = usuario
+                                                  f.txtPassword.Text = "clave" : f.txtConfirmar.Text = "clave"
+                                                  f.ComboPerfil.SelectedValue = 5 : f.ComboTipoUsuario.SelectedValue = 2
+                                                  aplicar(f, 2)
+                                                  f.TSInsertar.PerformClick()
+                                                  f.txtID.Text = CStr(Valor("select id_usuario from usuario where usuario = @0", usuario)) : f.lblIDUsuarioSucursal.Text = "1"
+                                                  Evento(f.txtID, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                                  aplicar(f, 5)
+                                                  f.TSGuardar.PerformClick()
+                                              End Sub)
+        Assert.Equal("2,5", CStr(Valor("select group_concat(i.id_sucursal order by i.id_sucursal) from usuario us, usuariosucursal i where us.id_usuario = i.id_usuario and us.status = 1 and i.status = 1 and us.usuario = @0 and us.password = md5('clave')", usuario)))
     End Sub
 
     <Fact>
