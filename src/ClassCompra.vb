@@ -826,11 +826,11 @@ Public Class ClassCompra
             'Primero actualizo la compra
             Dim Facturas As String = ""
             If FACTURADO = True Then
-                Facturas = " facturado = 1 , "
+                Facturas = " facturado = 1 , factura = @factura , "
             End If
 
             EjecutarSentencia(" update compra set  actualizacion = now(), total= " & dTotal & " , subtotal= " & dSUBTOTAL & " , descuento= " & dDESCUENTO & " , iva = " & dIVA & " , observaciones = @observaciones , " & Facturas & " id_usuarioactualiza = " & IDUsuario & ", id_usuarioactualizasucursal = " & IDUsuarioSucursal & ", id_sucursalactualiza = " & iID_SUCURSAL & "    where id_compra = " & iID_COMPRA & " and id_sucursal= " & iID_SUCURSAL & " ;", False,
-                              Parametro("@observaciones", sOBSERVACIONES))
+                              Parametro("@observaciones", sOBSERVACIONES), Parametro("@factura", sFACTURA))
             With Inventario
                 .iID_SUCURSAL = iID_SUCURSAL
                 .sDETALLES = sOBSERVACIONES

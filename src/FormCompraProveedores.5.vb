@@ -231,6 +231,7 @@ Partial Public Class FormCompraProveedores
                     .sOBSERVACIONES = txtObservaciones.Text
                     .iID_TIPOPAGOCOMPRA = ComboTipoPago.SelectedValue
                     .iID_SUCURSAL = ComboArea.SelectedValue
+                    .sFACTURA = txtFolioFacturaProveedor.Text
                     ' Unlike Modificar, this passes True to ActualizarCompra.
                     Mensaje = .ActualizarCompra(True, "")
 
@@ -244,8 +245,12 @@ Partial Public Class FormCompraProveedores
                                 .dPRECIOUNITARIO = row.Cells("PRECIOUNITARIO").Value
                                 .dIMPORTE = row.Cells("IMPORTE").Value
                                 .iID_IVA = row.Cells("ID_IVA").Value
-                                .dIVA = (CDec(row.Cells("IMPORTE").Value) * (CInt(row.Cells("IVA").Value) / 100))
-                                .dDESCUENTO = row.Cells("DESCUENTO").Value
+                                .dIVAARTICULO = (CDec(row.Cells("IMPORTE").Value) * (CInt(row.Cells("IVA").Value) / 100))
+                                .dDESCUENTOARTICULO = row.Cells("DESCUENTO").Value
+                                .dCANTIDADTOTAL = row.Cells("TOTAL").Value
+                                If row.Cells("CANTIDAD").Value IsNot DBNull.Value Then
+                                    If Trim(row.Cells("CANTIDAD").Value) <> "" Then .dCANTIDADART = row.Cells("CANTIDAD").Value
+                                End If
                                 .iID_TIPODESCUENTO = row.Cells("TIPODESCUENTO").Value
                                 .ActualizarCompraArticulos()
                             Next

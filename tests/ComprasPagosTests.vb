@@ -261,13 +261,15 @@ Public Class ComprasPagosTests
         Dato("insert into unidad set id_unidad = 96043, unidad = 'KG J043', status = 1")
         Dato("insert into articulo set id_articulo = 96043, nombre = 'POLLO J043', clave = 'POLLO J043', id_unidad = 96043, merma = 2, status = 1")
         Dato("insert into inventario set id_inventario = 96043, id_articulo = 96043, id_sucursal = 16, compra = 1, status = 1")
+        Dato("insert into articulo set id_articulo = 96143, nombre = 'ALAS J043', clave = 'ALAS J043', id_unidad = 96043, merma = 1, status = 1")
+        Dato("insert into inventario set id_inventario = 96143, id_articulo = 96143, id_sucursal = 16, compra = 1, status = 1")
         Dim ticket = "", compra = ""
         EnMexico(Sub()
             Menu(Ventanas.FormPrincipal.tFormCompraProveedores,
                 Sub(f)
                     Dim c As FormCompraProveedores = f
                     c.TSNuevaCompra.PerformClick()
-                    c.txtCapturarImporte.Text = "100" : c.btnAceptar.PerformClick()
+                    c.txtCapturarImporte.Text = "158" : c.btnAceptar.PerformClick()
                     c.txtProveedor.Text = "PROV J043"
                     Elegir(c.DataGridBusquedaProveedor)
                     c.CheckFactura.Checked = False
@@ -276,9 +278,14 @@ Public Class ComprasPagosTests
                     c.txtCantidad.Text = "10" : c.txtImporte.Text = "100"
                     Enter(c.txtImporte)
                     c.btnAgregar.PerformClick()
+                    c.txtCodigo.Text = "ALAS J043"
+                    Elegir(c.DataGridBusquedaCodigo)
+                    c.txtCantidad.Text = "5" : c.txtImporte.Text = "50"
+                    Enter(c.txtImporte)
+                    c.btnAgregar.PerformClick()
                     ticket = Imprimiendo(Sub() c.TSInsertar.PerformClick(), DialogResult.Yes)
                 End Sub, DialogResult.Yes)
-            compra = CStr(Valor("select id_compra from compra where id_proveedor = 96043 and facturado = 0 and total = 100"))
+            compra = CStr(Valor("select id_compra from compra where id_proveedor = 96043 and facturado = 0 and total = 158"))
             Menu(Ventanas.FormPrincipal.tFormFacturarCompras,
                 Sub(f)
                     Dim l As FormFacturarCompras = f
@@ -291,9 +298,9 @@ Public Class ComprasPagosTests
                 End Sub, DialogResult.Yes)
         End Sub)
         Assert.Contains("POLLO J043", ticket)
-        Assert.Equal(10D, CDec(Valor("select cantidadtotal from compradetalle where id_articulo = 96043 and id_compra = @0", compra)))
-        Assert.Equal(100D, CDec(Valor("select total from cuentaporpagar where id_compra = @0", compra)))
-        Assert.Equal(1, CInt(Valor("select facturado from compra where id_compra = @0", compra)))
+        Assert.Equal("10.00 10.00 0.00 / 5.00 5.00 8.00", CStr(Valor("select group_concat(concat_ws(' ', format(cantidadtotal, 2), format(cantidad, 2), format(iva, 2)) order by id_articulo separator ' / ') from compradetalle where id_compra = @0", compra)))
+        Assert.Equal("158.00 8.00", CStr(Valor("select concat_ws(' ', format(total, 2), format(iva, 2)) from cuentaporpagar where id_compra = @0", compra)))
+        Assert.Equal("1 F043", CStr(Valor("select concat_ws(' ', facturado, factura) from compra where id_compra = @0", compra)))
     End Sub
 
 End Class
