@@ -286,5 +286,6 @@ Public Class FormRevisionComprasCXP
     End Sub
 
     Private Sub TSEliminar_Click(sender As Object, e As EventArgs) Handles TSEliminar.Click
+        Cancelar()
     End Sub
 End Class

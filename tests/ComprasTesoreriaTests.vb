@@ -268,6 +268,16 @@ Public Class ComprasTesoreriaTests
                 r.TSInsertar.PerformClick()
             End Sub, DialogResult.OK)
         Assert.Equal(2, CInt(Valor("select status from compra where id_compra = @0", compra)))
+        ' The payables side then cancels the reviewed purchase.
+        Menu(Ventanas.FormPrincipal.tFormRevisionComprasCXP,
+            Sub(f)
+                Dim r As FormRevisionComprasCXP = f
+                Dim c = Fila(r.DataGridCompra, "FOLIO", CStr(compra)).Cells("AUTORIZA")
+                r.DataGridCompra.CurrentCell = c
+                c.Value = True
+                r.TSEliminar.PerformClick()
+            End Sub, DialogResult.OK)
+        Assert.Equal(0, CInt(Valor("select status from compra where id_compra = @0", compra)))
     End Sub
 
     <Fact>
