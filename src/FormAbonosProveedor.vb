@@ -96,7 +96,7 @@ Public Class FormAbonosProveedor
             ' the first row gets 100 with PAGADO 1, and the second gets 20 with PAGADO 0.
             For Each row In DataGridAbonos.Rows
                 If total > 0 Then
-                    If total <= row.Cells("TOTAL").Value Then
+                    If total < row.Cells("TOTAL").Value Then
                         row.Cells("APLICAR").Value = total
                         total = total - row.Cells("APLICAR").Value
                         row.Cells("PAGADO").Value = 0

@@ -169,13 +169,14 @@ Public Class ComprasPagosTests
                 a.ComboCuenta.SelectedValue = 96050
                 a.txtAbono.Text = "500"
                 a.btnAplicar.PerformClick()
-                a.txtAbono.Text = "100"
+                a.txtAbono.Text = "300"
                 a.btnAplicar.PerformClick()
                 Dialogo(Of FormMotivoSucesos)(Sub() a.TSInsertar.PerformClick(), Sub(m) m.btnAceptar.PerformClick())
             End Sub)
         Assert.Equal("El abono no puede ser mayor a la deuda, favor de verificar", textos(0))
-        Assert.Equal(100D, CDec(Valor("select abono from cuentaporpagarabono where id_cuentaporpagar = 96050")))
-        Assert.Equal(900D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
+        Assert.Equal(300D, CDec(Valor("select abono from cuentaporpagarabono where id_cuentaporpagar = 96050")))
+        Assert.Equal(1, CInt(Valor("select pagado from cuentaporpagar where id_cuentaporpagar = 96050")))
+        Assert.Equal(700D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
     End Sub
 
     <Fact>
