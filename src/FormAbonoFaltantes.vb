@@ -266,7 +266,7 @@ Public Class FormAbonoFaltantes
                                 'Registrar detalle del faltante si es abono o pago'
                                 cnx.manipuladorDatos(" INSERT INTO faltantedetallepago set id_faltantedetallesucursal='" & IDSucursal & "', " &
                                                      "id_faltante='" & row.cells("ID_FALTANTE").value & "', " &
-                                                     "id_faltantesucursal='" & row.cells("IDSUCURSALFALTANTE").Value & "', " &
+                                                     "id_faltantesucursal='" & row.cells("ID_SUCURSAL").Value & "', " &
                                                      "cantidad='" & row.cells("APLICAR").value & "', " & fechacobro &
                                                      "id_tipopagofaltante='" & row.cells("TIPO").value & "', " &
                                                      "id_usuario = '" & ModuloVariablesGlobales.IDUsuario & "', " &

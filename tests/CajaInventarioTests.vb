@@ -279,10 +279,11 @@ Public Class CajaInventarioTests
     <Fact>
     Public Sub J076_AbonoQueSaldaUnFaltanteLoDaPorCobrado()
         Empleado(902, "CARLA ABONO")
-        Faltante(902, 60D, 1)
+        Faltante(902, 60D, 1) : Faltante(902, 30D, 1)
         Dato("insert into tipopagofaltante (id_tipopagofaltante,tipo,status) values (9076,'EFECTIVO ABONO',1)")
         Dim saldo = CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0"))
         Dato("insert into tesoreriacaja (id_sucursal,fechacaja,corte,status) values (1,curdate()-interval 15 day,0,1)")
+        Dim deuda As Object = Nothing
         Dim textos = Correr(Sub()
                                 Dim f = Ventanas.FormAbonoFaltantes
                                 f.Show()
@@ -295,13 +296,19 @@ Public Class CajaInventarioTests
                                 g.Rows(0).Cells("TIPO").Value = 9076
                                 g.CurrentCell = g.Rows(0).Cells("APLICAR")
                                 g.BeginEdit(True) : g.EditingControl.Text = "60" : g.CurrentCell = g.Rows(0).Cells("TIPO")
-                                Assert.Equal("0.00", f.txtResto.Text)
+                                ' The second shortage gets a part-payment: the reloaded list shows what is left of it.
+                                g.Rows(1).Cells("TIPO").Value = 9076
+                                g.CurrentCell = g.Rows(1).Cells("APLICAR")
+                                g.BeginEdit(True) : g.EditingControl.Text = "10" : g.CurrentCell = g.Rows(1).Cells("TIPO")
+                                Assert.Equal("20.00", f.txtResto.Text)
                                 f.TSInsertar.PerformClick()
+                                deuda = g.Rows(0).Cells("DEUDA").Value
                                 f.Close()
                             End Sub, DialogResult.Yes)
         Assert.Contains("CARLA ABONO  se hará en EFECTIVO ABONO con un abono de 60", textos.Single())
-        Assert.Equal("1 60.0000", Valor("select concat(f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902"))
-        Assert.Equal(saldo + 60D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
+        Assert.Equal("1 60.0000", Valor("select concat(f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902 and f.cantidad=60"))
+        Assert.Equal(20D, CDec(deuda))
+        Assert.Equal(saldo + 70D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
     End Sub
 
 End Class
