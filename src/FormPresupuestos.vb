@@ -138,14 +138,14 @@ Public Class FormPresupuestos
             ' through the UPDATE branch below; otherwise every branch gets a new row.
             Dim existepresupuesto As String = cnx.DevolverCAMPO(Me.Name, "SELECT id_presupuesto FROM presupuestos WHERE año = " & año & ";")
             If existepresupuesto = "" Then
-                For i = 0 To grdPresupuestos.Rows.Count - 1 Step 1
+                For i = 0 To grdPresupuestos.Rows.Count - 2 Step 1
                     If grdPresupuestos.Rows(i).Cells(3).Value Is DBNull.Value Or IsNumeric(grdPresupuestos.Rows(i).Cells(3).Value) = False Then
                         grdPresupuestos.Rows(i).Cells(3).Value = 0
                     End If
                     id_sucursal = grdPresupuestos.Rows(i).Cells(1).Value
                     importe = grdPresupuestos.Rows(i).Cells(3).Value
-                    ' The TOTAL row and the blank new row have no branch id and convert to 0, so
-                    ' they are never written.
+                    ' The loop stops before the blank new row; the TOTAL row has no branch id and
+                    ' converts to 0, so it is never written.
                     If id_sucursal <> 0 Then
                         ' Each branch is sent as its own statement. If one fails, the rows already
                         ' written stay, the error is only logged, and the success message and
@@ -175,7 +175,7 @@ Public Class FormPresupuestos
                     End If
                 Next
             Else
-                For i = 0 To grdPresupuestos.Rows.Count - 1 Step 1
+                For i = 0 To grdPresupuestos.Rows.Count - 2 Step 1
                     If grdPresupuestos.Rows(i).Cells(3).Value Is DBNull.Value Or IsNumeric(grdPresupuestos.Rows(i).Cells(3).Value) = False Then
                         grdPresupuestos.Rows(i).Cells(3).Value = 0
                     End If

@@ -43,7 +43,7 @@ Public Class ComprasTesoreriaTests
     <Fact>
     Public Sub J069_PresupuestoDelMesPorSucursalEImpreso()
         Dim reporte As String = ""
-        Menu(Ventanas.FormPrincipal.PresupuestoToolStripMenuItem,
+        Dim textos = Menu(Ventanas.FormPrincipal.PresupuestoToolStripMenuItem,
             Sub(f)
                 Dim p As FormPresupuestos = f
                 p.btnBuscar.PerformClick()
@@ -53,6 +53,7 @@ Public Class ComprasTesoreriaTests
             End Sub)
         Dim mes = "ENERO,FEBRERO,MARZO,ABRIL,MAYO,JUNIO,JULIO,AGOSTO,SEPTIEMBRE,OCTUBRE,NOVIEMBRE,DICIEMBRE".Split(","c)(Today.Month - 1)
         Assert.Equal(1234.5D, CDec(Valor("select sum(" & mes & ") from presupuestos where año = year(curdate()) and id_sucursal = 2")))
+        Assert.Contains("Se guardó exitosamente el presupuesto.", textos)
         Assert.Contains("PRESUPUESTO DEL AÑO: " & Today.Year, reporte)
         Assert.Contains("1234.5", reporte)
     End Sub
