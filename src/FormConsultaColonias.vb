@@ -8,7 +8,8 @@ Public Class FormConsultaColonias
 
     Public Overloads Sub Configura(dt As DataTable, tb As Label, ltemp As TextBox, tmpText As Label, p As Point, iCol As Integer, iTexto As Integer, iExtra As Integer, MuestraPrimera As Boolean)
         Text = "Consulta Colonias"
-        Configura(dt, New Control() {tb, ltemp, tmpText}, p, New Integer() {iCol, iTexto, iExtra})
+        ' The name box goes first: its TextChanged in the callers clears the id labels filled after it.
+        Configura(dt, New Control() {ltemp, tb, tmpText}, p, New Integer() {iTexto, iCol, iExtra})
         muestra = MuestraPrimera
     End Sub
 

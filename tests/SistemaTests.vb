@@ -385,7 +385,8 @@ Public Class SistemaTests
         Dim telefono = Dato("insert into telefono set id_sucursal = 1, telefono = @0", CStr(Now.Ticks Mod 10000000))
         Dim cliente = Dato("insert into cliente set id_sucursal = 1, nombre = @0, id_colonia = @1, id_coloniasucursal = 1, id_telefono = @2, id_telefonosucursal = 1, status = 1", "CLIENTE " & nombre, vieja, telefono)
         Dim total As String = Nothing
-        ' Each neighbourhood is typed into its box and picked with Enter in the list that comes up under it.
+        ' The old neighbourhood is typed into its box and picked with Enter in the list that comes up under it;
+        ' the new one is picked through its look-up button.
         Dim elegirColonia = Sub(caja As TextBox, lista As DataGridView, colonia As String)
                                 caja.Text = colonia.ToLower()
                                 lista.CurrentCell = lista.Rows(0).Cells(2)
@@ -394,9 +395,9 @@ Public Class SistemaTests
         Menu(Function(p) p.tFormColoniasActualizacion, Sub(f As FormColoniasActualizacion)
                                                            elegirColonia(f.txtColoniaActual, f.gridColonia, "VIEJA " & nombre)
                                                            total = f.lbTotal.Text
-                                                           elegirColonia(f.txtColoniaNueva, f.gridColoniaNueva, "NUEVA " & nombre)
+                                                           f.btnColoniaNueva.PerformClick()
                                                            f.TSActualizar.PerformClick()
-                                                       End Sub)
+                                                       End Sub, consulta:=Sub(c) Elegir(c, "NUEVA " & nombre))
         Assert.Equal("1", total)
         Assert.Equal(CStr(nueva), CStr(Valor("select id_colonia from cliente where id_cliente = @0", cliente)))
         Assert.Equal("0", CStr(Valor("select status from colonia where id_colonia = @0", vieja)))
