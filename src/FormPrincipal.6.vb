@@ -314,6 +314,7 @@ Partial Public Class FormPrincipal
     End Sub
 
     Private Sub tFormAltaProveedores_Click(sender As Object, e As EventArgs) Handles tFormAltaProveedores.Click
+        FormAltaProveedores.Configura(cnx.DataTable("select p.ID_PROVEEDOR, p.HOMOCLAVE, p.NOMBRE, p.RFC, c.CIUDAD, p.EMAIL, p.STATUS from proveedor p left join ciudad c on (c.id_ciudad = p.id_ciudad);"), 0, 1)
         FormAltaProveedores.ShowDialog()
     End Sub
 
@@ -354,6 +355,7 @@ Partial Public Class FormPrincipal
     End Sub
 
     Private Sub tFormAltaCiudad_Click(sender As Object, e As EventArgs) Handles tFormAltaCiudad.Click
+        FormAltaCiudad.Configura(cnx.DataTable("select c.ID_CIUDAD, c.CIUDAD, e.ESTADO, c.STATUS from ciudad c left join estado e on (e.id_estado = c.id_estado);"), 0, 1)
         FormAltaCiudad.ShowDialog()
     End Sub
 
@@ -362,6 +364,7 @@ Partial Public Class FormPrincipal
     End Sub
 
     Private Sub tFormAltaCP_Click(sender As Object, e As EventArgs) Handles tFormAltaCP.Click
+        FormAltaCP.DataGridCP.DataSource = cnx.DataTable("select c.id_cp as ID, c.CP, s.nombre as SUCURSAL, c.STATUS from cp c left join sucursal s on (s.id_sucursal = c.id_sucursal);")
         FormAltaCP.ShowDialog()
     End Sub
 
@@ -370,34 +373,42 @@ Partial Public Class FormPrincipal
     End Sub
 
     Private Sub tFormAltaUnidades_Click(sender As Object, e As EventArgs) Handles tFormAltaUnidades.Click
+        FormAltaUnidades.Configura(cnx.DataTable("select ID_UNIDAD, UNIDAD, STATUS from unidad;"), 0, 1)
         FormAltaUnidades.ShowDialog()
     End Sub
 
     Private Sub tFormAltaTipoInventario_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoInventario.Click
+        FormAltaTipoInventario.Configura(cnx.DataTable("select ID_TIPOINVENTARIO, TIPO, DIAS, STATUS from tipoinventario;"), 0, 1)
         FormAltaTipoInventario.ShowDialog()
     End Sub
 
     Private Sub tFormAltaTipoMovimientoInventario_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoMovimientoInventario.Click
+        FormAltaTipoMovimientoInventario.Configura(cnx.DataTable("select ID_TIPOMOVIMIENTOINVENTARIO, TIPO, STATUS from tipomovimientoinventario;"), 0, 1)
         FormAltaTipoMovimientoInventario.ShowDialog()
     End Sub
 
     Private Sub tFormAltaTipoCompra_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoCompra.Click
+        FormAltaTipoCompra.Configura(cnx.DataTable("select ID_TIPOCOMPRA, TIPO, STATUS from tipocompra;"), 0, 1)
         FormAltaTipoCompra.ShowDialog()
     End Sub
 
     Private Sub tFormAltaTipoPagoCompra_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoPagoCompra.Click
+        FormAltaTipoPagoCompra.DataGridTipoPagoCompra.DataSource = cnx.DataTable("select ID_TIPOPAGOCOMPRA, TIPO, STATUS from tipopagocompra;")
         FormAltaTipoPagoCompra.ShowDialog()
     End Sub
 
     Private Sub tFormAltaTipoPlazoCompra_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoPlazoCompra.Click
+        FormAltaTipoPlazoCompra.Configura(cnx.DataTable("select ID_TIPOPLAZOCOMPRA, PLAZO, CANTIDAD, STATUS from tipoplazocompra;"), 0, 1)
         FormAltaTipoPlazoCompra.ShowDialog()
     End Sub
 
     Private Sub tFormAltaTipoVenta_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoVenta.Click
+        FormAltaTipoVenta.DataGridTipoVenta.DataSource = cnx.DataTable("select ID_TIPOVENTA, TIPO, STATUS from tipoventa;")
         FormAltaTipoVenta.ShowDialog()
     End Sub
 
     Private Sub tFormAltaTipoPagoVenta_Click(sender As Object, e As EventArgs) Handles tFormAltaTipoPagoVenta.Click
+        FormAltaTipoPagoVenta.Configura(cnx.DataTable("select ID_TIPOPAGOVENTA, TIPO, STATUS from tipopagoventa;"), 0, 1)
         FormAltaTipoPagoVenta.ShowDialog()
     End Sub
 
@@ -422,6 +433,7 @@ Partial Public Class FormPrincipal
     End Sub
 
     Private Sub tFormAltaSucursalFactura_Click(sender As Object, e As EventArgs) Handles tFormAltaSucursalFactura.Click
+        FormAltaSucursalFactura.Configura(cnx.DataTable("select s.ID_SUCURSALFACTURA, s.RFC, s.RAZONSOCIAL, s.CALLE, s.NUMEROINT, s.NUMEROEXT, s.COLONIA, s.CP, c.CIUDAD from sucursalfactura s left join ciudad c on (c.id_ciudad = s.id_ciudad);"), 0, 1)
         FormAltaSucursalFactura.ShowDialog()
     End Sub
 

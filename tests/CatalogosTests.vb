@@ -57,6 +57,10 @@ Public Class CatalogosTests
                 t.TSInsertar.PerformClick()
             End Sub)
         Assert.Equal("3", Valor("select dias from tipoinventario where status = 1 and tipo = 'PERECEDERO J021'"))
+        ' Each window's Excel holds its catalogue.
+        Assert.Contains("CAJA J021", SistemaTests.Excel(Function(p) p.tFormAltaUnidades, Function(f As FormAltaUnidades) f.TSExcel))
+        Assert.Contains("PERECEDERO J021 3", SistemaTests.Excel(Function(p) p.tFormAltaTipoInventario, Function(f As FormAltaTipoInventario) f.TSExcel))
+        Assert.Contains("TRASPASO ENTRADA", SistemaTests.Excel(Function(p) p.tFormAltaTipoMovimientoInventario, Function(f As FormAltaTipoMovimientoInventario) f.TSExcel))
     End Sub
 
     <Fact>

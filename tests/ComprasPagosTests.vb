@@ -119,6 +119,7 @@ Public Class ComprasPagosTests
         Dim id = CInt(Valor("select id_proveedor from proveedor where nombre = 'PROV J042' and colonia = '96042' and insumo = 1"))
         Assert.Equal(96042, CInt(Valor("select id_tipoarticuloproveedor from proveedortipoarticulo where id_proveedor = @0", id)))
         Assert.Equal("8142", Valor("select telefono from proveedor where id_proveedor = @0", id))
+        Assert.Contains("PROV J042", SistemaTests.Excel(Function(p) p.tFormAltaProveedores, Function(f As FormAltaProveedores) f.TSExcel))
     End Sub
 
     <Fact>

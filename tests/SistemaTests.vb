@@ -55,6 +55,24 @@ Public Class SistemaTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' Opens the menu item's window and exports its grid with the button boton, naming a new file in the save
+    ''' dialog as the user does; returns the texts of the file's cells.
+    ''' </summary>
+    Friend Shared Function Excel(ByVal item As Func(Of FormPrincipal, ToolStripItem), ByVal boton As Func(Of Form, ToolStripItem)) As String
+        Dim ruta = IO.Path.Combine(IO.Path.GetTempPath(), "excel-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        ' Mono's save dialog: the file name is typed into its name box and its Save button pressed.
+        Menu(item, Sub(f) boton(f).PerformClick(), consulta:=Sub(d)
+                                                                 Dim dialogo = d.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)
+                                                                 Dim campo = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialogo)
+                                                                 CType(campo("fileNameComboBox"), Control).Text = ruta
+                                                                 CType(campo("openSaveButton"), Button).PerformClick()
+                                                             End Sub)
+        Using libro As New ClosedXML.Excel.XLWorkbook(ruta)
+            Return String.Join(" ", libro.Worksheet(1).CellsUsed().Select(Function(c) c.GetString()))
+        End Using
+    End Function
+
     Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
     End Function
@@ -317,6 +335,7 @@ Public Class SistemaTests
         Assert.Equal("Favor de elegir al menos una sucursal", textos.First())
         Dim id = Valor("select id_sucursalfactura from sucursalfactura where rfc = @0 and cp = '12345' and id_ciudad = @1", rfc, ciudad)
         Assert.Equal("2", CStr(Valor("select group_concat(id_sucursal) from sucursalfacturadetalle where status = 1 and id_sucursalfactura = @0", id)))
+        Assert.Contains("RAZON " & rfc, Excel(Function(p) p.tFormAltaSucursalFactura, Function(f As FormAltaSucursalFactura) f.TSExcel))
     End Sub
 
     <Fact>
@@ -336,6 +355,8 @@ Public Class SistemaTests
                                 f.TSInsertar.PerformClick()
                             End Sub)
         Assert.Equal(CStr(idCiudad), CStr(Valor("select id_ciudad from cp where cp = @0", cp)))
+        Assert.Contains(ciudad & " ESTADO " & ciudad, Excel(Function(p) p.tFormAltaCiudad, Function(f As FormAltaCiudad) f.TSExcel))
+        Assert.Contains(" " & cp & " ", Excel(Function(p) p.tFormAltaCP, Function(f As FormAltaCP) f.TSExcel))
     End Sub
 
     <Fact>
@@ -431,6 +452,12 @@ Public Class SistemaTests
         Assert.Equal("1", CStr(Valor("select count(*) from tipoplazocompra where plazo = @0", nombre)))
         Assert.Equal("1", CStr(Valor("select count(*) from tipoventa where tipo = @0", nombre)))
         Assert.Equal("1", CStr(Valor("select count(*) from tipopagoventa where tipo = @0", nombre)))
+        ' Each window's Excel holds its catalogue.
+        Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoCompra, Function(f As FormAltaTipoCompra) f.TSExcel))
+        Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoPagoCompra, Function(f As FormAltaTipoPagoCompra) f.TSExcel))
+        Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoPlazoCompra, Function(f As FormAltaTipoPlazoCompra) f.TSExcel))
+        Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoVenta, Function(f As FormAltaTipoVenta) f.TSExcel))
+        Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoPagoVenta, Function(f As FormAltaTipoPagoVenta) f.TSExcel))
     End Sub
 
 End Class
