@@ -303,12 +303,18 @@ Public Class CajaInventarioTests
                                 Assert.Equal("20.00", f.txtResto.Text)
                                 f.TSInsertar.PerformClick()
                                 deuda = g.Rows(0).Cells("DEUDA").Value
+                                ' The rest is paid, so that no shortage is left pending.
+                                g.Rows(0).Cells("TIPO").Value = 9076
+                                g.CurrentCell = g.Rows(0).Cells("APLICAR")
+                                g.BeginEdit(True) : g.EditingControl.Text = "20" : g.CurrentCell = g.Rows(0).Cells("TIPO")
+                                f.TSInsertar.PerformClick()
                                 f.Close()
                             End Sub, DialogResult.Yes)
-        Assert.Contains("CARLA ABONO  se hará en EFECTIVO ABONO con un abono de 60", textos.Single())
+        Assert.Contains("CARLA ABONO  se hará en EFECTIVO ABONO con un abono de 60", textos(0))
         Assert.Equal("1 60.0000", Valor("select concat(f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902 and f.cantidad=60"))
         Assert.Equal(20D, CDec(deuda))
-        Assert.Equal(saldo + 70D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
+        Assert.Equal("0", CStr(Valor("select count(*) from faltante where cobrado = 0 and id_usuario = 902")))
+        Assert.Equal(saldo + 90D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
     End Sub
 
 End Class

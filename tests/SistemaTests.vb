@@ -165,7 +165,7 @@ Public Class SistemaTests
         Menu(Function(p) p.tFormAltaUsuarios, Sub(f As FormAltaUsuarios)
                                                   f.txtNombre.Text = usuario : f.txtApellido.Text = "X" : f.txtUsuario.Text = usuario
                                                   f.txtPassword.Text = "clave" : f.txtConfirmar.Text = "clave"
-                                                  f.ComboPerfil.SelectedValue = 5 : f.ComboTipoUsuario.SelectedValue = 2
+                                                  f.ComboPerfil.SelectedValue = 5 : f.ComboTipoUsuario.SelectedValue = 1
                                                   aplicar(f, 2)
                                                   f.TSInsertar.PerformClick()
                                                   f.txtID.Text = CStr(Valor("select id_usuario from usuario where usuario = @0", usuario)) : f.lblIDUsuarioSucursal.Text = "1"
