@@ -255,8 +255,7 @@ Public Class FormSaldosCuentas
                                 " id_corte = " & id_corte & ", " & _
                                 " id_usuario = " & IDUsuario & ", " & _
                                 " id_usuariosucursal = " & IDUsuarioSucursal & ", " & _
-                                " actualizacion = now(), " & _
-                                " status = 1 " & _
+                                " actualizacion = now() " & _
                                 "Where ID_CORTE is null And date(fechaalta) <= '" & funciones.ConvertirFechaaMysql(DateFecha.Value) & "' ;", False)
 
 

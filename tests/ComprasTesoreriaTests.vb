@@ -101,6 +101,24 @@ Public Class ComprasTesoreriaTests
             End Sub)
         Assert.Equal(3, filas)
         Assert.Equal(180D, CDec(saldo))
+        ' An opening cancelled earlier stays cancelled through an account cut, and the Concentrado still lists the account.
+        Dato("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 3, id_tesoreriacuentamovimiento = @0, importe = 999, status = 0, observacion = 'SALDO INICIAL', inicial = 1", id)
+        Menu(Ventanas.FormPrincipal.tFormSaldosCuentas,
+            Sub(f)
+                Dim s As FormSaldosCuentas = f
+                s.btnBuscar.PerformClick()
+                s.TSCorte.PerformClick()
+            End Sub, DialogResult.OK)
+        Dim cuentas As New List(Of String)
+        Menu(Ventanas.FormPrincipal.tFormReporteMovimientodeCuentas,
+            Sub(f)
+                Dim r As FormReporteMovimientodeCuentas = f
+                r.CheckConcentrado.Checked = True
+                r.DateInicio.Value = Today : r.DateFin.Value = Today
+                r.btnBuscar.PerformClick()
+                cuentas.AddRange(r.DataGridConcentrado.Rows.Cast(Of DataGridViewRow).Select(Function(g) CStr(g.Cells(2).Value) & " " & CStr(g.Cells(6).Value)))
+            End Sub)
+        Assert.Contains("CTA J066 180.00", cuentas)
     End Sub
 
     ''' <summary>A supplier with its address (city, postal code, colony); returns its id.</summary>
