@@ -101,11 +101,13 @@ Public Class ComprasTesoreriaTests
             End Sub)
         Assert.Equal(3, filas)
         Assert.Equal(180D, CDec(saldo))
-        ' An opening cancelled earlier stays cancelled through an account cut, and the Concentrado still lists the account.
-        Dato("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 3, id_tesoreriacuentamovimiento = @0, importe = 999, status = 0, observacion = 'SALDO INICIAL', inicial = 1", id)
+        ' An opening cancelled earlier stays cancelled through an account cut, and the Concentrado still lists the account
+        ' (the cut is dated two days back: the other tests move money today, and a cut on or after a date closes it).
+        Dato("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 3, id_tesoreriacuentamovimiento = @0, importe = 999, status = 0, observacion = 'SALDO INICIAL', inicial = 1, fechaalta = now() - interval 3 day", id)
         Menu(Ventanas.FormPrincipal.tFormSaldosCuentas,
             Sub(f)
                 Dim s As FormSaldosCuentas = f
+                s.DateFecha.Value = Today.AddDays(-2)
                 s.btnBuscar.PerformClick()
                 s.TSCorte.PerformClick()
             End Sub, DialogResult.OK)
