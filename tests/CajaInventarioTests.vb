@@ -334,9 +334,10 @@ Public Class CajaInventarioTests
     <Fact>
     Public Sub J076_AbonoQueSaldaUnFaltanteLoDaPorCobrado()
         Empleado(902, "CARLA ABONO")
-        Faltante(902, 60D, 1)
+        Faltante(902, 60D, 1) : Faltante(902, 30D, 1)
         Dim saldo = CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0"))
         Dato("insert into tesoreriacaja (id_sucursal,fechacaja,corte,status) values (1,curdate()-interval 15 day,0,1)")
+        Dim deuda As Object = Nothing
         Dim textos = Correr(Sub()
                                 Dim f = Ventanas.FormAbonoFaltantes
                                 f.Show()
@@ -349,13 +350,25 @@ Public Class CajaInventarioTests
                                 g.Rows(0).Cells("TIPO").Value = 1
                                 g.CurrentCell = g.Rows(0).Cells("APLICAR")
                                 g.BeginEdit(True) : g.EditingControl.Text = "60" : g.CurrentCell = g.Rows(0).Cells("TIPO")
-                                Assert.Equal("0.00", f.txtResto.Text)
+                                ' The second shortage gets a part-payment: the reloaded list shows what is left of it.
+                                g.Rows(1).Cells("TIPO").Value = 1
+                                g.CurrentCell = g.Rows(1).Cells("APLICAR")
+                                g.BeginEdit(True) : g.EditingControl.Text = "10" : g.CurrentCell = g.Rows(1).Cells("TIPO")
+                                Assert.Equal("20.00", f.txtResto.Text)
+                                f.TSInsertar.PerformClick()
+                                deuda = g.Rows(0).Cells("DEUDA").Value
+                                ' The rest is paid, so that no shortage is left pending.
+                                g.Rows(0).Cells("TIPO").Value = 1
+                                g.CurrentCell = g.Rows(0).Cells("APLICAR")
+                                g.BeginEdit(True) : g.EditingControl.Text = "20" : g.CurrentCell = g.Rows(0).Cells("TIPO")
                                 f.TSInsertar.PerformClick()
                                 f.Close()
                             End Sub, DialogResult.Yes)
-        Assert.Contains("CARLA ABONO  se hará en EFECTIVO con un abono de 60", textos.Single())
-        Assert.Equal("1 60.0000", Valor("select concat(f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902"))
-        Assert.Equal(saldo + 60D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
+        Assert.Contains("CARLA ABONO  se hará en EFECTIVO con un abono de 60", textos(0))
+        Assert.Equal("1 60.0000", Valor("select concat(f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902 and f.cantidad=60"))
+        Assert.Equal(20D, CDec(deuda))
+        Assert.Equal("0", CStr(Valor("select count(*) from faltante where cobrado = 0 and id_usuario = 902")))
+        Assert.Equal(saldo + 90D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
     End Sub
 
 End Class

@@ -43,7 +43,7 @@ Public Class ComprasTesoreriaTests
     <Fact>
     Public Sub J069_PresupuestoDelMesPorSucursalEImpreso()
         Dim reporte As String = ""
-        Menu(Ventanas.FormPrincipal.PresupuestoToolStripMenuItem,
+        Dim textos = Menu(Ventanas.FormPrincipal.PresupuestoToolStripMenuItem,
             Sub(f)
                 Dim p As FormPresupuestos = f
                 p.btnBuscar.PerformClick()
@@ -53,6 +53,7 @@ Public Class ComprasTesoreriaTests
             End Sub)
         Dim mes = "ENERO,FEBRERO,MARZO,ABRIL,MAYO,JUNIO,JULIO,AGOSTO,SEPTIEMBRE,OCTUBRE,NOVIEMBRE,DICIEMBRE".Split(","c)(Today.Month - 1)
         Assert.Equal(1234.5D, CDec(Valor("select sum(" & mes & ") from presupuestos where año = year(curdate()) and id_sucursal = 2")))
+        Assert.Contains("Se guardó exitosamente el presupuesto.", textos)
         Assert.Contains("PRESUPUESTO DEL AÑO: " & Today.Year, reporte)
         Assert.Contains("1234.5", reporte)
     End Sub
@@ -100,6 +101,26 @@ Public Class ComprasTesoreriaTests
             End Sub)
         Assert.Equal(3, filas)
         Assert.Equal(180D, CDec(saldo))
+        ' An opening cancelled earlier stays cancelled through an account cut, and the Concentrado still lists the account
+        ' (the cut is dated two days back: the other tests move money today, and a cut on or after a date closes it).
+        Dato("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 3, id_tesoreriacuentamovimiento = @0, importe = 999, status = 0, observacion = 'SALDO INICIAL', inicial = 1, fechaalta = now() - interval 3 day", id)
+        Menu(Ventanas.FormPrincipal.tFormSaldosCuentas,
+            Sub(f)
+                Dim s As FormSaldosCuentas = f
+                s.DateFecha.Value = Today.AddDays(-2)
+                s.btnBuscar.PerformClick()
+                s.TSCorte.PerformClick()
+            End Sub, DialogResult.OK)
+        Dim cuentas As New List(Of String)
+        Menu(Ventanas.FormPrincipal.tFormReporteMovimientodeCuentas,
+            Sub(f)
+                Dim r As FormReporteMovimientodeCuentas = f
+                r.CheckConcentrado.Checked = True
+                r.DateInicio.Value = Today : r.DateFin.Value = Today
+                r.btnBuscar.PerformClick()
+                cuentas.AddRange(r.DataGridConcentrado.Rows.Cast(Of DataGridViewRow).Select(Function(g) CStr(g.Cells(2).Value) & " " & CStr(g.Cells(6).Value)))
+            End Sub)
+        Assert.Contains("CTA J066 180.00", cuentas)
     End Sub
 
     ''' <summary>A supplier with its address (city, postal code, colony); returns its id.</summary>
@@ -268,6 +289,16 @@ Public Class ComprasTesoreriaTests
                 r.TSInsertar.PerformClick()
             End Sub, DialogResult.OK)
         Assert.Equal(2, CInt(Valor("select status from compra where id_compra = @0", compra)))
+        ' The payables side then cancels the reviewed purchase.
+        Menu(Ventanas.FormPrincipal.tFormRevisionComprasCXP,
+            Sub(f)
+                Dim r As FormRevisionComprasCXP = f
+                Dim c = Fila(r.DataGridCompra, "FOLIO", CStr(compra)).Cells("AUTORIZA")
+                r.DataGridCompra.CurrentCell = c
+                c.Value = True
+                r.TSEliminar.PerformClick()
+            End Sub, DialogResult.OK)
+        Assert.Equal(0, CInt(Valor("select status from compra where id_compra = @0", compra)))
     End Sub
 
     <Fact>

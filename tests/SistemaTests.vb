@@ -55,6 +55,24 @@ Public Class SistemaTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' Opens the menu item's window and exports its grid with the button boton, naming a new file in the save
+    ''' dialog as the user does; returns the texts of the file's cells.
+    ''' </summary>
+    Friend Shared Function Excel(ByVal item As Func(Of FormPrincipal, ToolStripItem), ByVal boton As Func(Of Form, ToolStripItem)) As String
+        Dim ruta = IO.Path.Combine(IO.Path.GetTempPath(), "excel-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        ' Mono's save dialog: the file name is typed into its name box and its Save button pressed.
+        Menu(item, Sub(f) boton(f).PerformClick(), consulta:=Sub(d)
+                                                                 Dim dialogo = d.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)
+                                                                 Dim campo = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialogo)
+                                                                 CType(campo("fileNameComboBox"), Control).Text = ruta
+                                                                 CType(campo("openSaveButton"), Button).PerformClick()
+                                                             End Sub)
+        Using libro As New ClosedXML.Excel.XLWorkbook(ruta)
+            Return String.Join(" ", libro.Worksheet(1).CellsUsed().Select(Function(c) c.GetString()))
+        End Using
+    End Function
+
     Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(h) {h}.Concat(Todos(h)))
     End Function
@@ -165,7 +183,26 @@ Public Class SistemaTests
                                                            End Sub)
         Assert.Equal({"Se dieron de baja correctamente los usuarios seleccionados", "Se dieron de alta correctamente los usuarios seleccionados"}, textos)
         Assert.Equal("1", CStr(Valor("select status from usuario where id_usuario = @0", id)))
-        Menu(Function(p) p.tFormAltaUsuarios, Sub(f As FormAltaUsuarios) Assert.True(f.TSHuella.Enabled, "fingerprint enrolment is granted to profile 5"))
+        ' A new user given branch 2 at Alta and branch 5 at Modificación signs in at both.
+        Dim usuario = "ALTA" & Now.Ticks
+        Dim aplicar = Sub(f As FormAltaUsuarios, sucursal As Integer)
+                          Dim r = f.DataGridSucursal.Rows.Cast(Of DataGridViewRow).First(Function(g) CInt(g.Cells(1).Value) = sucursal)
+                          f.DataGridSucursal.CurrentCell = r.Cells("APLICA")
+                          r.Cells("APLICA").Value = True
+                      End Sub
+        Menu(Function(p) p.tFormAltaUsuarios, Sub(f As FormAltaUsuarios)
+                                                  Assert.True(f.TSHuella.Enabled, "fingerprint enrolment is granted to profile 5")
+                                                  f.txtNombre.Text = usuario : f.txtApellido.Text = "X" : f.txtUsuario.Text = usuario
+                                                  f.txtPassword.Text = "clave" : f.txtConfirmar.Text = "clave"
+                                                  f.ComboPerfil.SelectedValue = 5 : f.ComboTipoUsuario.SelectedValue = 1
+                                                  aplicar(f, 2)
+                                                  f.TSInsertar.PerformClick()
+                                                  f.txtID.Text = CStr(Valor("select id_usuario from usuario where usuario = @0", usuario)) : f.lblIDUsuarioSucursal.Text = "1"
+                                                  Evento(f.txtID, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                                  aplicar(f, 5)
+                                                  f.TSGuardar.PerformClick()
+                                              End Sub)
+        Assert.Equal("2,5", CStr(Valor("select group_concat(i.id_sucursal order by i.id_sucursal) from usuario us, usuariosucursal i where us.id_usuario = i.id_usuario and us.status = 1 and i.status = 1 and us.usuario = @0 and us.password = md5('clave')", usuario)))
     End Sub
 
     <Fact>
@@ -335,6 +372,7 @@ Public Class SistemaTests
         Assert.Equal("Favor de elegir al menos una sucursal", textos.First())
         Dim id = Valor("select id_sucursalfactura from sucursalfactura where rfc = @0 and cp = '12345' and id_ciudad = @1", rfc, ciudad)
         Assert.Equal("2", CStr(Valor("select group_concat(id_sucursal) from sucursalfacturadetalle where status = 1 and id_sucursalfactura = @0", id)))
+        Assert.Contains("RAZON " & rfc, Excel(Function(p) p.tFormAltaSucursalFactura, Function(f As FormAltaSucursalFactura) f.TSExcel))
     End Sub
 
     <Fact>
@@ -355,6 +393,8 @@ Public Class SistemaTests
                                 f.TSInsertar.PerformClick()
                             End Sub)
         Assert.Equal(CStr(idCiudad), CStr(Valor("select id_ciudad from cp where cp = @0", cp)))
+        Assert.Contains(ciudad & " ESTADO " & ciudad, Excel(Function(p) p.tFormAltaCiudad, Function(f As FormAltaCiudad) f.TSExcel))
+        Assert.Contains(" " & cp & " ", Excel(Function(p) p.tFormAltaCP, Function(f As FormAltaCP) f.TSExcel))
     End Sub
 
     <Fact>
@@ -411,7 +451,8 @@ Public Class SistemaTests
         Dim telefono = Dato("insert into telefono set id_sucursal = 1, telefono = @0", CStr(Now.Ticks Mod 10000000))
         Dim cliente = Dato("insert into cliente set id_sucursal = 1, nombre = @0, id_colonia = @1, id_coloniasucursal = 1, id_telefono = @2, id_telefonosucursal = 1, status = 1", "CLIENTE " & nombre, vieja, telefono)
         Dim total As String = Nothing
-        ' Each neighbourhood is typed into its box and picked with Enter in the list that comes up under it.
+        ' The old neighbourhood is typed into its box and picked with Enter in the list that comes up under it;
+        ' the new one is picked through its look-up button.
         Dim elegirColonia = Sub(caja As TextBox, lista As DataGridView, colonia As String)
                                 caja.Text = colonia.ToLower()
                                 lista.CurrentCell = lista.Rows(0).Cells(2)
@@ -420,9 +461,9 @@ Public Class SistemaTests
         Menu(Function(p) p.tFormColoniasActualizacion, Sub(f As FormColoniasActualizacion)
                                                            elegirColonia(f.txtColoniaActual, f.gridColonia, "VIEJA " & nombre)
                                                            total = f.lbTotal.Text
-                                                           elegirColonia(f.txtColoniaNueva, f.gridColoniaNueva, "NUEVA " & nombre)
+                                                           f.btnColoniaNueva.PerformClick()
                                                            f.TSActualizar.PerformClick()
-                                                       End Sub)
+                                                       End Sub, consulta:=Sub(c) Elegir(c, "NUEVA " & nombre))
         Assert.Equal("1", total)
         Assert.Equal(CStr(nueva), CStr(Valor("select id_colonia from cliente where id_cliente = @0", cliente)))
         Assert.Equal("0", CStr(Valor("select status from colonia where id_colonia = @0", vieja)))
@@ -456,6 +497,12 @@ Public Class SistemaTests
         Assert.Equal("1", CStr(Valor("select count(*) from tipoplazocompra where plazo = @0", nombre)))
         Assert.Equal("1", CStr(Valor("select count(*) from tipoventa where tipo = @0", nombre)))
         Assert.Equal("1", CStr(Valor("select count(*) from tipopagoventa where tipo = @0", nombre)))
+        ' Each window's Excel holds its catalogue.
+        Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoCompra, Function(f As FormAltaTipoCompra) f.TSExcel))
+        Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoPagoCompra, Function(f As FormAltaTipoPagoCompra) f.TSExcel))
+        Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoPlazoCompra, Function(f As FormAltaTipoPlazoCompra) f.TSExcel))
+        Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoVenta, Function(f As FormAltaTipoVenta) f.TSExcel))
+        Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoPagoVenta, Function(f As FormAltaTipoPagoVenta) f.TSExcel))
     End Sub
 
 End Class
