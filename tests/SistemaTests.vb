@@ -393,7 +393,7 @@ Public Class SistemaTests
                                 f.TSInsertar.PerformClick()
                             End Sub)
         Assert.Equal(CStr(idCiudad), CStr(Valor("select id_ciudad from cp where cp = @0", cp)))
-        Assert.Contains(ciudad & " ESTADO " & ciudad, Excel(Function(p) p.tFormAltaCiudad, Function(f As FormAltaCiudad) f.TSExcel))
+        Assert.Contains(ciudad & " JALISCO ", Excel(Function(p) p.tFormAltaCiudad, Function(f As FormAltaCiudad) f.TSExcel))
         Assert.Contains(" " & cp & " ", Excel(Function(p) p.tFormAltaCP, Function(f As FormAltaCP) f.TSExcel))
     End Sub
 
