@@ -1981,7 +1981,7 @@ CREATE TABLE proveedor (
   factura VARCHAR(100),
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   fechafolio DATETIME,
-  folio VARCHAR(100),
+  folio VARCHAR(100) DEFAULT '1',
   homoclave VARCHAR(255),
   insumo INT DEFAULT 0,
   nombre VARCHAR(255),

@@ -119,6 +119,8 @@ Public Class ComprasPagosTests
         Dim id = CInt(Valor("select id_proveedor from proveedor where nombre = 'PROV J042' and colonia = '96042' and insumo = 1"))
         Assert.Equal(96042, CInt(Valor("select id_tipoarticuloproveedor from proveedortipoarticulo where id_proveedor = @0", id)))
         Assert.Equal("8142", Valor("select telefono from proveedor where id_proveedor = @0", id))
+        ' Its purchase folios are numbered from 1 (Compra Proveedores, J043).
+        Assert.Equal("1", Valor("select folio from proveedor where id_proveedor = @0", id))
         Assert.Contains("PROV J042", SistemaTests.Excel(Function(p) p.tFormAltaProveedores, Function(f As FormAltaProveedores) f.TSExcel))
     End Sub
 
@@ -259,7 +261,7 @@ Public Class ComprasPagosTests
     <Fact>
     Public Sub J043_CompraSinFacturaConTicketYFacturadaDespues()
         Proveedor(96043, "PROV J043")
-        Dato("update proveedor set insumo = 1, factura = 1, homoclave = 'P43', folio = 1 where id_proveedor = 96043")
+        Dato("update proveedor set insumo = 1, factura = 1, homoclave = 'P43' where id_proveedor = 96043")
         Dato("insert into unidad set id_unidad = 96043, unidad = 'KG J043', status = 1")
         Dato("insert into articulo set id_articulo = 96043, nombre = 'POLLO J043', clave = 'POLLO J043', id_unidad = 96043, merma = 2, status = 1")
         Dato("insert into inventario set id_inventario = 96043, id_articulo = 96043, id_sucursal = 16, compra = 1, status = 1")
@@ -303,6 +305,8 @@ Public Class ComprasPagosTests
         Assert.Equal("10.00 10.00 0.00 / 5.00 5.00 8.00", CStr(Valor("select group_concat(concat_ws(' ', format(cantidadtotal, 2), format(cantidad, 2), format(iva, 2)) order by id_articulo separator ' / ') from compradetalle where id_compra = @0", compra)))
         Assert.Equal("158.00 8.00", CStr(Valor("select concat_ws(' ', format(total, 2), format(iva, 2)) from cuentaporpagar where id_compra = @0", compra)))
         Assert.Equal("1 F043", CStr(Valor("select concat_ws(' ', facturado, factura) from compra where id_compra = @0", compra)))
+        ' The supplier's first purchase is folio 1 of the day's key; the next one gets 2.
+        Assert.Equal("P43-" & Today.ToString("MM-dd") & "-1 2", CStr(Valor("select concat_ws(' ', c.folio, p.folio) from compra c join proveedor p using (id_proveedor) where c.id_compra = @0", compra)))
     End Sub
 
 End Class
