@@ -327,9 +327,9 @@ INSERT INTO configuracionesauditoria (configuracion, valor)
 INSERT INTO variablessistema (configuracion, valor) VALUES
  ('DIAS AVISO CAMBIO DE ACEITE','7,3,1'), ('ENVIO CORREO PEDIDO ACEITE','0'), ('CORREO AVISO ACEITE','admin@localhost');
 INSERT INTO variablessistemaglobales (configuracion, valor, status) VALUES ('ROLLOS PARA VENTA','0',1);
--- The week's cut day (0: the weeks start on Saturday), read by purchases and internal purchases; no purchase status or
--- reception hour set (the code then takes its own defaults).
-INSERT INTO configuraciones (id_configuraciones, diacorte, estatuscompra) VALUES (1, '0', NULL);
+-- The week's cut day (0: the weeks start on Saturday), read by purchases and internal purchases; a new purchase takes
+-- status 3, under which Revision Compras lists it; no reception hour set (the code then takes its own default).
+INSERT INTO configuraciones (id_configuraciones, diacorte, estatuscompra) VALUES (1, '0', 3);
 -- Far expiry: no key renewal is asked for at start.
 INSERT INTO service_api (id_key, key_string, fechaalta, fechacaduca) VALUES (1,'',NOW(),'2099-12-31 00:00:00');
 

@@ -290,6 +290,13 @@ Public Class ComprasPagosTests
                     ticket = Imprimiendo(Sub() c.TSInsertar.PerformClick(), DialogResult.Yes)
                 End Sub, DialogResult.Yes)
             compra = CStr(Valor("select id_compra from compra where id_proveedor = 96043 and facturado = 0 and total = 158"))
+            ' The new purchase waits in Revision Compras (J045); authorised there and in its payables review, it can be invoiced.
+            Dim autorizar = Sub(g As DataGridView, boton As ToolStripItem)
+                                g.CurrentCell = Fila(g, "FOLIO", compra).Cells("AUTORIZA") : g.CurrentCell.Value = True
+                                boton.PerformClick()
+                            End Sub
+            Menu(Ventanas.FormPrincipal.tFormRevisionCompras, Sub(f) autorizar(CType(f, FormRevisionCompras).DataGridCompra, CType(f, FormRevisionCompras).TSInsertar))
+            Menu(Ventanas.FormPrincipal.tFormRevisionComprasCXP, Sub(f) autorizar(CType(f, FormRevisionComprasCXP).DataGridCompra, CType(f, FormRevisionComprasCXP).TSInsertar))
             Menu(Ventanas.FormPrincipal.tFormFacturarCompras,
                 Sub(f)
                     Dim l As FormFacturarCompras = f
