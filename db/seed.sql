@@ -396,6 +396,9 @@ INSERT INTO color (id_color, nombre, fondo, fuente, status) VALUES (1,'ROJO',-65
 -- Call-centre time limits in minutes; columnagrid is the column of FormReporteTiemposCallcenter's grid.
 INSERT INTO diferencia_tiempo (clave, id_color, columnagrid, minutos, status) VALUES
  ('DIF1',1,3,5,1), ('DIF2',1,5,5,1), ('DIF3',1,7,10,1), ('DIF4',1,9,20,1), ('DIF5',1,12,45,1);
+-- Complaint types and response times that Alta Quejas offers (no window writes them).
+INSERT INTO tipoqueja (id_tipoqueja, tipo, status) VALUES (1,'PRODUCTO',1), (2,'SERVICIO',1), (3,'TIEMPO DE ENTREGA',1);
+INSERT INTO tipotiempo (id_tipotiempo, descripcion, status) VALUES (1,'INMEDIATA',1), (2,'24 HORAS',1), (3,'48 HORAS',1);
 -- Mail addresses: the call-centre complaint report (correosync) and zone 1's timed call-centre times report.
 INSERT INTO correosync (callcenter, correo) VALUES (1,'admin@localhost');
 UPDATE zona SET correo = 'admin@localhost' WHERE id_zona = 1;

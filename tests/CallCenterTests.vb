@@ -26,20 +26,19 @@ Public Class CallCenterTests
     <Fact>
     Public Sub J128_Queja_SeRegistraSeFinalizaYSeReporta()
         fechaHora = Today
-        Dim tipo = Dato("insert into tipoqueja set tipo = @0, status = 1", "PRODUCTO " & Now.Ticks)
-        Dim tiempo = Dato("insert into tipotiempo set descripcion = 'INMEDIATA', status = 1")
         Dim f As FormAltaQuejas = Nothing
         Dim textos = Responder(Sub()
                                    f = New FormAltaQuejas
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
                                    f.TSGuardar.PerformClick()
                                    f.txtNombre.Text = "JUAN PEREZ" : f.cmbSucursal.SelectedValue = 2
-                                   f.cmbTipoQueja.SelectedValue = CInt(tipo) : f.cmbTiempo.SelectedValue = CInt(tiempo)
+                                   f.cmbTipoQueja.SelectedIndex = f.cmbTipoQueja.FindStringExact("SERVICIO") : f.cmbTiempo.SelectedIndex = f.cmbTiempo.FindStringExact("24 HORAS")
                                    f.txtInconformidad.Text = "el pollo llego frio"
                                End Sub)
         Assert.Equal({"Es necesario introducir el nombre del cliente, por favor"}, textos)
         textos = Responder(Sub() f.TSGuardar.PerformClick())
         Assert.Contains("Información guardada con éxito.", textos)
+        Assert.Equal("SERVICIO 24 HORAS", Valor("select concat_ws(' ', q.tipo, t.descripcion) from callcenterquejas c join tipoqueja q using (id_tipoqueja) join tipotiempo t using (id_tipotiempo) order by c.id_callcenterquejas desc limit 1"))
         Responder(Sub() f.btnBuscarQueja.PerformClick(), ventana:=Sub(c)
                                                                        CType(c, FormConsultaGeneral).gridBusqueda.Rows(0).Selected = True
                                                                        c.Close()
