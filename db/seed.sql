@@ -354,7 +354,7 @@ INSERT INTO tipoventa (id_tipoventa, tipo, mostrador, domicilio, consumo, cortes
  (1,'MOSTRADOR',1,0,0,0,1), (2,'DOMICILIO',0,1,0,0,1), (3,'CONSUMO',0,0,1,0,1), (6,'CORTESIA',0,0,0,1,1), (7,'VENTA EXTERNA',0,0,0,0,1);
 INSERT INTO tipopagoventa (id_tipopagoventa, tipo, efectivo, credito, status) VALUES
  (1,'EFECTIVO',1,0,1), (2,'TARJETA',0,0,1), (3,'CREDITO',0,1,1);
-INSERT INTO tipomovimientocaja (id_tipomovimientocaja, descripcion, status) VALUES (1,'RETIRO',1), (5,'GASTO',1);
+INSERT INTO tipomovimientocaja (id_tipomovimientocaja, descripcion, status) VALUES (1,'RETIRO',1), (5,'GASTO DE SUCURSAL',1);
 -- Treasury movement types: balances and reports take 1 as money out and 2, 3 as money in; payments look up clave 'SAL'.
 INSERT INTO tesoreriatipomovimiento (id_tesoreriatipomovimiento, clave, tipo, status) VALUES
  (1,'SAL','SALIDA DINERO',1), (2,'ENT','ENTRADA DINERO',1), (3,'INI','INICIAL',1);

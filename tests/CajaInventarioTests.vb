@@ -216,8 +216,10 @@ Public Class CajaInventarioTests
         ' Sales against withdrawals: two counter sales (no customer alias, as the branches write them) before a withdrawal.
         Dim dia = Today.AddDays(-11).ToString("yyyy-MM-dd")
         Dim ventas = {ReportesVentasTests.Venta("ALITAS J080", 5, 1, 1, 50, dia & " 10:00:00"), ReportesVentasTests.Venta("MUSLOS J080", 5, 1, 1, 70, dia & " 11:00:00")}
-        Dato("insert into cajamovimiento (id_sucursal,id_tipomovimientocaja,id_tipoventa,id_usuario,id_usuariosucursal,cantidad,fechaalta) values (5,1,1,5,1,100,@0)", dia & " 20:00:00")
-        Dim folios As New List(Of String)
+        Dato("insert into ventadetallepago (id_venta,id_ventasucursal,id_tipopagoventa,importereal) select id_venta,id_sucursal,1,pagototal from venta where id_venta in (@0,@1)", ventas(0), ventas(1))
+        ' A branch expense of 15 paid from the till before the withdrawal of 100: 120 - 15 - 100 = 5.
+        Dato("insert into cajamovimiento (id_sucursal,id_tipomovimientocaja,id_tipoventa,id_usuario,id_usuariosucursal,cantidad,fechaalta) values (5,1,1,5,1,100,@0),(5,5,1,5,1,15,@1)", dia & " 20:00:00", dia & " 15:00:00")
+        Dim folios As New List(Of String), diferencia As Decimal
         Correr(Sub()
                    Dim f = Ventanas.FormVentasVsRetiros
                    f.Show()
@@ -225,9 +227,11 @@ Public Class CajaInventarioTests
                    f.dateFecha.Value = Today.AddDays(-11)
                    f.TSGenerar.PerformClick()
                    folios.AddRange(f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+                   diferencia = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(1).Value) = "DIFERENCIA VENTAS - RETIROS").Cells(3).Value
                    f.Close()
                End Sub)
         Assert.Equal(ventas.Select(Function(v) CStr(v)), folios.Intersect(ventas.Select(Function(v) CStr(v))))
+        Assert.Equal(5D, diferencia)
     End Sub
 
     <Fact>
