@@ -2255,6 +2255,7 @@ CREATE TABLE sucursalreportedaily (
   id_infoadic INT,
   id_marca INT,
   id_sucursal INT,
+  cantidad DECIMAL(18,4) DEFAULT 0,
   fechaalta DATETIME DEFAULT CURRENT_TIMESTAMP,
   idfaltante INT,
   status INT DEFAULT 1,
