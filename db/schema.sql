@@ -1619,8 +1619,8 @@ CREATE TABLE mensajeticketsucursal (
 CREATE TABLE minimoarticulo (
   id_minimoarticulo INT NOT NULL AUTO_INCREMENT,
   id_articulo INT,
-  rangomaximo DECIMAL(18,4) DEFAULT 0,
-  rangominimo DECIMAL(18,4) DEFAULT 0,
+  rangomaximo DECIMAL(18,4),
+  rangominimo DECIMAL(18,4),
   seleccion INT DEFAULT 0,
   PRIMARY KEY (id_minimoarticulo)
 );

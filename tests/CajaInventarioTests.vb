@@ -182,19 +182,23 @@ Public Class CajaInventarioTests
         ' The plant's minimum and maximum: all its articles listed on opening, one found by name and saved.
         Dato("insert into inventario (id_articulo,id_sucursal,status) values (9096,16,1)")
         Dato("insert into articulorango (id_articulo,id_unidad,rango,status) values (9096,9096,1,1)")
-        Correr(Sub()
+        textos = Correr(Sub()
                    Dim m = Ventanas.FormMinimosInventarios
                    m.Show()
                    Dim g = m.gridArticulos, ids = Function() g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("id_articulo").Value)).ToList()
                    Assert.Contains(9096, ids())
                    m.txtArticulo.Text = "BOLSA STOCK"
                    Assert.Equal({9096}, ids())
-                   g.Rows(0).Cells("RangoMinimo").Value = "2" : g.Rows(0).Cells("RangoMaximo").Value = "8"
+                   ' Only the maximum typed first: the window asks for the minimum.
+                   g.Rows(0).Cells("RangoMaximo").Value = "8"
                    g.CurrentCell = g.Rows(0).Cells("RangoMaximo")
                    Evento(g, "OnCellEndEdit", New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0))
                    m.TSGuardar.PerformClick()
+                   g.Rows(0).Cells("RangoMinimo").Value = "2"
+                   m.TSGuardar.PerformClick()
                    m.Close()
                End Sub)
+        Assert.Equal({"SE DEBE ESCRIBIR EL MINIMO DEL ARTICULO"}, textos)
         Assert.Equal("2.0000 8.0000 1", Valor("select concat(rangominimo,' ',rangomaximo,' ',seleccion) from minimoarticulo where id_articulo=9096"))
     End Sub
 
