@@ -673,7 +673,7 @@ Public Class ClassConexion
 
             ' The inner joins drop the row if the branch or the user (matched by id and user
             ' branch) does not exist. The mail would then carry an empty table.
-            Tabla = DataTable("Select ID_Suceso, su.ID_Sucursal, Sistema, s.nombre as Sucursal, procedimiento, detalles, u.nombre as Usuario From Sucesos su inner join sucursal s on su.id_sucursal = s.id_sucursal inner join usuario u on su.id_usuario = u.id_usuario and su.id_usuariosucursal = u.id_sucursal Where id_suceso = " & Resp & " and su.id_sucursal = " & IDSucursal)
+            Tabla = DataTable("Select ID_Suceso, su.ID_Sucursal, Sistema, s.nombre as Sucursal, procedimiento, detalles, u.nombre as Usuario, su.fechaalta From Sucesos su inner join sucursal s on su.id_sucursal = s.id_sucursal inner join usuario u on su.id_usuario = u.id_usuario and su.id_usuariosucursal = u.id_sucursal Where id_suceso = " & Resp & " and su.id_sucursal = " & IDSucursal)
 
             ' Exact, case-sensitive match. An empty result from DevolverCAMPO sends no mail.
             If TipoInforme = "INMEDIATO" Then

@@ -162,7 +162,10 @@ Public Class ComprasPagosTests
         Cuenta(96050, "CTA J050", 1000)
         Dato("insert into compra set id_compra = 96050, id_proveedor = 96050, id_sucursal = 1, factura = 'F050', total = 300, status = 1")
         Dato("insert into cuentaporpagar set id_cuentaporpagar = 96050, id_compra = 96050, id_proveedor = 96050, id_sucursal = 1, total = 300, status = 1, pagado = 0")
-        Dim textos = Menu(Ventanas.FormPrincipal.tFormAbonosProveedor,
+        ' An incident type of the window that is told at once (criterion 3, INMEDIATO): its mail goes out on the save.
+        Dim tipo = Dato("insert into tipo_suceso set clave = 'FormAbonosProveedor', id_criterioaceptacion = 3, descripcion = 'ABONO J050', status = 1")
+        Dim textos As List(Of String) = Nothing
+        Dim correos = Enviados(Sub() textos = Menu(Ventanas.FormPrincipal.tFormAbonosProveedor,
             Sub(f)
                 Dim a As FormAbonosProveedor = f
                 a.txtProveedor.Text = "PROV J050"
@@ -172,9 +175,13 @@ Public Class ComprasPagosTests
                 a.btnAplicar.PerformClick()
                 a.txtAbono.Text = "300"
                 a.btnAplicar.PerformClick()
-                Dialogo(Of FormMotivoSucesos)(Sub() a.TSInsertar.PerformClick(), Sub(m) m.btnAceptar.PerformClick())
-            End Sub)
+                Dialogo(Of FormMotivoSucesos)(Sub() a.TSInsertar.PerformClick(), Sub(m)
+                                                                                    m.ComboTipoSuceso.SelectedValue = CInt(tipo)
+                                                                                    m.btnAceptar.PerformClick()
+                                                                                End Sub)
+            End Sub))
         Assert.Equal("El abono no puede ser mayor a la deuda, favor de verificar", textos(0))
+        Assert.Single(correos, Function(c) c.Contains("Subject: Informacion de sucesos Inmediatos") AndAlso c.Contains(">ABONO A PROVEEDOR: PROV J050</td>"))
         Assert.Equal(300D, CDec(Valor("select abono from cuentaporpagarabono where id_cuentaporpagar = 96050")))
         Assert.Equal(1, CInt(Valor("select pagado from cuentaporpagar where id_cuentaporpagar = 96050")))
         Assert.Equal(700D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))

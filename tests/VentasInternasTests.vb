@@ -209,7 +209,9 @@ Public Class VentasInternasTests
     <Fact>
     Public Sub J124_VentaBuscadaPorTelefonoYCanceladaConSuMotivo()
         Dim venta = VentaCallCenter("CLIENTE J124", "5550124")
-        Abrir(Of FormBusquedaVentaCallCenter)(Function(p) p.tFormBusquedaVentaCallCenter,
+        ' An incident type of the window that is told at once (criterion 3, INMEDIATO): its mail goes out on the cancellation.
+        Dim tipo = Dato("insert into tipo_suceso set clave = 'FormDetallesVentas', id_criterioaceptacion = 3, descripcion = 'CANCELACION J124', status = 1")
+        Dim correos = Enviados(Sub() Abrir(Of FormBusquedaVentaCallCenter)(Function(p) p.tFormBusquedaVentaCallCenter,
             Sub(f)
                 f.TSBuscar.PerformClick()
                 Assert.StartsWith("* INGRESA POR LO MENOS UN CRITERIO", f.lbMensaje.Text)
@@ -220,9 +222,13 @@ Public Class VentasInternasTests
                     Sub(d)
                         Assert.Equal(CStr(venta), d.txtFolio.Text)
                         Assert.Equal("SUCURSAL 26", d.cmbSucursal.Text)
-                        Dialogo(Of FormMotivoSucesos)(Sub() d.TSCancelar.PerformClick(), Sub(m) m.btnAceptar.PerformClick())
+                        Dialogo(Of FormMotivoSucesos)(Sub() d.TSCancelar.PerformClick(), Sub(m)
+                                                                                            m.ComboTipoSuceso.SelectedValue = CInt(tipo)
+                                                                                            m.btnAceptar.PerformClick()
+                                                                                        End Sub)
                     End Sub)
-            End Sub, DialogResult.OK)
+            End Sub, DialogResult.OK))
+        Assert.Single(correos, Function(c) c.Contains("Subject: Informacion de sucesos Inmediatos") AndAlso c.Contains(">CANCELACIÓN DE VENTA CON FOLIO EN OFICINA: " & venta & " Y ENVIADO A LA SUCURSAL: SUCURSAL 26</td>"))
         Assert.Equal("0 VENTA PENDIENTE CANCELADA CALL CENTER", CStr(Valor("select concat(status, ' ', detalle) from ventatmp where id_venta = @0", venta)))
         Assert.Equal("0", CStr(Valor("select status from relacionventas where id_venta = @0", venta)))
         Assert.Contains("CANCELACIÓN DE VENTA CON FOLIO EN OFICINA: " & venta, CStr(Valor("select group_concat(detalles) from sucesos")))
