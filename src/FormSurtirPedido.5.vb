@@ -37,14 +37,14 @@ Partial Public Class FormSurtirPedido
             '' AS PEDIDOPARA,
             '' AS fecha,
             '' AS EXTRA,
-           0 AS especial
+           0 AS especial, 0 AS SUPERVISOR, 0 AS IDUNICO
 FROM sucursal s
 INNER JOIN surtido_pedidoautomatico spa ON spa.id_sucursal = s.id_sucursal
 LEFT JOIN pedidosucursal ps ON ps.id_sucursal = s.id_sucursal AND ps.status = 1 AND ps.SURTIDO = 0 AND ps.EXTRA = 0 and ps.ID_SUCURSALPEDIDO IN (16,17) AND DATE(ps.FECHAALTA) IN (CURDATE(),'" & funciones.ConvertirFechaaMysql(Date.Now.AddDays(-1)) & "')
 LEFT JOIN ventainterna v on v.id_sucursalventa = s.id_sucursal AND v.status = 1 and v.id_sucursal IN (16,17) AND DATE(v.fechaalta) = CURDATE()
 WHERE ps.id_pedidosucursal Is NULL AND v.id_ventainterna IS NULL AND s.venta = 1 AND spa." & dia & " = 1
 UNION ALL
-SELECT FOLIO, ID_SUCURSAL, SUCURSAL, ID_SUCURSALPEDIDO, PEDIDOPARA, fecha, EXTRA, especial
+SELECT FOLIO, ID_SUCURSAL, SUCURSAL, ID_SUCURSALPEDIDO, PEDIDOPARA, fecha, EXTRA, especial, SUPERVISOR, IDUNICO
 FROM(
 SELECT
     ID_PEDIDOSUCURSAL AS FOLIO,
@@ -54,7 +54,7 @@ SELECT
     SU.NOMBRE AS PEDIDOPARA,
     ps.fechaalta AS fecha,
     IF(EXTRA = 1, 'EXTRA', '') AS EXTRA,
-            especial
+            especial, ps.SUPERVISOR, ps.IDUNICO
 FROM PEDIDOSUCURSAL ps
 INNER JOIN sucursal s ON (ps.ID_SUCURSAL = s.ID_SUCURSAL)
 INNER JOIN SUCURSAL SU ON (SU.ID_SUCURSAL = PS.ID_SUCURSALPEDIDO)

@@ -44,6 +44,9 @@ Public Class PedidosInternasTests
         ' The order as Pedidos De Sucursal writes it: neither idunico nor supervisor given.
         Dato("insert into pedidosucursal set id_pedidosucursal = 94000, id_sucursal = 2, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, extra = 1, status = 1")
         Dato("insert into pedidosucursaldetalle set id_pedidosucursal = 94000, id_pedidosucursalsucursal = 2, id_sucursal = 2, id_articulo = 94000, cantidad = 3, rango = 1, total = 3, enviado = 1, status = 1")
+        ' A second sent order of the branch to the plant, added to the fill with Agregar Folios.
+        Dato("insert into pedidosucursal set id_pedidosucursal = 94001, id_sucursal = 2, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, extra = 1, status = 1")
+        Dato("insert into pedidosucursaldetalle set id_pedidosucursal = 94001, id_pedidosucursalsucursal = 2, id_sucursal = 2, id_articulo = 94000, cantidad = 2, rango = 1, total = 2, enviado = 1, status = 1")
         Dim textos = Dialogos(Of FormConsultaPedidoSucursal)(Sub() Ventanas.FormPrincipal.tFormConsultaPedidoSucursal.PerformClick(),
             Sub(f)
                 f.DataGridPedidos.CurrentCell = f.DataGridPedidos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 94000).Cells(2)
@@ -51,6 +54,11 @@ Public Class PedidosInternasTests
                     Sub(p)
                         Esperar(Function() p.Enabled AndAlso Not Ventanas.FormPrincipal.bgwEspera.IsBusy)
                         Assert.Equal("3", CStr(p.DataGridSurtirPedido.Rows(0).Cells("TOTAL").Value))
+                        p.btnAgregarFolios.PerformClick()
+                        p.grdFolios.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID_PEDIDOSUCURSAL").Value) = 94001).Cells("CHK").Value = True
+                        p.btnAceptar.PerformClick()
+                        Esperar(Function() p.Enabled AndAlso Not Ventanas.FormPrincipal.bgwEspera.IsBusy)
+                        Assert.Equal("5", CStr(p.DataGridSurtirPedido.Rows(0).Cells("TOTAL").Value))
                         p.TSGuardar.PerformClick()
                     End Sub)
             End Sub)
@@ -58,9 +66,10 @@ Public Class PedidosInternasTests
         EnPrograma(Sub() ticket = Ventanas.FormReporte.CrystalReportViewer1.Text)
         Assert.Contains(textos, Function(t) t.StartsWith("Verifique que los datos de la venta sean correctos."))
         Dim venta = Valor("select id_ventainterna from ventainterna where id_sucursal = 16 and foliopedido = 94000")
-        Assert.Equal("2 1 3.0000 30.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', p.surtido, ' ', d.cantidadtotal, ' ', v.pagototal) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = 16 join pedidosucursal p on p.id_pedidosucursal = 94000 where v.id_sucursal = 16 and v.id_ventainterna = @0", venta)))
+        Assert.Equal("1", CStr(Valor("select surtido from pedidosucursal where id_pedidosucursal = 94001")))
+        Assert.Equal("2 1 5.0000 50.0000", CStr(Valor("select concat(v.id_sucursalventa, ' ', p.surtido, ' ', d.cantidadtotal, ' ', v.pagototal) from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = 16 join pedidosucursal p on p.id_pedidosucursal = 94000 where v.id_sucursal = 16 and v.id_ventainterna = @0", venta)))
         ' Mono offers no default printer, so the code skips PrintToPrinter; the ticket is the report it set on the viewer.
-        Assert.Contains("PECHUGA J111 | 3.000", ticket)
+        Assert.Contains("PECHUGA J111 | 5.000", ticket)
     End Sub
 
     <Fact>
