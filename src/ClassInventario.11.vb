@@ -69,6 +69,7 @@ Partial Public Class ClassInventario
                     Dim INVENTARIO_INICIAL As String = ""
                     INVENTARIO_INICIAL = cnx.DevolverCAMPO("ClassInventario", "select max(date(fechaalta)) from inventariofisico where id_sucursal='" & id_area & "' and status=1 and date(fechaalta) < date('" & fechaInventario & "');")
                     If Trim(INVENTARIO_INICIAL).Length > 0 Then
+                        INVENTARIO_INICIAL = funciones.ConvertirFechaaMysql(INVENTARIO_INICIAL)
                         If id_area = 9 Or id_area = 27 Or id_area = 28 Then
                             inicial = " @INICIAL := if((select if(sum(captura) is null,0,truncate(sum(captura),4)) from inventariofisico where id_articulo=a.id_articulo and  date(fechaalta)='" & INVENTARIO_INICIAL & "' AND STATUS=1 AND ID_SUCURSAL='" & id_area & "' ) is null,0," &
                                       "(select if(sum(captura) is null,0,truncate(sum(captura),4)) from inventariofisico where id_articulo=a.id_articulo and  date(fechaalta)= '" & INVENTARIO_INICIAL & "' AND STATUS=1 AND ID_SUCURSAL='" & id_area & "' )) AS INICIAL, "

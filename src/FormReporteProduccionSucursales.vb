@@ -93,7 +93,7 @@ Public Class FormReporteProduccionSucursales
                 If Trim(id_inventario1).Length > 0 Then
                     ' Adds up that count's quantities for the article in this branch, or 0 when
                     ' the article was not counted that day.
-                    sql_agrega = " ifnull((select sum(f.fisico) from inventariofisico f  where f.id_articulo=a.id_articulo and date(f.fechaalta)='" & id_inventario1 & "' " & " and f.status=1 and f.id_sucursal= '" & r_sucursales(0) & "'),0) "
+                    sql_agrega = " ifnull((select sum(f.fisico) from inventariofisico f  where f.id_articulo=a.id_articulo and date(f.fechaalta)='" & funciones.ConvertirFechaaMysql(id_inventario1) & "' " & " and f.status=1 and f.id_sucursal= '" & r_sucursales(0) & "'),0) "
                 Else
                     sql_agrega = " 0 "
                 End If

@@ -209,6 +209,9 @@ Public Class TesoreriaInventarioTests
         Dim art = Articulo(nombre, 2, 10)
         Dato("insert into compraprecioarticulo set id_articulo = @0, id_sucursal = 2, cantidad = 10, preciounitario = 3, status = 1", art)
         Dato("insert into inventariofisico set id_articulo = @0, id_sucursal = 2, fisico = 8, fechaalta = now(), status = 1", art)
+        ' Branch 14 (no other test's) has no count yesterday and no initial stock today: its opening is its last earlier count.
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = 14, id_tiposalida = 1, status = 1", art)
+        Dato("insert into inventariofisico set id_articulo = @0, id_sucursal = 14, fisico = 6, fechaalta = curdate() - interval 2 day, status = 1", art)
         Dim mov = Dato("insert into inventariomovimiento set id_tipomovimientoinventario = 10, id_sucursal = 2, fechaalta = now(), status = 1")
         Dato("insert into inventariomovimientodetalle set id_inventariomovimiento = @0, id_inventariomovimientosucursal = 2, id_sucursal = 2, id_articulo = @1, cantidad = 1.5, status = 1", mov, art)
         Dim total As Decimal, merma As Decimal
@@ -219,6 +222,9 @@ Public Class TesoreriaInventarioTests
                       d.btnGenerar.PerformClick()
                       Assert.Equal(8D, CDec(Fila(d.DataGridDiferencias, "id_articulo", art).Cells("fisico").Value))
                       d.TSGuardar.PerformClick()
+                      d.ComboArea.SelectedValue = 14
+                      d.btnGenerar.PerformClick()
+                      Assert.Equal(6D, CDec(Fila(d.DataGridDiferencias, "id_articulo", art).Cells("inicial").Value))
                       d.Close()
                       Dim v As New FormReporteValorInventario
                       v.Show()

@@ -170,11 +170,13 @@ Public Class VentasInternasTests
                 f.btnBuscar.PerformClick()
                 Assert.Equal({"2"}, f.dgvProyeccionSucursales.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ID_SUCURSAL").Value)).Distinct())
             End Sub)
+        ' The opening count: the branch's physical count of yesterday.
+        Dato("insert into inventariofisico set id_articulo = @0, id_sucursal = 2, fisico = 2, fechaalta = curdate() - interval 1 day, status = 1", art)
         Abrir(Of FormReporteProduccionSucursales)(Function(p) p.tFormReporteProduccionSucursales,
             Sub(f)
                 f.cmbSucursal.SelectedValue = 2 : f.txtNombre.Text = "PIERNA J106"
                 f.TSGenerar.PerformClick()
-                Assert.Equal({"PIERNA J106", "5", "5"}, {CStr(f.DataGridView1(0, 0).Value), CStr(f.DataGridView1(1, 0).Value), CStr(f.DataGridView1(3, 0).Value)})
+                Assert.Equal({"PIERNA J106", "5", "2", "3"}, {CStr(f.DataGridView1(0, 0).Value), CStr(f.DataGridView1(1, 0).Value), CStr(f.DataGridView1(2, 0).Value), CStr(f.DataGridView1(3, 0).Value)})
             End Sub)
     End Sub
 
