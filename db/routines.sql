@@ -1,8 +1,8 @@
 -- Stored functions and procedures the program calls, computed from the tables it writes.
 -- Stock model: inventariomovimiento (header: branch id_sucursal, type, fechaalta, status) with
--- inventariomovimientodetalle (article, cantidad; flags produccion/conversion mark the increasing
--- side of production and conversion). A type with tipooperacion 1 adds, 2 takes away, 3 (physical
--- count) neither. inventariofisico holds the count at the close of a day.
+-- inventariomovimientodetalle (article, cantidad; produccion = 1 marks the increasing side of a
+-- production, conversion = 1 the decreasing side of a conversion). A type with tipooperacion 1 adds,
+-- 2 takes away, 3 (physical count) neither. inventariofisico holds the count at the close of a day.
 USE lannenexadministrativo;
 DELIMITER $$
 
@@ -11,7 +11,7 @@ CREATE FUNCTION SentidoMovimiento(tipo INT, prod INT, conv INT) RETURNS INT READ
 BEGIN
   DECLARE p, c, op INT;
   SELECT produccion, conversion, tipooperacion INTO p, c, op FROM tipomovimientoinventario WHERE id_tipomovimientoinventario = tipo;
-  RETURN CASE WHEN p = 1 THEN IF(prod = 1, 1, -1) WHEN c = 1 THEN IF(conv = 1, 1, -1)
+  RETURN CASE WHEN p = 1 THEN IF(prod = 1, 1, -1) WHEN c = 1 THEN IF(conv = 1, -1, 1)
               WHEN op = 1 THEN 1 WHEN op = 2 THEN -1 ELSE 0 END;
 END$$
 

@@ -168,6 +168,9 @@ Public Class InventarioReportesTests
         Dato("insert into compradetalle (id_compra,id_sucursal,id_articulo,importe,iva,status) values (99530,1,99530,100,0,1)")
         Dato("insert into venta (id_venta,id_sucursal,id_tipoventa,status,fechaalta) values (99530,26,1,1,curdate()-interval 400 day)")
         Dato("insert into ventadetallepago (id_venta,id_ventasucursal,id_tipopagoventa,importereal,status) values (99530,26,1,400,1)")
+        ' On the first day an adjustment adds 2 and a conversion takes them away (conversion = 1, the side that goes down): the stock stays 10.
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (99530,26,14,curdate()-interval 400 day,1),(99531,26,11,curdate()-interval 400 day,1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (26,99530,26,99530,2,0,1),(26,99531,26,99530,2,1,1)")
         Dim g As FormDeterminacionCosto = Nothing
         EnMexico(Sub()
                      g = Ventanas.FormDeterminacionCosto

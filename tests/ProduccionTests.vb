@@ -133,6 +133,8 @@ Public Class ProduccionTests
         Assert.Equal("Conversión Por Compuesto Exitosa", textos.Last())
         Assert.Equal("10.0000 2475", Valor("select concat(cantidad,' ',id_usuariomaximo) from conversionporcompuesto where id_articulofinal=99131"))
         Assert.Equal("10.0000 12.0000 2.0000", Valor("select group_concat(existencia order by id_articulo separator ' ') from inventario where id_articulo in (99131,99132,99133) and id_sucursal=16"))
+        ' The stock functions move each article as its stock moved: the final up 10, the raw material and the component down.
+        Assert.Equal("10.0000 -8.0000 -1.0000", Valor("select group_concat(MovimientoNeto(16,id_articulo,curdate(),curdate(),0) order by id_articulo separator ' ') from inventario where id_articulo in (99131,99132,99133) and id_sucursal=16"))
         Assert.Equal("48.5000", CStr(Valor("select preciounitario from compraprecioarticulo where id_articulo=99131")))
         Assert.Contains("MILANESA COMP", IO.File.ReadAllText(IO.Directory.GetFiles(spool).Single()))
     End Sub
