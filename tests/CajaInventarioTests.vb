@@ -143,7 +143,7 @@ Public Class CajaInventarioTests
         Dato("insert into articulo (id_articulo,nombre,status) values (9090,'ALA MERMADA',1)")
         Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (16,9090,16,9090,2.5,1)")
         Correr(Sub()
-                   Servidor = 1
+                   Servidor = 1 : IDUsuarioSucursal = 1
                    Dim f = Ventanas.FormMovimientosInventarioFecha
                    f.Show()
                    f.comboArea.SelectedValue = 16
@@ -157,6 +157,20 @@ Public Class CajaInventarioTests
                    Assert.Equal({"ALA MERMADA", "2.50"}, {CStr(f.DataGridDetalles.Rows(0).Cells("ARTICULO").Value), CStr(f.DataGridDetalles.Rows(0).Cells("CANTIDAD").Value)})
                    f.Close()
                End Sub)
+        ' Movimientos de un artículo: a conversion's exit (conversion = 1) shows under SALIDAS and takes the balance from 20 to 12.
+        Dato("insert into articulo (id_articulo,nombre,status) values (90900,'PECHUGA CONVERTIDA',1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (90900,16,12,1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (90900,16,8,curdate()-interval 10 day,1),(90901,16,11,curdate()-interval 9 day,1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (16,90900,16,90900,20,0,1),(16,90901,16,90900,8,1,1)")
+        Abrir(Of FormMovimientosArticulo)(Sub() Ventanas.FormPrincipal.tFormMovimientosArticulo.PerformClick(),
+                                          Sub(f)
+                                              f.ComboSucursal.SelectedValue = 16
+                                              Dialogo(Of FormConsultaArticulos)(AddressOf f.btnBusquedaArticulo.PerformClick, Sub(d) d.DataGridProveedores.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 90900).Selected = True)
+                                              f.DateInicio.Value = Today.AddDays(-9) : f.DateFinal.Value = Today.AddDays(-9)
+                                              f.btnBuscar.PerformClick()
+                                              Dim fila = f.DataGridMovimientoArticulo.Rows(0)
+                                              Assert.Equal({20D, 0D, 8D, 12D}, {CDec(f.txtInicial.Text), CDec(Val(fila.Cells("ENTRADAS").Value & "")), CDec(Val(fila.Cells("SALIDAS").Value & "")), CDec(fila.Cells("SALDOS").Value)})
+                                          End Sub)
     End Sub
 
     <Fact>
