@@ -90,8 +90,9 @@ BEGIN
   END IF;
 END$$
 
--- Daily shortage per article of a branch over a period (FormInventarioSucursalCompensa): one column per day
--- with count minus expected (previous count plus the day's movements), then FALTANTES and COBRO, left for the form.
+-- Daily shortage per charged article (cobro = 1, the ones FormInventarioSucursalCompensa loads) of a branch over a
+-- period: one column per day with count minus expected (previous count plus the day's movements), then FALTANTES and
+-- COBRO, left for the form.
 CREATE PROCEDURE PACInvCompensacion(IN fini DATE, IN ffin DATE, IN suc INT)
 BEGIN
   DECLARE d DATE DEFAULT fini;
@@ -107,7 +108,7 @@ BEGIN
     'IFNULL((SELECT c.preciounitario FROM compraprecioarticulo c WHERE c.id_articulo = a.id_articulo AND c.preciounitario <> 0 ',
     'ORDER BY c.fechaalta DESC LIMIT 1), 0) AS COSTO, a.id_tipoarticulo AS ID_TIPO', cols,
     ', CAST(NULL AS DECIMAL(18,4)) AS FALTANTES, CAST(NULL AS CHAR(30)) AS COBRO FROM inventario i JOIN articulo a ON a.id_articulo = i.id_articulo ',
-    'WHERE i.id_sucursal = ', suc, ' AND i.status = 1 AND a.status = 1 ORDER BY a.nombre');
+    'WHERE i.id_sucursal = ', suc, ' AND i.status = 1 AND a.status = 1 AND a.cobro = 1 ORDER BY a.nombre');
   PREPARE st FROM @sqlcomp;
   EXECUTE st;
   DEALLOCATE PREPARE st;

@@ -93,6 +93,8 @@ Public Class InventarioReportesTests
         Dim textos = Responder(Sub() EnMexico(Sub()
                                                   Dim fila = f.gridInventarios.Rows.Cast(Of DataGridViewRow).Single(Function(x) Convert.ToString(x.Cells("ID_ARTICULO").Value) = "99510")
                                                   Assert.Equal({-2D, 30D}, {CDec(fila.Cells("FALTANTES").Value), CDec(fila.Cells("COBRO").Value)})
+                                                  ' Only charged articles are listed: the branch's uncharged TORTILLA (61) is not.
+                                                  Assert.DoesNotContain("61", f.gridInventarios.Rows.Cast(Of DataGridViewRow).Select(Function(x) Convert.ToString(x.Cells("ID_ARTICULO").Value)))
                                                   f.TSImprimir.PerformClick()
                                                   Assert.True(f.btnCompensar.Visible)
                                                   f.btnCompensar.PerformClick()
