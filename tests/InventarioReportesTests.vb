@@ -72,7 +72,6 @@ Public Class InventarioReportesTests
         Dato("insert into inventario (id_articulo,id_sucursal,status) values (99510,26,1)")
         Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99510,1,15,now()-interval 30 day,1)")
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99510,26,10,curdate()-interval 3 day,1),(99510,26,8,curdate()-interval 2 day,1)")
-        Dato("update configuracionesauditoria set valor = '99510' where configuracion = 'ARTICULOS COMPENSACION CRUZADA'")
         ' User 152 sees the Compensar button (J037 may have added that user already).
         Dato("insert ignore into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,status) values (152,1,'compensa','COMPENSA','',5,1)")
         Dim f As FormInventarioSucursalCompensa = Nothing
@@ -119,7 +118,6 @@ Public Class InventarioReportesTests
                                                                              v.Close()
                                                                          End Sub)
         Dato("delete from usuario where id_usuario = 152 and usuario = 'compensa'")
-        Dato("update configuracionesauditoria set valor = '' where configuracion = 'ARTICULOS COMPENSACION CRUZADA'")
         Assert.Equal({"COMPENSACIÓN IMPRESA CORRECTAMENTE", "LA COMPENSACION HA SIDO GUARDADA EXITOSAMENTE"}, textos.Where(Function(t) Not t.StartsWith("SE GUARDARAN")))
         Assert.Contains("SIN COMPENSAR", reporte)
         Assert.Contains("ALA COMPENSA", reporte)
