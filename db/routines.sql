@@ -1,8 +1,8 @@
 -- Stored functions and procedures the program calls, computed from the tables it writes.
 -- Stock model: inventariomovimiento (header: branch id_sucursal, type, fechaalta, status) with
--- inventariomovimientodetalle (article, cantidad; flags produccion/conversion mark the increasing
--- side of production and conversion). A type with tipooperacion 1 adds, 2 takes away, 3 (physical
--- count) neither. inventariofisico holds the count at the close of a day.
+-- inventariomovimientodetalle (article, cantidad; produccion = 1 marks the increasing side of a
+-- production, conversion = 1 the decreasing side of a conversion). A type with tipooperacion 1 adds,
+-- 2 takes away, 3 (physical count) neither. inventariofisico holds the count at the close of a day.
 USE lannenexadministrativo;
 DELIMITER $$
 
@@ -11,7 +11,7 @@ CREATE FUNCTION SentidoMovimiento(tipo INT, prod INT, conv INT) RETURNS INT READ
 BEGIN
   DECLARE p, c, op INT;
   SELECT produccion, conversion, tipooperacion INTO p, c, op FROM tipomovimientoinventario WHERE id_tipomovimientoinventario = tipo;
-  RETURN CASE WHEN p = 1 THEN IF(prod = 1, 1, -1) WHEN c = 1 THEN IF(conv = 1, 1, -1)
+  RETURN CASE WHEN p = 1 THEN IF(prod = 1, 1, -1) WHEN c = 1 THEN IF(conv = 1, -1, 1)
               WHEN op = 1 THEN 1 WHEN op = 2 THEN -1 ELSE 0 END;
 END$$
 
@@ -90,8 +90,9 @@ BEGIN
   END IF;
 END$$
 
--- Daily shortage per article of a branch over a period (FormInventarioSucursalCompensa): one column per day
--- with count minus expected (previous count plus the day's movements), then FALTANTES and COBRO, left for the form.
+-- Daily shortage per charged article (cobro = 1, the ones FormInventarioSucursalCompensa loads) of a branch over a
+-- period: one column per day with count minus expected (previous count plus the day's movements), then FALTANTES and
+-- COBRO, left for the form.
 CREATE PROCEDURE PACInvCompensacion(IN fini DATE, IN ffin DATE, IN suc INT)
 BEGIN
   DECLARE d DATE DEFAULT fini;
@@ -107,7 +108,7 @@ BEGIN
     'IFNULL((SELECT c.preciounitario FROM compraprecioarticulo c WHERE c.id_articulo = a.id_articulo AND c.preciounitario <> 0 ',
     'ORDER BY c.fechaalta DESC LIMIT 1), 0) AS COSTO, a.id_tipoarticulo AS ID_TIPO', cols,
     ', CAST(NULL AS DECIMAL(18,4)) AS FALTANTES, CAST(NULL AS CHAR(30)) AS COBRO FROM inventario i JOIN articulo a ON a.id_articulo = i.id_articulo ',
-    'WHERE i.id_sucursal = ', suc, ' AND i.status = 1 AND a.status = 1 ORDER BY a.nombre');
+    'WHERE i.id_sucursal = ', suc, ' AND i.status = 1 AND a.status = 1 AND a.cobro = 1 ORDER BY a.nombre');
   PREPARE st FROM @sqlcomp;
   EXECUTE st;
   DEALLOCATE PREPARE st;
@@ -142,8 +143,8 @@ BEGIN
         IFNULL(SUM(IF(m.id_tipomovimientoinventario IN (15, 19), d.cantidad, 0)), 0) AS VENTA,
         IFNULL(SUM(IF(m.id_tipomovimientoinventario = 12 AND d.produccion = 1, d.cantidad, 0)), 0) AS PA,
         IFNULL(SUM(IF(m.id_tipomovimientoinventario = 12 AND d.produccion = 0, d.cantidad, 0)), 0) AS PD,
-        IFNULL(SUM(IF(m.id_tipomovimientoinventario = 11 AND d.conversion = 0, d.cantidad, 0)), 0) AS CD,
-        IFNULL(SUM(IF(m.id_tipomovimientoinventario = 11 AND d.conversion = 1, d.cantidad, 0)), 0) AS CA,
+        IFNULL(SUM(IF(m.id_tipomovimientoinventario = 11 AND d.conversion = 1, d.cantidad, 0)), 0) AS CD,
+        IFNULL(SUM(IF(m.id_tipomovimientoinventario = 11 AND d.conversion = 0, d.cantidad, 0)), 0) AS CA,
         IFNULL(SUM(IF(m.id_tipomovimientoinventario = 10, d.cantidad, 0)), 0) AS MERMA,
         IFNULL(SUM(IF(m.id_tipomovimientoinventario = 14, d.cantidad, 0)), 0) AS AJUSTESUMA,
         IFNULL(SUM(IF(m.id_tipomovimientoinventario = 17, d.cantidad, 0)), 0) AS AJUSTERESTA,

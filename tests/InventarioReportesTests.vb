@@ -17,8 +17,8 @@ Public Class InventarioReportesTests
         Dato("insert into articulo (id_articulo,nombre,id_tipoinventario,status) values (99500,'PIERNA CONTROL',99500,1)")
         Dato("insert into inventario (id_articulo,id_sucursal,status) values (99500,34,1)")
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99500,34,10,now()-interval 1 day,2),(99500,34,6,now(),2)")
-        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,status) values (99500,34,10,1)")
-        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (34,99500,34,99500,3,1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,status) values (99500,34,10,1),(99501,34,11,1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (34,99500,34,99500,3,0,1),(34,99501,34,99500,2,1,1)")
         Dim f As frmControlInventarioAreas = Nothing
         Dim aviso = Responder(Sub()
                                   f = Ventanas.frmControlInventarioAreas
@@ -40,7 +40,7 @@ Public Class InventarioReportesTests
         Dim textos = Responder(Sub()
                                    Dim g = CType(f.TabControl1.SelectedTab.Controls(0), DataGridView)
                                    Dim fila = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID_ARTICULO").Value) = 99500)
-                                   Assert.Equal({10D, 3D, 7D, 6D, -1D}, {"INICIAL", "MERMA", "FINAL", "FISICO", "DIFERENCIA"}.Select(Function(c) CDec(fila.Cells(c).Value)))
+                                   Assert.Equal({10D, 3D, 2D, 5D, 6D, 1D}, {"INICIAL", "MERMA", "CD", "FINAL", "FISICO", "DIFERENCIA"}.Select(Function(c) CDec(fila.Cells(c).Value)))
                                    f.TSImprimir.PerformClick()
                                    f.btnAceptar.PerformClick()
                                    f.Close()
@@ -72,7 +72,6 @@ Public Class InventarioReportesTests
         Dato("insert into inventario (id_articulo,id_sucursal,status) values (99510,26,1)")
         Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99510,1,15,now()-interval 30 day,1)")
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99510,26,10,curdate()-interval 3 day,1),(99510,26,8,curdate()-interval 2 day,1)")
-        Dato("update configuracionesauditoria set valor = '99510' where configuracion = 'ARTICULOS COMPENSACION CRUZADA'")
         ' User 152 sees the Compensar button (J037 may have added that user already).
         Dato("insert ignore into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,status) values (152,1,'compensa','COMPENSA','',5,1)")
         Dim f As FormInventarioSucursalCompensa = Nothing
@@ -93,6 +92,8 @@ Public Class InventarioReportesTests
         Dim textos = Responder(Sub() EnMexico(Sub()
                                                   Dim fila = f.gridInventarios.Rows.Cast(Of DataGridViewRow).Single(Function(x) Convert.ToString(x.Cells("ID_ARTICULO").Value) = "99510")
                                                   Assert.Equal({-2D, 30D}, {CDec(fila.Cells("FALTANTES").Value), CDec(fila.Cells("COBRO").Value)})
+                                                  ' Only charged articles are listed: the branch's uncharged TORTILLA (61) is not.
+                                                  Assert.DoesNotContain("61", f.gridInventarios.Rows.Cast(Of DataGridViewRow).Select(Function(x) Convert.ToString(x.Cells("ID_ARTICULO").Value)))
                                                   f.TSImprimir.PerformClick()
                                                   Assert.True(f.btnCompensar.Visible)
                                                   f.btnCompensar.PerformClick()
@@ -117,7 +118,6 @@ Public Class InventarioReportesTests
                                                                              v.Close()
                                                                          End Sub)
         Dato("delete from usuario where id_usuario = 152 and usuario = 'compensa'")
-        Dato("update configuracionesauditoria set valor = '' where configuracion = 'ARTICULOS COMPENSACION CRUZADA'")
         Assert.Equal({"COMPENSACIÓN IMPRESA CORRECTAMENTE", "LA COMPENSACION HA SIDO GUARDADA EXITOSAMENTE"}, textos.Where(Function(t) Not t.StartsWith("SE GUARDARAN")))
         Assert.Contains("SIN COMPENSAR", reporte)
         Assert.Contains("ALA COMPENSA", reporte)
@@ -168,6 +168,9 @@ Public Class InventarioReportesTests
         Dato("insert into compradetalle (id_compra,id_sucursal,id_articulo,importe,iva,status) values (99530,1,99530,100,0,1)")
         Dato("insert into venta (id_venta,id_sucursal,id_tipoventa,status,fechaalta) values (99530,26,1,1,curdate()-interval 400 day)")
         Dato("insert into ventadetallepago (id_venta,id_ventasucursal,id_tipopagoventa,importereal,status) values (99530,26,1,400,1)")
+        ' On the first day an adjustment adds 2 and a conversion takes them away (conversion = 1, the side that goes down): the stock stays 10.
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (99530,26,14,curdate()-interval 400 day,1),(99531,26,11,curdate()-interval 400 day,1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (26,99530,26,99530,2,0,1),(26,99531,26,99530,2,1,1)")
         Dim g As FormDeterminacionCosto = Nothing
         EnMexico(Sub()
                      g = Ventanas.FormDeterminacionCosto
