@@ -139,7 +139,8 @@ Public Class FormAbonoFaltantes
                 dr = cnx.consulta("select f.id_faltante,f.id_sucursal,concat(u.nombre,' ',ifnull(u.apellido,'')) as usuario, f.fechafaltante as fecha, @total := ifnull(truncate(f.cantidad,2),0) as TOTAL, @abono := ifnull((select truncate(sum(cantidad),2) from faltantedetallepago where id_faltante=f.id_faltante and id_faltantesucursal = f.id_sucursal and status=1),0) as abonos, ifnull(truncate((@total - @abono),2),0) as DEUDA, s.nombre as sucursal, f.id_sucursalfaltante from faltante f inner join usuario u on (u.id_usuario=f.id_usuario and u.id_sucursal=f.id_usuariosucursal) inner join sucursal s on (s.id_sucursal=f.id_sucursalfaltante) where f.status=1 and f.cobrado=0 and f.id_usuario='" & Trim(lblIDUsuario.Text) & "' and f.id_usuariosucursal='" & Trim(lbIDUsuarioSuc.Text) & "' and f.sobrante=0;")
                 If dr.HasRows Then
                     While dr.Read
-                        DataGridAbonos.Rows.Add(dr.GetValue(0), dr.GetValue(1), dr.GetValue(2), dr.GetValue(3), dr.GetValue(7), dr.GetValue(6), dr.GetValue(5), dr.GetValue(4), Nothing, 0, 0, dr.GetValue(8))
+                        ' APLICAR holds text, as typed: Mono parses an edit into the type of the value the cell holds.
+                        DataGridAbonos.Rows.Add(dr.GetValue(0), dr.GetValue(1), dr.GetValue(2), dr.GetValue(3), dr.GetValue(7), dr.GetValue(6), dr.GetValue(5), dr.GetValue(4), Nothing, "0", 0, dr.GetValue(8))
                     End While
                 End If
                 dr.Close()
@@ -351,7 +352,7 @@ Public Class FormAbonoFaltantes
                                 "order by f.fechaalta;")
                 If dr.HasRows Then
                     While dr.Read
-                        DataGridAbonos.Rows.Add(dr.GetValue(0), dr.GetValue(1), dr.GetValue(2), dr.GetValue(3), dr.GetValue(7), dr.GetValue(6), dr.GetValue(5), dr.GetValue(4), Nothing, 0, 0, dr.GetValue(8))
+                        DataGridAbonos.Rows.Add(dr.GetValue(0), dr.GetValue(1), dr.GetValue(2), dr.GetValue(3), dr.GetValue(7), dr.GetValue(6), dr.GetValue(5), dr.GetValue(4), Nothing, "0", 0, dr.GetValue(8))
                     End While
                 End If
                 dr.Close()
@@ -370,10 +371,17 @@ Public Class FormAbonoFaltantes
     End Sub
     Private Sub DataGridAbonos_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridAbonos.CellEndEdit
         Dim row As DataGridViewRow = DataGridAbonos.CurrentRow
+        ' Mono's combo column leaves the picked type's text in the cell: the cell takes the type's id, as on Windows,
+        ' kept as text because Mono parses a later pick into the type of the value the cell holds.
+        If e.ColumnIndex = 8 AndAlso TypeOf row.Cells("TIPO").Value Is String Then
+            For Each tipoPago As DataRow In CType(TIPO.DataSource, DataTable).Select("tipo = '" & row.Cells("TIPO").Value.Replace("'", "''") & "'")
+                row.Cells("TIPO").Value = CStr(tipoPago("id_tipopagofaltante"))
+            Next
+        End If
         If e.ColumnIndex = 9 Then
             Dim abono As Decimal = 0, resto As Decimal = 0, sobrante As Decimal = 0
             Try
-                If Convert.ToString(row.Cells("APLICAR").Value).Length = 0 Then row.Cells("APLICAR").Value = 0
+                If Convert.ToString(row.Cells("APLICAR").Value).Length = 0 Then row.Cells("APLICAR").Value = "0"
 
                 If txtTotalDeuda.Text.Length = 0 Then txtTotalDeuda.Text = 0
                 If txtResto.Text.Length = 0 Then txtResto.Text = 0
@@ -386,7 +394,7 @@ Public Class FormAbonoFaltantes
                 Else
                     ShowMessage.ShowMsg("El abono no puede ser mayor a la deuda, favor de verificar", ShowMsgImage.Alert, "ABONOS A FALTANTES")
                     row.Cells("APLICAR").Selected = True
-                    row.Cells("APLICAR").Value = 0
+                    row.Cells("APLICAR").Value = "0"
                 End If
                 MostrarTotales()
             Catch ex As Exception

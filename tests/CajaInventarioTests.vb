@@ -347,26 +347,28 @@ Public Class CajaInventarioTests
                                 f.lblIDUsuario.Text = "902" : f.lbIDUsuarioSuc.Text = "2"
                                 f.BuscarUsuario()
                                 Dim g = f.DataGridAbonos
-                                g.Rows(0).Cells("TIPO").Value = 1
-                                g.CurrentCell = g.Rows(0).Cells("APLICAR")
-                                g.BeginEdit(True) : g.EditingControl.Text = "60" : g.CurrentCell = g.Rows(0).Cells("TIPO")
-                                ' The second shortage gets a part-payment: the reloaded list shows what is left of it.
-                                g.Rows(1).Cells("TIPO").Value = 1
-                                g.CurrentCell = g.Rows(1).Cells("APLICAR")
-                                g.BeginEdit(True) : g.EditingControl.Text = "10" : g.CurrentCell = g.Rows(1).Cells("TIPO")
-                                Assert.Equal("20.00", f.txtResto.Text)
+                                ' As the user does: EFECTIVO picked in the row's TIPO list, the amount typed in APLICAR, the cell left.
+                                Dim cobrar = Sub(fila As Integer, importe As String)
+                                                 g.CurrentCell = g.Rows(fila).Cells("TIPO")
+                                                 g.BeginEdit(True)
+                                                 Dim lista = CType(g.EditingControl, ComboBox)
+                                                 lista.SelectedIndex = lista.FindStringExact("EFECTIVO")
+                                                 g.CurrentCell = g.Rows(fila).Cells("APLICAR")
+                                                 g.BeginEdit(True) : g.EditingControl.Text = importe : g.CurrentCell = g.Rows(fila).Cells("USUARIO")
+                                             End Sub
+                                ' The second shortage is paid whole, the first in part: the reloaded list shows what is left of it.
+                                cobrar(1, "30") : cobrar(0, "45.50")
+                                Assert.Equal("14.50", f.txtResto.Text)
                                 f.TSInsertar.PerformClick()
                                 deuda = g.Rows(0).Cells("DEUDA").Value
                                 ' The rest is paid, so that no shortage is left pending.
-                                g.Rows(0).Cells("TIPO").Value = 1
-                                g.CurrentCell = g.Rows(0).Cells("APLICAR")
-                                g.BeginEdit(True) : g.EditingControl.Text = "20" : g.CurrentCell = g.Rows(0).Cells("TIPO")
+                                cobrar(0, "14.50")
                                 f.TSInsertar.PerformClick()
                                 f.Close()
                             End Sub, DialogResult.Yes)
-        Assert.Contains("CARLA ABONO  se hará en EFECTIVO con un abono de 60", textos(0))
-        Assert.Equal("1 60.0000", Valor("select concat(f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902 and f.cantidad=60"))
-        Assert.Equal(20D, CDec(deuda))
+        Assert.Contains("CARLA ABONO  se hará en EFECTIVO con un abono de 45.50", textos(0))
+        Assert.Equal("1 45.5000 1", Valor("select concat(f.cobrado,' ',p.cantidad,' ',p.id_tipopagofaltante) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante where f.id_usuario=902 and f.cantidad=60 and p.cantidad=45.5"))
+        Assert.Equal(14.5D, CDec(deuda))
         Assert.Equal("0", CStr(Valor("select count(*) from faltante where cobrado = 0 and id_usuario = 902")))
         Assert.Equal(saldo + 90D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
     End Sub
