@@ -56,7 +56,8 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
             dTodoPagadoTarjetaSuma = 0.0
             dCortesiaSuma = 0.0
             danticiposSuma = 0.0
-            danticiposSuma = 0.0
+            dTelefonoAPPTarjetaSuma = 0.0
+            dTelefonoAPPTarjetaComisionSuma = 0.0
             dTelefonoSumaAPP = 0.0
 
             efec_con = 0.0

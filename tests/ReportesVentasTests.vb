@@ -295,17 +295,24 @@ Public Class ReportesVentasTests
     Public Sub J137_AnalisisDetalleVenta_DaLaVentaDeLaSucursal()
         Dim folio = Venta("ANALISIS", 26, 1, 1, 100, "2020-08-08 12:00:00")
         Dato("insert into ventadetallepago set id_sucursal = 26, id_venta = @0, id_ventasucursal = 26, id_tipopagoventa = 1, importereal = 100, id_remoto = 0, fechaalta = '2020-08-08 12:00:00', status = 1", folio)
-        Dim fila As String = Nothing
+        ' A delivery paid by card through the app (id_remoto): its amount and fee have their own totals.
+        Dim app = Venta("ANALISIS APP", 26, 1, 2, 150, "2020-08-08 13:00:00")
+        Dato("insert into ventadetallepago set id_sucursal = 26, id_venta = @0, id_ventasucursal = 26, id_tipopagoventa = 2, importereal = 150, id_remoto = 1, fechaalta = '2020-08-08 13:00:00', status = 1", app)
+        Dim filas As New List(Of String)
         Responder(EnMexico(Sub()
                       Dim f As New FormAnalisisDetalleVentaNuevo
                       f.Show() : System.Windows.Forms.Application.DoEvents()
                       f.DateTimeFecha.Value = #8/8/2020# : f.DateTimeFechaFin.Value = #8/8/2020#
-                      f.btnBuscar.PerformClick()
-                      fila = String.Join("|", f.DataGridAnalisisVenta.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))))
+                      ' The same search twice gives the same totals.
+                      For i = 1 To 2
+                          f.btnBuscar.PerformClick()
+                          filas.Add(String.Join("|", f.DataGridAnalisisVenta.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value))))))
+                      Next
                       f.Close()
                   End Sub))
-        Assert.StartsWith("SUCURSAL 26,$100.00,$0.00,$100.00,$100.00,", fila)
-        Assert.Contains("|TOTALES:,$100.00,$0.00,$100.00,$100.00,", fila)
+        Assert.StartsWith("SUCURSAL 26,$250.00,$0.00,$250.00,$100.00,", filas(0))
+        Assert.Contains("|TOTALES:,$250.00,$0.00,$250.00,$100.00,$0.00,$0.00,$0.00,$0.00,$150.00,$7.95,", filas(0))
+        Assert.Equal(filas(0), filas(1))
     End Sub
 
 End Class
