@@ -215,7 +215,7 @@ Public Class FormAltaTipoCompra
             dr.Read()
             insertar = True
             txtID.Enabled = False
-            MostrarBotones()
+            MostrarBotones(True)
             If (dr.GetValue(1) IsNot System.DBNull.Value) Then
                 txtCompra.Text = CStr(dr.GetValue(1))
             End If

@@ -229,6 +229,7 @@ Public Class FormAltaTipoInventario
                 dr.Read()
                 insertar = True
                 txtID.Enabled = False
+                MostrarBotones(True)
                 ' Columns are read by position (1 tipo, 2 dias, 4 status), so this depends on the
                 ' column order of "select *" on tipoinventario.
                 If Not dr.GetValue(1) Is DBNull.Value Then

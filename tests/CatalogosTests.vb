@@ -55,11 +55,20 @@ Public Class CatalogosTests
                 Dim t As FormAltaTipoInventario = f
                 t.txtInventario.Text = "PERECEDERO J021" : t.numericRango.Value = 3
                 t.TSInsertar.PerformClick()
+                Assert.Equal("3", Valor("select dias from tipoinventario where status = 1 and tipo = 'PERECEDERO J021'"))
+                ' Looked up by its number (Enter), it is modified; looked up again, it is deactivated.
+                Dim id = CStr(Valor("select id_tipoinventario from tipoinventario where tipo = 'PERECEDERO J021'"))
+                Dim buscar = Sub()
+                                 t.txtID.Text = id : Evento(t.txtID, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                                 Assert.True(t.TSGuardar.Visible And t.TSEliminar.Visible)
+                             End Sub
+                buscar() : t.numericRango.Value = 5 : t.TSGuardar.PerformClick()
+                buscar() : t.TSEliminar.PerformClick()
             End Sub)
-        Assert.Equal("3", Valor("select dias from tipoinventario where status = 1 and tipo = 'PERECEDERO J021'"))
+        Assert.Equal("5 0", Valor("select concat(dias, ' ', status) from tipoinventario where tipo = 'PERECEDERO J021'"))
         ' Each window's Excel holds its catalogue.
         Assert.Contains("CAJA J021", SistemaTests.Excel(Function(p) p.tFormAltaUnidades, Function(f As FormAltaUnidades) f.TSExcel))
-        Assert.Contains("PERECEDERO J021 3", SistemaTests.Excel(Function(p) p.tFormAltaTipoInventario, Function(f As FormAltaTipoInventario) f.TSExcel))
+        Assert.Contains("PERECEDERO J021 5 0", SistemaTests.Excel(Function(p) p.tFormAltaTipoInventario, Function(f As FormAltaTipoInventario) f.TSExcel))
         Assert.Contains("TRASPASO ENTRADA", SistemaTests.Excel(Function(p) p.tFormAltaTipoMovimientoInventario, Function(f As FormAltaTipoMovimientoInventario) f.TSExcel))
     End Sub
 

@@ -475,6 +475,14 @@ Public Class SistemaTests
         Menu(Function(p) p.tFormAltaTipoCompra, Sub(f As FormAltaTipoCompra)
                                         f.txtCompra.Text = nombre
                                         f.TSInsertar.PerformClick()
+                                        ' Looked up by its number (Enter), it is modified; looked up again, it is deactivated.
+                                        Dim id = CStr(Valor("select id_tipocompra from tipocompra where tipo = @0", nombre))
+                                        Dim buscar = Sub()
+                                                         f.txtID.Text = id : Evento(f.txtID, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                                                         Assert.True(f.TSGuardar.Visible And f.TSEliminar.Visible)
+                                                     End Sub
+                                        buscar() : f.txtCompra.Text = nombre & " M" : f.TSGuardar.PerformClick()
+                                        buscar() : f.TSEliminar.PerformClick()
                                     End Sub)
         Menu(Function(p) p.tFormAltaTipoPagoCompra, Sub(f As FormAltaTipoPagoCompra)
                                             f.txtPago.Text = nombre
@@ -492,7 +500,7 @@ Public Class SistemaTests
                                            f.txtPago.Text = nombre
                                            f.TSInsertar.PerformClick()
                                        End Sub)
-        Assert.Equal("1", CStr(Valor("select status from tipocompra where tipo = @0", nombre)))
+        Assert.Equal("0", CStr(Valor("select status from tipocompra where tipo = @0", nombre & " M")))
         Assert.Equal("1", CStr(Valor("select count(*) from tipopagocompra where tipo = @0", nombre)))
         Assert.Equal("1", CStr(Valor("select count(*) from tipoplazocompra where plazo = @0", nombre)))
         Assert.Equal("1", CStr(Valor("select count(*) from tipoventa where tipo = @0", nombre)))
