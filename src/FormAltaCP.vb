@@ -301,7 +301,7 @@ Public Class FormAltaCP
             ' selected in it.
             Ciudad = True
             MostrarSucursal()
-            comboSucursal.SelectedValue = sucursal
+            comboSucursal.SelectedValue = CInt(sucursal)
         End If
 
     End Sub

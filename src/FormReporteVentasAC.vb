@@ -148,7 +148,7 @@ Public Class FormReporteVentasAC
         ' The "all users" entry comes first in the list, and its value 0 is the one that clears
         ' the agent filter.
         cnx.LlenarCombo("select 0 as id_usuario,'MOSTRAR TODOS LOS USUARIOS' as nombre union select concat(id_usuario,'-',id_sucursal) as id_usuario, nombre from usuario where id_tipousuario = (select id_tipousuario  from tipousuario where tipo='CALLCENTER' and status=1) and status=1;", cmbUsuario, "nombre", "id_usuario")
-        cmbUsuario.SelectedValue = 0
+        cmbUsuario.SelectedValue = "0"
     End Sub
 
     Private Sub FormReporteVentasAC_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown

@@ -79,7 +79,7 @@ Public Class CallCenterTests
         Responder(Sub()
                       Dim f As New FormReporteVentasAC
                       f.Show() : System.Windows.Forms.Application.DoEvents()
-                      f.cmbUsuario.SelectedIndex = 0
+                      ' On opening, the report is of all users.
                       f.TSGenerar.PerformClick()
                       filas = f.gridPendientes.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Take(4).Select(Function(c) CStr(c.Value)))).ToList()
                       f.Close()

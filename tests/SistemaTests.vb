@@ -387,12 +387,18 @@ Public Class SistemaTests
                                 End Sub)
         Dim idCiudad = Valor("select id_ciudad from ciudad where ciudad = @0 and id_estado = @1", ciudad, estado)
         Assert.NotNull(idCiudad)
+        Dim sucursal As String = Nothing
         Menu(Function(p) p.tFormAltaCP, Sub(f As FormAltaCP)
                                 f.txtCP.Text = cp
                                 f.comboCiudad.SelectedValue = CInt(idCiudad)
+                                f.comboSucursal.SelectedValue = 5
                                 f.TSInsertar.PerformClick()
-                            End Sub)
-        Assert.Equal(CStr(idCiudad), CStr(Valor("select id_ciudad from cp where cp = @0", cp)))
+                                ' Looked up, the code shows its branch.
+                                f.btnBuscar.PerformClick()
+                                sucursal = f.comboSucursal.Text
+                            End Sub, consulta:=Sub(c) Elegir(c, cp))
+        Assert.Equal(CStr(idCiudad) & " 5", CStr(Valor("select concat(id_ciudad, ' ', id_sucursal) from cp where cp = @0", cp)))
+        Assert.Equal("SUCURSAL 5", sucursal)
         Assert.Contains(ciudad & " JALISCO ", Excel(Function(p) p.tFormAltaCiudad, Function(f As FormAltaCiudad) f.TSExcel))
         Assert.Contains(" " & cp & " ", Excel(Function(p) p.tFormAltaCP, Function(f As FormAltaCP) f.TSExcel))
     End Sub
