@@ -387,12 +387,18 @@ Public Class SistemaTests
                                 End Sub)
         Dim idCiudad = Valor("select id_ciudad from ciudad where ciudad = @0 and id_estado = @1", ciudad, estado)
         Assert.NotNull(idCiudad)
+        Dim sucursal As String = Nothing
         Menu(Function(p) p.tFormAltaCP, Sub(f As FormAltaCP)
                                 f.txtCP.Text = cp
                                 f.comboCiudad.SelectedValue = CInt(idCiudad)
+                                f.comboSucursal.SelectedValue = 5
                                 f.TSInsertar.PerformClick()
-                            End Sub)
-        Assert.Equal(CStr(idCiudad), CStr(Valor("select id_ciudad from cp where cp = @0", cp)))
+                                ' Looked up, the code shows its branch.
+                                f.btnBuscar.PerformClick()
+                                sucursal = f.comboSucursal.Text
+                            End Sub, consulta:=Sub(c) Elegir(c, cp))
+        Assert.Equal(CStr(idCiudad) & " 5", CStr(Valor("select concat(id_ciudad, ' ', id_sucursal) from cp where cp = @0", cp)))
+        Assert.Equal("SUCURSAL 5", sucursal)
         Assert.Contains(ciudad & " JALISCO ", Excel(Function(p) p.tFormAltaCiudad, Function(f As FormAltaCiudad) f.TSExcel))
         Assert.Contains(" " & cp & " ", Excel(Function(p) p.tFormAltaCP, Function(f As FormAltaCP) f.TSExcel))
     End Sub
@@ -475,6 +481,14 @@ Public Class SistemaTests
         Menu(Function(p) p.tFormAltaTipoCompra, Sub(f As FormAltaTipoCompra)
                                         f.txtCompra.Text = nombre
                                         f.TSInsertar.PerformClick()
+                                        ' Looked up by its number (Enter), it is modified; looked up again, it is deactivated.
+                                        Dim id = CStr(Valor("select id_tipocompra from tipocompra where tipo = @0", nombre))
+                                        Dim buscar = Sub()
+                                                         f.txtID.Text = id : Evento(f.txtID, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                                                         Assert.True(f.TSGuardar.Visible And f.TSEliminar.Visible)
+                                                     End Sub
+                                        buscar() : f.txtCompra.Text = nombre & " M" : f.TSGuardar.PerformClick()
+                                        buscar() : f.TSEliminar.PerformClick()
                                     End Sub)
         Menu(Function(p) p.tFormAltaTipoPagoCompra, Sub(f As FormAltaTipoPagoCompra)
                                             f.txtPago.Text = nombre
@@ -492,7 +506,7 @@ Public Class SistemaTests
                                            f.txtPago.Text = nombre
                                            f.TSInsertar.PerformClick()
                                        End Sub)
-        Assert.Equal("1", CStr(Valor("select status from tipocompra where tipo = @0", nombre)))
+        Assert.Equal("0", CStr(Valor("select status from tipocompra where tipo = @0", nombre & " M")))
         Assert.Equal("1", CStr(Valor("select count(*) from tipopagocompra where tipo = @0", nombre)))
         Assert.Equal("1", CStr(Valor("select count(*) from tipoplazocompra where plazo = @0", nombre)))
         Assert.Equal("1", CStr(Valor("select count(*) from tipoventa where tipo = @0", nombre)))
