@@ -17,8 +17,8 @@ Public Class InventarioReportesTests
         Dato("insert into articulo (id_articulo,nombre,id_tipoinventario,status) values (99500,'PIERNA CONTROL',99500,1)")
         Dato("insert into inventario (id_articulo,id_sucursal,status) values (99500,34,1)")
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99500,34,10,now()-interval 1 day,2),(99500,34,6,now(),2)")
-        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,status) values (99500,34,10,1),(99501,34,11,1)")
-        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (34,99500,34,99500,3,0,1),(34,99501,34,99500,2,1,1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,status) values (99500,34,10,1),(99501,34,11,1),(99502,34,14,1),(99503,34,17,1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (34,99500,34,99500,3,0,1),(34,99501,34,99500,2,1,1),(34,99502,34,99500,1,0,1),(34,99503,34,99500,0.25,0,1)")
         Dim f As frmControlInventarioAreas = Nothing
         Dim aviso = Responder(Sub()
                                   f = Ventanas.frmControlInventarioAreas
@@ -40,7 +40,7 @@ Public Class InventarioReportesTests
         Dim textos = Responder(Sub()
                                    Dim g = CType(f.TabControl1.SelectedTab.Controls(0), DataGridView)
                                    Dim fila = g.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID_ARTICULO").Value) = 99500)
-                                   Assert.Equal({10D, 3D, 2D, 5D, 6D, 1D}, {"INICIAL", "MERMA", "CD", "FINAL", "FISICO", "DIFERENCIA"}.Select(Function(c) CDec(fila.Cells(c).Value)))
+                                   Assert.Equal({10D, 3D, 2D, 1D, 0.25D, 5.75D, 6D, 0.25D}, {"INICIAL", "MERMA", "CD", "AJUSTESUMA", "AJUSTERESTA", "FINAL", "FISICO", "DIFERENCIA"}.Select(Function(c) CDec(fila.Cells(c).Value)))
                                    f.TSImprimir.PerformClick()
                                    f.btnAceptar.PerformClick()
                                    f.Close()
