@@ -255,6 +255,7 @@ Partial Class FormAbonoFaltantes
         Me.DataGridAbonos.RowHeadersVisible = False
         DataGridViewCellStyle26.BackColor = System.Drawing.Color.LightBlue
         Me.DataGridAbonos.RowsDefaultCellStyle = DataGridViewCellStyle26
+        Me.DataGridAbonos.RowTemplate.Height = 30
         Me.DataGridAbonos.Size = New System.Drawing.Size(1083, 353)
         Me.DataGridAbonos.TabIndex = 205
         '

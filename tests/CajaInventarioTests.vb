@@ -369,6 +369,8 @@ Public Class CajaInventarioTests
                                 f.lblIDUsuario.Text = "902" : f.lbIDUsuarioSuc.Text = "2"
                                 f.BuscarUsuario()
                                 Dim g = f.DataGridAbonos
+                                ' Mono draws a cell's text only when a whole line fits: the row less its bottom border and 3 px must hold the font's height.
+                                For Each r As DataGridViewRow In g.Rows : Assert.True(r.Height - 4 >= g.DefaultCellStyle.Font.Height) : Next
                                 ' As the user does: EFECTIVO picked in the row's TIPO list, the amount typed in APLICAR, the cell left.
                                 Dim cobrar = Sub(fila As Integer, importe As String)
                                                  g.CurrentCell = g.Rows(fila).Cells("TIPO")
