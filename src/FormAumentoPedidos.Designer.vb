@@ -299,6 +299,7 @@ Partial Class FormAumentoPedidos
         Me.dgvArticulos.Location = New System.Drawing.Point(10, 301)
         Me.dgvArticulos.Name = "dgvArticulos"
         Me.dgvArticulos.RowHeadersVisible = False
+        Me.dgvArticulos.RowTemplate.Height = 30
         Me.dgvArticulos.Size = New System.Drawing.Size(702, 286)
         Me.dgvArticulos.TabIndex = 156
         '

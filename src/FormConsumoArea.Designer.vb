@@ -513,6 +513,7 @@ Partial Class FormConsumoArea
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvArticulos.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.dgvArticulos.RowHeadersVisible = False
+        Me.dgvArticulos.RowTemplate.Height = 30
         Me.dgvArticulos.Size = New System.Drawing.Size(869, 274)
         Me.dgvArticulos.TabIndex = 161
         '

@@ -72,6 +72,7 @@ Partial Class FormReportVentasTelefono
         Me.dgv1.Name = "dgv1"
         Me.dgv1.ReadOnly = True
         Me.dgv1.RowHeadersVisible = False
+        Me.dgv1.RowTemplate.Height = 30
         Me.dgv1.Size = New System.Drawing.Size(898, 400)
         Me.dgv1.TabIndex = 0
         '

@@ -217,6 +217,7 @@ Partial Class FormReporteMermaArea
         DataGridViewCellStyle8.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvMerma.RowHeadersDefaultCellStyle = DataGridViewCellStyle8
         Me.dgvMerma.RowHeadersVisible = False
+        Me.dgvMerma.RowTemplate.Height = 30
         Me.dgvMerma.Size = New System.Drawing.Size(756, 386)
         Me.dgvMerma.TabIndex = 163
         '

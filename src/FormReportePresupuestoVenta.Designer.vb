@@ -223,6 +223,7 @@ Partial Class FormReportePresupuestoVenta
         Me.dgvPeriodos.Name = "dgvPeriodos"
         Me.dgvPeriodos.ReadOnly = True
         Me.dgvPeriodos.RowHeadersVisible = False
+        Me.dgvPeriodos.RowTemplate.Height = 30
         Me.dgvPeriodos.Size = New System.Drawing.Size(1009, 236)
         Me.dgvPeriodos.TabIndex = 0
         '

@@ -175,6 +175,7 @@ Partial Class FormReportePuntero
         Me.dgvPunteroSucursales.Name = "dgvPunteroSucursales"
         Me.dgvPunteroSucursales.ReadOnly = True
         Me.dgvPunteroSucursales.RowHeadersVisible = False
+        Me.dgvPunteroSucursales.RowTemplate.Height = 30
         Me.dgvPunteroSucursales.Size = New System.Drawing.Size(1260, 499)
         Me.dgvPunteroSucursales.TabIndex = 246
         '

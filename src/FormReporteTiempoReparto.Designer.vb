@@ -251,6 +251,7 @@ Partial Class FormReporteTiempoReparto
         DataGridViewCellStyle15.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DgvDatos.RowHeadersDefaultCellStyle = DataGridViewCellStyle15
         Me.DgvDatos.RowHeadersVisible = False
+        Me.DgvDatos.RowTemplate.Height = 30
         Me.DgvDatos.Size = New System.Drawing.Size(656, 361)
         Me.DgvDatos.TabIndex = 14
         '
@@ -330,6 +331,7 @@ Partial Class FormReporteTiempoReparto
         DataGridViewCellStyle18.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DgvDetallado.RowHeadersDefaultCellStyle = DataGridViewCellStyle18
         Me.DgvDetallado.RowHeadersVisible = False
+        Me.DgvDetallado.RowTemplate.Height = 30
         Me.DgvDetallado.Size = New System.Drawing.Size(656, 361)
         Me.DgvDetallado.TabIndex = 161
         Me.DgvDetallado.Visible = False

@@ -216,6 +216,7 @@ Partial Class FormReporteTiemposMostrador
         Me.gridReporte.Name = "gridReporte"
         Me.gridReporte.ReadOnly = True
         Me.gridReporte.RowHeadersVisible = False
+        Me.gridReporte.RowTemplate.Height = 30
         Me.gridReporte.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.gridReporte.Size = New System.Drawing.Size(706, 352)
         Me.gridReporte.TabIndex = 199
