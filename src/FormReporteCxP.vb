@@ -406,7 +406,7 @@ Public Class FormReporteCxP
             With DataCXP
                 ' PAGADO is not a designer column. It appears because the DataTable bound to the
                 ' grid carries it, and it is only needed for the colours.
-                .Columns("pagado").Visible = False
+                .Columns("PAGADO").Visible = False
             End With
 
         Catch ex As Exception

@@ -173,6 +173,8 @@ Public Class ComprasTesoreriaTests
         Dim cxp = Dato("insert into cuentaporpagar set id_proveedor = @0, id_sucursal = 1, factura = 'F054', total = 500, status = 1, pagado = 0", prov)
         Dato("insert into cuentaporpagarabono set id_cuentaporpagar = @0, id_cuentaporpagarsucursal = 1, abono = 200, status = 1", cxp)
         Dim deuda As Object = Nothing
+        Dim pagadoVisible As Boolean = True
+        Dim errores = Valor("select count(*) from log where forma = 'FormReporteCxP'")
         Dim textos = Menu(Ventanas.FormPrincipal.tFormReporteCxP,
             Sub(f)
                 Dim r As FormReporteCxP = f
@@ -181,9 +183,13 @@ Public Class ComprasTesoreriaTests
                 r.CheckProveedor.Checked = False
                 r.TSBuscar.PerformClick()
                 deuda = r.DataCXP.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(0).Value) = CStr(prov) And CStr(x.Cells(2).Value) = CStr(cxp)).Cells("DEUDA").Value
+                pagadoVisible = r.DataCXP.Columns("PAGADO").Visible
             End Sub)
         Assert.Contains("ESCRIBA EL NOMBRE DEL PROVEEDOR", textos(0))
         Assert.Equal(300D, CDec(deuda))
+        ' PAGADO only colours the rows; the search hides it without an error (which the program logs).
+        Assert.False(pagadoVisible)
+        Assert.Equal(errores, Valor("select count(*) from log where forma = 'FormReporteCxP'"))
     End Sub
 
     <Fact>
