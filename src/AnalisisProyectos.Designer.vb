@@ -122,6 +122,9 @@ Partial Class AnalisisProyectos
         Me.Label31 = New System.Windows.Forms.Label
         Me.RichTextBox6 = New System.Windows.Forms.RichTextBox
         Me.Label32 = New System.Windows.Forms.Label
+        Me.Panel3 = New System.Windows.Forms.Panel
+        Me.Panel4 = New System.Windows.Forms.Panel
+        Me.Panel5 = New System.Windows.Forms.Panel
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ToolStrip.SuspendLayout()
         Me.TabControl1.SuspendLayout()
@@ -356,23 +359,26 @@ Partial Class AnalisisProyectos
         '
         Me.Encuesta.Controls.Add(Me.RichTextBox6)
         Me.Encuesta.Controls.Add(Me.Label32)
-        Me.Encuesta.Controls.Add(Me.RadioButton17)
-        Me.Encuesta.Controls.Add(Me.RadioButton18)
-        Me.Encuesta.Controls.Add(Me.RadioButton19)
-        Me.Encuesta.Controls.Add(Me.RadioButton20)
-        Me.Encuesta.Controls.Add(Me.RadioButton21)
+        Me.Panel5.Controls.Add(Me.RadioButton17)
+        Me.Panel5.Controls.Add(Me.RadioButton18)
+        Me.Panel5.Controls.Add(Me.RadioButton19)
+        Me.Panel5.Controls.Add(Me.RadioButton20)
+        Me.Panel5.Controls.Add(Me.RadioButton21)
+        Me.Encuesta.Controls.Add(Me.Panel5)
         Me.Encuesta.Controls.Add(Me.Label31)
-        Me.Encuesta.Controls.Add(Me.RadioButton12)
-        Me.Encuesta.Controls.Add(Me.RadioButton13)
-        Me.Encuesta.Controls.Add(Me.RadioButton14)
-        Me.Encuesta.Controls.Add(Me.RadioButton15)
-        Me.Encuesta.Controls.Add(Me.RadioButton16)
+        Me.Panel4.Controls.Add(Me.RadioButton12)
+        Me.Panel4.Controls.Add(Me.RadioButton13)
+        Me.Panel4.Controls.Add(Me.RadioButton14)
+        Me.Panel4.Controls.Add(Me.RadioButton15)
+        Me.Panel4.Controls.Add(Me.RadioButton16)
+        Me.Encuesta.Controls.Add(Me.Panel4)
         Me.Encuesta.Controls.Add(Me.Label30)
-        Me.Encuesta.Controls.Add(Me.RadioButton11)
-        Me.Encuesta.Controls.Add(Me.RadioButton10)
-        Me.Encuesta.Controls.Add(Me.RadioButton9)
-        Me.Encuesta.Controls.Add(Me.RadioButton8)
-        Me.Encuesta.Controls.Add(Me.RadioButton7)
+        Me.Panel3.Controls.Add(Me.RadioButton11)
+        Me.Panel3.Controls.Add(Me.RadioButton10)
+        Me.Panel3.Controls.Add(Me.RadioButton9)
+        Me.Panel3.Controls.Add(Me.RadioButton8)
+        Me.Panel3.Controls.Add(Me.RadioButton7)
+        Me.Encuesta.Controls.Add(Me.Panel3)
         Me.Encuesta.Controls.Add(Me.Label29)
         Me.Encuesta.Controls.Add(Me.RadioButton6)
         Me.Encuesta.Controls.Add(Me.RadioButton5)
@@ -389,6 +395,30 @@ Partial Class AnalisisProyectos
         Me.Encuesta.TabIndex = 5
         Me.Encuesta.Text = "Encuesta Satisfaccion"
         Me.Encuesta.UseVisualStyleBackColor = True
+        '
+        'Panel3
+        '
+        Me.Panel3.BackColor = System.Drawing.Color.Transparent
+        Me.Panel3.Location = New System.Drawing.Point(0, 216)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(607, 17)
+        Me.Panel3.TabIndex = 25
+        '
+        'Panel4
+        '
+        Me.Panel4.BackColor = System.Drawing.Color.Transparent
+        Me.Panel4.Location = New System.Drawing.Point(0, 257)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(607, 17)
+        Me.Panel4.TabIndex = 31
+        '
+        'Panel5
+        '
+        Me.Panel5.BackColor = System.Drawing.Color.Transparent
+        Me.Panel5.Location = New System.Drawing.Point(0, 297)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(607, 17)
+        Me.Panel5.TabIndex = 37
         '
         'Label1
         '
@@ -954,7 +984,7 @@ Partial Class AnalisisProyectos
         'RadioButton7
         '
         Me.RadioButton7.AutoSize = True
-        Me.RadioButton7.Location = New System.Drawing.Point(50, 216)
+        Me.RadioButton7.Location = New System.Drawing.Point(50, 0)
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(88, 17)
         Me.RadioButton7.TabIndex = 25
@@ -965,7 +995,7 @@ Partial Class AnalisisProyectos
         'RadioButton8
         '
         Me.RadioButton8.AutoSize = True
-        Me.RadioButton8.Location = New System.Drawing.Point(143, 216)
+        Me.RadioButton8.Location = New System.Drawing.Point(143, 0)
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(90, 17)
         Me.RadioButton8.TabIndex = 26
@@ -976,7 +1006,7 @@ Partial Class AnalisisProyectos
         'RadioButton9
         '
         Me.RadioButton9.AutoSize = True
-        Me.RadioButton9.Location = New System.Drawing.Point(239, 216)
+        Me.RadioButton9.Location = New System.Drawing.Point(239, 0)
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(63, 17)
         Me.RadioButton9.TabIndex = 27
@@ -987,7 +1017,7 @@ Partial Class AnalisisProyectos
         'RadioButton10
         '
         Me.RadioButton10.AutoSize = True
-        Me.RadioButton10.Location = New System.Drawing.Point(308, 216)
+        Me.RadioButton10.Location = New System.Drawing.Point(308, 0)
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(77, 17)
         Me.RadioButton10.TabIndex = 28
@@ -998,7 +1028,7 @@ Partial Class AnalisisProyectos
         'RadioButton11
         '
         Me.RadioButton11.AutoSize = True
-        Me.RadioButton11.Location = New System.Drawing.Point(391, 216)
+        Me.RadioButton11.Location = New System.Drawing.Point(391, 0)
         Me.RadioButton11.Name = "RadioButton11"
         Me.RadioButton11.Size = New System.Drawing.Size(55, 17)
         Me.RadioButton11.TabIndex = 29
@@ -1009,7 +1039,7 @@ Partial Class AnalisisProyectos
         'RadioButton12
         '
         Me.RadioButton12.AutoSize = True
-        Me.RadioButton12.Location = New System.Drawing.Point(391, 257)
+        Me.RadioButton12.Location = New System.Drawing.Point(391, 0)
         Me.RadioButton12.Name = "RadioButton12"
         Me.RadioButton12.Size = New System.Drawing.Size(55, 17)
         Me.RadioButton12.TabIndex = 35
@@ -1020,7 +1050,7 @@ Partial Class AnalisisProyectos
         'RadioButton13
         '
         Me.RadioButton13.AutoSize = True
-        Me.RadioButton13.Location = New System.Drawing.Point(308, 257)
+        Me.RadioButton13.Location = New System.Drawing.Point(308, 0)
         Me.RadioButton13.Name = "RadioButton13"
         Me.RadioButton13.Size = New System.Drawing.Size(77, 17)
         Me.RadioButton13.TabIndex = 34
@@ -1031,7 +1061,7 @@ Partial Class AnalisisProyectos
         'RadioButton14
         '
         Me.RadioButton14.AutoSize = True
-        Me.RadioButton14.Location = New System.Drawing.Point(239, 257)
+        Me.RadioButton14.Location = New System.Drawing.Point(239, 0)
         Me.RadioButton14.Name = "RadioButton14"
         Me.RadioButton14.Size = New System.Drawing.Size(63, 17)
         Me.RadioButton14.TabIndex = 33
@@ -1042,7 +1072,7 @@ Partial Class AnalisisProyectos
         'RadioButton15
         '
         Me.RadioButton15.AutoSize = True
-        Me.RadioButton15.Location = New System.Drawing.Point(143, 257)
+        Me.RadioButton15.Location = New System.Drawing.Point(143, 0)
         Me.RadioButton15.Name = "RadioButton15"
         Me.RadioButton15.Size = New System.Drawing.Size(90, 17)
         Me.RadioButton15.TabIndex = 32
@@ -1053,7 +1083,7 @@ Partial Class AnalisisProyectos
         'RadioButton16
         '
         Me.RadioButton16.AutoSize = True
-        Me.RadioButton16.Location = New System.Drawing.Point(50, 257)
+        Me.RadioButton16.Location = New System.Drawing.Point(50, 0)
         Me.RadioButton16.Name = "RadioButton16"
         Me.RadioButton16.Size = New System.Drawing.Size(88, 17)
         Me.RadioButton16.TabIndex = 31
@@ -1073,7 +1103,7 @@ Partial Class AnalisisProyectos
         'RadioButton17
         '
         Me.RadioButton17.AutoSize = True
-        Me.RadioButton17.Location = New System.Drawing.Point(391, 297)
+        Me.RadioButton17.Location = New System.Drawing.Point(391, 0)
         Me.RadioButton17.Name = "RadioButton17"
         Me.RadioButton17.Size = New System.Drawing.Size(55, 17)
         Me.RadioButton17.TabIndex = 41
@@ -1084,7 +1114,7 @@ Partial Class AnalisisProyectos
         'RadioButton18
         '
         Me.RadioButton18.AutoSize = True
-        Me.RadioButton18.Location = New System.Drawing.Point(308, 297)
+        Me.RadioButton18.Location = New System.Drawing.Point(308, 0)
         Me.RadioButton18.Name = "RadioButton18"
         Me.RadioButton18.Size = New System.Drawing.Size(77, 17)
         Me.RadioButton18.TabIndex = 40
@@ -1095,7 +1125,7 @@ Partial Class AnalisisProyectos
         'RadioButton19
         '
         Me.RadioButton19.AutoSize = True
-        Me.RadioButton19.Location = New System.Drawing.Point(239, 297)
+        Me.RadioButton19.Location = New System.Drawing.Point(239, 0)
         Me.RadioButton19.Name = "RadioButton19"
         Me.RadioButton19.Size = New System.Drawing.Size(63, 17)
         Me.RadioButton19.TabIndex = 39
@@ -1106,7 +1136,7 @@ Partial Class AnalisisProyectos
         'RadioButton20
         '
         Me.RadioButton20.AutoSize = True
-        Me.RadioButton20.Location = New System.Drawing.Point(143, 297)
+        Me.RadioButton20.Location = New System.Drawing.Point(143, 0)
         Me.RadioButton20.Name = "RadioButton20"
         Me.RadioButton20.Size = New System.Drawing.Size(90, 17)
         Me.RadioButton20.TabIndex = 38
@@ -1117,7 +1147,7 @@ Partial Class AnalisisProyectos
         'RadioButton21
         '
         Me.RadioButton21.AutoSize = True
-        Me.RadioButton21.Location = New System.Drawing.Point(50, 297)
+        Me.RadioButton21.Location = New System.Drawing.Point(50, 0)
         Me.RadioButton21.Name = "RadioButton21"
         Me.RadioButton21.Size = New System.Drawing.Size(88, 17)
         Me.RadioButton21.TabIndex = 37
@@ -1285,4 +1315,7 @@ Partial Class AnalisisProyectos
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents RichTextBox6 As System.Windows.Forms.RichTextBox
     Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
 End Class
