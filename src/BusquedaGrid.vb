@@ -693,7 +693,7 @@ Public Class BusquedaGrid
                     ElseIf Forma = 77 Then
                         'FormExistenciaArticulos buscar Articulo
                         FormExistenciaArticulos.id_articulo.Text = CStr(IDColumn)
-                        FormVentasInternas.BusquedaArt = True
+                        FormExistenciaArticulos.BusquedaArt = True
                     ElseIf Forma = 78 Then
                         FormMermaACocina.lbl_IDArticuloMerma.Text = CStr(IDColumn)
                         FormMermaACocina.BusquedaArt = True
@@ -979,6 +979,11 @@ Public Class BusquedaGrid
     End Sub
 
     Public Sub Dispose()
+        If Me.tooltip IsNot Nothing Then Me.tooltip.Dispose()
+        ' The grid belongs to the calling screen, which hands it to a new helper when it opens
+        ' again, so it is taken out before the floating form and its button are disposed.
+        If Me.m_DataGridView IsNot Nothing Then Me.m_DataGridView.Parent = Nothing
+        If Me.m_frm_Container IsNot Nothing Then Me.m_frm_Container.Dispose()
         Me.Finalize()
     End Sub
 End Class
