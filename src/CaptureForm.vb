@@ -38,7 +38,9 @@ Partial Public Class CaptureForm
     End Sub
 
     Protected Overridable Sub Process(ByVal Sample As DPFP.Sample)
-        DrawPicture(ConvertSampleToBitmap(Sample))
+        Using sampleBitmap As Bitmap = ConvertSampleToBitmap(Sample)
+            DrawPicture(sampleBitmap)
+        End Using
     End Sub
 
     Protected Function ConvertSampleToBitmap(ByVal Sample As DPFP.Sample) As Bitmap
@@ -110,13 +112,13 @@ Partial Public Class CaptureForm
         Process(Sample)
         Select Case validoHuella
             Case 1
-                Panel1.BackColor = Color.Green
+                Invoke(New FunctionCall(AddressOf _SetPanelColor), New Object() {Color.Green})
             Case 2
-                Panel1.BackColor = Color.Red
+                Invoke(New FunctionCall(AddressOf _SetPanelColor), New Object() {Color.Red})
             Case 0
-                Panel1.BackColor = Color.LightBlue
+                Invoke(New FunctionCall(AddressOf _SetPanelColor), New Object() {Color.LightBlue})
             Case Else
-                Panel1.BackColor = Color.LightBlue
+                Invoke(New FunctionCall(AddressOf _SetPanelColor), New Object() {Color.LightBlue})
         End Select
 
     End Sub
@@ -181,7 +183,13 @@ Partial Public Class CaptureForm
     End Sub
     Private Sub _DrawPicture(ByVal bmp As Object)
         ' Scales the sample image to the picture box size.
+        Dim oldImage As Image = Picture.Image
         Picture.Image = New Bitmap(bmp, Picture.Size)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+    End Sub
+
+    Private Sub _SetPanelColor(ByVal panelColor As Object)
+        Panel1.BackColor = CType(panelColor, Color)
     End Sub
 #End Region
 
