@@ -319,47 +319,47 @@ Public Class ClassArticulo
                 End If
                 ' Each of these string fields keeps its old value when the column is null, except
                 ' identificador, which is reset to "".
-                If consulta.GetString("CLAVE") IsNot DBNull.Value Then
+                If consulta("CLAVE") IsNot DBNull.Value Then
                     Me.sClave = consulta.GetString("CLAVE")
                 End If
-                If consulta.GetString("NOMBRE") IsNot DBNull.Value Then
+                If consulta("NOMBRE") IsNot DBNull.Value Then
                     Me.sNombre = consulta.GetString("NOMBRE")
                 End If
-                If consulta.GetString("IDENTIFICADOR") IsNot DBNull.Value Then
+                If consulta("IDENTIFICADOR") IsNot DBNull.Value Then
                     Me.sIdentificador = consulta.GetString("IDENTIFICADOR")
                 Else
                     Me.sIdentificador = ""
                 End If
-                If consulta.GetString("ID_TIPOARTICULO") IsNot DBNull.Value Then
+                If consulta("ID_TIPOARTICULO") IsNot DBNull.Value Then
                     Me.iID_TIPOARTICULO = consulta.GetString("ID_TIPOARTICULO")
                 End If
-                If consulta.GetString("ID_TIPOINVENTARIO") IsNot DBNull.Value Then
+                If consulta("ID_TIPOINVENTARIO") IsNot DBNull.Value Then
                     Me.iID_TIPOINVENTARIO = consulta.GetString("ID_TIPOINVENTARIO")
                 End If
-                If consulta.GetString("ID_GRUPOARTICULO") IsNot DBNull.Value Then
+                If consulta("ID_GRUPOARTICULO") IsNot DBNull.Value Then
                     Me.ID_GRUPOARTICULO = consulta.GetString("ID_GRUPOARTICULO")
                 End If
-                If consulta.GetString("COMPUESTO") IsNot DBNull.Value Then
+                If consulta("COMPUESTO") IsNot DBNull.Value Then
                     Me.iCompuesto = consulta.GetString("COMPUESTO")
                 End If
-                If consulta.GetString("STATUS") IsNot DBNull.Value Then
+                If consulta("STATUS") IsNot DBNull.Value Then
                     Me.iStatus = consulta.GetString("STATUS")
                 End If
-                If consulta.GetString("VENTA") IsNot DBNull.Value Then
+                If consulta("VENTA") IsNot DBNull.Value Then
                     Me.iVenta = consulta.GetString("VENTA")
                     ' The venta flag chooses id_familia or id_linea, matching how Alta and
                     ' Modifica store the family.
                     If Me.iVenta = 1 Then
-                        If consulta.GetString("ID_FAMILIA") IsNot DBNull.Value Then
+                        If consulta("ID_FAMILIA") IsNot DBNull.Value Then
                             Me.iID_FAMILIA = consulta.GetString("ID_FAMILIA")
                         End If
                     Else
-                        If consulta.GetString("ID_LINEA") IsNot DBNull.Value Then
+                        If consulta("ID_LINEA") IsNot DBNull.Value Then
                             Me.iID_FAMILIA = consulta.GetString("ID_LINEA")
                         End If
                     End If
                 End If
-                If consulta.GetString("PUNTOS") IsNot DBNull.Value Then
+                If consulta("PUNTOS") IsNot DBNull.Value Then
                     Me.sPuntos = consulta.GetString("PUNTOS")
                 End If
                 If consulta.GetValue(12) IsNot DBNull.Value Then
@@ -369,7 +369,7 @@ Public Class ClassArticulo
                     ' Modifica writes that -1.
                     Me.iTipoMedidaArticulo = -1
                 End If
-                If consulta.GetString("ID_UNIDAD") IsNot DBNull.Value Then
+                If consulta("ID_UNIDAD") IsNot DBNull.Value Then
                     Me.iID_UNIDAD = consulta.GetString("ID_UNIDAD")
                 Else
                     Me.iID_UNIDAD = -1
@@ -424,6 +424,7 @@ Public Class ClassArticulo
             cnx.Desconectar()
             Return True
         Catch ex As MySqlException
+            cnx.Log(ex.Message, "ClassArticulo", "DevolverDatosArticulo()")
             Return False
         End Try
     End Function

@@ -519,6 +519,15 @@ Public Class CatalogosTests
                 Elegir(Sub() a.btnBuscar.PerformClick(), 217)
                 Assert.Equal({"PAN COLCHON", "P", "PIEZA", "GENERAL"}, {a.txtNombre.Text, a.txtIdentificador.Text, a.ComboUnidad.Text, a.comboGrupos.Text})
             End Sub)
+        ' An article with no identifier and no group (both null) loads as well.
+        Dim ala = Articulo("ALA J022")
+        textos = Menu(Ventanas.FormPrincipal.tFormAltaArticulos,
+            Sub(f)
+                Dim a As FormAltaArticulos = f
+                Elegir(Sub() a.btnBuscar.PerformClick(), ala)
+                Assert.Equal({"ALA J022", "ALA J022", ""}, {a.txtNombre.Text, a.txtClave.Text, a.txtIdentificador.Text})
+            End Sub)
+        Assert.DoesNotContain("No cargaron correctamente los datos del Articulo.", textos)
         Assert.Equal("GENERAL", Valor("select g.nombre from articulo a join grupoarticulo g on g.id_grupoarticulo = a.id_grupoarticulo where a.nombre = 'PECHUGA J022'"))
         textos = Menu(Ventanas.FormPrincipal.tFormAltaFamilia,
             Sub(f)
