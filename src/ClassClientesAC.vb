@@ -152,9 +152,8 @@ Public Class ClassClientesAC
             datos.Clear()
             ' Unlike the phone and CP lookups this has no LIMIT, so several active colonias with
             ' this name add one id/branch pair each, and callers only read the first pair. The
-            ' name is matched untrimmed and regardless of CP, so a colonia of the same name under
-            ' another CP is reused.
-            sql = "select id_colonia, id_sucursal from colonia where nombre='" & EscaparSql(col) & "' and status=1;"
+            ' name is matched untrimmed and only among colonias of this CP.
+            sql = "select id_colonia, id_sucursal from colonia where nombre='" & EscaparSql(col) & "' and id_cp='" & cp & "' and id_cpsucursal='" & EscaparSql(cpSucursal) & "' and status=1;"
             dp = cnx.consulta(sql)
             If (dp.HasRows = True) Then
                 While dp.Read()
@@ -266,6 +265,7 @@ Public Class ClassClientesAC
 
             'Da de alta el telefono y captura el ID Y la SUCURSAL que es donde se da de alta el telefono
             datosTel = AltaTelefono(Trim(telefono), idSucursal, formulario)
+            If datosTel.Count < 2 Then Return ""
             identCP = datosTel(0)
             'ID de Telefono
             datosCol = datosTel(1)
@@ -319,7 +319,7 @@ Public Class ClassClientesAC
             id_cliente = cnx.manipuladorDatos(sql, True)
             id_clientesucursal = ModuloVariablesGlobales.IDSucursal
             If Trim(tarjetaPuntos) <> "" Then
-                retornaMonedero = AltaMonedero(Trim(tarjetaPuntos), id_cliente, idSucursal, formulario)
+                retornaMonedero = AltaMonedero(Trim(tarjetaPuntos), id_cliente, id_clientesucursal, formulario)
             Else
                 retornaMonedero = ""
             End If
@@ -352,6 +352,7 @@ Public Class ClassClientesAC
             ' The phone is looked up or registered before the id check, so a new number is stored
             ' even when no client gets updated.
             datosTel = AltaTelefono(Trim(telefono), idSucursal, formulario)
+            If datosTel.Count < 2 Then Return False
             idTelefono = datosTel(0)
             'ID de Telefono
             idTelefonoSucursal = datosTel(1)
