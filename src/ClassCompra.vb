@@ -509,7 +509,7 @@ Public Class ClassCompra
                 Fecha = " fechaalta = now(), "
             End If
 
-            cnx.manipuladorDatos(" insert into compraunidad set  id_sucursal = " & iID_SUCURSAL & ", id_articulo = " & iID_ARTICULO & " ," & UnidadCompra & PiezaCompra & UnidadPiezaCompra & " rango = " & dRANGO & ",  fechaalta = now(),  actualizacion = now(), status = 1; ", False)
+            cnx.manipuladorDatos(" insert into compraunidad set  id_sucursal = " & iID_SUCURSAL & ", id_articulo = " & iID_ARTICULO & " ," & UnidadCompra & PiezaCompra & UnidadPiezaCompra & " rango = " & dRANGO & ", " & Fecha & " actualizacion = now(), status = 1; ", False)
             Return True
         Catch ex As MySqlException
             cnx.Log(ex.Message, "ClassCompra", "AltaUnidadesCompra")
@@ -1187,6 +1187,7 @@ Public Class ClassCompra
             With Inventario
                 .iID_ARTICULO = iID_ARTICULO
                 .dCANTIDADTOTAL = CantidadCompraDetalle
+                .iID_SUCURSAL = iID_SUCURSAL
                 .ActualizaDisminuyeInventario()
             End With
 
@@ -1243,7 +1244,7 @@ Public Class ClassCompra
         Dim IDCOMPRAPRECIO As String
         Try
 
-            CantidadCompraDetalle = cnx.DevolverCAMPO("classcompra", "select cantidadtotal from compradetalle where id_articulo = " & iID_ARTICULO & " and id_compra = " & iID_COMPRA & ";")
+            CantidadCompraDetalle = cnx.DevolverCAMPO("classcompra", "select cantidadtotal from compradetalle where id_articulo = " & iID_ARTICULO & " and id_compra = " & iID_COMPRA & " and id_sucursal = " & iID_SUCURSAL & ";")
 
             'Disminullimos inventario para evitar errores
             With Inventario
@@ -2100,7 +2101,7 @@ Public Class ClassCompra
                             cnx.manipuladorDatos("update compra c inner join cuentaporpagar cxp on (cxp.id_compra=c.id_compra and cxp.id_comprasucursal=c.id_sucursal) inner join contrarecibodetalles crd on (crd.id_cuentaporpagar=cxp.id_cuentaporpagar and crd.id_cuentaporpagarsucursal=cxp.id_sucursal) inner join contrarecibo cr on (crd.id_contrarecibo=cr.id_contrarecibo) set cxp.actualizacion=now(), crd.status=1,crd.actualizacion=now(),cr.id_usuarioactualiza='" & ModuloVariablesGlobales.IDUsuario & "', cr.id_usuarioactualizasucursal='" & ModuloVariablesGlobales.IDUsuarioSucursal & "' where c.id_compra='" & idCompra & "' and c.id_sucursal='" & idCompraSuc & "';", False)
                         Else
                             If CInt(valor) = 1 Then
-                                cnx.manipuladorDatos("update contrarecibo cr inner join contrarecibodetalles crd on (crd.id_contrarecibo=cr.id_contrarecibo) set cr.actualizacion=now(),cr.status=0,crd.status=0,crd.actualizacion=now(), cr.id_usuarioactualiza='" & ModuloVariablesGlobales.IDUsuario & "', cr.id_usuarioactualizasucursal='" & ModuloVariablesGlobales.IDUsuarioSucursal & "' where cr.ID_CONTRARECIBO='" & idContraRecibo & "';", False)
+                                cnx.manipuladorDatos("update compra c inner join cuentaporpagar cxp on (cxp.id_compra=c.id_compra and cxp.id_comprasucursal=c.id_sucursal) inner join contrarecibodetalles crd on (crd.id_cuentaporpagar=cxp.id_cuentaporpagar and crd.id_cuentaporpagarsucursal=cxp.id_sucursal) inner join contrarecibo cr on (crd.id_contrarecibo=cr.id_contrarecibo) set cxp.actualizacion=now(), crd.status=1,crd.actualizacion=now(),cr.id_usuarioactualiza='" & ModuloVariablesGlobales.IDUsuario & "', cr.id_usuarioactualizasucursal='" & ModuloVariablesGlobales.IDUsuarioSucursal & "' where c.id_compra='" & idCompra & "' and c.id_sucursal='" & idCompraSuc & "';", False)
                             End If
                         End If
 
