@@ -168,6 +168,7 @@ Public Class ClassCompuesto
     ''' active component was read. Substitutes do not affect the result.
     ''' </summary>
     Public Function CargarDetallesCompuesto(ByVal DataGrid As DataGridView) As Boolean
+        Dim dr As MySql.Data.MySqlClient.MySqlDataReader = Nothing
         Try
             Dim Status As Boolean = False
 
@@ -176,7 +177,7 @@ Public Class ClassCompuesto
             ' The unit uses a left join, so a component without a unit still appears with a null
             ' unit. The substitute query uses an inner join, which drops substitutes whose item
             ' has no unit.
-            Dim dr As MySql.Data.MySqlClient.MySqlDataReader = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, cantidad, u.unidad  from compuestodetalle c " & _
+            dr = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, cantidad, u.unidad  from compuestodetalle c " & _
                                                                             " inner join articulo a on (a.id_articulo = c.id_articulo)  " & _
                                                                             " left join unidad u on (a.id_unidad = u.id_unidad) " & _
                                                                             " where c.id_articulocompuesto=" & iID_ARTICULO & " and a.status=1 and c.status=1;")
@@ -233,6 +234,11 @@ Public Class ClassCompuesto
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, "ClassArticulo", "CargarDetallesCompuesto")
             Return False
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then
+                dr.Close()
+                cnx.Desconectar()
+            End If
         End Try
     End Function
 
