@@ -87,14 +87,32 @@ Public Class ClassConexion
                 VersionSiguiente = resp
             End If
 
-            ' Versions compare as text, character by character: "2.0" > "1.9", but "1.10" < "1.9".
-            If Trim(VersionSiguiente).Length > 0 And VersionSiguiente > Version_System Then
+            ' Versions compare part by part, numerically where both parts are numbers: "1.10" > "1.9".
+            If Trim(VersionSiguiente).Length > 0 AndAlso CompararVersion(VersionSiguiente, Version_System) > 0 Then
                 Return True
             End If
             Return False
         Catch ex As Exception
             Return False
         End Try
+    End Function
+    Private Shared Function CompararVersion(ByVal a As String, ByVal b As String) As Integer
+        Dim pa() As String = Trim(a).Split("."c)
+        Dim pb() As String = Trim(b).Split("."c)
+        For i As Integer = 0 To Math.Max(pa.Length, pb.Length) - 1
+            Dim x As String = If(i < pa.Length, pa(i), "0")
+            Dim y As String = If(i < pb.Length, pb(i), "0")
+            Dim nx As Long
+            Dim ny As Long
+            Dim r As Integer
+            If Long.TryParse(x, nx) AndAlso Long.TryParse(y, ny) Then
+                r = nx.CompareTo(ny)
+            Else
+                r = String.CompareOrdinal(x, y)
+            End If
+            If r <> 0 Then Return r
+        Next
+        Return 0
     End Function
     Public Sub Conectar()
 
@@ -106,7 +124,7 @@ Public Class ClassConexion
             End If
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Public Sub Desconectar()
@@ -126,7 +144,7 @@ Public Class ClassConexion
             End If
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Public Sub DesconectarTransaccion()
@@ -574,7 +592,11 @@ Public Class ClassConexion
         Return True
     End Function
     Public Function TipoUsuario() As Integer
-        Dim tipo As Integer = DevolverCAMPO("ClassConexion", "select ID_PERFIL from usuario WHERE ID_USUARIO=" & IDUsuario & " AND ID_SUCURSAL=" & IDUsuarioSucursal & ";")
+        Dim campo As String = DevolverCAMPO("ClassConexion", "select ID_PERFIL from usuario WHERE ID_USUARIO=" & IDUsuario & " AND ID_SUCURSAL=" & IDUsuarioSucursal & ";")
+        Dim tipo As Integer
+        If Trim(campo).Length > 0 Then
+            tipo = CInt(campo)
+        End If
         Return tipo
     End Function
     ''' <summary>

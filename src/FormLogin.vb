@@ -62,7 +62,12 @@ Public Class FormLogin
                     If login.Bandera_Server Then
                         IP_System = Replace(ServerTextBox.Text, " ", "")
                         cnx = New ClassConexion
-                        cnx.Conectar()
+                        Try
+                            cnx.Conectar()
+                        Catch ex As MySql.Data.MySqlClient.MySqlException
+                            ' A database that refuses the connection shows the server box again.
+                            bandera_cnx = False
+                        End Try
                         UsernameTextBox.Focus()
                         If bandera_cnx = False Then
 
