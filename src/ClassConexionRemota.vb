@@ -367,7 +367,7 @@ Public Class ClassConexionRemota
         Catch ex As MySqlException
             ' On a MySqlException the failure is logged with the statement text, and the caller
             ' gets False.
-            leer.Close()
+            If leer IsNot Nothing Then leer.Close()
             Log(ex.Message, form, "devolverRegistro(" & sentenciaConsulta & ")")
             Return False
         End Try
@@ -396,7 +396,7 @@ Public Class ClassConexionRemota
 
             Return campo
         Catch ex As MySqlException
-            leer.Close()
+            If leer IsNot Nothing Then leer.Close()
             Log(ex.Message, form, "DevolverCAMPO(" & sentenciaConsulta & ")")
             ShowMessage.ShowMsg("NO SE PUEDE REALIZAR LA BUSQUEDA " & vbCrLf & _
                         "DEL CAMPO ESPECIFICADO. 'DEVOLVERCAMPO'", ShowMsgImage.Critical)
