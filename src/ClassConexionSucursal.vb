@@ -31,6 +31,8 @@ Public Class ClassConexionSucursal
                 Console.WriteLine("Rollback fallido:")
                 Console.WriteLine(ex1.Message)
             End Try
+        Finally
+            cn.Dispose()
         End Try
 
     End Sub
@@ -190,13 +192,14 @@ Public Class ClassConexionSucursal
         Dim ret As Boolean
         ret = False
 
-        Dim dar As MySqlDataReader
+        Dim dar As MySqlDataReader = Nothing
         Try
             dar = Me.consulta(Consulta)
             dar.Read()
             ' True when the query returned at least one row; the row values are not used.
             If dar.HasRows = True Then ret = True
         Catch ex As MySqlException
+            If dar IsNot Nothing Then dar.Close()
 
             Log(ex.Message, form, "devolverRegistro(" + Consulta + ")")
             Return False
@@ -241,7 +244,7 @@ Public Class ClassConexionSucursal
             Return Retorno
 
         Catch ex As MySqlException
-            dar.Close()
+            If dar IsNot Nothing Then dar.Close()
 
             Log(ex.Message, form, "DevolverCAMPO(" + Consulta + ")")
             ShowMessage.ShowMsg("NO SE PUEDE REALIZAR LA BUSQUEDA " & vbCrLf &
