@@ -51,9 +51,14 @@ Public Class ClassCorreo
         Try
             smtp.Send(message)
         Catch ex As Mail.SmtpException
+            cnx.Log(ex.Message, "ClassCorreo", "Envia_Correo - Problema con el enviador de correo")
             Return False
         Catch objException As Exception
+            cnx.Log(objException.Message, "ClassCorreo", "Envia_Correo")
             Return False
+        Finally
+            message.Dispose()
+            smtp.Dispose()
         End Try
 
         Return True
@@ -104,6 +109,9 @@ Public Class ClassCorreo
         Catch e As Exception
             cnx.Log(e.Message, "ClassCorreo", "envia_correo")
             Return False
+        Finally
+            message.Dispose()
+            smtp.Dispose()
         End Try
 
         Return True
@@ -149,9 +157,14 @@ Public Class ClassCorreo
         Try
             smtp.Send(message)
         Catch ex As Mail.SmtpException
+            cnx.Log(ex.Message, "ClassCorreo", "Envia_CorreoNuevo - Problema con el enviador de correo")
             Return False
         Catch objException As Exception
+            cnx.Log(objException.Message, "ClassCorreo", "Envia_CorreoNuevo")
             Return False
+        Finally
+            message.Dispose()
+            smtp.Dispose()
         End Try
 
         Return True
@@ -490,6 +503,7 @@ Public Class ClassCorreo
 
         d1 = d1.AddDays(-1)
 
+        If idsArt = "" Then Exit Sub
         idsArt = Mid(idsArt, 1, Len(idsArt) - 1)
 
         sql = "select i.id_articulo, a.nombre as Nombre, 0 as Inicial, ifnull(C.compras, 0.00) as Compras, ifnull(V.ventas, 0.00) as Ventas, ifnull(PRA, 0.00) as 'Produccion Aumenta', ifnull(PRD, 0.00) as 'Produccion Descuenta', ifnull(COD, 0.00) as 'Conversion Descuenta', ifnull(COA, 0.00) as 'Conversion Aumenta', ifnull(M.Merma,0.00) as 'Merma', ifnull(ajustesuma,0.00) as 'Ajuste Suma', ifnull(ajusteresta,0.00) as 'Ajuste Resta' " _
@@ -568,7 +582,7 @@ Public Class ClassCorreo
             dt2.Columns.Add("Diferencia")
 
             'Obtenemos la existencia inicial de la tabla inventario
-            dt = cnx.DataTable("SELECT id_articulo,Existencia(" & ModuloVariablesGlobales.IDSucursal & ", a.id_articulo, '" & funciones.ConvertirFechaaMysql(d1) & "') as Existencia FROM articulo a WHERE id_articulo in (" & idsArt & ") ORDER BY id_articulo")
+            dt = cnx.DataTable("SELECT id_articulo,Existencia(" & IDSucucursal & ", a.id_articulo, '" & funciones.ConvertirFechaaMysql(d1) & "') as Existencia FROM articulo a WHERE id_articulo in (" & idsArt & ") ORDER BY id_articulo")
 
             'Seteamos el campo inicial en la tabla principal
             For Each fila As DataRow In dt.Rows
@@ -585,7 +599,7 @@ Public Class ClassCorreo
                 articulo("Final") = articulo("Inicial") + articulo("Compras") - articulo("Ventas") + articulo("Produccion Aumenta") - articulo("Produccion Descuenta") - articulo("Conversion Descuenta") + articulo("Conversion Aumenta") - articulo("Merma") + articulo("Ajuste Suma") - articulo("Ajuste Resta")
 
                 'Obtenemos el inventario realizado
-                articulo("Captura") = cnx.DevolverCAMPO("", "SELECT sum(Fisico) From InventarioFisico WHERE id_sucursal = " & ModuloVariablesGlobales.IDSucursal & " and id_articulo = " & articulo("id_articulo") & " and date(fechaalta) = '" & funciones.ConvertirFechaaMysql(Date.Now) & "' and status in (1,2)")
+                articulo("Captura") = cnx.DevolverCAMPO("", "SELECT sum(Fisico) From InventarioFisico WHERE id_sucursal = " & IDSucucursal & " and id_articulo = " & articulo("id_articulo") & " and date(fechaalta) = '" & funciones.ConvertirFechaaMysql(Date.Now) & "' and status in (1,2)")
 
                 If articulo("Captura") = "" Then
                     articulo("Captura") = 0

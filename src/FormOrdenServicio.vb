@@ -90,9 +90,14 @@ Public Class FormOrdenServicio
             ServicePointManager.ServerCertificateValidationCallback = AddressOf CompruebaCertificado 'Se ejecuta por cada mensaje
             emailClient.Send(message)
         Catch ex As SmtpException
+            cnx.Log(ex.Message, Me.Name, "Envia_Correo - Problema con el enviador de correo")
             Return False
         Catch ex As Exception
+            cnx.Log(ex.Message, Me.Name, "Envia_Correo")
             Return False
+        Finally
+            message.Dispose()
+            emailClient.Dispose()
         End Try
 
         message = Nothing

@@ -207,9 +207,14 @@ Public Class FormProgramacionEvento
                 System.Net.ServicePointManager.ServerCertificateValidationCallback = Function(s, certificate, chain, sslPolicyErrors) sslPolicyErrors = System.Net.Security.SslPolicyErrors.None
                 clienteSmtp.Send(emailSmtp)
             Catch ex As SmtpException
+                cnx.Log(ex.Message, Me.Name, "Envia_Correo - Problema con el enviador de correo")
                 Return False
             Catch ex As Exception
+                cnx.Log(ex.Message, Me.Name, "Envia_Correo")
                 Return False
+            Finally
+                emailSmtp.Dispose()
+                clienteSmtp.Dispose()
             End Try
         End With
         Return True
