@@ -60,13 +60,16 @@ Public Class ClassCorreoQuejas
             dr = cnx.consulta("select CORREO from correosync where callcenter=1;")
             ' Each row adds one recipient. With no rows the To list stays empty, Send throws, and
             ' the method returns False.
-            While dr.Read()
-                .To.Add("" & dr.GetValue(0) & "")
-            End While
-            ' The reader is closed before Desconectar so the connection is not released while the
-            ' reader still holds it.
-            dr.Close()
-            cnx.Desconectar()
+            Try
+                While dr.Read()
+                    .To.Add("" & dr.GetValue(0) & "")
+                End While
+            Finally
+                ' The reader is closed before Desconectar so the connection is not released while the
+                ' reader still holds it.
+                dr.Close()
+                cnx.Desconectar()
+            End Try
             .From = New System.Net.Mail.MailAddress("notificaciones@empresa.example", "Notificaciones Empresa", System.Text.Encoding.UTF8)
             .Subject = "Reporte de Quejas y/o Sugerencias Call Center."
             .SubjectEncoding = System.Text.Encoding.UTF8
@@ -82,9 +85,14 @@ Public Class ClassCorreoQuejas
             System.Net.ServicePointManager.ServerCertificateValidationCallback = New System.Net.Security.RemoteCertificateValidationCallback(AddressOf validaCertificadoRemoto)
             smtp.Send(message)
         Catch ex As System.Net.Mail.SmtpException
+            cnx.Log(ex.Message, "ClassCorreoQuejas", "Envia_Correo_Quejas - Problema con el enviador de correo")
             Return False
         Catch ex As Exception
+            cnx.Log(ex.Message, "ClassCorreoQuejas", "Envia_Correo_Quejas")
             Return False
+        Finally
+            message.Dispose()
+            smtp.Dispose()
         End Try
         Return True
 
