@@ -91,6 +91,9 @@ Public Class ClassCorreoSucesos
             smtp.Send(message)
         Catch ex As System.Net.Mail.SmtpException
             MessageBox.Show(ex.ToString, "Error!", MessageBoxButtons.OK)
+        Finally
+            message.Dispose()
+            smtp.Dispose()
         End Try
     End Sub
 
