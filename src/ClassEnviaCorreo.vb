@@ -144,6 +144,9 @@ Public Class ClassEnviaCorreo
             MessageBox.Show("Mensaje enviado correctamene", "Exito!", MessageBoxButtons.OK)
         Catch ex As System.Net.Mail.SmtpException
             MessageBox.Show(ex.ToString, "Error!", MessageBoxButtons.OK)
+        Finally
+            message.Dispose()
+            smtp.Dispose()
         End Try
 
     End Sub
