@@ -61,8 +61,7 @@ Public Class ClassEnviaCorreoAjuste
 
 
         End With
-        ' Only SMTP errors reach the log. Any other exception is dropped without a trace, so the
-        ' caller cannot tell whether the mail was sent.
+        ' Every error of the send reaches the log.
         Try
 
             SmtpMail.Send(Mail)
@@ -74,7 +73,10 @@ Public Class ClassEnviaCorreoAjuste
             cnx.Log(ex.Message, "ClassEnviaCorreoAjuste", "Envia_Notificacion")
 
         Catch ex As Exception
-
+            cnx.Log(ex.Message, "ClassEnviaCorreoAjuste", "Envia_Notificacion")
+        Finally
+            Mail.Dispose()
+            SmtpMail.Dispose()
         End Try
 
     End Sub
@@ -153,18 +155,21 @@ Public Class ClassEnviaCorreoAjuste
                                                  " where id.id_sucursal = '" & MySqlHelper.EscapeString(Sucursal) & "'" & _
                                                  " and date(id.fechainventario)='" & MySqlHelper.EscapeString(FechaHoy) & "' and id.status=1 order by a.id_tipoarticulo,a.clave;")
 
-        If dr.HasRows Then
-            While dr.Read
-                ' The SELECT returns cost at index 2, physical count at 3 and difference at 4.
-                ' These are swapped here so that items(3) is the difference and items(4) is the
-                ' cost, which the totals in ArmarCorreo depend on.
-                TotalPaquetesTable.Rows.Add(dr.GetValue(0), dr.GetValue(1), dr.GetValue(3), dr.GetValue(4), dr.GetValue(2), dr.GetValue(5))
-            End While
-        End If
-        ' The reader is closed before the connection is released, so the connection can be reused.
-        dr.Close()
+        Try
+            If dr.HasRows Then
+                While dr.Read
+                    ' The SELECT returns cost at index 2, physical count at 3 and difference at 4.
+                    ' These are swapped here so that items(3) is the difference and items(4) is the
+                    ' cost, which the totals in ArmarCorreo depend on.
+                    TotalPaquetesTable.Rows.Add(dr.GetValue(0), dr.GetValue(1), dr.GetValue(3), dr.GetValue(4), dr.GetValue(2), dr.GetValue(5))
+                End While
+            End If
+        Finally
+            ' The reader is closed before the connection is released, so the connection can be reused.
+            dr.Close()
 
-        cnx.Desconectar()
+            cnx.Desconectar()
+        End Try
     End Sub
 
 End Class
