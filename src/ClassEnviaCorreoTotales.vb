@@ -423,12 +423,12 @@ Public Class ClassEnviaCorreoTotales
             SucursalTable.Rows.Add("", "TOTAL DE VENTAS: ", vtaAcumulado, tarAcumulado, "", CortesiaAcumulado, TotalVentaCortesiaAcumulado,
                             TotDiaMostrador, ventaMostrador, MttoMediaMostrador, TotDiaTelefono, ventaTelefono, MttoMediaTelefono)
 
-            ' Reached only on success. An exception skips closing the reader and disconnecting.
-            rs.Close()
-            cnx.Desconectar()
-
         Catch ex1 As MySqlException
         Catch ex As Exception
+        Finally
+            ' Runs on success and on failure, so the reader is closed and the connection released.
+            If rs IsNot Nothing Then rs.Close()
+            cnx.Desconectar()
         End Try
 
     End Sub
@@ -490,13 +490,15 @@ Public Class ClassEnviaCorreoTotales
 
 
             Catch ex1 As MySqlException
-                ' Only SMTP and MySQL errors show a message box. Any other exception during
-                ' sending is discarded silently.
+                ' Every exception during sending shows a message box.
                 MsgBox("Error al enviar Correo")
             Catch ex2 As SmtpException
                 MsgBox("Error al enviar Correo")
             Catch ex As Exception
-
+                MsgBox("Error al enviar Correo")
+            Finally
+                ClienteSMTP.Dispose()
+                message.Dispose()
             End Try
 
         End With
