@@ -65,6 +65,7 @@ Public Class ClassHuella
         Catch ex As Exception
             ' Failures are only logged, and the success message is skipped.
             cnx.Log(ex.Message, "ClassHuella", "GuardarHuella()")
+            cnx.Desconectar()
         End Try
     End Sub
 
@@ -75,7 +76,7 @@ Public Class ClassHuella
     Public Sub VerificarHuella(ByVal user As String, ByVal userSuc As String)
         Dim c As Integer = 0
         Dim rows As Boolean = False
-        Dim myReader As MySqlDataReader
+        Dim myReader As MySqlDataReader = Nothing
 
         Try
             Dim frm As New VerificationForm
@@ -119,6 +120,9 @@ Public Class ClassHuella
 
         Catch ex As Exception
             cnx.Log(ex.Message, "ClassHuella", "VerificarHuella()")
+            validoHuella = 0
+            If myReader IsNot Nothing AndAlso Not myReader.IsClosed Then myReader.Close()
+            cnx.Desconectar()
         End Try
     End Sub
 
