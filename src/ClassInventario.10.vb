@@ -61,7 +61,7 @@ Partial Public Class ClassInventario
 
                         ElseIf cnx.devolverRegistro("classinventario", "select * from inventariomovimiento where date(fechaalta) = date('" & fecha & "') and  id_sucursal='" & sucursalRecepcion & "' and status=1  and id_tipomovimientoinventario=(select id_tipomovimientoinventario from tipomovimientoinventario where  inventarioinicial=1 and status=1 limit 0,1);") Then
                             ''si no hay inventario fisico buscar el inventario Inicial.
-                            consultaIfnullInventario = " ifnull((select if(imd.cantidad is null,0,truncate(imd.cantidad,4)) from inventariomovimiento im " &
+                            consultaIfnullInventario = " ifnull((select if(sum(imd.cantidad) is null,0,truncate(sum(imd.cantidad),4)) from inventariomovimiento im " &
                 " inner join inventariomovimientodetalle imd on (im.id_inventariomovimiento = imd.id_inventariomovimiento and im.id_sucursal=imd.id_sucursal) " &
                 " where date(im.fechaalta) = date('" & fecha & "') and im.id_sucursal='" & sucursalRecepcion & "' and im.status=1 and imd.status=1 " &
                 " and im.id_tipomovimientoinventario=(select id_tipomovimientoinventario from tipomovimientoinventario where inventarioinicial=1 and status=1 limit 0,1) " &
@@ -113,7 +113,7 @@ Partial Public Class ClassInventario
 
                 consulta = "select imd.id_articulo,sum(imd.cantidad) as cantidad,date_format(IMD.FECHAALTA,'%Y-%m-%d') as fecha,imd.id_sucursal from inventariomovimiento im" &
                                                 " inner join inventariomovimientodetalle imd on (imd.id_inventariomovimiento = im.id_inventariomovimiento and imd.id_inventariomovimientosucursal = im.id_sucursal)" &
-                                           " where im.status=1 and imd.status=1 and date(im.fechaalta) BETWEEN '" & Convert.ToDateTime(fechainicio).ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & Convert.ToDateTime(fechaFin).ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture) & "' and im.id_sucursal='" & sucursalRecepcion & "' and im.ID_TIPOMOVIMIENTOINVENTARIO = '" & con3 & "' group by imd.id_articulo,DATE(IMD.FECHAALTA)"
+                                           " where im.status=1 and imd.status=1 and date(im.fechaalta) BETWEEN '" & Convert.ToDateTime(fechainicio).ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture) & "' AND '" & Convert.ToDateTime(fechaFin).ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture) & "' and im.id_sucursal='" & sucursalRecepcion & "' and find_in_set(im.ID_TIPOMOVIMIENTOINVENTARIO, '" & con3 & "') > 0 group by imd.id_articulo,DATE(IMD.FECHAALTA)"
                 tablaVentas = cnx.DataTable(consulta)
 
                 '' Aqui unimos las ventas a las salidas compensadas
@@ -122,7 +122,7 @@ Partial Public Class ClassInventario
                     ''obtenemos la posicion de los articulos de las ventas que se realizaron, ordenados por la de los inventarios.
                     cuenta = funciones.regresarPosicion(fila.Item("id_articulo"), "id_articulo", grid)
 
-                    If cuenta >= 0 Then
+                    If cuenta >= 0 AndAlso grid.Columns.Contains(CStr(fila.Item("fecha"))) Then
                         grid.Item(grid.Columns(fila.Item("fecha")).Index, cuenta).value = CDec(grid.Item(grid.Columns(fila.Item("fecha")).Index, cuenta).value) + CDec(fila.Item("cantidad"))
                     End If
                 Next
