@@ -11,8 +11,10 @@ Partial Public Class ClassInventario
         Dim dataInventario, dataCompras, dataVentas, dataTraspasoSalida, dataTraspasoEntrada, dataMerma, dataProduccionAumenta, dataProduccionDisminuye As DataTable
 
         Dim id_area As Integer = sucursal
+        Dim filasPrevias As Integer = -1
 
         Try
+            filasPrevias = dataDiferenciasInv.Rows.Count
 
             dataInventario = New DataTable("inventario")
             dataCompras = New DataTable("compras")
@@ -296,9 +298,19 @@ Partial Public Class ClassInventario
 
         Catch ex As MySqlException
             cnx.Log(ex.Message, "ClassInventario", "ReporteInventarioDiferencias()")
+            descartarReporte(grid, filasPrevias)
         Catch ex As Exception
             cnx.Log(ex.Message, "ClassInventario", "ReporteInventarioDiferencias()")
+            descartarReporte(grid, filasPrevias)
         End Try
+    End Sub
+
+    Private Sub descartarReporte(ByVal grid As DataGridView, ByVal filasPrevias As Integer)
+        grid.DataSource = Nothing
+        If filasPrevias < 0 Then Return
+        While dataDiferenciasInv.Rows.Count > filasPrevias
+            dataDiferenciasInv.Rows.RemoveAt(dataDiferenciasInv.Rows.Count - 1)
+        End While
     End Sub
 
     Public Function pararOperaciones(ByVal formulario As String, ByVal idSucursal As Integer, Optional msj As String = "") As Boolean
