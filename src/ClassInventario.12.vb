@@ -75,6 +75,7 @@ Partial Public Class ClassInventario
             ' If no active article matches, compuesto and produccion stay 0 and the item falls
             ' through to the plain single-line case.
             Dim lector_compuesto As MySqlDataReader = Me.cnx.consulta("SELECT compuesto, produccion,nombre FROM articulo WHERE id_articulo='" & idArticuloConsulta & "' and status=1;")
+            Me.sNombreArticulo = ""
             Do While lector_compuesto.Read
                 compuesto = lector_compuesto.GetValue(0)
                 produccion = lector_compuesto.GetValue(1)
@@ -301,6 +302,8 @@ Partial Public Class ClassInventario
                 ' this source branch.
                 If tienesVentasSinRuta.HasRows Then
                     bandera = True
+                    tienesVentasSinRuta.Close()
+                    cnx.Desconectar()
                     Return bandera
                 End If
                 tienesVentasSinRuta.Close()
@@ -352,6 +355,8 @@ Partial Public Class ClassInventario
 
                 If tienesVentasSinRuta.HasRows Then
                     bandera = True
+                    tienesVentasSinRuta.Close()
+                    cnx.Desconectar()
                     Return bandera
                 End If
                 tienesVentasSinRuta.Close()
@@ -403,6 +408,8 @@ Partial Public Class ClassInventario
 
                 If tienesVentasSinRuta.HasRows Then
                     bandera = True
+                    tienesVentasSinRuta.Close()
+                    cnx.Desconectar()
                     Return bandera
                 End If
                 tienesVentasSinRuta.Close()
