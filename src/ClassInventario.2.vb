@@ -91,6 +91,7 @@ Partial Public Class ClassInventario
         Dim SDPreciounitarioSalida As Decimal
         Dim iIDSucursal As Integer
         Dim FechaAltaSQL As String = ""
+        Dim bHayLote As Boolean = False
 
         Dim SDPrecioTotal As Decimal
         SDCantidadDiferencia = 0
@@ -120,6 +121,7 @@ Partial Public Class ClassInventario
                                           " order by id_compraprecioarticulo; ")
                         If Rs.HasRows Then 'SI REGRESO RENGLONES
                             Rs.Read()
+                            bHayLote = True
                             iID_COMPRAPRECIOARTICULO = Rs.GetValue(0)
                             dCANTIDADNECESARIA = Rs.GetValue(2)
                             SDPreciounitarioSalida = Rs.GetValue(3)
@@ -132,6 +134,9 @@ Partial Public Class ClassInventario
                         ' open while other commands are executed.
                         Rs.Close()
                         cnx.Desconectar()
+                        If Not bHayLote Then
+                            Exit Sub
+                        End If
                         ' Zero falls in this branch, so a lot that matches exactly is emptied and
                         ' nothing recurses.
                         If SDCantidadDiferencia >= 0 Then    'SI LA CANTIDAD NECESARIA SALE TOTALMENTE DE ESTE PRECIO
@@ -149,7 +154,7 @@ Partial Public Class ClassInventario
                                                     " id_sucursal = " & iIDSucursal & ", " & _
                                                     " id_compraprecioarticulo = " & iID_COMPRAPRECIOARTICULO & ", " & _
                                                     " id_compraprecioarticulosucursal = " & iIDSucursal & ", " & _
-                                                    " fechaalta = now(), " & _
+                                                    FechaAltaSQL & _
                                                     " movimientoentrada = " & iMovimientoEntrada & ", " & _
                                                     " preciounitario = " & SDPreciounitarioSalida & "  ;", False)
                             ' The per-document price row is written only when both a table name
@@ -203,7 +208,7 @@ Partial Public Class ClassInventario
                             ' need. For example, 10 needed minus a lot of 6 leaves 4 for the next
                             ' lot.
                             SDCantidadDiferencia = dCantidadTotal - dCANTIDADNECESARIA
-                            MovimientoInventarioPrecio(SDCantidadDiferencia, sTabla, iID_Tabla, sTablaDetallePrecio, iMovimientoEntrada, "")
+                            MovimientoInventarioPrecio(SDCantidadDiferencia, sTabla, iID_Tabla, sTablaDetallePrecio, iMovimientoEntrada, FechaAlta)
                         End If
                     Else
 
@@ -237,8 +242,8 @@ Partial Public Class ClassInventario
                                                  " from ventainternadetalleprecio vdp inner join ventainternadetalle vd on (vd.id_ventainternadetalle = vdp.id_ventainternadetalle) " & _
                                                 " where id_ventainterna = " & iID_VENTAINTERNA & _
                                                 " and vd.id_sucursal = " & iID_SUCURSALVENTA & "  ")
+                CrearArticuloPrecioTable()
                 If Rs.HasRows Then 'SI REGRESO RENGLONES
-                    CrearArticuloPrecioTable()
                     While Rs.Read
                         ' The column order must match the reads below: 0 article, 1 price line id,
                         ' 2 quantity, 3 unit price.
@@ -253,7 +258,7 @@ Partial Public Class ClassInventario
                 For Each rowMovimiento In ArticuloPrecioTable.Rows
                     cnx.manipuladorDatos(" insert into inventariomovimientodetalleprecio set " & _
                                             " id_inventariomovimientodetalle = " & iID_DETALLESMOVIMIENTOINVENTARIO & ", " & _
-                                            " id_inventariomovimientodetallesucursal = " & iID_SUCURSAL & ", " & _
+                                            " id_inventariomovimientodetallesucursal = " & iIDSucursal & ", " & _
                                             " id_articulo = " & rowMovimiento(0) & ", " & _
                                             " cantidad = " & rowMovimiento(2) & ", " & _
                                             " id_sucursal = " & iIDSucursal & ", " & _

@@ -147,6 +147,8 @@ Public Class TesoreriaInventarioTests
     <Fact>
     Public Sub AjustesInventarioSucursal_DisminuyeLaExistencia()
         Dim art = Articulo("AJUSTE" & Now.Ticks, 26, 10)
+        ' Its only purchase lot holds 2: the decrease of 3 empties it and takes no more from it.
+        Dato("insert into compraprecioarticulo set id_articulo = @0, id_sucursal = 26, cantidad = 2, preciounitario = 4, status = 1", art)
         Correr(Sub()
                       Dim f As New FormAjustesInventarioSucursal
                       f.Show()
@@ -157,6 +159,7 @@ Public Class TesoreriaInventarioTests
                       f.Close()
                   End Sub)
         Assert.Equal(7D, CDec(Valor("select existencia from inventario where id_sucursal = 26 and id_articulo = @0", art)))
+        Assert.Equal(0D, CDec(Valor("select cantidad from compraprecioarticulo where id_sucursal = 26 and id_articulo = @0", art)))
     End Sub
 
     <Fact>
