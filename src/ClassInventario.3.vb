@@ -60,6 +60,10 @@ Partial Public Class ClassInventario
                         dCompraPrecioArticulo = reader.GetValue(3)
                         ' A non-negative result means this one lot covers the whole quantity.
                         dCANTIDADNECESARIA2 = (dCANTIDADNECESARIA - dCantidadTotal)
+                    Else
+                        reader.Close()
+                        cnx.Desconectar()
+                        Exit Sub
                     End If
                     reader.Close()
                     ' The reader is closed and disconnected before any writes, because the
@@ -83,7 +87,7 @@ Partial Public Class ClassInventario
                         " id_sucursal = " & IDSuc & "," &
                         " id_compraprecioarticulo = " & iID_COMPRAPRECIOARTICULO & "," &
                         " id_compraprecioarticulosucursal = " & IDSuc & "," &
-                        " fechaalta = now(), " &
+                        strFechaAlta &
                         " movimientoentrada = " & iMovimientoEntrada & "," &
                         " preciounitario = " & dCompraPrecioArticulo & "  ;", False)
 
@@ -148,7 +152,7 @@ Partial Public Class ClassInventario
                         dCANTIDADNECESARIA2 = (dCantidadTotal - dCANTIDADNECESARIA)
                         ' The remainder is always positive here, because this branch runs only
                         ' when the lot was smaller than the requested quantity.
-                        MovimientoInventarioPrecioSucursal(dCANTIDADNECESARIA2, sTabla, iID_Tabla, sTablaDetallePrecio, iMovimientoEntrada)
+                        MovimientoInventarioPrecioSucursal(dCANTIDADNECESARIA2, sTabla, iID_Tabla, sTablaDetallePrecio, iMovimientoEntrada, FechaAlta)
                     End If
                 Else
                     Exit Sub
@@ -181,8 +185,8 @@ Partial Public Class ClassInventario
            " inner join ventainternadetalle vd on (vd.id_ventainternadetalle = vdp.id_ventainternadetalle) " &
            " where id_ventainterna = " & iID_VENTAINTERNA & " and vd.id_sucursal = " & iID_SUCURSALVENTA & "  ")
 
+            CrearArticuloPrecioTable()
             If reader.HasRows Then
-                CrearArticuloPrecioTable()
                 While reader.Read()
                     ' Here, columns 0 and 1 hold the article and the sale price-detail id. The
                     ' loop below reads only columns 0, 2 and 3.
@@ -199,7 +203,7 @@ Partial Public Class ClassInventario
                 'Decrementa el saldo del Articulo 
                 cnxSucursal.manipuladorDatos(" insert into inventariomovimientodetalleprecio set " &
                " id_inventariomovimientodetalle = " & iID_DETALLESMOVIMIENTOINVENTARIO & ", " &
-               " id_inventariomovimientodetallesucursal = " & iID_SUCURSAL & ", " &
+               " id_inventariomovimientodetallesucursal = " & IDSuc & ", " &
                " id_articulo = " & row(0) & ", " &
                " cantidad = " & row(2) & ", " &
                " id_sucursal = " & IDSuc & ", " &
@@ -384,9 +388,10 @@ Partial Public Class ClassInventario
                                         "  ;", False)
 
             Else
-                ' The insert does not set tabla or id_tabla, so later calls with EsUpdate match
+                ' The insert sets tabla and id_tabla, so later calls with EsUpdate match
                 ' the row through id_inventariomovimiento together with those columns.
                 cnx.manipuladorDatos(" insert into inventariomovimientodetalle set " &
+                            " tabla = '" & MySqlHelper.EscapeString(If(Tabla, "")) & "', id_tabla = " & ID_Tabla & "," &
                             " cantidad = '" & dCANTIDADTOTAL & "'," &
                             " id_sucursal = " & iID_SUCURSAL & "," &
                             "id_inventariomovimiento = " & ID & " ," &
