@@ -115,7 +115,7 @@ Partial Public Class ClassInventario
         Dim dr As MySqlDataReader
         CrearDataTableArticulo()
         CrearDataTableCompuestos()
-        dr = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, cantidad, u.unidad, " & _
+        dr = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, c.cantidad / " & Rango & " as cantidad, u.unidad, " & _
                           " if((select preciounitario from compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 order by fechaalta desc limit 1) is null, 0.00, " & _
                           "(select preciounitario from  compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo   and status = 1 order by fechaalta desc limit 1) * c.cantidad) / " & Rango & " as costo, a.compuesto " & _
                           "  from compuestodetalle c " & _
@@ -154,9 +154,12 @@ Partial Public Class ClassInventario
         If CompuestosTable.Rows.Count > 0 Then
             conta = CompuestosTable.Rows.Count
             For i = Inicio To conta - 1
-                dr = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, cantidad, u.unidad, " & _
+                ' The recipe of this composite yields its own range, and the parent needs Item(4) of it per unit.
+                Dim rangoCompuesto As String = cnx.DevolverCAMPO("Clasinventario-TieneCompuesto", "select rango from articulorangoproduccion where id_articulo  = " & CompuestosTable.Rows(i).Item(2) & " and status=1;")
+                Dim factor As Decimal = CDec(CompuestosTable.Rows(i).Item(4)) / If(rangoCompuesto.Length > 0, CDec(rangoCompuesto), 1D)
+                dr = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, c.cantidad * " & factor & " as cantidad, u.unidad, " & _
                                   " if((select preciounitario from compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 order by fechaalta desc limit 1) is null, 0.00, " & _
-                                  "(select preciounitario from  compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 order by fechaalta desc limit 1) * c.cantidad) as costo, a.compuesto " & _
+                                  "(select preciounitario from  compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 order by fechaalta desc limit 1) * c.cantidad) * " & factor & " as costo, a.compuesto " & _
                                   "  from compuestodetalle c " & _
                                   " inner join articulo a on (a.id_articulo = c.id_articulo)   " & _
                                   "left join unidad u on (a.id_unidad = u.id_unidad)  " & _
@@ -212,7 +215,7 @@ Partial Public Class ClassInventario
             DataGrid.DataSource = cnx.DataTable(" select c.id_articulo,a.nombre, cantidad * " & CANTIDADNECESARIA & " as cantidad, existencia, " &
                                                 "if(cantidad * " & CANTIDADNECESARIA & " > existencia,0,1)  as mayor from compuestodetalle c " &
                                                 " inner join  articulo a on (a.id_articulo = c.id_articulo)   " &
-                                                "inner join inventario i on (i.id_articulo = c.id_articulo) " &
+                                                "inner join inventario i on (i.id_articulo = c.id_articulo and i.id_sucursal = " & iID_SUCURSAL & ") " &
                                                 " where c.id_articulocompuesto =" & iID_ARTICULO & ";")
         Catch ex As MySqlException
             cnx.Log(ex.Message, "ClassInventario", "CargarProduccion")
@@ -223,7 +226,7 @@ Partial Public Class ClassInventario
     Function DevolverExistencia(ByVal Formulario As String) As Double
         Try
             DevolverExistencia = cnx.DevolverCAMPO(Formulario, "select existencia from inventario " &
-                           "where id_articulo='" & iID_ARTICULO & "';")
+                           "where id_articulo='" & iID_ARTICULO & "' and id_sucursal = " & iID_SUCURSAL & ";")
         Catch ex As MySqlException
             cnx.Log(ex.Message, "ClassInventario", "DevolverExistencia")
             MsgBox(ex.Message & " :DevolverExistencia")

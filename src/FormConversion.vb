@@ -688,7 +688,7 @@ Public Class FormConversion
         CrearDataTableArticulo()
         CrearDataTableCompuestos()
 
-        rs = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, cantidad, u.unidad, " &
+        rs = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, c.cantidad / " & Rango & " as cantidad, u.unidad, " &
                                                     " if((select preciounitario from compraprecioarticulo cpa where" &
                                                     " cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 order by fechaalta desc limit 1) is null," &
                                                     " 0.00," &
@@ -744,12 +744,14 @@ Public Class FormConversion
         If CompuestosTable.Rows.Count > 0 Then
             es = CompuestosTable.Rows.Count
             For cont = Inicio To es - 1
-                rs = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, cantidad, u.unidad, " &
+                Dim rango As String = cnx.DevolverCAMPO(Me.Name, "select rango from articulorangoproduccion where id_articulo  = " & CompuestosTable.Rows(cont)(2) & " and status=1;")
+                Dim factor As Decimal = CDec(CompuestosTable.Rows(cont)(4)) / If(rango.Length > 0, CDec(rango), 1D)
+                rs = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, c.cantidad * " & factor & " as cantidad, u.unidad, " &
                                                      " if((select preciounitario from compraprecioarticulo cpa where" &
                                                      " cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 order by fechaalta desc limit 1) is null," &
                                                      " 0.00," &
                                                      " (select preciounitario from  compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1" &
-                                                     " order by fechaalta desc limit 1) * c.cantidad) as costo, a.compuesto  " &
+                                                     " order by fechaalta desc limit 1) * c.cantidad) * " & factor & " as costo, a.compuesto  " &
                                                      " from compuestodetalle c " &
                                                      " inner join articulo a on (a.id_articulo = c.id_articulo)  " &
                                                      " left join unidad u on (a.id_unidad = u.id_unidad) " &

@@ -659,7 +659,7 @@ Public Class FormConversionArticulo
         CrearDataTableArticulo()
         CrearDataTableCompuestos()
         With cnx
-            mReader = .consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, cantidad, u.unidad, " & _
+            mReader = .consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, c.cantidad / " & Rango & " as cantidad, u.unidad, " & _
                                 " if((select preciounitario from compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 order by fechaalta desc limit 1) is null, 0.00," & _
                                 " (select preciounitario from  compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo   and status = 1 order by fechaalta desc limit 1) * c.cantidad) / " & Rango & " as costo," & _
                                 " a.compuesto   from compuestodetalle c " & _
@@ -699,10 +699,12 @@ Public Class FormConversionArticulo
 
             fin = CompuestosTable.Rows.Count
             For digit As Integer = Inicio To fin - 1
+                Dim Rango As String = cnx.DevolverCAMPO(Me.Name, "select rango from articulorangoproduccion where id_articulo  = " & CompuestosTable.Rows(digit)(2) & " and status=1;")
+                Dim Factor As Decimal = CDec(CompuestosTable.Rows(digit)(4)) / If(Rango.Length > 0, CDec(Rango), 1D)
 
-                mReader = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, cantidad, u.unidad, " & _
+                mReader = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, c.cantidad * " & Factor & " as cantidad, u.unidad, " & _
                                          " if((select preciounitario from compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 order by fechaalta desc limit 1) is null, 0.00," & _
-                                         " (select preciounitario from  compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 order by fechaalta desc limit 1) * c.cantidad) as costo," & _
+                                         " (select preciounitario from  compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 order by fechaalta desc limit 1) * c.cantidad) * " & Factor & " as costo," & _
                                          " a.compuesto   from compuestodetalle c " & _
                                          " inner join articulo a on (a.id_articulo = c.id_articulo) " & _
                                          "  left join unidad u on (a.id_unidad = u.id_unidad)  where c.id_articulocompuesto=" & CompuestosTable.Rows(digit)(2) & " and a.status=1 and c.status=1;")

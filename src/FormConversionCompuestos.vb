@@ -756,7 +756,7 @@ Public Class FormConversionCompuestos
         CrearDataTableArticulo()
         CrearDataTableCompuestos()
         Try
-            dr = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, cantidad, u.unidad,  " & _
+            dr = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, c.cantidad / " & Rango & " as cantidad, u.unidad,  " & _
 "if((select preciounitario from compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 " & _
 "order by fechaalta desc limit 1) is null, 0.00, " & _
 "(select preciounitario from  compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo  " & _
@@ -800,12 +800,14 @@ Public Class FormConversionCompuestos
             If CompuestosTable.Rows.Count > 0 Then
                 TAutual = CompuestosTable.Rows.Count()
                 For i = Inicio To TAutual - 1
-                    dr = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, cantidad, u.unidad, " & _
+                    Dim Rango As String = cnx.DevolverCAMPO(Me.Name, "select rango from articulorangoproduccion where id_articulo  = " & CompuestosTable.Rows(i).Item(2) & " and status=1;")
+                    Dim factor As Decimal = CDec(CompuestosTable.Rows(i).Item(4)) / If(Rango.Length > 0, CDec(Rango), 1D)
+                    dr = cnx.consulta(" select c.id_compuestodetalle,c.id_articulocompuesto,c.id_articulo, nombre, c.cantidad * " & factor & " as cantidad, u.unidad, " & _
      " if((select preciounitario from compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo /*and  cantidad >0*/ and status = 1 " & _
      "order by fechaalta desc limit 1) is null, 0.00, " & _
      "(select preciounitario from  compraprecioarticulo cpa where cpa.id_articulo = c.id_articulo " & _
       "/*and  cantidad >0*/ and status = 1 " & _
-     "order by fechaalta desc limit 1) * c.cantidad) as costo, a.compuesto  " & _
+     "order by fechaalta desc limit 1) * c.cantidad) * " & factor & " as costo, a.compuesto  " & _
      " from compuestodetalle c " & _
      " inner join articulo a on (a.id_articulo = c.id_articulo)  " & _
      " left join unidad u on (a.id_unidad = u.id_unidad) " & _
