@@ -53,6 +53,7 @@ GROUP BY ac.ID_ARTICULO;")
             cnx.manipuladorDatos("insert into temporalventa set ID_SUCURSAL = " & IDSucursal & ",  id_area = " & id_area & ",  ID_USUARIO = " & IDUsuario & ", ID_ARTICULO = " & id_articulo & ",  CANTIDAD = " & cantidad & ", FECHAALTA = now(),  STATUS = 1, TIPOARTICULO=1 , RANGO = " & rango & ", ID_USUARIOSUCURSAL = " & IDUsuarioSucursal & ";", False)
         Catch ex As Exception
             cnx.Log(ex.Message, "classinventario", "conversionTemporalVenta")
+            Throw
         End Try
     End Sub
 
@@ -93,9 +94,9 @@ GROUP BY ac.ID_ARTICULO;")
         Try
             'esto se usara para saber si hay existencia por con base al componente que tenga menor existencia
             ' y por la cantidad a producir
-            consulta = cnx.consulta("select  if(cantidad * " & dCANTIDADNECESARIA & " > existencia,0,1)  as mayor from compuestodetalle c " & _
+            consulta = cnx.consulta("select  if(cantidad * " & dCANTIDADNECESARIA & " > ifnull(i.existencia,0),0,1)  as mayor from compuestodetalle c " & _
                                                                                                                       " inner join  articulo a on (a.id_articulo = c.id_articulo)  " & _
-                                                                                                                       " inner join inventario i on (i.id_articulo = c.id_articulo) " & _
+                                                                                                                       " left join inventario i on (i.id_articulo = c.id_articulo and i.id_sucursal=" & iID_SUCURSAL & ") " & _
                                                                                                                        " where c.id_articulocompuesto =" & iID_ARTICULO & ";")
 
             While (consulta.Read)
@@ -111,6 +112,8 @@ GROUP BY ac.ID_ARTICULO;")
         Catch ex As MySqlException
             cnx.Log(ex.Message, "ClassInventario", "ExistenciaArticulosCompuesto")
             MsgBox(ex.Message & "  :ExistenciaArticulosCompuesto ")
+            If consulta IsNot Nothing Then consulta.Close()
+            cnx.Desconectar()
             Return False
         End Try
         'hace una consulta que mande la existencia que hay por cada componentes de acuerdo a sus existencias
