@@ -19,7 +19,7 @@ Partial Public Class ClassInventario
         Try
             n = sucursal
             ' If the start date is after the end date nothing runs and the grid keeps what it
-            ' showed; an unparsable date throws and is only logged.
+            ' showed; an unparsable date throws, is logged, clears the grid and is shown to the user.
             If Convert.ToDateTime(fechainicio) <= Convert.ToDateTime(fechaFin) Then
                 fechainicioletra = Convert.ToDateTime(fechainicio)
                 fechaFinletra = Convert.ToDateTime(fechaFin)
@@ -91,6 +91,8 @@ Partial Public Class ClassInventario
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, "ClassInventario", "ConsultaInventarioNuevo()")
+            grid.DataSource = Nothing
+            MessageBox.Show(ex.Message, "ConsultaInventarioNuevo", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
