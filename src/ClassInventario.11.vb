@@ -62,7 +62,7 @@ Partial Public Class ClassInventario
             Else
                 If cnx.devolverRegistro("classinventario", "select id_inventariomovimiento from inventariomovimiento where date(fechaalta) = date('" & fechaInventario & "') and  id_sucursal='" & id_area & "' and status=1  and id_tipomovimientoinventario=(select id_tipomovimientoinventario from tipomovimientoinventario where  inventarioinicial=1 and status=1 limit 0,1);") Then
 
-                    inicial = " @inicial := ifnull((select if(imd.cantidad is null,0,truncate(imd.cantidad,4)) from inventariomovimiento im " &
+                    inicial = " @inicial := ifnull((select if(sum(imd.cantidad) is null,0,truncate(sum(imd.cantidad),4)) from inventariomovimiento im " &
                               " inner join inventariomovimientodetalle imd on (im.id_inventariomovimiento = imd.id_inventariomovimiento and im.id_sucursal=imd.id_sucursal) " &
                               " where date(im.fechaalta) = date('" & fechaInventario & "') and im.id_sucursal='" & id_area & "' and im.status=1 and imd.status=1  and im.id_tipomovimientoinventario=(select id_tipomovimientoinventario from tipomovimientoinventario where inventarioinicial=1 and status=1 limit 0,1) " &
                               " and id_articulo=a.id_articulo),0) as inicial, "

@@ -215,6 +215,10 @@ Public Class TesoreriaInventarioTests
         ' Branch 14 (no other test's) has no count yesterday and no initial stock today: its opening is its last earlier count.
         Dato("insert into inventario set id_articulo = @0, id_sucursal = 14, id_tiposalida = 1, status = 1", art)
         Dato("insert into inventariofisico set id_articulo = @0, id_sucursal = 14, fisico = 6, fechaalta = curdate() - interval 2 day, status = 1", art)
+        ' Branch 13 has no count yesterday but today's initial stock, given in two lines of the article: its opening is their sum.
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = 13, id_tiposalida = 1, status = 1", art)
+        Dim inicial = Dato("insert into inventariomovimiento set id_tipomovimientoinventario = 8, id_sucursal = 13, fechaalta = now(), status = 1")
+        Dato("insert into inventariomovimientodetalle (id_inventariomovimiento, id_inventariomovimientosucursal, id_sucursal, id_articulo, cantidad, status) values (@0, 13, 13, @1, 4, 1), (@0, 13, 13, @1, 3, 1)", inicial, art)
         Dim mov = Dato("insert into inventariomovimiento set id_tipomovimientoinventario = 10, id_sucursal = 2, fechaalta = now(), status = 1")
         Dato("insert into inventariomovimientodetalle set id_inventariomovimiento = @0, id_inventariomovimientosucursal = 2, id_sucursal = 2, id_articulo = @1, cantidad = 1.5, status = 1", mov, art)
         Dim total As Decimal, merma As Decimal
@@ -228,6 +232,9 @@ Public Class TesoreriaInventarioTests
                       d.ComboArea.SelectedValue = 14
                       d.btnGenerar.PerformClick()
                       Assert.Equal(6D, CDec(Fila(d.DataGridDiferencias, "id_articulo", art).Cells("inicial").Value))
+                      d.ComboArea.SelectedValue = 13
+                      d.btnGenerar.PerformClick()
+                      Assert.Equal(7D, CDec(Fila(d.DataGridDiferencias, "id_articulo", art).Cells("inicial").Value))
                       d.Close()
                       Dim v As New FormReporteValorInventario
                       v.Show()
