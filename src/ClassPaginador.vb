@@ -25,11 +25,14 @@ Public Class ClassPaginador
         _datos = New DataSet
         _tabla = New DataTable
         _cnx.Conectar()
-        ' This fill loads only the first page. The next fill loads every row into a separate table
-        ' just to count them, so the query runs twice.
-        _adapter.Fill(_datos, _inicio, _tope, _datamember)
-        _adapter.Fill(_tabla)
-        _cnx.Desconectar()
+        Try
+            ' This fill loads only the first page. The next fill loads every row into a separate table
+            ' just to count them, so the query runs twice.
+            _adapter.Fill(_datos, _inicio, _tope, _datamember)
+            _adapter.Fill(_tabla)
+        Finally
+            _cnx.Desconectar()
+        End Try
         _cantidadRegistros = _tabla.Rows.Count
         asignarTope()
     End Sub
