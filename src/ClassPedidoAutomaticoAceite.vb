@@ -8,11 +8,11 @@ Public Class ClassPedidoAutomaticoAceite
     ''' Returns the new order id. Returns 0 when any step throws, after logging the error.
     ''' </summary>
     Public Function pedirAceite(ByVal Cantidad As Integer) As Integer
+        Dim consultaUnidad As MySql.Data.MySqlClient.MySqlDataReader = Nothing
         Try
 
 
             Dim idPedidoSucursal As Integer
-            Dim consultaUnidad As MySql.Data.MySqlClient.MySqlDataReader = Nothing
             Dim objinv As New ClassInventario
             With objinv
                 .iID_sucursalpedido = IDSucursal
@@ -48,12 +48,13 @@ Public Class ClassPedidoAutomaticoAceite
                     .AltaPedidoDetalle(1)
                 End If
             End With
-            consultaUnidad.Close()
             Return idPedidoSucursal
          
         Catch ex As Exception
             cnx.Log(ex.Message, "ClassPedidoAutomaticoAceite", "pedirAceite")
             Return 0
+        Finally
+            If consultaUnidad IsNot Nothing Then consultaUnidad.Close()
         End Try
     End Function
 
