@@ -331,7 +331,9 @@ Public Class ClassPerfiles
                                     " where v.id_ventana=" & IDVentana & " and id_perfildetalle is null")
         If myDataReader.HasRows Then
             Do While myDataReader.Read = True
-                RecorrerForm(Contenedor, CStr(myDataReader.GetValue(0)), 0)
+                If CObj(myDataReader.GetValue(0)) IsNot DBNull.Value Then
+                    RecorrerForm(Contenedor, CStr(myDataReader.GetValue(0)), 0)
+                End If
             Loop
             myDataReader.Close()
             cnx.Desconectar()
