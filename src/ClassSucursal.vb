@@ -39,7 +39,7 @@ Public Class ClassSucursal
             ' Needs iID_SUCURSAL and iID_SUCURSALFACTURA set beforehand; every new link starts
             ' active (status 1).
             iID_SUCURSALFACTURADETALLE = cnx.manipuladorDatos("insert into sucursalfacturadetalle set  id_sucursal =" & iID_SUCURSAL & " , id_sucursalfactura = " & iID_SUCURSALFACTURA & ",   status =1, fechaalta = now() ;", True)
-            cnx.Bitacora(iID_SUCURSALFACTURADETALLE, "USUARIOSUCURSAL", "INSERT")
+            cnx.Bitacora(iID_SUCURSALFACTURADETALLE, "SUCURSALFACTURADETALLE", "INSERT")
         Catch ex As MySqlException
             cnx.Log(ex.Message, "ClassSucursal", "AltaDetallesFacturaSucursal")
         End Try
@@ -50,6 +50,7 @@ Public Class ClassSucursal
             cnx.Bitacora(iID_SUCURSALFACTURA, "SUCURSALFACTURA", "UPDATE")
         Catch ex As MySqlException
             cnx.Log(ex.Message, "ClassSucursal", "ModificarFacturaSucursal")
+            Return False
         End Try
         Return True
     End Function
@@ -62,7 +63,9 @@ Public Class ClassSucursal
                     cnx.manipuladorDatos(" update sucursalfacturadetalle set   status = 1  where  id_sucursal = " & iID_SUCURSAL & "  and id_sucursalfactura= " & iID_SUCURSALFACTURA & " ;", False)
                 End If
             Else
+                iID_SUCURSALFACTURADETALLE = 0
                 AltaDetallesFacturaSucursal()
+                If iID_SUCURSALFACTURADETALLE = 0 Then Return False
             End If
             Return True
         Catch ex As MySqlException
