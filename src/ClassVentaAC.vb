@@ -186,6 +186,7 @@ Public Class ClassVentaAC
 
     Public Function InsertarVentaInterna(ByVal Consulta As String) As Integer
         Try
+            iID_VENTAINTERNA = 0
             iID_VENTAINTERNA = cnx.manipuladorDatos("insert into VENTAINTERNA set  " &
                                          "FECHAALTA = NOW(), " &
                                          "ID_SUCURSAL = " & IDSucursal & ", " &
@@ -228,6 +229,7 @@ Public Class ClassVentaAC
             End With
         Catch ex As MySqlException
             cnx.Log(ex.Message, "ClassVenta", "InsertarVentaDetalle")
+            Return False
         End Try
         Return True
     End Function
@@ -279,6 +281,7 @@ Public Class ClassVentaAC
         Dim ConsultaPrecio As MySqlDataReader, RowComprasPrecio As DataRow
         Try
             CrearBDArticuloPrecioTable()
+            PrecioArticuloTable.Rows.Clear()
             cnx.manipuladorDatos("UPDATE VENTAINTERNADETALLE SET " &
                              " STATUS = 0, " &
                              "ACTUALIZACION = NOW(), ID_SUCURSALACTUALIZA='" & IDSucursal & "' " &
@@ -625,6 +628,8 @@ Public Class ClassVentaAC
                                     num = num & "noventa y "
                                     Estado = "N"
                                 End If
+                            Case "0"
+                                Estado = "N"
                         End Select
                         ' Se revisan las unidades
                     Case 0, 3, 6
@@ -675,7 +680,7 @@ Public Class ClassVentaAC
                 ' Revismos si estamos on el primer digito de los miles; si hay mas digitos, lo ponemos on singular si solo es un digito
                 If w = 4 Then
 
-                    If (Mid(cadenaEntero, 6, 1) <> "0" Or Mid(cadenaEntero, 5, 1) <> "0" Or Mid(cadenaEntero, 4, 1) <> "0") Or (Mid(cadenaEntero, 6, 1) = "0" And Mid(cadenaEntero, 5, 1) = "0" And Mid(cadenaEntero, 4, 1) = "0" And Len(cadenaEntero) <= 6) Then
+                    If Val(Right(Mid(cadenaEntero, 1, p), 3)) <> 0 Or Len(cadenaEntero) <= 6 Then
                         num = num & "mil "
                     End If
                 End If
@@ -1231,8 +1236,8 @@ Public Class ClassVentaAC
                 cond = " and date(fechacaja)='" & EscaparTexto(fecha) & "' "
             End If
             If cnx.devolverRegistro("ClassVentaAC", "select id_tesoreriacaja from tesoreriacaja where corte=0 and status=1 " & cond) = True Then
-                IDCaja = cnx.DevolverCAMPO("ClassVentaAC", "select id_tesoreriacaja from tesoreriacaja where corte=0 and status=1")
-                IDcajaSuc = cnx.DevolverCAMPO("ClassVentaAC", "select id_sucursal from tesoreriacaja where corte=0 and status=1")
+                IDCaja = cnx.DevolverCAMPO("ClassVentaAC", "select id_tesoreriacaja from tesoreriacaja where corte=0 and status=1 " & cond)
+                IDcajaSuc = cnx.DevolverCAMPO("ClassVentaAC", "select id_sucursal from tesoreriacaja where corte=0 and status=1 " & cond)
                 Return True
             Else
                 Return False
@@ -1514,10 +1519,15 @@ Public Class ClassVentaAC
                 reporte.Dispose()
                 dtsTicketCompra.Dispose()
                 reporte.Close()
+            Else
+                reporte.Close()
+                reporte.Dispose()
             End If
             Return impresora
         Catch ex As Exception
             cnx.Log(ex.Message, "ClassVentaAC", "reimprimirCompra")
+            reporte.Close()
+            reporte.Dispose()
             Return ""
         End Try
     End Function
@@ -1595,6 +1605,8 @@ Public Class ClassVentaAC
             Return impresora
         Catch ex As Exception
             cnx.Log(ex.Message, "classVenta", "ImprimirTicketRetiro")
+            reporteRetiro.Close()
+            reporteRetiro.Dispose()
             Return ""
         End Try
     End Function
@@ -1774,8 +1786,8 @@ Public Class ClassVentaAC
         Dim impresora As String = ""
         Dim todoPagado As String = ""
         Dim resp As String = ""
+        Dim ticketVenta As New ticketVentas
         Try
-            Dim ticketVenta As New ticketVentas
             ticketVenta.Refresh()
             todoPagado = cnx.DevolverCAMPO("ClassVentaAC", "select " &
                                            "concat('TODO PAGADO EN ',s.nombre) as todopagado " &
@@ -1808,6 +1820,8 @@ Public Class ClassVentaAC
             resp = impresora
         Catch ex As Exception
             cnx.Log(ex.Message, "FormVenta", "ImprimirTicketVentaTelefono")
+            ticketVenta.Close()
+            ticketVenta.Dispose()
             resp = ""
         End Try
         Return resp

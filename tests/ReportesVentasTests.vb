@@ -209,6 +209,20 @@ Public Class ReportesVentasTests
         Assert.Contains(CStr(folio), folios)
         Assert.Contains("DEBE ESPECIFICAR EL MOTIVO DE LA REIMPRESIÓN, POR FAVOR", textos)
         Assert.Equal("1", CStr(Valor("select count(*) from auditoria where movimiento like @0", "REIMPRIME TICKET: VENTA CON FOLIO: " & folio & " %EL CLIENTE LO PIDIO")))
+        ' A withdrawal of 10005 is reprinted with its amount in words.
+        Dim retiro = Dato("insert into cajamovimiento set id_sucursal = 5, id_tipomovimientocaja = 1, id_tipoventa = 1, id_usuario = 5, id_usuariosucursal = 1, id_autoriza = 5, id_autorizasucursal = 1, cantidad = 10005, fechaalta = now(), status = 1")
+        Dim spool = EnSpool(Sub() Responder(Sub()
+                                                Dim f As New FormReimpresionDeTickets
+                                                f.Show() : System.Windows.Forms.Application.DoEvents()
+                                                f.rbRetiro.Checked = True
+                                                f.cmbSucursal.SelectedValue = 5
+                                                f.TSBuscar.PerformClick()
+                                                f.DataGridView1.CurrentCell = f.DataGridView1.Rows(Columna(f.DataGridView1, "FOLIO").IndexOf(CStr(retiro))).Cells(0)
+                                                f.txtMotivo.Text = "COPIA"
+                                                f.TSReimprimir.PerformClick()
+                                                f.Close()
+                                            End Sub, DialogResult.OK, Sub(d) Impresora(d)))
+        Assert.Contains("cantidad_letra: DIEZ MIL CINCO  PESOS", String.Concat(IO.Directory.GetFiles(spool).Select(AddressOf IO.File.ReadAllText)))
     End Sub
 
     <Fact>
