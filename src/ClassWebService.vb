@@ -64,7 +64,6 @@ Public Class ClassWebService
 
     Private Function GetData(URL As String)
         Dim httpResponse As HttpWebResponse = Nothing
-        Dim Updated As Boolean = False
         Try
             Dim httpRequest As HttpWebRequest = WebRequest.Create(URL)
             httpResponse = httpRequest.GetResponse()
@@ -72,7 +71,7 @@ Public Class ClassWebService
             Return reader.ReadToEnd()
         Catch ex As Exception
             cnx.Log(ex.Message, "ClassWebService", "GetData")
-            Return Updated
+            Return ""
         Finally
             If (Not httpResponse Is Nothing) Then
                 httpResponse.Close()
