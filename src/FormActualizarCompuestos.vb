@@ -90,7 +90,7 @@ Public Class FormActualizarCompuestos
         Try
             If Trim(Me.txtArticulo.Text).Length = 0 Then : ShowMessage.ShowMsg("SELECCIONA EL ARTÍCULO DEL COMPUESTO QUE SE CAMBIARÁ", ShowMsgImage.Alert) : Me.txtArticulo.Focus() : Exit Sub
             End If
-            If Trim(Me.txtArticuloReemplazo.Text).Length = 0 Then : ShowMessage.ShowMsg("SELECCIONA EL ARTÍCULO QUE SE REEMPLAZARÁ", ShowMsgImage.Alert) : Me.txtArticuloReemplazo.Focus() : Exit Sub
+            If Trim(Me.txtArticuloReemplazo.Text).Length = 0 OrElse Trim(Me.lbIDReemplazo.Text).Length = 0 Then : ShowMessage.ShowMsg("SELECCIONA EL ARTÍCULO QUE SE REEMPLAZARÁ", ShowMsgImage.Alert) : Me.txtArticuloReemplazo.Focus() : Exit Sub
             End If
 
             ' Compares the hidden ids, not the names. If both labels are empty they also compare
@@ -120,6 +120,7 @@ Public Class FormActualizarCompuestos
                         For Each row As DataGridViewRow In .Rows
                             If Not row.Cells(0).Value Is DBNull.Value Then
                                 If row.Cells(0).Value = 1 Then
+                                    cantArticulos = "0"
                                     If Not row.Cells("cantidad").Value Is DBNull.Value Then
                                         cantArticulos = row.Cells("cantidad").Value
                                         ' An empty quantity is saved as "0".
