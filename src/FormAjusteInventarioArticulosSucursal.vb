@@ -139,7 +139,7 @@ Public Class FormAjusteInventarioArticulosSucursal
                         ' nothing is written.
                         If cnxSuc.devolverRegistro("FormMovimientoInventarioSalida", "SELECT ID_INVENTARIOFISICO FROM INVENTARIOFISICO " &
                                     "WHERE DATE(FECHAALTA)=CURDATE()  " &
-                                    "AND STATUS=1 AND ID_SUCURSAL='" & IDSucursal & "' " &
+                                    "AND STATUS=1 AND ID_SUCURSAL='" & ComboSucursal.SelectedValue & "' " &
                                     " AND ENVIADO = 1  limit 1;") = True Then
 
                             ShowMessage.ShowMsg("EL INVENTARIO FISICO YA SE CAPTURÓ EN SUCURSAL " & ComboSucursal.Text & vbNewLine & "POR TANTO YA NO SE PUEDEN REALIZAR MOVIMIENTOS DE INVENTARIO.", ShowMsgImage.Info)
@@ -244,14 +244,18 @@ Public Class FormAjusteInventarioArticulosSucursal
         Catch ex As MySqlException
             ' Any failure after the transaction starts rolls back everything written to the branch
             ' in this save.
-            cnxSuc.deshacerTransaccion()
-            cnxSuc.Desconectar()
+            If cnxSuc IsNot Nothing Then
+                cnxSuc.deshacerTransaccion()
+                cnxSuc.Desconectar()
+            End If
             cnx.Log(ex.Message, Me.Name, "GuardarAjuste()")
             MsgBox("SE GENERÓ UN PROBLEMA AL REGISTRAR LA INFORMACIÓN EN SUCURSAL" & vbNewLine &
                        "FAVOR DE INTENTAR DE NUEVO", MsgBoxStyle.Information, "LANNENEX")
         Catch ex As Exception
-            cnxSuc.deshacerTransaccion()
-            cnxSuc.Desconectar()
+            If cnxSuc IsNot Nothing Then
+                cnxSuc.deshacerTransaccion()
+                cnxSuc.Desconectar()
+            End If
             cnx.Log(ex.Message, Me.Name, "GuardarAjuste()")
             MsgBox("SE GENERÓ UN PROBLEMA AL REGISTRAR LA INFORMACIÓN EN SUCURSAL" & vbNewLine &
                        "FAVOR DE INTENTAR DE NUEVO", MsgBoxStyle.Information, "LANNENEX")
