@@ -189,6 +189,7 @@ Public Class FormAjustesInventario
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "GuardarAjuste()")
+            ShowMessage.ShowMsg("Error al guardar el ajuste de inventario", ShowMsgImage.Alert)
         End Try
     End Sub
     Private Sub Limpiar()
