@@ -37,6 +37,7 @@ Public Class FormAlertaRollos
         Try
             ' Each tick swaps between the background image and none, so the window flashes once
             ' per interval.
+            Dim imagenAnterior As System.Drawing.Image = Me.BackgroundImage
             If (banderaalerta) Then
                 Me.BackgroundImage = My.Resources.bgazul2
                 banderaalerta = False
@@ -44,6 +45,7 @@ Public Class FormAlertaRollos
                 Me.BackgroundImage = Nothing
                 banderaalerta = True
             End If
+            If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TimerColorFondo_Tick")
