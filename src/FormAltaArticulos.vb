@@ -831,7 +831,7 @@ Public Class FormAltaArticulos
             FormAltaFamilia.ShowDialog()
             ' The combo is reloaded before selecting, so an entry created in the dialog is present
             ' when its id is selected.
-            If IDLinea > 0 Then
+            If IDFamilia > 0 Then
                 cnx.LlenarCombo("select * from familia where status=1;", ComboFamilia, "familia", "id_familia")
                 ComboFamilia.SelectedValue = IDFamilia
             End If
