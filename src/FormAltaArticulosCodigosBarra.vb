@@ -406,10 +406,10 @@ Public Class FormAltaArticulosCodigosBarra
             ' Indexes 6 to 9 are the four purchase/sale checkbox columns in designer order. Moving
             ' or inserting a grid column shifts them.
             If e.ColumnIndex >= 6 And e.ColumnIndex <= 9 Then
-                ' The grid row index is used as the DataTable row index. This holds only while the
-                ' grid shows the rows in table order.
-                If dtArticulos.Rows(e.RowIndex).Item("modificado") = "" Then
-                    dtArticulos.Rows(e.RowIndex).Item("modificado") = "1"
+                ' The DataTable row is taken from the grid row's bound item, so it matches in any
+                ' sort order.
+                If CType(grdCodigosBarra.Rows(e.RowIndex).DataBoundItem, DataRowView).Row.Item("modificado") = "" Then
+                    CType(grdCodigosBarra.Rows(e.RowIndex).DataBoundItem, DataRowView).Row.Item("modificado") = "1"
                 End If
             End If
         End If
@@ -454,15 +454,15 @@ Public Class FormAltaArticulosCodigosBarra
                             grdCodigosBarra.Rows(grdCodigosBarra.CurrentRow.Index).DefaultCellStyle.BackColor = Color.Red
                             ' Setting STATUS through the grid may not mark the row, so the
                             ' modificado flag guarantees sbGuardar writes the change.
-                            If dtArticulos.Rows(grdCodigosBarra.CurrentRow.Index).Item("modificado") = "" Then
-                                dtArticulos.Rows(grdCodigosBarra.CurrentRow.Index).Item("modificado") = "1"
+                            If CType(grdCodigosBarra.CurrentRow.DataBoundItem, DataRowView).Row.Item("modificado") = "" Then
+                                CType(grdCodigosBarra.CurrentRow.DataBoundItem, DataRowView).Row.Item("modificado") = "1"
                             End If
                         End If
                     Else
                         If ShowMessage.ShowMsg("Se habilitará este código del artículo", "¿Desea continuar?", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = System.Windows.Forms.DialogResult.Yes Then
                             grdCodigosBarra.Rows.Item(grdCodigosBarra.CurrentRow.Index).Cells("STATUS").Value = 1
-                            If dtArticulos.Rows(grdCodigosBarra.CurrentRow.Index).Item("modificado") = "" Then
-                                dtArticulos.Rows(grdCodigosBarra.CurrentRow.Index).Item("modificado") = "1"
+                            If CType(grdCodigosBarra.CurrentRow.DataBoundItem, DataRowView).Row.Item("modificado") = "" Then
+                                CType(grdCodigosBarra.CurrentRow.DataBoundItem, DataRowView).Row.Item("modificado") = "1"
                             End If
                             grdCodigosBarra.Rows(grdCodigosBarra.CurrentRow.Index).DefaultCellStyle.BackColor = Color.White
                         End If
