@@ -261,7 +261,7 @@ Public Class FormAltaCP
     End Function
 
     Private Sub BuscarCP()
-        Dim sucursal As String = -1
+        Dim sucursal As String = ""
 
         Dim resultado As MySqlDataReader = cnx.consulta("select id_cp,id_sucursalalta,cp,id_ciudad,id_sucursal,status from cp where id_cp ='" + MySqlHelper.EscapeString(Trim(txtID.Text)) + "' and id_sucursalalta='" + MySqlHelper.EscapeString(Trim(lbCPSucursal.Text)) + "';")
 
@@ -296,10 +296,10 @@ Public Class FormAltaCP
         ' query.
         resultado.Close()
         cnx.Desconectar()
+        ' Re-enables the city handler. With a stored branch, the branch list is refilled before
+        ' that branch is selected in it.
+        Ciudad = True
         If sucursal.Length > 0 Then
-            ' Re-enables the city handler and refills the branch list before the stored branch is
-            ' selected in it.
-            Ciudad = True
             MostrarSucursal()
             comboSucursal.SelectedValue = CInt(sucursal)
         End If
@@ -312,7 +312,7 @@ Public Class FormAltaCP
 
     Private Sub DataGridCP_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridCP.CellDoubleClick
         ' Rows whose first cell is empty are ignored.
-        If DataGridCP(0, DataGridCP.CurrentRow.Index).Value.ToString <> "" Then
+        If DataGridCP(0, DataGridCP.CurrentRow.Index).Value IsNot Nothing AndAlso DataGridCP(0, DataGridCP.CurrentRow.Index).Value.ToString <> "" Then
             txtID.Text = DataGridCP(0, DataGridCP.CurrentRow.Index).Value.ToString
             BuscarCP()
         End If
