@@ -303,6 +303,7 @@ Public Class FormAltaClienteFactura
     ''' </summary>
     Public Sub DatosFacturaCliente()
         Dim result As MySql.Data.MySqlClient.MySqlDataReader
+        Dim ciudad As Object = Nothing, cp As Object = Nothing, colonia As Object = Nothing
         Try
             result = cnx.consulta("select cf.id_clientefactura, cf.rfc, cf.razonsocial," &
                             "cf.calle, cf.numeroint, cf.numeroext, " &
@@ -358,8 +359,8 @@ Public Class FormAltaClienteFactura
                 'combo estado
                 If Not result.GetValue(9) Is DBNull.Value Then
                     ' SelectionChangeCommitted is raised only by user selection. Setting
-                    ' SelectedValue here does not refill the city, CP or colonia lists, which keep
-                    ' whatever was loaded before.
+                    ' SelectedValue here does not refill the city, CP or colonia lists, so they are
+                    ' refilled below once the reader is closed.
                     ComboEstado.SelectedValue = result.GetValue(9)
                 Else
                     ' A null state empties the list itself. A null CP below only clears the
@@ -369,21 +370,21 @@ Public Class FormAltaClienteFactura
 
                 'combo ciudad
                 If Not result.GetValue(8) Is DBNull.Value Then
-                    comboCiudad.SelectedValue = result.GetValue(8)
+                    ciudad = result.GetValue(8)
                 Else
                     comboCiudad.DataSource = Nothing
                 End If
 
                 'combo cp
                 If Not result.GetValue(7) Is DBNull.Value Then
-                    comboCP.SelectedValue = result.GetValue(7)
+                    cp = result.GetValue(7)
                 Else
                     comboCP.SelectedValue = Nothing
                 End If
 
                 'combo colonia
                 If Not result.GetValue(6) Is DBNull.Value Then
-                    ComboColonia.SelectedValue = result.GetValue(6)
+                    colonia = result.GetValue(6)
                 Else
                     ComboColonia.DataSource = Nothing
                 End If
@@ -414,6 +415,18 @@ Public Class FormAltaClienteFactura
             End If
             result.Close()
             cnx.Desconectar()
+            If Not ciudad Is Nothing AndAlso Not ComboEstado.SelectedValue Is Nothing Then
+                cnx.LlenarCombo("select * from ciudad where id_estado=" & ComboEstado.SelectedValue & " and status=1;", comboCiudad, "ciudad", "id_ciudad")
+                comboCiudad.SelectedValue = ciudad
+            End If
+            If Not cp Is Nothing AndAlso Not comboCiudad.SelectedValue Is Nothing Then
+                cnx.LlenarCombo("select * from cp where id_ciudad= " & comboCiudad.SelectedValue & " and status=1", comboCP, "cp", "id_cp")
+                comboCP.SelectedValue = cp
+            End If
+            If Not colonia Is Nothing AndAlso Not comboCP.SelectedValue Is Nothing Then
+                cnx.LlenarCombo("select * from colonia where id_cp=" & comboCP.SelectedValue & " and status=1", ComboColonia, "nombre", "id_colonia")
+                ComboColonia.SelectedValue = colonia
+            End If
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "DatosFacturaCliente")
             MsgBox("No se pudo actualizar el usuario", MsgBoxStyle.OkOnly, "Sistema Comercial")
@@ -422,7 +435,7 @@ Public Class FormAltaClienteFactura
 
     Private Sub DataGridFacturaCliente_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridFacturaCliente.CellDoubleClick
         ' Column 0 is ID_CLIENTE. Rows with an empty id are ignored.
-        If Not DataGridFacturaCliente(0, DataGridFacturaCliente.CurrentRow.Index).Value.ToString = "" Then
+        If Not Convert.ToString(DataGridFacturaCliente(0, DataGridFacturaCliente.CurrentRow.Index).Value) = "" Then
             txtID.Text = DataGridFacturaCliente(0, DataGridFacturaCliente.CurrentRow.Index).Value.ToString
             DatosFacturaCliente()
         End If
@@ -507,8 +520,8 @@ Public Class FormAltaClienteFactura
         ' all emptied so no stale choice stays.
         If comboCiudad.SelectedValue = Nothing Then
             comboCiudad.DataSource = Nothing
-            comboCP.Items.Clear()
             comboCP.DataSource = Nothing
+            comboCP.Items.Clear()
             ComboColonia.DataSource = Nothing
         Else
             cnx.LlenarCombo("select * from cp where id_ciudad= " & comboCiudad.SelectedValue & " and status=1", comboCP, "cp", "id_cp")
