@@ -117,14 +117,14 @@ Public Class FormAltaClientesAdministrativo
                 If funciones.MensajeRespuesta("¿Estan correctos los datos del cliente?") = MsgBoxResult.Ok Then
                     ' A sales caller with a preset card and a typed card saves without an address,
                     ' through Alta(False), and closes. Other sales callers save with an address
-                    ' and close. Every other caller saves with an address and the window stays
-                    ' open for the next customer.
+                    ' and close once saved. Every other caller saves with an address and the window
+                    ' stays open for the next customer.
                     If Not Trim(txtTarjetaPuntos.Text) = "" And (formularioRetorna = "FormVenta" Or formularioRetorna = "FormVentaNew") And Not TarjetaPuntos = "" Then
                         hecho = Alta(False)
                         Me.Close()
                     ElseIf formularioRetorna = "FormVenta" Or formularioRetorna = "FormVentaNew" Then
                         hecho = Alta(True)
-                        Me.Close()
+                        If hecho Then Me.Close()
                     Else
                         hecho = Alta(True)
                     End If
@@ -182,13 +182,13 @@ Public Class FormAltaClientesAdministrativo
         Dim hecho As Boolean
         If funciones.MensajeRespuesta("¿Esta seguro de Actualizar la información del cliente?") = MsgBoxResult.Ok Then
             ' Only FormVentaNew with a preset card updates without the address.
-            ' FormVentaAtencionClientes updates with the address and closes.
+            ' FormVentaAtencionClientes updates with the address and closes once saved.
             If Not Trim(txtTarjetaPuntos.Text) = "" And formularioRetorna = "FormVentaNew" And Not TarjetaPuntos = "" Then
                 hecho = Modificar(False)
                 Me.Close()
             ElseIf formularioRetorna = "FormVentaAtencionClientes" Then
                 hecho = Modificar(True)
-                Me.Close()
+                If hecho Then Me.Close()
             Else
                 hecho = Modificar(True)
             End If
