@@ -330,6 +330,7 @@ Public Class FormAltaCP
     Private Sub txtID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtID.KeyUp
         ' Enter searches only when an id has been typed. F1 opens the search window instead.
         If e.KeyCode = Windows.Forms.Keys.Enter And txtID.Text.Length > 0 Then
+            If lbCPSucursal.Text.Length = 0 Then lbCPSucursal.Text = IDSucursal
             BuscarCP()
         ElseIf e.KeyCode = Windows.Forms.Keys.F1 Then
             btnBuscar_Click(sender, e)

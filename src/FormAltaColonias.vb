@@ -79,7 +79,7 @@ Public Class FormAltaColonias
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "AltaColoniaSucursal()")
             ShowMessage.ShowMsg("No se guardó correctamente la relación. 'Colonia-Sucursal' ", ShowMsgImage.Critical)
-            Return False
+            Return True
         End Try
 
     End Function
@@ -92,7 +92,7 @@ Public Class FormAltaColonias
                                  " id_sucursal='" & lblIDColoniaSucursal.Text & "' ; ", False)
 
 
-            cnx.Bitacora(txtID.Text, "usuario", "INSERT")
+            cnx.Bitacora(txtID.Text, "colonia", "UPDATE")
 
         Catch ex As MySqlException
             cnx.Desconectar()
@@ -110,7 +110,7 @@ Public Class FormAltaColonias
                                  " actualizacion = now() " &
                                  " where id_colonia= '" & txtID.Text & "' and " &
                                  " id_sucursal='" & lblIDColoniaSucursal.Text & "' ; ", False)
-            cnx.Bitacora(txtID.Text, "usuario", "INSERT")
+            cnx.Bitacora(txtID.Text, "colonia", "UPDATE")
 
         Catch ex As MySqlException
             cnx.Desconectar()
@@ -398,7 +398,7 @@ Public Class FormAltaColonias
     Private Sub txtID_KeyUp(sender As Object, e As KeyEventArgs) Handles txtID.KeyUp
         If txtID.Text.Length > 0 Then
             If e.KeyCode = Keys.Enter Then
-
+                If lblIDColoniaSucursal.Text.Length = 0 Then lblIDColoniaSucursal.Text = ModuloVariablesGlobales.IDSucursal
                 Buscarcolonias()
 
             End If
@@ -498,6 +498,7 @@ Public Class FormAltaColonias
         Catch ex As Exception
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "comboCP_SelectionChangeCommitted()")
+            lblCPSucursal.Text = ""
         End Try
 
     End Sub
