@@ -174,6 +174,7 @@ Public Class FormActualizarCompuestos
 
         If _currentGridRow = 3 Then
             Dim _TextBox1 As TextBox = CType(e.Control, TextBox)
+            RemoveHandler _TextBox1.KeyPress, AddressOf validar_Keypress
             AddHandler _TextBox1.KeyPress, AddressOf validar_Keypress
             DataGridView1(0, DataGridView1.CurrentRow.Index).Value = 1
         End If

@@ -457,6 +457,7 @@ Public Class FormAltaCompuestos
         If num = 4 Or num = 3 Then
 
             Dim tbCantidad As TextBox = e.Control
+            RemoveHandler tbCantidad.KeyPress, AddressOf validar_Keypress
             AddHandler tbCantidad.KeyPress, AddressOf validar_Keypress
         End If
 
@@ -573,6 +574,7 @@ Public Class FormAltaCompuestos
         num = DataGridCambios.CurrentCell.ColumnIndex
         If num = 3 Then
             Dim tbCambios As TextBox = e.Control
+            RemoveHandler tbCambios.KeyPress, AddressOf validarGridCambios_Keypress
             AddHandler tbCambios.KeyPress, AddressOf validarGridCambios_Keypress
         End If
     End Sub
@@ -606,7 +608,7 @@ Public Class FormAltaCompuestos
 
     End Sub
     Private Function RecorrerCompuestos(ByVal iID_ARTICULO As Integer, Optional ByVal Rango As Decimal = 1, Optional ByVal cantidadArt As Decimal = 1) As Decimal
-        Dim drs As MySql.Data.MySqlClient.MySqlDataReader
+        Dim drs As MySql.Data.MySqlClient.MySqlDataReader = Nothing
         Dim i As Integer = 0
         Dim cantidadFila As Decimal = 0
 
@@ -650,7 +652,14 @@ Public Class FormAltaCompuestos
             Return cantidadFila
 
         Catch ex As Exception
-            Return cantidadFila
+            If drs IsNot Nothing AndAlso Not drs.IsClosed Then
+                drs.Close()
+                cnx.Desconectar()
+            End If
+            ArticuloTable.Rows.Clear()
+            CompuestosTable.Rows.Clear()
+            cnx.Log(ex.Message, Name, "RecorrerCompuestos")
+            Return 0
         End Try
     End Function
     Private Sub TieneCompuesto(Optional ByVal Inicio As Integer = 0, Optional ByVal CantidadArt As Decimal = 1, Optional ByVal ranArt As Decimal = 1)
