@@ -56,8 +56,9 @@ Public Class FormAltaEmpresa
                 Limpiar()
             End If
         Catch ex As Exception
-            ' Failures are only logged, and the user sees no message.
+            ' Failures are logged, and the user is told the company was not saved.
             cnx.Log(ex.Message, Name, "AltaEmpresa()")
+            funciones.Mensaje("No se pudo guardar la empresa", 1)
         End Try
     End Sub
 
