@@ -306,7 +306,7 @@ Public Class FormAltaFamilia
             cnx.LlenarCombo("select * from linea where status=1;", ComboFiltrarLinea, "linea", "id_linea")
             BusquedaLinea = True
         Else
-            ComboLinea.SelectedIndex = -1
+            ComboFiltrarLinea.SelectedIndex = -1
             BusquedaLinea = False
 
         End If
