@@ -72,6 +72,7 @@ Public Class FormAltaGastoRecordatorio
                             ' save time and not the year the row was added.
                             cnx.manipuladorDatos(" insert into gastodetalle set detalle = " & TextoSql(row.Cells("SERVICIO").Value) & ", " & " id_gasto = " & TextoSql(txtID.Text) & ", " & " id_sucursal = " & TextoSql(row.Cells("id_sucursal").Value) & ", " & " periodo = " & TextoSql(row.Cells("periodo").Value) & ", " & " diapago = " & TextoSql(row.Cells("diapago").Value) & ", " &
                             " inicia = concat(year(now()),'-'," & TextoSql(row.Cells("inicia").Value) & ",'-01'), " & " fechaalta  = now() " & ";", True)
+                            row.Cells("BD").Value = 1
                         ElseIf row.Cells("ELIMINADO").Value = 1 And row.Cells("BD").Value = 1 Then
                             ' Deletion is soft: status = 0 hides the row from MostrarGastos, which
                             ' reads only status=1.
@@ -83,7 +84,7 @@ Public Class FormAltaGastoRecordatorio
                         End If
                     Next
                     ' On a MySqlException inside the loop, Limpiar is skipped and the grid keeps
-                    ' every row with its flags unchanged.
+                    ' every row; rows already inserted are marked BD 1.
                     Limpiar()
                 End If
             Else
@@ -173,8 +174,8 @@ Public Class FormAltaGastoRecordatorio
     Private Sub Limpiar()
         Try
             funciones.RecorrerControles(Me, False)
-            ComboSucursal.SelectedItem = 0
-            ComboPeriodo.SelectedItem = 0
+            If ComboSucursal.Items.Count > 0 Then ComboSucursal.SelectedIndex = 0
+            ComboPeriodo.SelectedIndex = 0
             limpiargrid()
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Limpiar")
@@ -395,6 +396,7 @@ Public Class FormAltaGastoRecordatorio
             ' validar_Keypress checks the column again on each key.
             If columna = 3 Or columna = 4 Then
                 Dim txt As TextBox = CType(e.Control, TextBox)
+                RemoveHandler txt.KeyPress, AddressOf validar_Keypress
                 AddHandler txt.KeyPress, AddressOf validar_Keypress
             End If
         Catch ex As Exception
