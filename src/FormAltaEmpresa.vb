@@ -45,10 +45,10 @@ Public Class FormAltaEmpresa
 
     Private Sub AltaEmpresa()
         Try
-            If Trim(txtEmpresa.Text.Length) = 0 Then
+            If Trim(txtEmpresa.Text).Length = 0 Then
                 funciones.Mensaje("Favor de escribir el nombre de la empresa", 1) : txtEmpresa.Focus() : Exit Sub
             End If
-            If Trim(txtClave.Text.Length) = 0 Then
+            If Trim(txtClave.Text).Length = 0 Then
                 funciones.Mensaje("Favor de escribir la clave de la empresa", 1) : txtClave.Focus() : Exit Sub
             End If
             If funciones.MensajeRespuesta("¿Desea guardar la empresa '" & txtEmpresa.Text & "' ?") = MsgBoxResult.Ok Then
@@ -63,10 +63,10 @@ Public Class FormAltaEmpresa
     End Sub
 
     Private Sub ModificaEmpresa()
-        If Trim(txtEmpresa.Text.Length) = 0 Then
+        If Trim(txtEmpresa.Text).Length = 0 Then
             funciones.Mensaje("Favor de escribir el nombre de la empresa", 1) : txtEmpresa.Focus() : Exit Sub
         End If
-        If Trim(txtClave.Text.Length) = 0 Then
+        If Trim(txtClave.Text).Length = 0 Then
             funciones.Mensaje("Favor de escribir la clave de la empresa", 1) : txtClave.Focus() : Exit Sub
         End If
         If funciones.MensajeRespuesta("¿Desea modificar la empresa?") = MsgBoxResult.Ok Then

@@ -35,7 +35,7 @@ Public Class FormAltaGastos
             Else
                 recordatorio = 0
             End If
-            If Trim(txtGasto.Text.Length) = 0 Then
+            If Trim(txtGasto.Text).Length = 0 Then
                 funciones.Mensaje("Favor de escribir el nombre del gasto", 1)
                 txtGasto.Focus()
                 Exit Sub
@@ -72,7 +72,7 @@ Public Class FormAltaGastos
     Private Sub ModificaGasto()
         Try
 
-            If Trim(txtGasto.Text.Length) = 0 Then
+            If Trim(txtGasto.Text).Length = 0 Then
                 ShowMessage.ShowMsg("Favor de escribir el nombre del gasto", ShowMsgImage.Alert)
                 txtGasto.Focus()
                 Exit Sub

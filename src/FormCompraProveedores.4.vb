@@ -90,7 +90,7 @@ Partial Public Class FormCompraProveedores
         End If
 
         ' The folio is required only when the purchase is marked as invoiced.
-        If CheckFactura.Checked And Trim(txtFolioFacturaProveedor.Text.Length) = 0 Then
+        If CheckFactura.Checked And Trim(txtFolioFacturaProveedor.Text).Length = 0 Then
             ShowMessage.ShowMsg("Favor de escribir el folio de la factura. " & vbCrLf & "Si aun no lo tiene quite la seleccion" & vbCrLf & "a la opción ""Factura"".", ShowMsgImage.Alert)
             txtFolioFacturaProveedor.Focus()
             TSInsertar.Enabled = True

@@ -107,7 +107,7 @@ Public Class FormCuentasCatalogo
             If chkPrincipal.Checked = True Then principal = 1
 
             If ShowMessage.ShowMsg("¿Desea guardar la cuenta?", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = DialogResult.Yes Then
-                If Trim(txtCuenta.Text.Length) > 0 Then
+                If Trim(txtCuenta.Text).Length > 0 Then
                     ' With no bank selected the comparison is false, so the bank message is shown.
                     If ComboBanco.SelectedValue > 0 Then
                         ' Invariant culture makes "." the decimal point, matching the key filter.
@@ -174,7 +174,7 @@ Public Class FormCuentasCatalogo
 
 
             If ShowMessage.ShowMsg("¿Desea " & transaccion & " la cuenta?", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = DialogResult.Yes Then
-                If Trim(txtCuenta.Text.Length) > 0 Then
+                If Trim(txtCuenta.Text).Length > 0 Then
                     If ComboBanco.SelectedValue > 0 Then
 
                         ' Edit and deactivation share this statement. Only STATUS differs, and

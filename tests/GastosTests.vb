@@ -39,6 +39,7 @@ Public Class GastosTests
         Dim textos = Menu(Of FormAltaGastos)(Ventanas.FormPrincipal.tFormAltaGastos,
             Sub(g)
                 g.TSInsertar.PerformClick()
+                g.txtGasto.Text = "   " : g.ComboTipoGasto.SelectedValue = 97057 : g.TSInsertar.PerformClick()
                 g.txtGasto.Text = "LUZ J057" : g.ComboTipoGasto.SelectedValue = 97057 : g.TSInsertar.PerformClick()
             End Sub)
         textos.AddRange(Menu(Of FormAltaEmpresa)(Ventanas.FormPrincipal.tFormAltaEmpresa,
@@ -48,6 +49,7 @@ Public Class GastosTests
             End Sub))
         Assert.Contains("Favor de escribir el nombre del gasto", textos)
         Assert.Contains("Favor de escribir la clave de la empresa", textos)
+        Assert.Equal("0", Valor("select count(*) from gasto where id_gastotipo = 97057 and trim(gasto) = ''"))
         Assert.Equal("OPERATIVO J057", Valor("select t.gastotipo from gasto g join gastotipo t using (id_gastotipo) where g.gasto='LUZ J057'"))
         Assert.Equal("E57", Valor("select clave from gastoempresa where empresa='EMPRESA J057' and status=1"))
     End Sub
