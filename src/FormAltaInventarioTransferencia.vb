@@ -110,7 +110,9 @@ Public Class FormAltaInventarioTransferencia
                     ' The quantity is added to the current stock, not written over it. For
                     ' example, an existing 5 plus a typed 3 gives 8.
                     gridInventario.Rows(row).Cells("cantidad").Value = CDec(gridInventario.Rows(row).Cells("cantidad").Value) + CDec(txtCantidad.Text)
-                    gridInventario.Rows(row).Cells("modificado").Value = 2
+                    If gridInventario.Rows(row).Cells("modificado").Value <> 1 Then
+                        gridInventario.Rows(row).Cells("modificado").Value = 2
+                    End If
 
 
                     limpiar()
@@ -292,7 +294,9 @@ Public Class FormAltaInventarioTransferencia
     End Sub
 
     Private Sub txtFiltroArticulo_TextChanged(sender As Object, e As EventArgs) Handles txtFiltroArticulo.TextChanged
-        llenarGrid()
+        If gridInventario.Rows.Count = 0 Then
+            llenarGrid()
+        End If
     End Sub
 
     ''' <summary>

@@ -286,7 +286,11 @@ Public Class CajaInventarioTests
                                 f.cmbArea.SelectedValue = 16
                                 f.btnAgregar.PerformClick()
                                 f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = CStr(Valor(articulo))
-                                f.txtCantidad.Text = "25"
+                                f.txtCantidad.Text = "20"
+                                f.btnAgregar.PerformClick()
+                                ' Added again before saving, its quantity is summed into the unsaved row.
+                                f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = CStr(Valor(articulo))
+                                f.txtCantidad.Text = "5"
                                 f.btnAgregar.PerformClick()
                                 f.TSInsertar.PerformClick()
                                 f.Close()
