@@ -322,7 +322,7 @@ Public Class FormAltaFamilia
     End Sub
     Private Sub DataGridFamilia_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridFamilia.CellDoubleClick
         ' Column 0 holds ID_FAMILIA.
-        If DataGridFamilia.Item(0, DataGridFamilia.CurrentRow.Index).Value.ToString <> "" Then
+        If DataGridFamilia.CurrentRow IsNot Nothing AndAlso DataGridFamilia.Item(0, DataGridFamilia.CurrentRow.Index).Value.ToString <> "" Then
             txtID.Text = DataGridFamilia.Item(0, DataGridFamilia.CurrentRow.Index).Value.ToString()
             BuscarFamilia()
         End If

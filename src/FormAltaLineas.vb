@@ -283,7 +283,7 @@ Public Class FormAltaLineas
     End Sub
 
     Private Sub DataGridLineas_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridLineas.CellDoubleClick
-        If DataGridLineas.Item(0, DataGridLineas.CurrentRow.Index).Value.ToString <> "" Then
+        If DataGridLineas.CurrentRow IsNot Nothing AndAlso DataGridLineas.Item(0, DataGridLineas.CurrentRow.Index).Value IsNot Nothing AndAlso DataGridLineas.Item(0, DataGridLineas.CurrentRow.Index).Value.ToString <> "" Then
             txtID.Text = DataGridLineas.Item(0, DataGridLineas.CurrentRow.Index).Value.ToString
             Call Buscarlineas()
         End If
