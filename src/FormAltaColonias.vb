@@ -317,6 +317,7 @@ Public Class FormAltaColonias
             lector.Close()
             cnx.Desconectar()
 
+            DataGridSucursal.DataSource = cnx.DataTable("select id_sucursal,nombre, 0 as modificacion, 0 as bd from sucursal where venta=1 and status=1 ;")
             lector = cnx.consulta("select id_sucursal,status from coloniaporsucursal where id_colonia='" & txtID.Text & "' and id_coloniasucursal=" & lblIDColoniaSucursal.Text & ";")
 
             If lector.HasRows Then

@@ -16,15 +16,18 @@ Public Class FormAltaMensajeTicket
             ' A non-empty lblIDMensaje means a message was loaded by the search, so the save edits
             ' it instead of creating a new one.
             If Trim(lblIDMensaje.Text).Length > 0 Then
-                modificarMensaje()
+                If Not modificarMensaje() Then
+                    MsgBox("Surgió un problema al intentar actualizar el mensaje. ", MsgBoxStyle.Critical, "Tienda Ejemplo")
+                    Exit Sub
+                End If
                 If modificarMensajeSucursal() Then
                     MsgBox("Se actualizó la información correctamente.", MsgBoxStyle.Information, "Mensaje para ticket de Sucursales")
                 Else
                     MsgBox("Surgió un problema al intentar actualizar las sucursales. ", MsgBoxStyle.Critical, "Tienda Ejemplo")
                 End If
             Else
-                ' An empty id means the insert failed, and then no branch rows are written and no
-                ' message is shown.
+                ' An empty id means the insert failed, and then no branch rows are written and the
+                ' form keeps the typed message.
                 IDMENSAJE = altaMensaje()
 
                 If Trim(IDMENSAJE).Length > 0 Then
@@ -33,9 +36,12 @@ Public Class FormAltaMensajeTicket
                     Else
                         MsgBox("Surgió un problema al intentar guardar las sucursales. ", MsgBoxStyle.Critical, "Tienda Ejemplo")
                     End If
+                Else
+                    MsgBox("Surgió un problema al intentar guardar el mensaje. ", MsgBoxStyle.Critical, "Tienda Ejemplo")
+                    Exit Sub
                 End If
             End If
-            ' This runs after both edit and insert, so the form always returns to a new, empty
+            ' This runs after a successful edit or insert, so the form returns to a new, empty
             ' message.
             limpiar()
         Catch ex As Exception
@@ -48,6 +54,8 @@ Public Class FormAltaMensajeTicket
         Try
             lastId = cnx.manipuladorDatos("insert into mensajeticket set mensaje='" & MySqlHelper.EscapeString(Trim(txtMensaje.Text)) & "', id_sucursal='" & ModuloVariablesGlobales.IDSucursal & "', fechaalta=now(), status=1;", True)
         Catch ex As Exception
+            cnx.Desconectar()
+            cnx.Log(ex.Message, Me.Name, "altaMensaje()")
             Return lastId
         End Try
         Return lastId
@@ -201,6 +209,7 @@ Public Class FormAltaMensajeTicket
         Dim dr As MySqlDataReader
         Dim bRetorno As Boolean
         Try
+            DataGridSucursal.DataSource = cnx.DataTable("select id_sucursal,nombre, 0 as modificacion, 0 as bd from sucursal where venta=1 and status=1 ;")
             dr = cnx.consulta("select ms.id_sucursal,ms.status,m.mensaje from mensajeticket m inner join mensajeticketsucursal ms on (m.id_mensajeticket=ms.id_mensajeticket) where m.id_mensajeticket='" & Trim(lblIDMensaje.Text) & "';")
             If dr.HasRows Then
                 Do While dr.Read
@@ -269,8 +278,11 @@ Public Class FormAltaMensajeTicket
     Private Sub TSCancelar_Click(sender As Object, e As EventArgs) Handles TSCancelar.Click
         If Trim(lblIDMensaje.Text).Length > 0 Then
             If funciones.MensajeRespuesta("Se dará de baja el mensaje para ticket de sucursal, ¿Desea continuar?") = MsgBoxResult.Ok Then
-                bajaMensaje()
-                limpiar()
+                If bajaMensaje() Then
+                    limpiar()
+                Else
+                    MsgBox("Surgió un problema al intentar dar de baja el mensaje. ", MsgBoxStyle.Critical, "Tienda Ejemplo")
+                End If
             End If
         End If
     End Sub

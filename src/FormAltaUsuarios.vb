@@ -371,6 +371,7 @@ Public Class FormAltaUsuarios
                 respuestadb.Close()
                 cnx.Desconectar()
 
+                DataGridSucursal.DataSource = cnx.DataTable("select id_sucursal,nombre, 0 as modificacion, 0 as bd from sucursal where status=1 ;")
                 respuestadb = cnx.consulta("select id_sucursal,status from usuariosucursal where id_usuario='" & txtID.Text & "' and id_usuariosucursalalta=" & lblIDUsuarioSucursal.Text & ";")
 
                 If respuestadb.HasRows Then

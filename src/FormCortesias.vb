@@ -460,6 +460,7 @@ Public Class FormCortesias
         'CONSULTAMOS LAS SUCURSALES PARA DESPLEGAR EL GRID DE SUCURSALES
         consulta.Close()
         cnx.Desconectar()
+        DataGridSucursal.DataSource = cnx.DataTable("select id_sucursal,nombre, 0 as modificacion, 0 as bd from sucursal where status=1 and venta=1;")
         consulta = cnx.consulta("select id_cortesia,id_sucursal,status from cortesiasucursal where id_cortesia= " & txtFolio.Text & " ")
         If consulta.HasRows = True Then
             While consulta.Read()
