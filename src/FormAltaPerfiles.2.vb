@@ -169,7 +169,7 @@ Partial Public Class FormAltaPerfiles
 
                 With perfil
                     ' An empty name stops the insert before any row is written.
-                    If Trim(txtNombre.Text.Length) = 0 Then
+                    If Trim(txtNombre.Text).Length = 0 Then
                         funciones.Mensaje("Favor de escribir el nombre del perfil", 1)
                         txtNombre.Focus()
                         Exit Sub
@@ -339,8 +339,9 @@ Partial Public Class FormAltaPerfiles
             ' Val turns a non-numeric id into 0, so only a number is placed in the query.
             TIPOUSUARIO = (cnx.DevolverCAMPO(Me.Name, "select ID_TIPOUSUARIO from perfil where id_perfil=" & Val(txtID.Text) & ";"))
             If Trim(TIPOUSUARIO.Length) > 0 Then comboTipoUsuario.SelectedValue = CInt(TIPOUSUARIO)
-            ' Display mode overlays the stored permissions on the grids' current rows without
-            ' unchecking them first.
+            ' The grids are reloaded unchecked, then display mode overlays the stored permissions.
+            limpiarGrid()
+            RecorrerControles()
             RecorrerControles(, txtID.Text, True)
 
         End If

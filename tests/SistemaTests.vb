@@ -225,6 +225,24 @@ Public Class SistemaTests
     End Sub
 
     <Fact>
+    Public Sub J006_OtroPerfilBuscadoNoConservaLosPermisosDelAnterior()
+        Dim nombre = "PERFIL " & Now.Ticks, buscado = ""
+        Dim a = Dato("insert into perfil set perfil = @0, id_tipousuario = 1, status = 1", nombre & " A")
+        Dato("insert into perfil set perfil = @0, id_tipousuario = 1, status = 1", nombre & " B")
+        Dim marcadas As New List(Of Boolean)
+        Menu(Function(p) p.tFormAltaPerfiles, Sub(f As FormAltaPerfiles)
+                                                  ' Profile A grants the first window of a tab; profile B has no row for it.
+                                                  Dim grid = Todos(f.TabPermisos).OfType(Of DataGridView).First(Function(g) g.Rows.Count > 0)
+                                                  Dato("insert into perfildetalle set id_perfil = @0, id_ventana = @1, status = 1", a, grid.Rows(0).Cells(1).Value)
+                                                  buscado = nombre & " A" : f.btnBuscar.PerformClick()
+                                                  marcadas.Add(CBool(grid.Rows(0).Cells(0).Value))
+                                                  buscado = nombre & " B" : f.btnBuscar.PerformClick()
+                                                  marcadas.Add(CBool(grid.Rows(0).Cells(0).Value))
+                                              End Sub, consulta:=Sub(c) Elegir(c, buscado))
+        Assert.Equal({True, False}, marcadas)
+    End Sub
+
+    <Fact>
     Public Sub J007_MiContrasenaYContrasenaTemporal()
         Dim usuario = "U" & Now.Ticks
         Dim id = Dato("insert into usuario set usuario = @0, id_sucursal = 1, password = md5('vieja'), nombre = 'PRUEBA', apellido = 'TEMPORAL', id_perfil = 5, status = 1", usuario)
