@@ -157,9 +157,11 @@ Partial Public Class FormAltaProveedores
                     resultado = Alta()
                     ' The id is read right after Alta, before other statements run. That way the
                     ' log entry and the phone rows attach to the new supplier.
-                    registro = cnx.GetLastInsertId
-                    cnx.Bitacora(registro, "PROVEEDOR", "INSERT")
-                    AltaTelefono(registro)
+                    If resultado Then
+                        registro = cnx.GetLastInsertId
+                        cnx.Bitacora(registro, "PROVEEDOR", "INSERT")
+                        AltaTelefono(registro)
+                    End If
                 End If
             End If
             ' Finalizar runs only when Alta succeeded. If the user declines the confirmation, the
