@@ -270,18 +270,18 @@ Partial Public Class FormAltaProveedores
                     Else
                         command.Parameters.AddWithValue("?telefono", "")
                     End If
-                    If Not CStr(TelefonoRow.Cells(1).Value) Is "" Then
+                    If CStr(TelefonoRow.Cells(1).Value) <> "" Then
                         command.Parameters.AddWithValue("?extencion", CStr(TelefonoRow.Cells(1).Value))
                     Else
                         command.Parameters.AddWithValue("?extencion", "")
                     End If
 
-                    If Not CStr(TelefonoRow.Cells(2).Value) Is "" Then
+                    If CStr(TelefonoRow.Cells(2).Value) <> "" Then
                         command.Parameters.AddWithValue("?detalle", CStr(TelefonoRow.Cells(2).Value))
                     Else
                         command.Parameters.AddWithValue("?detalle", "")
                     End If
-                    If Not CStr(TelefonoRow.Cells(3).Value) Is "" Then
+                    If CStr(TelefonoRow.Cells(3).Value) <> "" Then
                         command.Parameters.AddWithValue("?fax", CStr(TelefonoRow.Cells(3).Value))
                     Else
                         ' A blank fax is stored as 0, while the other blank cells are stored as
@@ -291,9 +291,9 @@ Partial Public Class FormAltaProveedores
                     command.Parameters.AddWithValue("?id", ID)
                     command.ExecuteNonQuery()
 
+                    m = cnx.GetLastInsertId()
+                    cnx.Bitacora(m, "PROVEEDORTELEFONO", "INSERT")
                 End If
-                m = cnx.GetLastInsertId()
-                cnx.Bitacora(m, "PROVEEDORTELEFONO", "INSERT")
             Next
 
         Catch ex As MySqlException
@@ -335,6 +335,7 @@ Partial Public Class FormAltaProveedores
             Return False
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Activar")
+            Return False
         End Try
         Return True
     End Function
@@ -422,6 +423,7 @@ Partial Public Class FormAltaProveedores
             Return False
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Modificar")
+            Return False
         End Try
         Return True
     End Function
