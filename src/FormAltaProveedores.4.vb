@@ -252,7 +252,7 @@ Partial Public Class FormAltaProveedores
     Private Sub MostrarTelefono() ' muestra los telefono del proveedor en el DataGridView
         Try
             ' Keep this column order, since the delete handler reads the id by position 4.
-            DataGridTelefono.DataSource = cnx.DataTable("select telefono,fax,detalle,extension,id_proveedortelefono  from proveedortelefono where id_proveedor ='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtID.Text) & "' ;")
+            DataGridTelefono.DataSource = cnx.DataTable("select telefono,fax,detalle,extension,id_proveedortelefono  from proveedortelefono where id_proveedor ='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtID.Text) & "' and status <> 0 ;")
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "MostrarTelefono")
         End Try
