@@ -170,8 +170,8 @@ Public Class FormAltaQuejas
                                      "id_usuariosucursalactualiza='" & IDUsuarioSucursal & "', " & _
                                      "id_tipotiempo='" & cmbTiempo.SelectedValue & "', " & _
                                      " status='" & _status & "' " & _
-                                     "where id_callcenterquejas='" & Trim(idQueja) & "' and " & _
-                                     "id_sucursal='" & Trim(idQuejaSuc) & "';", False)
+                                     "where id_callcenterquejas='" & MySqlHelper.EscapeString(Trim(idQueja)) & "' and " & _
+                                     "id_sucursal='" & MySqlHelper.EscapeString(Trim(idQuejaSuc)) & "';", False)
                 flag = True
             End If
         Catch ex As Exception
