@@ -208,6 +208,9 @@ Public Class FormAltaSucursalFactura
                             .BajaDetallesFacturaSucursal()
                         End If
                     Next
+                Else
+                    MsgBox("No se pudo moficar los datos de facturacion de Sucursal", MsgBoxStyle.OkOnly, "Comercial ejemplo")
+                    Return False
                 End If
             End With
         Catch ex As MySqlException
