@@ -96,7 +96,9 @@ Public Class FormAltaSucursales
 
                     If Funciones.MensajeRespuesta("¿Esta seguro de Actualizar este registro?") = MsgBoxResult.Ok Then
                         x = ModificarSucursal()
-                        Finalizar(sender, e)
+                        If x = True Then
+                            Finalizar(sender, e)
+                        End If
                     End If
                 Else
                     Funciones.Mensaje("La sucursal que quiere actualizar no existe", 1)
@@ -248,6 +250,8 @@ Public Class FormAltaSucursales
         Dim n As String = ""
         If txtNumInt.Text.Length > 0 Then
             n = " numeroint ='" & MySqlHelper.EscapeString(txtNumInt.Text) & "',"
+        Else
+            n = " numeroint ='',"
         End If
         Try
             cnx.manipuladorDatos("update sucursal set " & _
@@ -274,7 +278,7 @@ Public Class FormAltaSucursales
     End Function
     Public Sub BuscarSucursal()
         Dim encontro As Boolean = False
-        Dim res As MySqlDataReader
+        Dim res As MySqlDataReader = Nothing
         Try
             res = cnx.consulta("select id_sucursal, nombre, clave, calle, " & _
                                 "numero, telefono, fechaapertura, " & _
@@ -399,6 +403,11 @@ Public Class FormAltaSucursales
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "BusquedaSucursal()")
             MsgBox("No se pueden mostrar correctamente los datos de la sucursal", MsgBoxStyle.OkOnly, "Puro Pollo")
+        Finally
+            If res IsNot Nothing AndAlso Not res.IsClosed Then
+                res.Close()
+                cnx.Desconectar()
+            End If
         End Try
     End Sub
 
