@@ -292,7 +292,7 @@ Public Class FormAltaCiudad
     End Sub
     Private Sub DataGridCiudad_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridCiudad.CellDoubleClick
         ' Column 0 holds ID_CIUDAD.
-        If DataGridCiudad.Item(0, DataGridCiudad.CurrentRow.Index).Value.ToString <> "" Then
+        If DataGridCiudad.CurrentRow IsNot Nothing AndAlso DataGridCiudad.Item(0, DataGridCiudad.CurrentRow.Index).Value.ToString <> "" Then
             txtID.Text = DataGridCiudad.Item(0, DataGridCiudad.CurrentRow.Index).Value.ToString
             BuscarCiudad()
         End If

@@ -289,7 +289,7 @@ Public Class FormAltaTipoCompra
 
     Private Sub DataGridTipoCompra_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridTipoCompra.CellDoubleClick
         ' Column 0 is the ID column.
-        If DataGridTipoCompra.Item(0, DataGridTipoCompra.CurrentRow.Index).Value.ToString <> "" Then
+        If DataGridTipoCompra.CurrentRow IsNot Nothing AndAlso DataGridTipoCompra.Item(0, DataGridTipoCompra.CurrentRow.Index).Value.ToString <> "" Then
             txtID.Text = DataGridTipoCompra.Item(0, DataGridTipoCompra.CurrentRow.Index).Value.ToString
             BuscarTipoCompra()
         End If

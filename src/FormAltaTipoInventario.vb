@@ -299,6 +299,7 @@ Public Class FormAltaTipoInventario
         TSEliminar.Image = FormAltaSucursales.ImageList.Images(0)
         TSEliminar.Text = "Desactivar"
         activo = True
+        MostrarBotones(False)
 
     End Sub
 
@@ -308,7 +309,7 @@ Public Class FormAltaTipoInventario
 
     Private Sub DataGridTipoInventario_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridTipoInventario.CellDoubleClick
         ' This uses the current row rather than e.RowIndex. The ID is in column 0.
-        If DataGridTipoInventario.Item(0, DataGridTipoInventario.CurrentRow.Index).Value.ToString <> "" Then
+        If DataGridTipoInventario.CurrentRow IsNot Nothing AndAlso DataGridTipoInventario.Item(0, DataGridTipoInventario.CurrentRow.Index).Value IsNot Nothing AndAlso DataGridTipoInventario.Item(0, DataGridTipoInventario.CurrentRow.Index).Value.ToString <> "" Then
             txtID.Text = DataGridTipoInventario.Item(0, DataGridTipoInventario.CurrentRow.Index).Value.ToString
             BuscarTipoInventario()
 

@@ -346,7 +346,7 @@ Public Class FormAltaTipoMovimientoInventario
 
     Private Sub DataGridTipoMovimiento_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridTipoMovimiento.CellDoubleClick
         ' Column 0 of the grid holds the record number. Rows with an empty number are ignored.
-        If DataGridTipoMovimiento.Item(0, Me.DataGridTipoMovimiento.CurrentRow.Index).Value.ToString <> "" Then
+        If DataGridTipoMovimiento.CurrentRow IsNot Nothing AndAlso DataGridTipoMovimiento.Item(0, Me.DataGridTipoMovimiento.CurrentRow.Index).Value.ToString <> "" Then
             txtID.Text = DataGridTipoMovimiento.Item(0, Me.DataGridTipoMovimiento.CurrentRow.Index).Value.ToString
             BuscarTipoMovimientoInventario()
         End If

@@ -293,7 +293,7 @@ Public Class FormAltaUnidades
     End Sub
 
     Private Sub DataGridUnidad_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridUnidad.CellDoubleClick
-        If DataGridUnidad.Item(0, DataGridUnidad.CurrentRow.Index).Value.ToString <> "" Then
+        If DataGridUnidad.CurrentRow IsNot Nothing AndAlso DataGridUnidad.Item(0, DataGridUnidad.CurrentRow.Index).Value.ToString <> "" Then
             txtID.Text = DataGridUnidad.Item(0, DataGridUnidad.CurrentRow.Index).Value.ToString
             BuscarUnidad()
         End If
