@@ -77,6 +77,9 @@ Public Class FormAltaTipoMovimientoInventario
                 End If
             Else
                 resultado = MsgBox("La UNIDAD que quiere actualizar no existe, ¿Desea Guardarla?", MsgBoxStyle.OkCancel, "Puro Pollo")
+                If resultado = MsgBoxResult.Ok Then
+                    resultado1 = Alta()
+                End If
             End If
         End If
 
