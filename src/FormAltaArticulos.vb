@@ -278,7 +278,7 @@ Public Class FormAltaArticulos
 
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "Activa()")
-            MsgBox("No se dio de baja correctamente el Proveedor", , "Puro Pollo ")
+            MsgBox("No se activó correctamente el Proveedor", , "Puro Pollo ")
             Return False
         End Try
         Return True

@@ -102,7 +102,7 @@ Public Class FormAltaCiudad
             cnx.Bitacora(txtID.Text, "ciudad", "UPDATE")
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "ActivaCiudad()")
-            MsgBox("No se pudo dar de baja correctamente la ciudad", , "Puro pollo")
+            MsgBox("No se pudo activar correctamente la ciudad", , "Puro pollo")
             Return False
         End Try
         Return True

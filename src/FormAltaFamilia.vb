@@ -173,7 +173,7 @@ Public Class FormAltaFamilia
                                                       " where id_familia= '" & Escapar(txtID.Text) & "' ;", False)
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "ActivaFamilia()")
-            MsgBox("No se pudo dar de baja correctamente a la Familia", MsgBoxStyle.OkOnly, "Puro Pollo")
+            MsgBox("No se pudo activar correctamente a la Familia", MsgBoxStyle.OkOnly, "Puro Pollo")
             Return False
         End Try
         Return True

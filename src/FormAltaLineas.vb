@@ -62,7 +62,7 @@ Public Class FormAltaLineas
             cnx.Bitacora(CInt(txtID.Text), "linea", "UPDATE")
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "ActivaLinea()")
-            MsgBox("No se pudo dar de baja correctamente a la LINEA", MsgBoxStyle.OkOnly, "Puro Pollo")
+            MsgBox("No se pudo activar correctamente a la LINEA", MsgBoxStyle.OkOnly, "Puro Pollo")
             Return False
         End Try
         Return True

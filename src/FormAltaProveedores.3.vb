@@ -330,7 +330,7 @@ Partial Public Class FormAltaProveedores
                            " actualizacion =now()  where id_proveedor ='" & MySqlHelper.EscapeString(Me.txtID.Text) & "'  ; ", False)
             cnx.Bitacora(Me.txtID.Text, "PROVEEDOR", "UPDATE")
         Catch ex As MySqlException
-            funciones.Mensaje("No se dio de baja correctamente el Proveedor", 1)
+            funciones.Mensaje("No se activo correctamente el Proveedor", 1)
             cnx.Log(ex.Message, Me.Name, "Activar")
             Return False
         Catch ex As Exception

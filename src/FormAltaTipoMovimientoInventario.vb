@@ -197,7 +197,7 @@ Public Class FormAltaTipoMovimientoInventario
         Catch ex As MySql.Data.MySqlClient.MySqlException
 
             cnx.Log(ex.Message(), Me.Name, "Activa()")
-            MsgBox("No se pudo dar de baja correctamente el tipo de Movimiento", , "Puro pollo")
+            MsgBox("No se pudo activar correctamente el tipo de Movimiento", , "Puro pollo")
             Return False
         End Try
         Return True

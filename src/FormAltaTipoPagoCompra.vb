@@ -188,7 +188,7 @@ Public Class FormAltaTipoPagoCompra
             cnx.Bitacora(txtID.Text, "tipopagocompra", "UPDATE")
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Name, "Activa()")
-            MsgBox("No se pudo dar de baja correctamente el TIPO DE PAGO DE COMPRA", MsgBoxStyle.OkOnly, "Puro pollo")
+            MsgBox("No se pudo activar correctamente el TIPO DE PAGO DE COMPRA", MsgBoxStyle.OkOnly, "Puro pollo")
             Return False
         End Try
 

@@ -160,7 +160,7 @@ Public Class FormAltaTipoPagoVenta
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "Activa()")
 
-            MsgBox("No se pudo dar de baja correctamente el TIPO DE PAGO DE COMPRA", 0, "Puro pollo")
+            MsgBox("No se pudo activar correctamente el TIPO DE PAGO DE COMPRA", 0, "Puro pollo")
             Return False
         End Try
         Return True

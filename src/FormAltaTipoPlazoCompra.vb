@@ -175,7 +175,7 @@ Public Class FormAltaTipoPlazoCompra
             cnx.Bitacora(CInt(txtID.Text), "TIPOPLAZOCOMPRA", "UPDATE")
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "Activar()")
-            MsgBox("No se pudo dar de baja correctamente el tipo de Compra", MsgBoxStyle.OkOnly, "Puro pollo")
+            MsgBox("No se pudo activar correctamente el tipo de Compra", MsgBoxStyle.OkOnly, "Puro pollo")
             Return False
         End Try
         Return True

@@ -162,7 +162,7 @@ Public Class FormAltaTipoVenta
             cnx.Bitacora(txtID.Text, "tipoventa", "UPDATE")
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "Activa()")
-            MsgBox("No se pudo dar de baja correctamente el TIPO DE PAGO DE COMPRA", MsgBoxStyle.OkOnly, "Puro pollo")
+            MsgBox("No se pudo activar correctamente el TIPO DE PAGO DE COMPRA", MsgBoxStyle.OkOnly, "Puro pollo")
             Return False
         End Try
         Return True

@@ -173,7 +173,7 @@ Public Class FormAltaUnidades
             cnx.Bitacora(CInt(txtID.Text), "unidad", "UPDATE")
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "ActivarUnidades()")
-            MsgBox("No se pudo dar de baja correctamente la Unidad", vbOKOnly, "Puro Pollo")
+            MsgBox("No se pudo activar correctamente la Unidad", vbOKOnly, "Puro Pollo")
             Return False
         End Try
 

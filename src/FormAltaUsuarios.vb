@@ -305,7 +305,7 @@ Public Class FormAltaUsuarios
             cnx.Bitacora(CInt(txtID.Text), "USUARIO", "UPDATE")      'BITACORA
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "ActivarUsuario()")
-            MsgBox("No se dio de baja correctamente el Usuario. 'Sub ActualizarUsuario, Detalle'", vbCritical, "Puro Pollo")
+            MsgBox("No se activo correctamente el Usuario. 'Sub ActualizarUsuario, Detalle'", vbCritical, "Puro Pollo")
         End Try
     End Sub
 
