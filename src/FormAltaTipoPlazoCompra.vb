@@ -267,6 +267,7 @@ Public Class FormAltaTipoPlazoCompra
     Private Sub finalizar(ByVal sender As System.Object, ByVal e As System.EventArgs)
         limpiar()
         FormAltaTipoPlazoCompra_Load(sender, e)
+        MostrarBotones()
         MostrarID()
     End Sub
 
