@@ -137,7 +137,7 @@ Public Class FormAltaColonias
                                                      "id_sucursalactualiza = " & ModuloVariablesGlobales.IDSucursal & ", " &
                                                      "actualizacion = now()," &
                                                      colorSql &
-                                                     "status = 1 " &
+                                                     "status = " & If(activo, 1, 0) & " " &
                                                      "where id_colonia= '" & txtID.Text & "' " &
                                                     "and id_sucursal='" & lblIDColoniaSucursal.Text & "' " &
                                                      "; ", False)

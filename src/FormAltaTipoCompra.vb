@@ -191,7 +191,7 @@ Public Class FormAltaTipoCompra
             cnx.manipuladorDatos(" update tipocompra set " & _
                                 " tipo = '" & EscaparSql(txtCompra.Text) & "', " & _
                                 " actualizacion = now(), " & _
-                                " status = 1" & _
+                                " status = " & If(activo, 1, 0) & _
                                 " where id_tipocompra=" & CInt(txtID.Text) & "; ", False)
             cnx.Bitacora(CInt(txtID.Text), "TIPOCOMPRA", "UPDATE")
         Catch ex As MySql.Data.MySqlClient.MySqlException

@@ -206,9 +206,7 @@ Public Class FormAltaTipoInventario
     Private Function Modifica() As Boolean 'ACTUALIZA
         ' en el try intentará ejecutar lo que está adentro, si no funciona marcara error en el catch
         Try
-            ' Saving an edit also sets status back to 1, so modifying a deactivated record
-            ' reactivates it.
-            cnx.manipuladorDatos(" update tipoinventario set  tipo = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtInventario.Text) & "',  dias = '" & numericRango.Value & "',  actualizacion = now(),  status = 1 where id_tipoinventario=" & IdTipoInventarioSql() & "; ", False)
+            cnx.manipuladorDatos(" update tipoinventario set  tipo = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtInventario.Text) & "',  dias = '" & numericRango.Value & "',  actualizacion = now(),  status = " & If(activo, 1, 0) & " where id_tipoinventario=" & IdTipoInventarioSql() & "; ", False)
             cnx.Bitacora(CInt(txtID.Text), "TIPOINVENTARIO", "UPDATE")
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "Modifica()")

@@ -196,16 +196,13 @@ Public Class FormAltaTipoPagoCompra
 
     End Function
 
-    ''' <summary>
-    ''' Saving always sets status back to 1, so modifying an inactive type also reactivates it.
-    ''' </summary>
     Private Function Modificar() As Boolean
         Try
 
             cnx.manipuladorDatos(" update tipopagocompra set " & _
                                  " tipo = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtPago.Text) & "', " & _
                                   " actualizacion = now(), " & _
-                                  " status = 1 where id_tipopagocompra=" & IdTipoPago() & "; ", False)
+                                  " status = " & If(activo, 1, 0) & " where id_tipopagocompra=" & IdTipoPago() & "; ", False)
             cnx.Bitacora(txtID.Text, "tipopagocompra", "UPDATE")
             Return True
 

@@ -167,12 +167,10 @@ Public Class FormAltaTipoPagoVenta
     End Function
     Private Function Modificar() As Boolean
         Try
-            ' status is also set to 1, so saving changes to a deactivated option makes it active
-            ' again.
             cnx.manipuladorDatos(" update tipopagoventa set " & _
           " tipo = '" & MySqlHelper.EscapeString(txtPago.Text) & "', " & _
                                   " actualizacion = now(), " & _
-                                  " status = 1" & _
+                                  " status = " & If(activo, 1, 0) & _
                                   " where id_tipopagoventa=" & IdConsulta() & "; ", False)
             cnx.Bitacora(txtID.Text, "tipopagoventa", "UPDATE")
         Catch ex As MySqlException

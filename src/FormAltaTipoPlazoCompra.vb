@@ -183,13 +183,11 @@ Public Class FormAltaTipoPlazoCompra
 
     Private Function Modificar() As Boolean
         Try
-            ' Saving an edit also writes status = 1, so modifying a deactivated term reactivates
-            ' it.
             cnx.manipuladorDatos(" update tipoplazocompra set " & _
                                  " cantidad = '" & NumericPlazo.Value & "', " & _
                                  " plazo = '" & MySqlHelper.EscapeString(txtPlazo.Text) & "', " & _
                                  " actualizacion = now(), " & _
-                                 " status = 1 where id_tipoplazocompra=" & IdComoLiteral() & "; ", False)
+                                 " status = " & If(activo, 1, 0) & " where id_tipoplazocompra=" & IdComoLiteral() & "; ", False)
             cnx.Bitacora(CInt(txtID.Text), "TIPOPLAZOCOMPRA", "UPDATE")
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "Modificar()")

@@ -172,7 +172,7 @@ Public Class FormAltaTipoVenta
             Dim res As Integer = cnx.manipuladorDatos(" update tipoventa set " & _
                                                       " tipo = '" & MySqlHelper.EscapeString(txtTipoVenta.Text) & "', " & _
                                                       " actualizacion = now(), " & _
-                                                      " status = 1" & _
+                                                      " status = " & If(activo, 1, 0) & _
                                                       " where id_tipoventa='" & MySqlHelper.EscapeString(txtID.Text) & "'; ", False)
 
             cnx.Bitacora(txtID.Text, "tipoventa", "UPDATE")
@@ -218,6 +218,8 @@ Public Class FormAltaTipoVenta
             cnx.Desconectar()
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "BuscarTipoVenta()")
+            If data IsNot Nothing Then data.Close()
+            cnx.Desconectar()
             MsgBox("No se cargo correctamente el tipo de Venta", MsgBoxStyle.OkOnly, "Puro Pollo")
         End Try
     End Sub

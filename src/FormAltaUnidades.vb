@@ -183,11 +183,10 @@ Public Class FormAltaUnidades
     Private Function ActualizarUnidades() As Boolean
 
         Try
-            ' Every edit also writes status=1, so saving a deactivated unit reactivates it.
             cnx.manipuladorDatos("update unidad set " & _
                         " unidad = '" + MySqlHelper.EscapeString(txtUnidad.Text) + "', " & _
                         " actualizacion = now(), " & _
-                        " status=1, " & _
+                        " status=" & If(activo, 1, 0) & ", " & _
                         " contenedor = 1 " & _
                         " where id_unidad= '" + MySqlHelper.EscapeString(txtID.Text) + "' " & _
                          "  ; ", False)

@@ -543,4 +543,16 @@ Public Class SistemaTests
         Assert.Contains(nombre, Excel(Function(p) p.tFormAltaTipoPagoVenta, Function(f As FormAltaTipoPagoVenta) f.TSExcel))
     End Sub
 
+    <Fact>
+    Public Sub J020_RenombrarUnTipoDeVentaInactivoLoDejaInactivo()
+        Dim nombre = "T" & Now.Ticks
+        Dim id = Dato("insert into tipoventa set tipo = @0, status = 0", nombre)
+        Menu(Function(p) p.tFormAltaTipoVenta, Sub(f As FormAltaTipoVenta)
+                                       f.txtID.Text = CStr(id) : Evento(f.txtID, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                                       Assert.Equal("Activar", f.TSEliminar.Text)
+                                       f.txtTipoVenta.Text = nombre & " M" : f.TSGuardar.PerformClick()
+                                   End Sub)
+        Assert.Equal(nombre & " M 0", CStr(Valor("select concat(tipo, ' ', status) from tipoventa where id_tipoventa = @0", id)))
+    End Sub
+
 End Class
