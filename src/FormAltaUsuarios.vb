@@ -568,7 +568,6 @@ Public Class FormAltaUsuarios
         If e.KeyCode = Keys.Enter Then
             If Not txtLimiteCaja.Text = "" Then
                 limitecaja = txtLimiteCaja.Text
-                MsgBox(limitecaja)
                 txtLimiteCaja.Text = Format(CDbl(txtLimiteCaja.Text), "##0.00")
             End If
         End If
