@@ -364,10 +364,12 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
 
             PintarGrid()
         Catch ex As MySqlException
-            ' Errors are only logged. No message is shown, and the grid is not rebound.
+            ' Errors are logged and shown, and the grid is not rebound.
             cnx.Log(ex.Message, Me.Name, "IniciarAnalisis")
+            MessageBox.Show("Error al realizar el análisis: " & ex.Message, "Análisis", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "IniciarAnalisis")
+            MessageBox.Show("Error al realizar el análisis: " & ex.Message, "Análisis", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class

@@ -140,9 +140,9 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
 
 
                         ' Values are placed by position, so their order must match the column
-                        ' order of AnalisisTableTicket. The final value is reader column 11 taken
-                        ' as read, without the DBNull-to-zero step, so it can hold DBNull.
-                        AnalisisTableTicket.Rows.Add(rs.GetValue(0), dMostrador, dMostradorTarjeta, dTelefonoSuma, dTelefonoTarjetan, dTelefonoAPP, telefonoATPtarjeta, telefonoATPtarjetacomision, dConsumo, dConsumoTarjeta, dTodoPagado, dTodoPagadoTarjeta, dCortesia, rs.GetValue(11))
+                        ' order of AnalisisTableTicket. The final value is reader column 13 (ESTADO)
+                        ' taken as read, without the DBNull-to-zero step, so it can hold DBNull.
+                        AnalisisTableTicket.Rows.Add(rs.GetValue(0), dMostrador, dMostradorTarjeta, dTelefonoSuma, dTelefonoTarjetan, dTelefonoAPP, telefonoATPtarjeta, telefonoATPtarjetacomision, dConsumo, dConsumoTarjeta, dTodoPagado, dTodoPagadoTarjeta, dCortesia, rs.GetValue(13))
                     Loop
 
                 End If
@@ -187,8 +187,10 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
             colorearceldas()
         Catch ex As MySqlException
             cnx.Log(ex.Message, Name, "IniciarAnalisisporTicket")
+            MessageBox.Show("Error al realizar el análisis: " & ex.Message, "Análisis", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Catch ex As Exception
             cnx.Log(ex.Message, Name, "IniciarAnalisisporTicket")
+            MessageBox.Show("Error al realizar el análisis: " & ex.Message, "Análisis", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -201,10 +203,10 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
         Try
 
             For i = 0 To DataGridporTicket.Rows.Count - 1
-                ' A row turns red when its cell at index 12 holds anything other than DBNull. A
+                ' A row turns red when its cell at index 13 holds anything other than DBNull. A
                 ' zero counts as a value. The cell index follows the grid's column order, not the
                 ' column names.
-                If DataGridporTicket.Rows(i).Cells(12).Value IsNot DBNull.Value Then
+                If DataGridporTicket.Rows(i).Cells(13).Value IsNot DBNull.Value Then
                     For Each cell As DataGridViewCell In DataGridporTicket.Rows(i).Cells
                         cell.Style.BackColor = Color.Red
                         cell.Style.ForeColor = Color.White

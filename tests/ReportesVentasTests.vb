@@ -329,4 +329,26 @@ Public Class ReportesVentasTests
         Assert.Equal(filas(0), filas(1))
     End Sub
 
+    <Fact>
+    Public Sub J137_AnalisisPorTicket_NoMarcaEnRojoLosTicketsVigentes()
+        Dim folio = Venta("ANALISIS TICKET", 26, 1, 1, 80, "2020-08-10 12:00:00")
+        Dato("insert into ventadetallepago set id_sucursal = 26, id_venta = @0, id_ventasucursal = 26, id_tipopagoventa = 1, importereal = 80, id_remoto = 0, fechaalta = '2020-08-10 12:00:00', status = 1", folio)
+        Dim rojas As New List(Of String)
+        Responder(EnMexico(Sub()
+                               Dim f As New FormAnalisisDetalleVentaNuevo
+                               f.Show() : System.Windows.Forms.Application.DoEvents()
+                               f.CheckPorTicket.Checked = True
+                               f.ComboSucursal.SelectedValue = 26
+                               f.DateTimeFecha.Value = #8/10/2020# : f.DateTimeFechaFin.Value = #8/10/2020#
+                               f.btnBuscar.PerformClick()
+                               For Each r As DataGridViewRow In f.DataGridporTicket.Rows
+                                   If r.Cells(0).Style.BackColor = Drawing.Color.Red Then rojas.Add(CStr(r.Cells(0).Value))
+                               Next
+                               Assert.Equal(2, f.DataGridporTicket.Rows.Count)
+                               f.Close()
+                           End Sub))
+        ' A ticket row is red only when the sale is cancelled; a sale in force and the totals row are not.
+        Assert.Empty(rojas)
+    End Sub
+
 End Class
