@@ -138,11 +138,12 @@ GROUP BY IFNULL(v.id_sucursal,0));
 /*RAPPI TARJETA DE CREDITO 2*/
 DROP TEMPORARY TABLE IF EXISTS `TRappiTC2`;
 CREATE TEMPORARY TABLE TRappiTC2 AS (
-SELECT SUM(importereal) + (IFNULL(so2.sobranteTarjeta,0)) venta, IFNULL(v.id_sucursal,0) id_sucursal
+SELECT SUM(importereal) + (IF(rt.id_sucursal IS NULL, IFNULL(so2.sobranteTarjeta,0), 0)) venta, IFNULL(v.id_sucursal,0) id_sucursal
 FROM venta v
 INNER JOIN ventadetallepago vdp ON (vdp.id_venta = v.id_venta AND vdp.id_ventasucursal = v.id_sucursal)
 INNER JOIN caja c ON (c.id_caja = v.id_caja AND c.id_sucursal = v.id_cajasucursal)
 LEFT JOIN TSobranteTarjeta so2 ON (so2.id_sucursal = v.id_sucursal)
+LEFT JOIN TRappiTC rt ON (rt.id_sucursal = v.id_sucursal)
 WHERE v.status = 1 AND vdp.status = 1 AND vdp.ID_TIPOPAGOVENTA = 2 AND vdp.id_remoto = 0 AND (vdp.codigoout IS NULL OR vdp.codigoout = '') AND c.corte = 1 
 AND c.status = 1 AND DATE(v.fechaalta) between '" & FechaA & "' and '" & FechaAFin & "' AND v.EsRappi = 1
 GROUP BY IFNULL(v.id_sucursal,0));
@@ -194,7 +195,10 @@ DROP TEMPORARY TABLE IF EXISTS `TAntiRollo`;
 DROP TEMPORARY TABLE IF EXISTS `TAntiRolloTC`; 
 DROP TEMPORARY TABLE IF EXISTS `TAntiRolloEFETC`;
 DROP TEMPORARY TABLE IF EXISTS `TRappiEFECT`;
-DROP TEMPORARY TABLE IF EXISTS `TRappiTC`;"
+DROP TEMPORARY TABLE IF EXISTS `TRappiTC`;
+DROP TEMPORARY TABLE IF EXISTS `TRappiEFECT2`;
+DROP TEMPORARY TABLE IF EXISTS `TRappiTC2`;
+DROP TEMPORARY TABLE IF EXISTS `TSobranteTarjeta`;"
             Else
                 Consulta = "select lpad(v.id_venta, 8, '0') as folio, sum(CASE WHEN tv.mostrador = 1 and v.todopagado = 0 and vdp.ID_TIPOPAGOVENTA = 1 and v.status = 1 and vdp.status = 1 THEN ifnull(vdp.importereal, 0) ELSE 0 END) as 'MOSTRADOR', sum(CASE WHEN tv.mostrador = 1 and v.todopagado = 0 and vdp.ID_TIPOPAGOVENTA = 2 and v.status = 1 and vdp.status = 1 AND (vdp.codigoout IS NULL OR vdp.codigoout = '') THEN ifnull(vdp.importereal, 0) ELSE 0 END) as 'MOSTRADORTARJETA', sum(CASE WHEN tv.domicilio = 1 and v.todopagado = 0 and vdp.ID_TIPOPAGOVENTA = 1 THEN ifnull(vdp.importereal, 0) ELSE 0 END) as 'DOMICILIO', sum(CASE WHEN tv.domicilio = 1 and v.todopagado = 0 and vdp.ID_TIPOPAGOVENTA = 2 AND vdp.id_remoto = 0 and (vdp.codigoout is null or vdp.codigoout = '') THEN ifnull(vdp.importereal, 0) ELSE 0 END) as 'DOMICILIOTARJETA', sum(CASE WHEN tv.domicilio = 1 and v.todopagado = 0 and vdp.ID_TIPOPAGOVENTA = 1 AND vdp.id_remoto <> 0 THEN ifnull(vdp.importereal, 0) ELSE 0 END) as 'APPDOMICILIO', sum(CASE WHEN tv.domicilio = 1 and v.todopagado = 0 and vdp.ID_TIPOPAGOVENTA = 2 AND vdp.id_remoto <> 0 THEN ifnull(vdp.importereal, 0) ELSE 0 END) as 'APPTARJETA', sum(CASE WHEN tv.domicilio = 1 and v.todopagado = 0 and vdp.ID_TIPOPAGOVENTA = 2 AND vdp.id_remoto <> 0 THEN ROUND((IFNULL(vdp.importereal, 0) * 0.029 + 2.5) * 1.16,4) ELSE 0 END) as 'APPCOMISION', sum(CASE WHEN tv.consumo = 1 and v.todopagado = 0 and vdp.ID_TIPOPAGOVENTA = 1 and v.status = 1 and vdp.status = 1 THEN ifnull(vdp.importereal, 0) ELSE 0 END) as 'CONSUMO', sum(CASE WHEN tv.consumo = 1 and v.todopagado = 0 and vdp.ID_TIPOPAGOVENTA = 2 and v.status = 1 and vdp.status = 1 THEN ifnull(vdp.importereal, 0) ELSE 0 END) as 'CONSUMOTARJETA', sum(CASE WHEN v.todopagado = 1 and vdp.ID_TIPOPAGOVENTA = 1 and v.status = 1 and vdp.status = 1 THEN ifnull(vdp.importereal, 0) ELSE 0 END) as 'TODOPAGADO', sum(CASE WHEN v.todopagado = 1 and vdp.ID_TIPOPAGOVENTA = 2 and v.status = 1 and vdp.status = 1 THEN ifnull(vdp.importereal, 0) ELSE 0 END) as 'TODOPAGADOTARJETA', sum(CASE WHEN CORTESIA = 1 and v.todopagado = 0 THEN ifnull(vdp.importereal, 0) ELSE 0 END) AS 'CORTESIA', if(v.status = 0, 'CANCELADO', null) as 'ESTADO' from venta v inner join ventadetallepago vdp ON v.id_venta = vdp.id_venta and v.id_sucursal = vdp.id_sucursal inner join tipoventa tv ON v.ID_TIPOVENTA = tv.ID_TIPOVENTA where v.id_sucursal ='" & ComboSucursal.SelectedValue & "' and v.status = 1 and date(v.fechaalta) between '" & FechaA & "' and '" & FechaAFin & "' group by v.id_venta"
             End If
