@@ -72,6 +72,8 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
         ' Prints one uncollated copy straight to the default printer with no preview. A page range
         ' of 0 to 0 prints all pages.
         Reporte1.PrintToPrinter(1, False, 0, 0)
+        Reporte1.Close()
+        Reporte1.Dispose()
 
     End Sub
     Private Sub TSSalir_Click(sender As System.Object, e As System.EventArgs) Handles TSSalir.Click
@@ -161,6 +163,8 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
                     ' The preview is modal, so the article report prints only after the preview
                     ' window is closed.
                     FormReporte.ShowDialog()
+                    Reporte1.Close()
+                    Reporte1.Dispose()
                     'PRINT REPORTE DE ARTICULOS
                     If ImprimirTodo = True Then
                         ImprimirAnalisisArticulos(FechaA)
@@ -197,10 +201,10 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
                     Next
                     Reporte1 = New CrystalReportAnalisisVentaTicket
                     Reporte1.Refresh()
-                    ' The ticket report takes the branch and date from the controls as they are
-                    ' now. The branch report instead uses the Sucursal and FechaA fields.
-                    PARAMETRO1.Value = ComboSucursal.Text
-                    PARAMETRO2.Value = funciones.ConvertirFechaaMysql(DateTimeFecha.Text)
+                    ' The ticket report, like the branch report, uses the Sucursal and FechaA
+                    ' fields.
+                    PARAMETRO1.Value = Sucursal
+                    PARAMETRO2.Value = FechaA
                     Reporte1.SetDataSource(DS1)
                     Reporte1.SetParameterValue("SUCURSAL", PARAMETRO1)
                     Reporte1.SetParameterValue("FECHA", PARAMETRO2)
@@ -220,6 +224,8 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
                     FormReporte.CrystalReportViewer1.ReportSource = Reporte1
                     ' In ticket mode the report goes straight to the printer, with no preview.
                     Reporte1.PrintToPrinter(1, False, 0, 0)
+                    Reporte1.Close()
+                    Reporte1.Dispose()
                     ShowMessage.ShowMsg("Análisis Impreso Correctamente", ShowMsgImage.Info)
                 End If
             End If
