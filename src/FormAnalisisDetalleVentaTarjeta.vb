@@ -101,9 +101,10 @@ Public Class FormAnalisisDetalleVentaTarjeta
                 End If
             Next
         Catch MyEx As MySql.Data.MySqlClient.MySqlException
-            ' Errors are only logged. If the query fails before binding, the grid keeps the empty
-            ' table that limpiar bound.
+            ' Database errors are logged and shown to the user. If the query fails before binding,
+            ' the grid keeps the empty table that limpiar bound.
             cnx.Log(MyEx.Message, Me.Name, "IniciarAnalisis")
+            MessageBox.Show("No se pudo obtener la información del reporte.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "IniciarAnalisis")
         End Try
@@ -144,6 +145,7 @@ Public Class FormAnalisisDetalleVentaTarjeta
             Next
         Catch MyEx As MySql.Data.MySqlClient.MySqlException
             cnx.Log(MyEx.Message, Me.Name, "IniciarAnalisis")
+            MessageBox.Show("No se pudo obtener la información del reporte.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "IniciarAnalisis")
         End Try
