@@ -763,6 +763,8 @@ Public Class FormAnalisisDetallesVenta
                     FormReporte.CrystalReportViewer1.ReportSource = report
                     ' Prints one copy, uncollated; a start and end page of 0 print every page.
                     report.PrintToPrinter(1, False, 0, 0)
+                    report.Close()
+                    report.Dispose()
 
                     funciones.Mensaje("Analisis Impreso Correctamente", 1)
                 End If
@@ -790,10 +792,9 @@ Public Class FormAnalisisDetallesVenta
                     reportTicket.Refresh()
 
 
-                    ' The per-ticket header takes branch and date from the controls as they are
-                    ' now, not from the last search.
-                    Sucursal.Value = ComboSucursal.Text
-                    Fecha.Value = funciones.ConvertirFechaaMysql(DateTimeFecha.Text)
+                    ' The per-ticket header uses the branch and date saved by the last search.
+                    Sucursal.Value = Me.Sucursal
+                    Fecha.Value = FechaA
                     reportTicket.SetDataSource(AnalisisDetalleTicketDataSet)
                     reportTicket.SetParameterValue("SUCURSAL", Sucursal)
                     reportTicket.SetParameterValue("FECHA", Fecha)
@@ -813,6 +814,8 @@ Public Class FormAnalisisDetallesVenta
 
                     FormReporte.CrystalReportViewer1.ReportSource = reportTicket
                     reportTicket.PrintToPrinter(1, False, 0, 0)
+                    reportTicket.Close()
+                    reportTicket.Dispose()
 
                     funciones.Mensaje("Analisis Impreso Correctamente", 1)
                 End If
@@ -951,6 +954,8 @@ Public Class FormAnalisisDetallesVenta
 
                 FormReporte.CrystalReportViewer1.ReportSource = report
                 report.PrintToPrinter(1, False, 0, 0)
+                report.Close()
+                report.Dispose()
 
             Else
 
@@ -992,6 +997,8 @@ Public Class FormAnalisisDetallesVenta
 
                 FormReporte.CrystalReportViewer1.ReportSource = reportTicket
                 reportTicket.PrintToPrinter(1, False, 0, 0)
+                reportTicket.Close()
+                reportTicket.Dispose()
             End If
 
         Catch myex As MySqlException
