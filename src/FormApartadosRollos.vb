@@ -176,6 +176,8 @@ GROUP BY id_sucursal,TOTALES;"
                             ' matches a numeric 19.
                             If trow("id_sucursal") = renglon("id_sucursal") Then
                                 renglon("MERMA") = trow("CANTIDAD")
+                                datatable3.Rows.Remove(trow)
+                                Exit For
                             End If
                         End If
                     End If
@@ -192,6 +194,8 @@ GROUP BY id_sucursal,TOTALES;"
                 For Each trow In datatable2.Rows
                     If trow("id_sucursal") = renglon("id_sucursal") Then
                         renglon("MOSTRADOR") = trow("CANTIDAD")
+                        datatable2.Rows.Remove(trow)
+                        Exit For
                     End If
                 Next
             Next
@@ -202,19 +206,27 @@ GROUP BY id_sucursal,TOTALES;"
                 For Each trow In datatable4.Rows
                     If trow("id_sucursal") = renglon("id_sucursal") Then
                         renglon("CORTESIAS") = trow("CANTIDAD")
+                        datatable4.Rows.Remove(trow)
+                        Exit For
                     End If
                 Next
             Next
             'SE OBTIENE LA CANTIDAD QUE SE ENTREGO CON ANTICIPO YA VALIDADO EN EL MODULO CAJA
-            consulta = "SELECT T.id_sucursal, SUM(a.anticipo) AS anticipo FROM anticipos a  INNER JOIN (select P.id_pedidoespecial, p.id_sucursalenviar id_sucursal               from pedidoespecial p                inner join pedidoespecialdetalle pd on pd.id_pedidoespecial = p.id_pedidoespecial  AND p.id_sucursal = pd.id_sucursal               where pd.id_articulo = 598 AND DATE(p.fechaalta) and p.status = 1 and pd.status = 1) T ON T.id_pedidoespecial = a.id_pedidoespecial WHERE DATE(a.fechaalta) BETWEEN '" & funciones.ConvertirFechaaMysql(dtInicio.Value) & "' AND '" & funciones.ConvertirFechaaMysql(dtFinal.Value) & "' AND status = 1 GROUP BY T.id_sucursal;"
+            consulta = "SELECT T.id_sucursal, SUM(a.anticipo) AS anticipo FROM anticipos a  INNER JOIN (select DISTINCT P.id_pedidoespecial, p.id_sucursalenviar id_sucursal               from pedidoespecial p                inner join pedidoespecialdetalle pd on pd.id_pedidoespecial = p.id_pedidoespecial  AND p.id_sucursal = pd.id_sucursal               where pd.id_articulo = 598 AND DATE(p.fechaalta) and p.status = 1 and pd.status = 1) T ON T.id_pedidoespecial = a.id_pedidoespecial WHERE DATE(a.fechaalta) BETWEEN '" & funciones.ConvertirFechaaMysql(dtInicio.Value) & "' AND '" & funciones.ConvertirFechaaMysql(dtFinal.Value) & "' AND status = 1 GROUP BY T.id_sucursal;"
             datatable4 = cnx.DataTable(consulta)
-            ' Each matching branch row has its ANTICIPOS value replaced by the sum of advances in
-            ' the range. The column is found by name, and DataTable column names ignore case, so
+            ' The first matching branch row has the sum of advances in the range added to its
+            ' ANTICIPOS value. The column is found by name, and DataTable column names ignore case, so
             ' ANTICIPO here refers to anticipo.
             For Each renglon In datatable.Rows
                 For Each trow In datatable4.Rows
                     If trow("id_sucursal") = renglon("id_sucursal") Then
-                        renglon("ANTICIPOS") = trow("ANTICIPO")
+                        If renglon("ANTICIPOS") Is DBNull.Value Then
+                            renglon("ANTICIPOS") = trow("ANTICIPO")
+                        Else
+                            renglon("ANTICIPOS") = CDec(renglon("ANTICIPOS")) + CDec(trow("ANTICIPO"))
+                        End If
+                        datatable4.Rows.Remove(trow)
+                        Exit For
                     End If
                 Next
             Next
