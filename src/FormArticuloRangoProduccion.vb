@@ -103,7 +103,7 @@ Public Class FormArticuloRangoProduccion
 
     Private Sub btnBuscarProveedor_Click(sender As Object, e As EventArgs) Handles btnBuscarProveedor.Click
         ClassBusquedas.MuestraArticulo(cnx.DataTable(" select id_articulo as num, nombre, clave,unidad from articulo a left join unidad u on (u.id_unidad = a.id_unidad) where a.status=1;"), lblIDArticulo, txtNombre, 0, 1, Me, 5, Nothing, 0)
-        MostrarRango()
+        If lblIDArticulo.Text.Length > 0 Then MostrarRango()
     End Sub
 
     Sub Mostrarunidad()
@@ -148,8 +148,8 @@ Public Class FormArticuloRangoProduccion
                 For Each row In DataGridUnidades.Rows
                     cnx.manipuladorDatos("insert into articulorangoproduccion set id_articulo = " & row.Cells("id_articulo").Value & ", " & " id_unidad = " & row.Cells("id_unidad").Value & ", " & " rango = " & FormatoRango(row.Cells("rangosalida").Value) & ", " & " fechaalta = now(), " & " ventaalmacen =" & row.Cells("venta").Value & "," & " status = 1" & ";", False)
                 Next
+                limpiargrid()
             End If
-            limpiargrid()
         Catch sqlExc As MySqlException
             cnx.Log(sqlExc.Message, Me.Name, "Insertar")
         Catch ex As Exception

@@ -577,6 +577,21 @@ Public Class CatalogosTests
                 r.TSInsertar.PerformClick()
             End Sub)
         Assert.Equal(5D, CDec(Valor("select rango from articulorangoproduccion where status = 1 and id_articulo = @0", muslo)))
+        ' Answering no to the confirmation keeps the ranges listed in the grid, unsaved.
+        Dim ala = Articulo("ALA J023"), filas As Integer
+        textos = Menu(Ventanas.FormPrincipal.tFormArticuloRangoProduccion,
+            Sub(f)
+                Dim r As FormArticuloRangoProduccion = f
+                Elegir(Sub() r.btnBuscarProveedor.PerformClick(), ala)
+                r.txtCantidadSalida.Text = "1" : r.txtRangoSalida.Text = "3"
+                r.ComboUnidadSalida.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = @0", ala))
+                r.btnAgregar.PerformClick()
+                r.TSInsertar.PerformClick()
+                filas = r.DataGridUnidades.Rows.Count
+            End Sub, DialogResult.Cancel)
+        Assert.Equal({"¿Desea dar de alta los rangos de articulos?"}, textos)
+        Assert.Equal(1, filas)
+        Assert.Equal("0", CStr(Valor("select count(*) from articulorangoproduccion where id_articulo = @0", ala)))
     End Sub
 
 End Class
