@@ -39,8 +39,8 @@ Public Class FormArticuloporSucursal
                         Next
                     End If
                 Next
-                ' Shown whenever rows exist, even if a save failed, because guardar logs its own
-                ' errors instead of raising them.
+                ' Shown only when every save succeeded, because guardar logs its errors and
+                ' raises them again.
                 MsgBox("Se actualizarón los registros con éxito", vbInformation, "RELACION ARTICULO POR SUCURSAL")
 
                 txtArticulo.Text = ""
@@ -50,6 +50,7 @@ Public Class FormArticuloporSucursal
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSGuardar_Click")
+            MsgBox("No se pudieron actualizar todos los registros", vbCritical, "RELACION ARTICULO POR SUCURSAL")
         End Try
 
     End Sub
@@ -78,7 +79,7 @@ Public Class FormArticuloporSucursal
                 dtSucursal.Rows.Clear()
             End If
 
-            dtr = cnx.consulta("select id_sucursal,clave from sucursal where status = 1 and venta=1 or servidor =1;")
+            dtr = cnx.consulta("select id_sucursal,clave from sucursal where status = 1 and (venta=1 or servidor =1);")
             If dtr.HasRows Then
                 Do While dtr.Read
                     dtSucursal.Rows.Add(dtr.GetValue(0), dtr.GetValue(1))
@@ -94,7 +95,7 @@ Public Class FormArticuloporSucursal
                 " sucursal s " & _
                 "ON aps.ID_SUCURSAL = s.ID_SUCURSAL " & _
                 "where id_articulo=a.id_articulo and s.id_sucursal='" & drSuc(0) & "'" & _
-                " limit 1),0) as " & drSuc(1) & " "
+                " limit 1),0) as `" & drSuc(1) & "` "
             Next
 
             ' With two branches whose claves are A and B, this reads "select 0 as editado,
@@ -211,6 +212,7 @@ Public Class FormArticuloporSucursal
         Catch ex As Exception
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "guardar()")
+            Throw
         End Try
 
     End Sub
