@@ -96,7 +96,13 @@ Public Class FormArticulosExluidos
 
             ' lbl_IDArticulo is hidden and holds the id chosen in the search list; a non-numeric
             ' value makes CLng throw, and the error is logged.
+            Dim Existe As Boolean = False
             If lbl_IDArticulo.Text <> "" Then
+                For Each r As DataGridViewRow In dgvArticulos.Rows
+                    If Convert.ToString(r.Cells(0).Value) = CLng(lbl_IDArticulo.Text).ToString() Then Existe = True
+                Next
+            End If
+            If lbl_IDArticulo.Text <> "" AndAlso Not Existe Then
 
                 'Se Carga la Información de los Articulos
                 Query = "Select id_articulo, clave, nombre, costo From articulo where id_articulo = " & CLng(lbl_IDArticulo.Text)
@@ -227,7 +233,7 @@ Public Class FormArticulosExluidos
     End Function
 
     Private Sub dgvArticulos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvArticulos.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso dgvArticulos.CurrentRow IsNot Nothing Then
             ' Delete toggles the mark; nothing leaves the grid until the save.
             If dgvArticulos.Rows.Item(dgvArticulos.CurrentRow.Index).Cells("eliminar").Value = 0 Then
                 dgvArticulos.CurrentRow.DefaultCellStyle.BackColor = Color.Red
