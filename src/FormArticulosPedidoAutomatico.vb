@@ -225,6 +225,7 @@ Public Class FormArticulosPedidoAutomatico
                 Dim Consulta As String
                 Dim Estatus As Integer
                 For i As Integer = 0 To dgvDatos.Rows.Count - 1
+                    If dgvDatos.Rows(i).Cells(0).Value = Nothing AndAlso dgvDatos.Rows(i).Cells(7).Value = 1 Then Continue For
                     If dgvDatos.Rows(i).Cells(0).Value = Nothing Then
                         Consulta = "Insert Into pedidoautomatico_manual(id_sucursal, id_articulo, cantidad, " _
                                 & "id_sucursalpedido, status, diapedido) Values (" & ComboSucursal.SelectedValue & ", " & dgvDatos.Rows(i).Cells(1).Value & ", " _
@@ -254,6 +255,7 @@ Public Class FormArticulosPedidoAutomatico
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSGuardar_Click")
+            CargarInfo()
             ShowMessage.ShowMsg("Surgio un error al intentar guardar la información", ShowMsgImage.Critical)
         End Try
     End Sub
@@ -328,7 +330,9 @@ Public Class FormArticulosPedidoAutomatico
         Dim Col As Integer = dgvDatos.CurrentCell.ColumnIndex
         If Col = 3 Then
             Dim i As Integer = dgvDatos.CurrentRow.Index
-            dgvDatos.Item(6, i).Value = (dgvDatos.Item(3, i).Value / dgvDatos.Item(5, i).Value)
+            If IsNumeric(dgvDatos.Item(3, i).Value) AndAlso IsNumeric(dgvDatos.Item(5, i).Value) AndAlso Convert.ToDouble(dgvDatos.Item(5, i).Value) <> 0 Then
+                dgvDatos.Item(6, i).Value = (dgvDatos.Item(3, i).Value / dgvDatos.Item(5, i).Value)
+            End If
 
         End If
     End Sub
