@@ -11,9 +11,9 @@ Public Class FormAsignarFactura
     Private Sub MostrarFacturas()
         Dim sucursal As String = ""
         Dim factura As String = ""
-        Dim dr As MySql.Data.MySqlClient.MySqlDataReader
+        Dim dr As MySql.Data.MySqlClient.MySqlDataReader = Nothing
 
-        If CheckProveedor.Checked Then
+        If CheckProveedor.Checked AndAlso ComboProveedor.SelectedValue IsNot Nothing Then
             ' The supplier id is only appended while the box is ticked, and it requires the combo
             ' to have been filled by CheckProveedor_CheckedChanged.
             sucursal = " and c.id_proveedor = " & ComboProveedor.SelectedValue & " "
@@ -46,12 +46,15 @@ Public Class FormAsignarFactura
 
                 Loop
             End If
-            dr.Close()
-            cnx.Desconectar()
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "MostrarFacturas")
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "MostrarFacturas")
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then
+                dr.Close()
+            End If
+            cnx.Desconectar()
         End Try
     End Sub
 
