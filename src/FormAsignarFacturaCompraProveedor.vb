@@ -137,6 +137,7 @@ Public Class FormAsignarFacturaCompraProveedor
 
         Catch xe As Exception
             cnx.Log(xe.Message, Me.Name, "TSGuardar_Click")
+            ShowMessage.ShowMsg("NO SE PUDO GUARDAR TODA LA INFORMACIÓN, " & vbNewLine & "VERIFIQUE LAS FACTURAS Y GUARDE NUEVAMENTE.", ShowMsgImage.Critical)
         End Try
     End Sub
 
