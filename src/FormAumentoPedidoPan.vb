@@ -49,9 +49,9 @@ INNER JOIN articulo a ON ap.id_articulo = a.id_articulo"
                 Case Else
                     Exit Sub
             End Select
-            ' The text is converted implicitly, so non-numeric input throws before anything is
-            ' written and the error is only logged.
-            Dim cantidad As Integer = txtCantidad.Text
+            ' The text is parsed as a decimal, so non-numeric input throws before anything is
+            ' written and the error is logged and shown to the user.
+            Dim cantidad As String = Decimal.Parse(txtCantidad.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
             Dim id_sucursal As Integer = cmbSucursal.SelectedValue
             Dim tipo_aumento As String = cmbTipoAumento.SelectedItem
             Dim id_usuario As Integer = IDUsuario
@@ -85,6 +85,7 @@ VALUES (" & id_sucursal & "," & id_usuario & "," & id_articulo & ",'" & fechaIni
             cargar()
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "insertarAumento")
+            ShowMessage.ShowMsg("No se pudo guardar el aumento. Favor de verificar", ShowMsgImage.Critical)
         End Try
     End Sub
     Private Sub cargar()

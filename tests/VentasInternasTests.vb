@@ -301,7 +301,11 @@ Public Class VentasInternasTests
                 f.TSGuardar.PerformClick()
                 Dim fila = f.dgvInformacion.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("SUCURSAL").Value) = "SUCURSAL 26")
                 Assert.Equal({"PAN BAGUETTE", "15.0000"}, {CStr(fila.Cells("PRODUCTO").Value), CStr(fila.Cells("AUMENTO").Value)})
+                ' A fractional increase is stored as typed, not rounded to a whole number.
+                f.cmbSucursal.SelectedValue = 26 : f.cmbProducto.SelectedItem = "TORTILLA" : f.txtCantidad.Text = "2.5"
+                f.TSGuardar.PerformClick()
             End Sub)
+        Assert.Equal(2.5D, CDec(Valor("select cantidad from aumentopedidopan where id_sucursal = 26 and id_articulo = 61")))
         Assert.Contains("Seleccione una sucursal. Favor de verificar", textos)
         Assert.Equal("1", CStr(Valor("select count(*) from aumentopedidopan_historico where id_sucursal = 26 and id_articulo = 309")))
     End Sub
