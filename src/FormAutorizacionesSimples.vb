@@ -144,23 +144,29 @@ Public Class FormAutorizacionesSimples
                                               " AND u.usuario ='" & TextoSql(Trim(txtUsuario.Text)) & "' " & _
                                               " limit 0,1; ")
                     End If
+                    If lector.Read() Then
+                        id_usuario = lector.Item(0)
+                        id_sucursal = lector.Item(1)
+                        lector.Close()
+                        permiso = (validarHuel = False OrElse huella.validarHuella(id_usuario, id_sucursal))
+                    Else
+                        lector.Close()
+                    End If
 
                 Case "TESORERIA"
 
-                    If validarHuel = True Then
-                        Dim Us As String = cnx.DevolverCAMPO(Name, "SELECT u.id_usuario" & vbNewLine & _
-                                                             "FROM usuario u" & vbNewLine & _
-                                                             "INNER JOIN perfil p ON p.ID_PERFIL = u.ID_PERFIL" & vbNewLine & _
-                                                             "WHERE u.status = 1 AND p.perfil LIKE '%TESORERIA%' AND u.usuario ='" & TextoSql(Trim(txtUsuario.Text)) & "'")
+                    Dim Us As String = cnx.DevolverCAMPO(Name, "SELECT u.id_usuario" & vbNewLine & _
+                                                         "FROM usuario u" & vbNewLine & _
+                                                         "INNER JOIN perfil p ON p.ID_PERFIL = u.ID_PERFIL" & vbNewLine & _
+                                                         "WHERE u.status = 1 AND p.perfil LIKE '%TESORERIA%' AND u.usuario ='" & TextoSql(Trim(txtUsuario.Text)) & "'")
 
-                        If Us <> "" Then
-                            IDUsuarioTesoreria = Us
-                            permiso = True
-                        Else
-                            IDUsuarioTesoreria = 0
-                            permiso = False
+                    If Us <> "" AndAlso (validarHuel = False OrElse huella.validarHuella(Us, IDSucursal)) Then
+                        IDUsuarioTesoreria = Us
+                        permiso = True
+                    Else
+                        IDUsuarioTesoreria = 0
+                        permiso = False
 
-                        End If
                     End If
 
                 Case "CORTEPERIODOINVENTARIO"
@@ -344,7 +350,7 @@ Public Class FormAutorizacionesSimples
                                                          "WHERE u.status = 1  AND u.usuario ='" & TextoSql(Trim(txtUsuario.Text)) & "'" & vbNewLine & _
                                                          "AND u.id_usuario IN (3582,2472,2475,152,5);")
 
-                    If Us <> "" Then
+                    If Us <> "" AndAlso (validarHuel = False OrElse huella.validarHuella(Us, IDSucursal)) Then
                         IDUsuarioConversionPorCompuesto = Us
                         permiso = True
                     Else
