@@ -17,12 +17,12 @@ Public Class FormAviso
     Private Sub MostrarRecordatorioPagos()
         Try
             ' Paso is 0 once today's day has reached the payment day, else 1. With diapago 15 it
-            ' is 0 on the 20th and 1 on the 10th. Only the month number of inicia is matched
-            ' against now().
+            ' is 0 on the 20th and 1 on the 10th. The month of inicia is matched, in this year or an
+            ' earlier one, against now(); a start moved into a later year waits for it.
             DataGridPagos.DataSource = cnx.DataTable(" select gd.id_gastodetalle,g.gasto,s.nombre as sucursal,gd.diapago,month(inicia) as inicia, if(day(now()) >= gd.diapago,0,1) as paso  from gastodetalle gd " &
                                                      " inner join gasto g on (gd.id_gasto = g.id_gasto)  " &
                                                      " inner join sucursal s on (gd.id_sucursal = s.id_sucursal)  " &
-                                                     " where month(inicia) = month(now()) and gd.status = 1 order by diapago;")
+                                                     " where month(inicia) = month(now()) and year(inicia) <= year(now()) and gd.status = 1 order by diapago;")
             ' The panel is hidden when nothing is pending.
             If DataGridPagos.RowCount > 0 Then
                 PanelPagosPendientes.Visible = True

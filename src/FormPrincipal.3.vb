@@ -439,15 +439,15 @@ Partial Public Class FormPrincipal
 
             DataGridPagos.Visible = True
             ' Lists only active expense details (STATUS = 1) whose INICIA month number equals the
-            ' current month. The year is not compared, so a row from the same month of any year is
-            ' listed. PASO is 0 once today's day of month has reached DIAPAGO, else 1: DIAPAGO 15
+            ' current month, in this year or an earlier one; a start moved into a later year waits
+            ' for it. PASO is 0 once today's day of month has reached DIAPAGO, else 1: DIAPAGO 15
             ' gives PASO 0 on day 15 or 20 and PASO 1 on day 10. The SELECT column order also
             ' fixes the cell indexes that DataGridPagos_DoubleClick reads.
             DataGridPagos.DataSource = cnx.DataTable(" SELECT ID_GASTODETALLE,DETALLE AS GASTO,S.NOMBRE as SUCURSAL,GD.DIAPAGO,MONTH(INICIA) as INICIA, if(DAY(NOW()) >= GD.DIAPAGO,0,1) as PASO " & _
                                                 " FROM gastodetalle GD " & _
                                                 " /*INNER JOIN GASTO G ON (GD.ID_GASTO = G.ID_GASTO)*/ " & _
                                                 " INNER JOIN SUCURSAL S ON (GD.ID_SUCURSAL = S.ID_SUCURSAL) " & _
-                                                " WHERE MONTH(INICIA) = MONTH(NOW()) and GD.STATUS = 1 order by DIAPAGO;")
+                                                " WHERE MONTH(INICIA) = MONTH(NOW()) and YEAR(INICIA) <= YEAR(NOW()) and GD.STATUS = 1 order by DIAPAGO;")
             ' An empty result hides the grid, so the reminder only takes space when something is
             ' due this month.
             If DataGridPagos.RowCount > 0 Then
