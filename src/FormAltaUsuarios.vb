@@ -301,7 +301,7 @@ Public Class FormAltaUsuarios
     End Sub
     Private Sub ActivarUsuario()
         Try
-            cnx.manipuladorDatos(" update  usuario  set status=1,  actualizacion=now()  where id_usuario = " & txtID.Text & "  and id_sucursal = " & lblIDUsuarioSucursal.Text & " ;", False)
+            cnx.manipuladorDatos(" update  usuario  set status=1,  actualizacion=now(), usuario=if(usuario like 'BAJA-%',substring(usuario,6),usuario)  where id_usuario = " & txtID.Text & "  and id_sucursal = " & lblIDUsuarioSucursal.Text & " ;", False)
             cnx.Bitacora(CInt(txtID.Text), "USUARIO", "UPDATE")      'BITACORA
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "ActivarUsuario()")

@@ -44,6 +44,7 @@ Public Class FormBajaUsuarios
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSBaja_Click()")
+            MsgBox("No se pudieron dar de baja todos los usuarios seleccionados", MsgBoxStyle.Critical, "BAJA DE USUARIOS")
         End Try
     End Sub
     Private Sub darBaja()
@@ -61,19 +62,21 @@ Public Class FormBajaUsuarios
             Next
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "darBaja()")
+            Throw
         End Try
     End Sub
     Private Sub darAlta()
         Try
             For i As Integer = (gridUsuarios.Rows.Count - 1) To 0 Step -1
                 If ((gridUsuarios.Rows(i).Cells(0).Value = True) Or (gridUsuarios.Rows(i).Cells(0).Value = 1)) Then
-                    ' Only usuario.status is changed here. The login and the usuariosucursal rows
-                    ' are left as they are.
-                    cnx.manipuladorDatos("update usuario set status=1, actualizacion=now(),id_sucursalactualiza='" & IDSucursal & "' where " & "id_usuario='" & gridUsuarios.Rows(i).Cells(1).Value & "' and id_sucursal='" & gridUsuarios.Rows(i).Cells(2).Value & "';", False)
+                    ' The 'BAJA-' prefix is removed from the login. The usuariosucursal rows are
+                    ' left as they are: branches are granted again in FormAltaUsuarios.
+                    cnx.manipuladorDatos("update usuario set status=1, actualizacion=now(),usuario=if(usuario like 'BAJA-%',substring(usuario,6),usuario),id_sucursalactualiza='" & IDSucursal & "' where " & "id_usuario='" & gridUsuarios.Rows(i).Cells(1).Value & "' and id_sucursal='" & gridUsuarios.Rows(i).Cells(2).Value & "';", False)
                 End If
             Next
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "darBaja()")
+            Throw
         End Try
     End Sub
 
@@ -164,6 +167,9 @@ Public Class FormBajaUsuarios
     Private Sub gridUsuarios_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridUsuarios.CellClick
         ' The grid is read-only, so a click anywhere in a row toggles its tick.
         ' Convert.ToInt32(Nothing) is 0, so an untouched row counts as unticked.
+        If (e.RowIndex < 0 OrElse gridUsuarios.CurrentRow Is Nothing) Then
+            Exit Sub
+        End If
         If (Convert.ToInt32(gridUsuarios.Rows(gridUsuarios.CurrentRow.Index).Cells(0).Value) = 0) Then
             gridUsuarios.Rows(gridUsuarios.CurrentRow.Index).Cells(0).Value = 1
         Else
@@ -192,6 +198,7 @@ Public Class FormBajaUsuarios
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSAlta_Click()")
+            MsgBox("No se pudieron dar de alta todos los usuarios seleccionados", MsgBoxStyle.Critical, "ALTA DE USUARIOS")
         End Try
     End Sub
 End Class

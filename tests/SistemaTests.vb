@@ -183,6 +183,8 @@ Public Class SistemaTests
                                                            End Sub)
         Assert.Equal({"Se dieron de baja correctamente los usuarios seleccionados", "Se dieron de alta correctamente los usuarios seleccionados"}, textos)
         Assert.Equal("1", CStr(Valor("select status from usuario where id_usuario = @0", id)))
+        ' The reactivated user signs in with the login it had, without the BAJA- prefix.
+        Assert.Equal(nombre, CStr(Valor("select usuario from usuario where id_usuario = @0", id)))
         ' A new user given branch 2 at Alta and branch 5 at Modificación signs in at both.
         Dim usuario = "ALTA" & Now.Ticks
         Dim aplicar = Sub(f As FormAltaUsuarios, sucursal As Integer)
