@@ -182,6 +182,11 @@ Public Class FormBusquedaVentaCallCenter
             lbMensaje.Text = ""
             ' Clears the previous search's orders before this search's rows are added.
             Erase Boton1    '<- mas importante
+            While PanelBotones.Controls.Count > 0
+                Dim ctlAnterior As Control = PanelBotones.Controls(0)
+                ctlAnterior.Font.Dispose()
+                ctlAnterior.Dispose()
+            End While
             PanelBotones.Controls.Clear() 'elimina todos los controles del panel con los botones
 
             Dim ventas As MySqlDataReader
@@ -201,7 +206,7 @@ Public Class FormBusquedaVentaCallCenter
                                          "concat(s1.clave,' A ',s2.clave) as Enviado," & _
                                          "if(pasoporel=1,' PASO POR EL ','') as 'PASO POR EL'," & _
                                          "if(todopagado=1,' TODO PAGADO ','') 'TODO PAGADO', " & _
-                                         "DATE_FORMAT(V.fechaentrega,'%d-%m-%Y %h:%i') as fecha " & _
+                                         "DATE_FORMAT(V.fechaentrega,'%d-%m-%Y %H:%i') as fecha " & _
                                          "from ventatmp v " & _
                                          "inner join sucursal s1 on (s1.id_sucursal=v.id_sucursal) " & _
                                          "inner join sucursal s2 on (s2.id_sucursal=v.id_sucursalenvia) " & _
