@@ -112,7 +112,7 @@ Public Class FormCalendarioProyeccion
 
 
         Catch ex As Exception
-            cnx.Log(Me.Name, Me.Name, "appointmentSelected")
+            cnx.Log(ex.Message, Me.Name, "appointmentSelected")
         End Try
 
 
@@ -306,7 +306,7 @@ Public Class FormCalendarioProyeccion
         carga = True
 
         For i As Integer = 1 To totalDaysInMonth
-            AddNewAppointment(startDate, endDate)
+            If Not DiaConCitas(startDate) Then AddNewAppointment(startDate, endDate)
             startDate = startDate.AddDays(1)
             endDate = startDate.AddDays(1)
         Next
@@ -314,6 +314,13 @@ Public Class FormCalendarioProyeccion
         carga = False
 
     End Sub
+
+    Private Function DiaConCitas(ByVal dia As Date) As Boolean
+        For Each ap As Appointment In CalendarView1.CalendarModel.Appointments
+            If ap.StartTime = dia Then Return True
+        Next
+        Return False
+    End Function
 
 
     Private Sub dtpFecha_ValueChanged(sender As Object, e As EventArgs) Handles dtpFecha.ValueChanged
