@@ -167,7 +167,7 @@ Public Class FormCallCenterConfiguracion
         Try
             If valor = True Then
                 ' This statement changes every row with status=1, not only the single newest row
-                ' that limpiar read. It also resets fechaalta.
+                ' that limpiar read. It only refreshes actualizacion.
                 cnx.manipuladorDatos("update callcenter set columna1='" &
                                      MySqlHelper.EscapeString(Trim(Me.txt1.Text)) & "',columna2='" &
                                      MySqlHelper.EscapeString(Trim(Me.txt2.Text)) & "',columna3='" &
@@ -182,7 +182,7 @@ Public Class FormCallCenterConfiguracion
                                      CStr(Me.colorFinalizado) & "', color_bolsa='" &
                                      CStr(Me.colorBolsa) & "', timer='" &
                                      MySqlHelper.EscapeString(Trim(Me.txtTimer.Text)) &
-                                     "', fechaalta=now(),actualizacion=now() where status=1;", False)
+                                     "', actualizacion=now() where status=1;", False)
             Else
                 cnx.manipuladorDatos("insert into callcenter set columna1='" &
                                                 MySqlHelper.EscapeString(Trim(Me.txt1.Text)) & "',columna2='" &
