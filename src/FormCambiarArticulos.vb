@@ -130,22 +130,22 @@ Public Class FormCambiarArticulos
                 Dim articulo As Integer
                 articulo = row.Cells("id_articulo").Value
 
-                Dim unidad As Integer = cnx.DevolverCAMPO(Me.Name, "select id_unidad from articulo where id_articulo=" & articulo & ";")
-                Dim linea As Integer = cnx.DevolverCAMPO(Me.Name, "select id_linea from articulo where id_articulo=" & articulo & ";")
-                Dim tipoinventario As Integer = cnx.DevolverCAMPO(Me.Name, "select id_tipoinventario from articulo where id_articulo=" & articulo & ";")
+                Dim unidad As Integer = CInt(Val(cnx.DevolverCAMPO(Me.Name, "select id_unidad from articulo where id_articulo=" & articulo & ";")))
+                Dim linea As Integer = CInt(Val(cnx.DevolverCAMPO(Me.Name, "select id_linea from articulo where id_articulo=" & articulo & ";")))
+                Dim tipoinventario As Integer = CInt(Val(cnx.DevolverCAMPO(Me.Name, "select id_tipoinventario from articulo where id_articulo=" & articulo & ";")))
                 ' The IVA combo is filled from the merma column, and Guardar writes it back to
                 ' merma, so both directions use the same column.
                 Dim iva As String = cnx.DevolverCAMPO(Me.Name, "select merma from articulo where id_articulo = " & articulo & "; ")
-                Dim tipoarticulo As Integer = cnx.DevolverCAMPO(Me.Name, "select id_tipoarticulo from articulo where id_articulo = " & articulo & ";")
+                Dim tipoarticulo As Integer = CInt(Val(cnx.DevolverCAMPO(Me.Name, "select id_tipoarticulo from articulo where id_articulo = " & articulo & ";")))
 
-                row.Cells("UNIDAD").Value = unidad
-                row.Cells("LINEA").Value = linea
-                row.Cells("TIPOINVENTARIO").Value = tipoinventario
+                row.Cells("UNIDAD").Value = If(unidad > 0, CObj(unidad), DBNull.Value)
+                row.Cells("LINEA").Value = If(linea > 0, CObj(linea), DBNull.Value)
+                row.Cells("TIPOINVENTARIO").Value = If(tipoinventario > 0, CObj(tipoinventario), DBNull.Value)
                 ' A value of zero or below leaves the IVA cell as it was, with no item selected.
-                If iva > 0 Then
+                If Val(iva) > 0 Then
                     row.Cells("IVA").Value = CInt(iva)
                 End If
-                row.Cells("TIPOARTICULO").Value = tipoarticulo
+                row.Cells("TIPOARTICULO").Value = If(tipoarticulo > 0, CObj(tipoarticulo), DBNull.Value)
             Next
         Catch ex As DataException
             cnx.Log(ex.Message, Me.Name, "RecorrerGridMateriaPrima")
@@ -251,6 +251,7 @@ Public Class FormCambiarArticulos
 
         If IndexColumn = 4 Or IndexColumn = 5 Or IndexColumn = 6 Then
             Dim txt As TextBox = CType(e.Control, TextBox)
+            RemoveHandler txt.KeyPress, AddressOf validar_Keypress
             AddHandler txt.KeyPress, New KeyPressEventHandler(AddressOf validar_Keypress)
         End If
     End Sub
@@ -261,6 +262,7 @@ Public Class FormCambiarArticulos
 
         If IndexColumn = 7 Then
             Dim txt As TextBox = CType(e.Control, TextBox)
+            RemoveHandler txt.KeyPress, AddressOf validar_Keypress
             AddHandler txt.KeyPress, New KeyPressEventHandler(AddressOf validar_Keypress)
         End If
     End Sub
@@ -353,7 +355,7 @@ Public Class FormCambiarArticulos
                             If Not row.Cells("tipoinventario").Value Is DBNull.Value Then str_update_tipoinventario = " id_tipoinventario= " & Numero(row.Cells("tipoinventario").Value) & ", "
                             If Not row.Cells("linea").Value Is DBNull.Value Then str_update_linea = " id_linea= " & Numero(row.Cells("linea").Value) & ", "
                             If Not row.Cells("tipoarticulo").Value Is DBNull.Value Then str_update_tipoarticulo = " id_tipoarticulo= " & Numero(row.Cells("tipoarticulo").Value) & ", "
-                            cnx.manipuladorDatos(" update articulo set  costo = " & Numero(row.Cells("costo").Value) & ", " & str_update_unidad & str_update_linea & str_update_tipoinventario & str_update_tipoarticulo & " merma= " & Numero(row.Cells("iva").Value) & "  " & " where id_articulo =" & Numero(row.Cells("id_articulo").Value) & " " & " ; ", False)
+                            cnx.manipuladorDatos(" update articulo set  costo = " & Numero(row.Cells("costo").Value) & ", " & str_update_unidad & str_update_linea & str_update_tipoinventario & str_update_tipoarticulo & " merma= " & If(Numero(row.Cells("iva").Value) = "", "merma", Numero(row.Cells("iva").Value)) & "  " & " where id_articulo =" & Numero(row.Cells("id_articulo").Value) & " " & " ; ", False)
                         End If
 
                     Next

@@ -379,6 +379,7 @@ Partial Public Class FormCompraProveedores
             ' Only the quantity, piece, range and amount editors get the numeric key filter.
             Case 13, 2, 5, 8
                 Dim txt As TextBox = CType(e.Control, TextBox)
+                RemoveHandler txt.KeyPress, AddressOf validar_Keypress
                 AddHandler txt.KeyPress, AddressOf validar_Keypress
         End Select
     End Sub

@@ -302,6 +302,7 @@ Public Class FormNotaCredito
         If columna = 20 Then 'si se edito la columna de los devolucion
 
             Dim validar As TextBox = e.Control
+            RemoveHandler validar.KeyPress, AddressOf validar_Keypress
             AddHandler validar.KeyPress, AddressOf validar_Keypress
         End If
 

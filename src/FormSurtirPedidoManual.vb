@@ -129,6 +129,7 @@ Public Class FormSurtirPedidoManual
         Dim columna As Integer = DataGridSurtirPedido.CurrentCell.ColumnIndex
         If columna = 3 Then
             Dim objTextBox As TextBox = DirectCast(e.Control, TextBox)
+            RemoveHandler objTextBox.KeyPress, AddressOf validar_Keypress
             AddHandler objTextBox.KeyPress, AddressOf validar_Keypress
         End If
     End Sub
