@@ -32,6 +32,7 @@ Public Class FormCancelacionCorteCuenta
         Try
             Dim dataReader As MySqlDataReader
             DataGridCortes.Rows.Clear()
+            TSEliminar.Visible = False
             ' Lists only active cut-offs (status 1, corte set to the cut id) on the account's most recent cut-off
             ' date. That date can hold more than one row.
             dataReader = cnx.consulta(" SELECT ID_TESORERIASALDO as folio,date(ts.fechaalta) as fecha,ifnull(banco,'EMPRESA DEMO') AS BANCO ,cuenta, importe, u.nombre " & _
