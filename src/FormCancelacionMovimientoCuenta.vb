@@ -67,14 +67,13 @@ Public Class FormCancelacionMovimientoCuenta
         CrearCuentasTable()
         CrearSaldosTable()
         DataGridCancelacion.Rows.Clear()
+        Dim reader As MySqlDataReader = Nothing
         Try
             If CheckCuenta.Checked = True Then
                 filtrocuenta = " and id_tesoreriacuenta = " & ComboCuenta.SelectedValue & " "
             Else
                 filtrocuenta = ""
             End If
-            Dim reader As MySqlDataReader
-
             reader = cnx.consulta(" select id_tesoreriacuenta, descripcion, ifnull(banco,'Empresa Ejemplo') from tesoreriacuenta tc  left join tesoreriabanco tb on (tc.id_tesoreriabanco = tb.id_tesoreriabanco)  where tc.status=1 and principal <> 2 " & filtrocuenta & " order by tc.principal desc; ")
 
             If reader.HasRows Then
@@ -122,6 +121,9 @@ Public Class FormCancelacionMovimientoCuenta
             cnx.Log(ex.Message, Me.Name, "Buscar")
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Buscar")
+        Finally
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            cnx.Desconectar()
         End Try
     End Sub
     Private Sub Cancelar()
@@ -141,7 +143,7 @@ Public Class FormCancelacionMovimientoCuenta
                     cnx.manipuladorDatos("update tesoreriamovimientocuenta set  status = 0, id_usuariocancela = " & IDUsuario & ", " &
                                        " id_usuariocancelasucursal =" & IDUsuarioSucursal & ", " &
                                        " actualizacion = now(), " &
-                                       " motivocancela = '" & Replace(row.Cells("motivo").Value & "", "'", "''") & "' " &
+                                       " motivocancela = '" & Replace(Replace(row.Cells("motivo").Value & "", "\", "\\"), "'", "''") & "' " &
                                        " where " &
                                        " id_tesoreriamovimientocuenta = " & idmovimiento & " " & ";", False)
                     If row.Cells(8).value = "ENTRADA DINERO" Or row.Cells(8).value = "INICIAL" Then
@@ -208,7 +210,7 @@ Public Class FormCancelacionMovimientoCuenta
         PictureBox2.Image = imglogo
     End Sub
     Private Sub AumentaSaldo(ByVal id_cuenta, ByVal importe, ByVal observacion)
-        cnx.manipuladorDatos(" Update tesoreriasaldo set  importe = importe + " & importe & ", " & _
+        cnx.manipuladorDatos(" Update tesoreriasaldo set  importe = importe + " & Convert.ToDecimal(importe).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & _
                              " diferencia = 0, " & _
                              " status =1, " & _
                              " actualizacion = NOW(), " & _
@@ -221,7 +223,7 @@ Public Class FormCancelacionMovimientoCuenta
     Private Sub DisminuyeSaldo(ByVal id_cuenta, ByVal importe, ByVal observacion)
         cnx.manipuladorDatos(" Update tesoreriasaldo set  " & _
                              "id_sucursal = " & IDSucursal & ", " & _
-                             " importe = importe - " & importe & ", " & _
+                             " importe = importe - " & Convert.ToDecimal(importe).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & _
                              " diferencia = 0, " & _
                              " status =1, " & _
                              " actualizacion = NOW(), " & _

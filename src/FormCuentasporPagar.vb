@@ -463,7 +463,7 @@ Public Class FormCuentasporPagar
     Private Sub DisminuyeSaldo(ByVal id_cuenta, ByVal importe, ByVal observacion)
         cnx.manipuladorDatos(" Update tesoreriasaldo set " _
                                        & " id_sucursal = " & IDSucursal & ", " _
-                                       & " importe = importe - " & importe & ", " _
+                                       & " importe = importe - " & Convert.ToDecimal(importe).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " _
                                        & " diferencia = 0, " _
                                        & " status =1, " _
                                        & " actualizacion = NOW(), " _
