@@ -140,7 +140,7 @@ Public Class FormCancelarConversion
                           "on (imd.id_articulo = a.id_articulo)  " &
                           "inner join inventariomovimiento im on (imd.ID_INVENTARIOMOVIMIENTO = im.ID_INVENTARIOMOVIMIENTO and imd.id_inventariomovimientosucursal= im.id_sucursal)  " &
                           "where imd.id_sucursal = " & IDSucursal &
-                          " And imd.status = 1  and im.STATUS=1 and im.detalles like '%DEL MOVIMIENTO: " & IDFolio & "%' ; ")
+                          " And imd.status = 1  and im.STATUS=1 and im.detalles like '%DEL MOVIMIENTO: " & IDFolio & "' ; ")
 
 
         If rs.HasRows Then
@@ -267,13 +267,11 @@ Public Class FormCancelarConversion
                                                                          " ID_USUARIOACTUALIZASUCURSAL = '" & IDUsuarioSucursal & "', " & _
                                                                          " ID_SUCURSALACTUALIZA = '" & IDSucursal & "', " & _
                                                                          " justificacion = concat(ifnull(JUSTIFICACION, ''), ' Conversion Cancelada por: " & IDUsuario & " el día: ', date(now())) " & _
-                                                                         " where status = 1 and id_articulo = " & maxi.Cells("id_articulo").value & " and date(fechaalta) = date(now()) and justificacion = 'PRODUCTO DE VENTA CANCELADA'; ", False)
+                                                                         " where status = 1 and id_articulo = " & maxi.Cells("id_articulo").value & " and id_area = " & comboArea.SelectedValue & " and date(fechaalta) = date(now()) and justificacion = 'PRODUCTO DE VENTA CANCELADA'; ", False)
                             End If
 
                             bandera = False
 
-                        Else
-                            bandera = True
                         End If
 
                     Next
@@ -308,7 +306,7 @@ Public Class FormCancelarConversion
                                     If cnx.devolverRegistro(Me.Name, "select venta from inventario where id_sucursal = " & comboArea.SelectedValue &
                                                             " and id_articulo = " & row.Cells("id_articulo").Value & "  AND VENTA = 1 ") Then
                                         Dim tablaArticulo As New DataTable("tablaArticulo")
-                                        tablaArticulo = cnx.DataTable("select id_temporalventa, cantidad from temporalventa where id_articulo = " & row.Cells("id_articulo").Value & " and status = 1 order by fechaalta desc")
+                                        tablaArticulo = cnx.DataTable("select id_temporalventa, cantidad from temporalventa where id_articulo = " & row.Cells("id_articulo").Value & " and id_area = " & comboArea.SelectedValue & " and status = 1 order by fechaalta desc")
                                         For Each mitenporal In tablaArticulo.Rows
                                             cnxTransaccion.manipuladorDatosConTransaccion("update temporalventa set cantidad = cantidad - " & CantidadCapturada & ", FECHAACTUALIZA = now(), ID_USUARIOACTUALIZA = '" & IDUsuario & "', " & _
                                                                                             " ID_USUARIOACTUALIZASUCURSAL = '" & IDUsuarioSucursal & "', " & _
@@ -360,6 +358,8 @@ Public Class FormCancelarConversion
                     End If
 
                     If bandera Then
+                        cnxTransaccion.deshacerTransaccion()
+                        cnxTransaccion.DesconectarTransaccion()
                         ShowMessage.ShowMsg("No cantidad suficiente, cancele la venta primero", ShowMsgImage.Alert)
                         Exit Sub
                     End If

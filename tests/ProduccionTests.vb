@@ -148,6 +148,11 @@ Public Class ProduccionTests
         Dato("insert into inventariomovimiento (id_sucursal,id_tipomovimientoinventario,detalles,fechaalta,status) values (16,11,'',now(),1)")
         Dim folio = CInt(Valor("select max(id_inventariomovimiento) from inventariomovimiento"))
         Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (16,@0,16,99104,2,1,1),(16,@0,16,99105,4,0,1)", folio)
+        ' The waste movement of another conversion, whose folio begins with this folio's digits, is left alone.
+        Dato("insert into articulo (id_articulo,nombre,status) values (99106,'OTRA PIEZA CANCELA',1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (99106,16,7,1)")
+        Dim otro = Dato("insert into inventariomovimiento (id_sucursal,id_tipomovimientoinventario,detalles,fechaalta,status) values (16,11,@0,now() - interval 1 day,1)", "MERMA DEL ARTICULO 99106 DEL MOVIMIENTO: " & folio & "1")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (16,@0,16,99106,3,0,1)", otro)
         Dim textos = Responder(Sub()
                                    Dim f = Ventanas.FormCancelarConversion
                                    f.Show()
@@ -161,6 +166,7 @@ Public Class ProduccionTests
         Assert.Equal("CANCELACION EXITOSA DEL FOLIO: " & folio, textos.Last())
         Assert.Equal("0 2.0000 0.0000", Valor("select concat(im.status,' ',group_concat(i.existencia order by i.id_articulo separator ' ')) from inventariomovimiento im, inventario i where im.id_inventariomovimiento=@0 and i.id_articulo in (99104,99105) and i.id_sucursal=16", folio))
         Assert.Equal("0.0000 0", Valor("select concat(cantidad,' ',status) from temporalventa where id_temporalventa=99104"))
+        Assert.Equal("7.0000", Valor("select existencia from inventario where id_articulo=99106 and id_sucursal=16"))
         Assert.Contains("CON FOLIO: " & folio, CStr(Valor("select group_concat(detalles) from sucesos")))
     End Sub
 
