@@ -166,11 +166,13 @@ Public Class FormCancelarFolioVenta
 
             End If
         Catch ex As Exception
-            ' Any failure after iniciarTransaccion is rolled back here. The user sees no message;
-            ' the error is only logged.
+            ' Any failure after iniciarTransaccion is rolled back here. The error is logged, the
+            ' user is told, and cancelling stays disabled until a new lookup.
             cnxSucursal.deshacerTransaccion()
             cnxSucursal.Desconectar()
             cnx.Log(ex.Message, Me.Name, "CancelarVentaPediente")
+            TSCancelar.Enabled = False
+            ShowMessage.ShowMsg("Error al cancelar la venta", ShowMsgImage.Alert)
         End Try
     End Sub
 
@@ -183,7 +185,7 @@ Public Class FormCancelarFolioVenta
     Public Function buscarFolio() As Boolean
         Dim val As Object
         Dim b As Boolean = False
-        Dim tabla As MySql.Data.MySqlClient.MySqlDataReader
+        Dim tabla As MySql.Data.MySqlClient.MySqlDataReader = Nothing
         Try
             ' Value 0 is the "SELECCIONA UNA SUCURSAL" row added in Shown. With it, there is no
             ' branch connection to query.
@@ -222,7 +224,7 @@ Public Class FormCancelarFolioVenta
                             Exit While
                         End If
 
-                        If tabla.GetValue(8) = 1 Then
+                        If b = True AndAlso tabla.GetValue(8) = 1 Then
                             If tabla.GetValue(6) <> id_turno Then
                                 ShowMessage.ShowMsg("EL FOLIO NO PERTENECE AL TURNO ACTUAL, " & vbNewLine &
                                         "NO PUEDE SER CANCELADO.", ShowMsgImage.Critical)
@@ -259,6 +261,7 @@ Public Class FormCancelarFolioVenta
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "buscarFolio()")
             TSCancelar.Enabled = False
+            If tabla IsNot Nothing AndAlso Not tabla.IsClosed Then tabla.Close()
         End Try
         Return False
     End Function
