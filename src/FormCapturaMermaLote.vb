@@ -48,6 +48,7 @@ Public Class FormCapturaMermaLote
         lblIDSucursal.Text = ""
         MostrarFolio()
         limpiarGrid()
+        comboLote.Enabled = True
         btnAgregar.Enabled = True
         TSEliminar.Visible = False
         TSGuardar.Visible = True
@@ -203,6 +204,7 @@ Public Class FormCapturaMermaLote
                 funciones.AlternarColoresGrid(DataGridMovimientoInventario)
 
                 funciones.RecorrerControles(GroupArticulos, False)
+                comboLote.Enabled = False
                 txtNombreArticulo.Focus()
             Else
                 ShowMessage.ShowMsg("EL ARTÍCULO YA SE ENCUENTRA EN LA LISTA", ShowMsgImage.Alert)
@@ -254,9 +256,9 @@ Public Class FormCapturaMermaLote
                         .dCANTIDADTOTAL = x.Cells("CANTIDAD").Value
 
                         .AltaDetallesMovimientoInventario("", 0, False, "", "", 1, "", comboLote.SelectedValue)
-                        ' Each row lowers the stock of the lot selected now. Changing the lot
-                        ' after adding rows would take stock from a lot whose articles were never
-                        ' listed.
+                        ' Each row lowers the stock of the lot selected now. The lot selector is
+                        ' locked once rows are added, so it is the lot the articles were listed
+                        ' under.
                         .ActualizaDisminuyeInventarioLote(comboLote.SelectedValue)
                     Next
 
@@ -345,11 +347,11 @@ Public Class FormCapturaMermaLote
         Try
             'Mostrar el grid de los articulos.
             DataGridMovimientoInventario.Rows.Clear()
-            ' The inner join on unidad leaves out articles with no unit, so their detail lines do
-            ' not show in the grid and are not restored on cancel.
+            ' The left join on unidad keeps articles with no unit, so every detail line shows in
+            ' the grid and is restored on cancel.
             RecDetalleMovimientoInventario = cnx.consulta(" select i.id_articulo,a.nombre, i.cantidad,u.unidad from inventariomovimientodetalle i " + _
                                                               "  inner join articulo a on (i.id_articulo = a.id_articulo) " + _
-                                                              " inner join unidad u on (a.id_unidad= u.id_unidad) " +
+                                                              " left join unidad u on (a.id_unidad= u.id_unidad) " +
                                                               " where i.id_inventariomovimiento = " & ValorSql(txtID.Text) & " and id_sucursal= " & ValorSql(lblIDSucursal.Text) & ";")
             While RecDetalleMovimientoInventario.Read
                 With DataGridMovimientoInventario.Rows
@@ -363,6 +365,7 @@ Public Class FormCapturaMermaLote
             If DataGridMovimientoInventario.RowCount > 0 Then
                 btnAgregar.Enabled = False
                 txtID.Enabled = False
+                comboLote.Enabled = False
                 TSEliminar.Visible = True
                 TSGuardar.Visible = False
             End If

@@ -442,7 +442,7 @@ Public Class FormCompraManual
                                    " @preciou * i.cantidad as total " & _
                                    " from inventariomovimientodetalle i  " & _
                                    " inner join articulo a on (i.id_articulo = a.id_articulo) " & _
-                                   " inner join unidad u on (a.id_unidad= u.id_unidad) " & _
+                                   " left join unidad u on (a.id_unidad= u.id_unidad) " & _
                                    " left join inventariomovimientodetalleprecio imdp on ( i.id_inventariomovimientodetalle = imdp.id_inventariomovimientodetalle) " & _
                                    " left join compraprecioarticulo cpa on (imdp.id_compraprecioarticulo = cpa.id_compraprecioarticulo and cpa.id_sucursal= imdp.id_sucursal) " & _
                                    " where i.id_inventariomovimiento = " & txtID.Text & " and i.id_sucursal= " & lblIDSucursal.Text & ";")

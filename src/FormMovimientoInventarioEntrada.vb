@@ -432,7 +432,7 @@ Public Class FormMovimientoInventarioEntrada
             ' The left joins keep lines that have no stored price, and those show a price of 0.
             DataGridMovimientoInventario.DataSource = cnx.DataTable(" select i.id_articulo,a.nombre, i.cantidad,u.unidad, if(cpa.preciounitario is null, 0,cpa.preciounitario) as preciounitario  from inventariomovimientodetalle i  " & _
                                                                     " inner join articulo a on (i.id_articulo = a.id_articulo) " & _
-                                                                     " inner join unidad u on (a.id_unidad= u.id_unidad) " & _
+                                                                     " left join unidad u on (a.id_unidad= u.id_unidad) " & _
                                                                      " left join inventariomovimientodetalleprecio imdp on ( i.id_inventariomovimientodetalle = imdp.id_inventariomovimientodetalle) " & _
                                                                      " left join compraprecioarticulo cpa on (imdp.id_compraprecioarticulo = cpa.id_compraprecioarticulo and cpa.id_sucursal= imdp.id_sucursal) " & _
                                                                      " where i.id_inventariomovimiento = " & idMovimiento.ToString(Globalization.CultureInfo.InvariantCulture) & " and i.id_sucursal= " & idSucursalMovimiento.ToString(Globalization.CultureInfo.InvariantCulture) & ";")

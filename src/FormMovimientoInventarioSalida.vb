@@ -293,7 +293,7 @@ Public Class FormMovimientoInventarioSalida
             DataGridMovimientoInventario.Rows.Clear()
             dataR = cnx.consulta(" select i.id_articulo,a.nombre, i.cantidad,u.unidad from inventariomovimientodetalle i  " &
                                  " inner join articulo a on (i.id_articulo = a.id_articulo) " &
-                                 " inner join unidad u on (a.id_unidad= u.id_unidad) " &
+                                 " left join unidad u on (a.id_unidad= u.id_unidad) " &
                                  " where i.id_inventariomovimiento = " & txtID.Text & " and id_sucursal= " & lblIDSucursal.Text & ";")
             While dataR.Read()
                 DataGridMovimientoInventario.Rows.Add(dataR.GetValue(0), dataR.GetValue(1), dataR.GetValue(2), dataR.GetValue(3))
