@@ -117,7 +117,7 @@ Public Class FormAbonoFaltantes
         lbIDUsuarioSuc.Text = ""
         If BusquedaUsuario = False Then
             With Me.mClassUsuario
-                If Trim(txtUsuario.Text.Length) > 0 Then ' Si la longitud es mayor a 0
+                If Trim(txtUsuario.Text).Length > 0 Then ' Si la longitud es mayor a 0
                     .LlenarGrid(cnx.DataTable(" SELECT f.id_usuario as clave, id_usuariosucursal, nombre, apellido FROM faltante f " &
                                               " inner join usuario u on (f.id_usuario = u.id_usuario) " &
                                               " where cobrado <> 1 and sobrante <> 1 and f.status=1 and u.status = 1 and nombre like '%" & Trim(txtUsuario.Text).Replace("\", "\\").Replace("'", "''") & "%' group by f.id_usuario"))

@@ -126,7 +126,7 @@ Public Class FormAbonosProveedor
         ' after every change.
         If BusquedaProv = False Then
             With mClassProveedor
-                If Trim(txtProveedor.Text.Length) > 0 Then
+                If Trim(txtProveedor.Text).Length > 0 Then
                     ' EscapeString keeps quotes typed in the search text from breaking the LIKE
                     ' literal.
                     .LlenarGrid(cnx.DataTable(" select id_proveedor as clave,razonsocial, nombre,homoclave from proveedor " & _

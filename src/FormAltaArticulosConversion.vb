@@ -50,7 +50,7 @@ Public Class FormAltaArticulosConversion
     End Sub
     Sub AgregarArticulo()
         ' An empty ID means nothing was picked in the search, so nothing is added.
-        If Trim(txtIDArticuloConversion.Text.Length) > 0 Then
+        If Trim(txtIDArticuloConversion.Text).Length > 0 Then
             ' An item already in the grid, saved or unsaved, is rejected instead of added again.
             If Not funciones.BuscarTextoGrid(txtIDArticuloConversion.Text, "ID_ARTICULO", DataGridConversion) Then
                 ' Cells follow the column order; guardado 0 and ELIMINAR 0 mark a new, unsaved

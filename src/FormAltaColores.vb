@@ -102,7 +102,7 @@ Public Class FormAltaColores
     Private Sub btnBuscarProveedor_Click(sender As Object, e As EventArgs) Handles btnBuscarProveedor.Click
         ClassBusquedas.MuestraInventario(cnx.DataTable("select id_color as id, nombre as color  from color where status=1;"), txtID, txtColor, 0, 1, Me, 5)
         ' txtID is filled only when an entry is chosen in the lookup.
-        If Trim(txtID.Text.Length) > 0 Then
+        If Trim(txtID.Text).Length > 0 Then
             BuscarColor()
         End If
     End Sub

@@ -88,7 +88,7 @@ Public Class FormCatalogoVentanaDetalles
             If Funciones.MensajeRespuesta("¿Desea guardar el catalogo?") = MsgBoxResult.Ok Then
 
                 ' With an empty name nothing is inserted, but the lists are still reloaded.
-                If Trim(txtCatalogo.Text.Length) > 0 Then
+                If Trim(txtCatalogo.Text).Length > 0 Then
 
                     ' If neither option is chosen, administrativo stays 0 and the catalog is saved
                     ' as point of sale.
@@ -154,7 +154,7 @@ Public Class FormCatalogoVentanaDetalles
 
             If Funciones.MensajeRespuesta("¿Desea guardar la ventana?") = MsgBoxResult.Ok Then
 
-                If Trim(txtVentana.Text.Length) > 0 And Trim(txtFormName.Text.Length) > 0 Then
+                If Trim(txtVentana.Text).Length > 0 And Trim(txtFormName.Text).Length > 0 Then
 
                     ' The value returned here is used as id_ventana for the perfildetalle rows
                     ' below, so it must be read before the loop.

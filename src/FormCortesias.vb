@@ -320,7 +320,7 @@ Public Class FormCortesias
         Try
             With mClassArticulo
                 If BuscarCortesia = True Then
-                    If Trim(txtArticulo.Text.Length) > 0 Then
+                    If Trim(txtArticulo.Text).Length > 0 Then
                         .LlenarGrid(ConsultaArticulo(txtArticulo.Text))
                         .showList()
                     Else
@@ -342,7 +342,7 @@ Public Class FormCortesias
 
         Try
             With mClassProveedor
-                If Trim(txtArticuloGrupo.Text.Length) > 0 Then
+                If Trim(txtArticuloGrupo.Text).Length > 0 Then
                     .LlenarGrid(ConsultaArticulo(txtArticuloGrupo.Text))
                     .showList()
                 Else
@@ -662,7 +662,7 @@ Public Class FormCortesias
     End Sub
 
     Private Sub txtCantidadCortesias_Leave(sender As Object, e As EventArgs) Handles txtCantidadCortesias.Leave
-        If Trim(txtCantidadCortesias.Text.Length) > 0 Then
+        If Trim(txtCantidadCortesias.Text).Length > 0 Then
             txtFin.Text = CInt(txtFolioGrupo.Text) + (CInt(txtCantidadCortesias.Text) - 1)
         Else
             txtFin.Text = ""

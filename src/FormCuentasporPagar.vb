@@ -332,7 +332,7 @@ Public Class FormCuentasporPagar
         Try
             If BusquedaArt = False Then
                 With mClassProveedor
-                    If Trim(txtProveedor.Text.Length) > 0 Then
+                    If Trim(txtProveedor.Text).Length > 0 Then
                         Dim sBusqueda As String = Replace(Replace(Trim(txtProveedor.Text), "\", "\\"), "'", "''")
                         'Limpiando el grid antes de utilizar.
                         .LlenarGrid(cnx.DataTable(" select id_proveedor as clave,razonsocial, nombre,homoclave from proveedor " &

@@ -268,7 +268,7 @@ Public Class FormPedidosDeSucursal
         Dim CantidadArticuloActual As Decimal = 0
         Try
 
-            If Trim(txtArticulo.Text.Length) > 0 And Trim(txtCantidad.Text.Length) > 0 Then
+            If Trim(txtArticulo.Text).Length > 0 And Trim(txtCantidad.Text).Length > 0 Then
                 ' Clicking Agregar takes focus from txtCantidad, so its Leave handler has already
                 ' refreshed txtTotal before the row is added.
                 Try

@@ -297,7 +297,7 @@ Public Class FormProduccionCocina
         Dim dPrecio As Decimal = 0
         Dim articuloCompuesto As String = ""
         Try
-            If Trim(txtExtras.Text.Length) > 0 Then
+            If Trim(txtExtras.Text).Length > 0 Then
                 With Inventario
                     articuloCompuesto = cnx.DevolverCAMPO(Name, "select id_articuloligado from articuloproduccionligado where id_articuloproduccion = " & CInt(lblIDCompuesto.Text) & " ")
                     If articuloCompuesto.Length > 0 Then
@@ -390,7 +390,7 @@ Public Class FormProduccionCocina
             With Inventario
                 If lblIDCompuesto.Text.Length > 0 Then
                     .iID_ARTICULO = lblIDCompuesto.Text
-                    If Trim(txtCantidad.Text.Length) = 0 Then
+                    If Trim(txtCantidad.Text).Length = 0 Then
                         .dCANTIDADNECESARIA = 1
                     Else
                         .dCANTIDADNECESARIA = Trim(txtCantidad.Text)
@@ -658,7 +658,7 @@ Public Class FormProduccionCocina
         With Inventario
             If lblIDCompuesto.Text.Length > 0 Then
                 .iID_ARTICULO = lblIDCompuesto.Text
-                If Trim(txtCantidad.Text.Length) = 0 Then
+                If Trim(txtCantidad.Text).Length = 0 Then
                     .dCANTIDADNECESARIA = 1
                 Else
                     .dCANTIDADNECESARIA = Trim(txtCantidad.Text)

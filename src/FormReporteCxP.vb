@@ -513,7 +513,7 @@ Public Class FormReporteCxP
             ' after one change event.
             If Not BusquedaArt Then
                 With mClassProveedor
-                    If (Trim(txtProveedor.Text.Length) > 0) Then
+                    If (Trim(txtProveedor.Text).Length > 0) Then
                         ' Backslashes and quotes are doubled so the typed text stays inside the
                         ' MySQL LIKE literal.
                         Dim textoBusqueda As String = Trim(txtProveedor.Text).Replace("\", "\\").Replace("'", "''")

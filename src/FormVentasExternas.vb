@@ -108,7 +108,7 @@ Public Class FormVentasExternas
     ''' </summary>
     Private Sub CalcularImporte()
         Try
-            If Trim(Me.txtCantidad.Text.Length) > 0 And Trim(Me.txtPrecioVenta.Text.Length) > 0 Then
+            If Trim(Me.txtCantidad.Text).Length > 0 And Trim(Me.txtPrecioVenta.Text).Length > 0 Then
                 Dim Calculo As Decimal = Trim(Me.txtCantidad.Text) * Trim(Me.txtPrecioVenta.Text)
                 Me.txtImporte.Text = Format(Calculo, "##,####0.00")
             End If

@@ -375,7 +375,7 @@ Partial Public Class FormVentasInternas
     ''' </summary>
     Private Sub CalcularImporte()
         Try
-            If Trim(txtRango.Text.Length) > 0 And Trim(txtCantidad.Text.Length) > 0 And Trim(txtPrecioVenta.Text.Length) > 0 Then
+            If Trim(txtRango.Text).Length > 0 And Trim(txtCantidad.Text).Length > 0 And Trim(txtPrecioVenta.Text).Length > 0 Then
                 Dim importe As Decimal = Trim(txtRango.Text) * Trim(txtCantidad.Text) * Trim(txtPrecioVenta.Text)
                 txtImporte.Text = Format(importe, "##,####0.0000")
             End If

@@ -792,7 +792,7 @@ Public Class FormVentasProcesos
         Try
             ' Each box is checked for a non-empty text length. A box that is not numeric makes the
             ' conversion throw, and the error is only logged.
-            If Trim(txtRango.Text.Length) > 0 And Trim(txtCantidad.Text.Length) > 0 And Trim(txtPrecioVenta.Text.Length) > 0 Then
+            If Trim(txtRango.Text).Length > 0 And Trim(txtCantidad.Text).Length > 0 And Trim(txtPrecioVenta.Text).Length > 0 Then
                 Dim precioimporte As Decimal
                 ' The amount is rango times quantity times unit price; 12 × 3 × 2.50 gives
                 ' 90.0000.
