@@ -21,8 +21,8 @@ Public Class FormClaveTemporal
     End Sub
 
     Private Sub MostrarNombreApellido()
+        Dim dr As MySql.Data.MySqlClient.MySqlDataReader = Nothing
         Try
-            Dim dr As MySql.Data.MySqlClient.MySqlDataReader
             dr = cnx.consulta("select nombre,apellido from usuario where id_usuario = '" + MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtID.Text) + "' and id_sucursal='" + MySql.Data.MySqlClient.MySqlHelper.EscapeString(lblIDUsuarioSucursal.Text) + "'; ")
 
             If dr.HasRows Then
@@ -39,12 +39,13 @@ Public Class FormClaveTemporal
                     txtApellido.Text = ""
                 End If
             End If
-            dr.Close()
-            cnx.Desconectar()
-
-
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "MostrarNombreApellido")
+        Finally
+            If dr IsNot Nothing Then
+                dr.Close()
+            End If
+            cnx.Desconectar()
         End Try
     End Sub
 
