@@ -42,7 +42,7 @@ Public Class FormClientesEncuestas
                                                      "left join usuario u on u.id_usuario=ti.ID_USUARIOREPARTIDOR and u.id_sucursal=ti.id_usuariorepartidorsucursal INNER JOIN SUCURSAL S ON (S.ID_SUCURSAL=V.ID_SUCURSAL) " & _
                                                       "LEFT JOIN callcenterencuesta cc on (cc.id_cliente=c.id_cliente and cc.id_clientesucursal=c.id_sucursal and cc.status=1) " & _
                                                      "where date(v.fechaalta) Between '" & funciones.ConvertirFechaaMysql(dtpInicio.Value.Date) & "' and '" & funciones.ConvertirFechaaMysql(dtpFin.Value.Date) & "' and v.id_sucursal='" & cmbSucursal.SelectedValue & "' " & _
-                                                     "and v.status=1 AND V.ID_TIPOVENTA=2 group by c.id_cliente order by s.nombre;")
+                                                     "and v.status=1 AND V.ID_TIPOVENTA=2 group by c.id_cliente, c.id_sucursal order by s.nombre;")
             With DataGridView1
                 If .RowCount > 0 Then
                     .RowsDefaultCellStyle.BackColor = Color.LightBlue
