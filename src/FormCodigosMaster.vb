@@ -14,7 +14,7 @@ Public Class FormCodigosMaster
         BusquedaPrincipalSecundaria()
         If txtIDArticulo.Text <> "" Then
             lblRango.Text = cnx.DevolverCAMPO(Me.Name, "select cantidad from rangoetiqueta where id_articulo = " & txtIDArticulo.Text & " and id_tipoetiqueta = 2")
-            Dim df As DataTable = cnx.DataTable("select id_codigobarracompone as id_codigosdebarra,a.nombre as articulo,codigobarracompone as codigo,cbd.fechaalta from codigobarra_detalle cbd inner join codigobarra cb on cbd.id_codigobarra = cb.id_codigobarra inner join articulo a on cb.id_articulo = a.id_articulo where cbd.id_codigobarra = " & lbl_id_codigosdebarras.Text)
+            Dim df As DataTable = cnx.DataTable("select id_codigobarracompone as id_codigosdebarras,a.nombre as articulo,codigobarracompone as codigo,cbd.fechaalta from codigobarra_detalle cbd inner join codigobarra cb on cbd.id_codigobarra = cb.id_codigobarra inner join articulo a on cb.id_articulo = a.id_articulo where cbd.id_codigobarra = " & lbl_id_codigosdebarras.Text)
             Dim CodigoCB As String = cnx.DevolverCAMPO(Me.Name, "Select codigo From codigobarra where id_codigobarra = " & lbl_id_codigosdebarras.Text)
             If df.Rows.Count > 0 Then
                 dgvChild.DataSource = df
@@ -88,6 +88,8 @@ Public Class FormCodigosMaster
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "txtUnitario_KeyPress")
+            PlayBackgroundSoundResource()
+            ShowMessage.ShowMsg("No se pudo agregar el código escaneado: " & ex.Message, ShowMsgImage.Alert)
         End Try
     End Sub
 
@@ -113,7 +115,7 @@ Public Class FormCodigosMaster
             End If
             If lbl_id_codigosdebarras.Text <> "" Then
                 lblRango.Text = cnx.DevolverCAMPO(Me.Name, "select cantidad from rangoetiqueta where id_articulo = " & txtIDArticulo.Text & " and id_tipoetiqueta = 2")
-                Dim df1 As DataTable = cnx.DataTable("select id_codigobarracompone as id_codigosdebarra,a.nombre as articulo,codigobarracompone as codigo,cbd.fechaalta from codigobarra_detalle cbd inner join codigobarra cb on cbd.id_codigobarra = cb.id_codigobarra inner join articulo a on cb.id_articulo = a.id_articulo where cbd.id_codigobarra = " & lbl_id_codigosdebarras.Text)
+                Dim df1 As DataTable = cnx.DataTable("select id_codigobarracompone as id_codigosdebarras,a.nombre as articulo,codigobarracompone as codigo,cbd.fechaalta from codigobarra_detalle cbd inner join codigobarra cb on cbd.id_codigobarra = cb.id_codigobarra inner join articulo a on cb.id_articulo = a.id_articulo where cbd.id_codigobarra = " & lbl_id_codigosdebarras.Text)
                 If df1.Rows.Count > 0 Then
                     dgvChild.DataSource = df1
                 End If
@@ -122,6 +124,7 @@ Public Class FormCodigosMaster
                 txtUnitario.Focus()
             Else
                 txtMaster.Focus()
+                Exit Sub
             End If
             lblRango.Text = cnx.DevolverCAMPO(Me.Name, "select cantidad from rangoetiqueta where id_articulo = " & txtIDArticulo.Text & " and id_tipoetiqueta = 2")
             gpb1.Enabled = False
@@ -130,7 +133,12 @@ Public Class FormCodigosMaster
         End If
     End Sub
     Sub AddGrid()
-        dgvChild.Rows.Add(IDCode, ArticuloUnitario, ArticuloCode, FechaaltaCode)
+        Dim dt As DataTable = TryCast(dgvChild.DataSource, DataTable)
+        If dt IsNot Nothing Then
+            dt.Rows.Add(IDCode, ArticuloUnitario, ArticuloCode, FechaaltaCode)
+        Else
+            dgvChild.Rows.Add(IDCode, ArticuloUnitario, ArticuloCode, FechaaltaCode)
+        End If
     End Sub
 
     Private Sub TSSalir_Click(sender As Object, e As EventArgs) Handles TSSalir.Click
@@ -153,9 +161,13 @@ Public Class FormCodigosMaster
             If dgvChild.Rows.Count > 0 Then
                 For i = 0 To dgvChild.Rows.Count - 1
                     Try
-                        cnx.manipuladorDatos("update codigobarra_detalle set id_codigobarracompone = " & dgvChild.Rows(i).Cells("id_codigosdebarras").Value & ",id_codigobarra = " & lbl_id_codigosdebarras.Text & ",codigobarracompone = '" & TextoSql(Convert.ToString(dgvChild.Rows(i).Cells("codigo").Value)) & "',fechaalta = fechaalta,actualizacion = now(),status = 1", False)
+                        If cnx.manipuladorDatos("update codigobarra_detalle set id_codigobarracompone = " & dgvChild.Rows(i).Cells("id_codigosdebarras").Value & ",id_codigobarra = " & lbl_id_codigosdebarras.Text & ",codigobarracompone = '" & TextoSql(Convert.ToString(dgvChild.Rows(i).Cells("codigo").Value)) & "',fechaalta = fechaalta,actualizacion = now(),status = 1 where id_codigobarra = " & lbl_id_codigosdebarras.Text & " and id_codigobarracompone = " & dgvChild.Rows(i).Cells("id_codigosdebarras").Value, False) = 0 Then
+                            cnx.manipuladorDatos("insert into codigobarra_detalle(id_sucursal,id_codigobarracompone,id_codigobarra,codigobarracompone,fechaalta,actualizacion,status) VALUES (" & IDSucursal & "," & dgvChild.Rows(i).Cells("id_codigosdebarras").Value & "," & lbl_id_codigosdebarras.Text & ",'" & TextoSql(Convert.ToString(dgvChild.Rows(i).Cells("codigo").Value)) & "'," & "now(),now(),1)", False)
+                        End If
                     Catch ex As Exception
                         cnx.Log(ex.Message, Me.Name, "TSGuardar_Click")
+                        ShowMessage.ShowMsg("No se pudo guardar la información: " & ex.Message, ShowMsgImage.Alert)
+                        Exit Sub
                     End Try
                 Next
             Else
@@ -170,6 +182,8 @@ Public Class FormCodigosMaster
                         cnx.manipuladorDatos("insert into codigobarra_detalle(id_sucursal,id_codigobarracompone,id_codigobarra,codigobarracompone,fechaalta,actualizacion,status) VALUES (" & IDSucursal & "," & dgvChild.Rows(i).Cells("id_codigosdebarras").Value & "," & lbl_id_codigosdebarras.Text & ",'" & TextoSql(Convert.ToString(dgvChild.Rows(i).Cells("codigo").Value)) & "'," & "now(),now(),1)", False)
                     Catch ex As Exception
                         cnx.Log(ex.Message, Me.Name, "TSGuardar_Click")
+                        ShowMessage.ShowMsg("No se pudo guardar la información: " & ex.Message, ShowMsgImage.Alert)
+                        Exit Sub
                     End Try
                 Next
             Else

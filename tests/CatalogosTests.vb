@@ -183,6 +183,19 @@ Public Class CatalogosTests
             End Sub)
         Assert.Equal({"No se ha seleccionado ningún Master", "Información Guardada Correctamente"}, textos)
         Assert.Equal("U0381,U0382", Valor("select group_concat(codigobarracompone order by codigobarracompone) from codigobarra_detalle where id_codigobarra = @0", master))
+        ' Saving a master that already has its codes again leaves the codes of every other master as they are.
+        Dim otro = Dato("insert into codigobarra set id_articulo = @0, id_tipoetiqueta = 2, codigo = 'M038B', status = 1", id)
+        Dim unidad = Dato("insert into codigobarra set id_articulo = @0, id_tipoetiqueta = 1, codigo = 'U0383', status = 1", id)
+        Dato("insert into codigobarra_detalle set id_sucursal = 1, id_codigobarracompone = @0, id_codigobarra = @1, codigobarracompone = 'U0383', status = 1", unidad, otro)
+        textos = Menu(Ventanas.FormPrincipal.tFormCodigosMaster,
+            Sub(f)
+                Dim m As FormCodigosMaster = f
+                m.txtMaster.Text = "M038" : Teclear(m.txtMaster, ChrW(13))
+                m.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"Información Guardada Correctamente"}, textos)
+        Assert.Equal("U0381,U0382", Valor("select group_concat(codigobarracompone order by codigobarracompone) from codigobarra_detalle where id_codigobarra = @0", master))
+        Assert.Equal("U0383", Valor("select group_concat(codigobarracompone) from codigobarra_detalle where id_codigobarra = @0", otro))
     End Sub
 
     <Fact>
