@@ -46,6 +46,7 @@ Public Class FormColoniasporSucursal
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSGuardar_Click")
+            MsgBox("No se pudieron actualizar los registros", MsgBoxStyle.Critical, "RELACIÓN DE COLONIAS POR SUCURSAL")
         End Try
 
     End Sub
@@ -190,6 +191,7 @@ Public Class FormColoniasporSucursal
         Catch ex As Exception
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "guardar()")
+            Throw
         End Try
     End Sub
 
@@ -210,26 +212,31 @@ Public Class FormColoniasporSucursal
         gridColonias.DataSource = paginador.cargar
         gridColonias.DataMember = "DataMember1"
         ' The page size comes from txtCantidad, which only accepts digits when typed.
-        paginador.actualizaTope(Convert.ToInt32(txtCantidad.Text))
+        Dim cantidad As Integer
+        If Integer.TryParse(txtCantidad.Text, cantidad) Then paginador.actualizaTope(cantidad)
         actualizar()
     End Sub
 
     Private Sub btnPrimero_Click(sender As Object, e As EventArgs) Handles btnPrimero.Click
+        If paginador Is Nothing Then Exit Sub
         paginador.primeraPagina()
         actualizar()
     End Sub
 
     Private Sub btnAnterior_Click(sender As Object, e As EventArgs) Handles btnAnterior.Click
+        If paginador Is Nothing Then Exit Sub
         paginador.atras()
         actualizar()
     End Sub
 
     Private Sub btnSiguiente_Click(sender As Object, e As EventArgs) Handles btnSiguiente.Click
+        If paginador Is Nothing Then Exit Sub
         paginador.adelante()
         actualizar()
     End Sub
 
     Private Sub btnUltimo_Click(sender As Object, e As EventArgs) Handles btnUltimo.Click
+        If paginador Is Nothing Then Exit Sub
         paginador.ultimaPagina()
         actualizar()
     End Sub
