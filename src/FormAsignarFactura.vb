@@ -97,7 +97,7 @@ Public Class FormAsignarFactura
                 For Each row As Object In DataGridFactura.Rows
                     Dim cell As DataGridViewCheckBoxCell = TryCast(row.Cells("Seleccionar"), DataGridViewCheckBoxCell)
                     If Convert.ToBoolean(cell.Value) Then
-                        If Trim(txtFactura.Text.Length) > 0 Then
+                        If Trim(txtFactura.Text).Length > 0 Then
                             ' Each ticked debt gets its own update, matched on both debt id and
                             ' supplier. If one fails, the rows after it are skipped and the grid
                             ' is not reloaded.

@@ -325,14 +325,16 @@ Public Class FormCompraGastos
     End Sub
     Private Sub CalcularTotales()
         Try
-            ' Compra's running totals are zeroed before the rows are fed in one by one. Every row
-            ' in the grid is included.
+            ' Compra's running totals are zeroed before the rows are fed in one by one. Rows
+            ' flagged ELIMINADO (column 10) are left out.
             Compra.dSUBTOTAL = 0.0
             Compra.dDESCUENTO = 0.0
             Compra.dIVA = 0.0
 
             For Each row As Object In DataGridServicio.Rows
-                Compra.CalcularTotales(row.Cells("IMPORTE").Value, row.Cells("IVA").Value, row.Cells("ID_TIPODESCUENTO").Value, row.Cells("DESCUENTO").Value)
+                If row.Cells(10).Value <> 1 Then
+                    Compra.CalcularTotales(row.Cells("IMPORTE").Value, row.Cells("IVA").Value, row.Cells("ID_TIPODESCUENTO").Value, row.Cells("DESCUENTO").Value)
+                End If
             Next
 
             txtSubtotalCompra.Text = Format(Compra.dSUBTOTAL, "##,##0.00")
@@ -464,7 +466,7 @@ Public Class FormCompraGastos
                         ' (or no provider at all) stops the save; otherwise it is 1. With the box
                         ' unchecked, it is 0 only when an invoice is required.
                         If CheckFactura.Checked Then
-                            If Trim(txtFolioFacturaProveedor.Text.Length) > 0 Then
+                            If Trim(txtFolioFacturaProveedor.Text).Length > 0 Then
                                 .iFACTURADO = 1
                             Else
                                 If TieneFactura = 1 Then
@@ -489,6 +491,8 @@ Public Class FormCompraGastos
                                 funciones.Mensaje("Favor de elegir el acreedor, de lo contrario quite la seleccion de Acreedor. ", 1)
                                 Exit Sub
                             End If
+                        Else
+                            .iID_PROVEEDOR = 0
                         End If
                         If ComboTipoPago.SelectedIndex < 0 Then
                             funciones.Mensaje("Favor de seleccionar el tipo de pago.", 1)
@@ -896,7 +900,7 @@ Public Class FormCompraGastos
     Private Sub FacturarGasto()
         Try
 
-            If CDbl(Trim(txtFolioFacturaProveedor.Text.Length)) > 0 Then
+            If Trim(txtFolioFacturaProveedor.Text).Length > 0 Then
 
                 If funciones.MensajeRespuesta("¿Desea guardar el num de la factura?") = MsgBoxResult.Ok Then
                     If txtFolioFacturaProveedor.Text.Length > 0 Then
@@ -1013,7 +1017,7 @@ Public Class FormCompraGastos
                 FechaAlta = String.Format("{0:yyyy-MM-dd}", Fecha)
 
                 If CheckFactura.Checked Then
-                    If CDbl(Trim(txtFolioFacturaProveedor.Text.Length)) > 0 Then
+                    If Trim(txtFolioFacturaProveedor.Text).Length > 0 Then
                         .iFACTURADO = 1
                     Else
                         funciones.Mensaje("Favor de escribir el numero de factura, si no la tiene quite la selección de 'Trae Factura/Recibo'.'", 1)
