@@ -820,13 +820,16 @@ Public Class FormCompraGastos
                     .iID_SUCURSAL = CInt(lblIDSuc.Text)
                     .CancelarCompraGasto()
                     reader = cnx.consulta("select id_compragastodetalle,id_gasto from compragastodetalle where  id_compragasto = " & txtIDGasto.Text & " and id_sucursal = " & lblIDSuc.Text & " ;")
-                    While reader.Read
-                        .iID_CompraGastoDetalle = CInt(reader.GetValue(0))
-                        .iID_GASTO = CInt(reader.GetValue(1))
-                        .CancelarCompraGastoDetalle()
-                    End While
-                    reader.Close()
-                    cnx.Desconectar()
+                    Try
+                        While reader.Read
+                            .iID_CompraGastoDetalle = CInt(reader.GetValue(0))
+                            .iID_GASTO = CInt(reader.GetValue(1))
+                            .CancelarCompraGastoDetalle()
+                        End While
+                    Finally
+                        reader.Close()
+                        cnx.Desconectar()
+                    End Try
 
                 End With
 

@@ -67,7 +67,7 @@ Public Class FormCompraGastosProveedor
         ' The upper limit and the default for the entry date come from the database server's
         ' clock, not the local one.
         DateTimeAlta.MaxDate = cnx.DevolverCAMPO(Me.Name, "select now();")
-        DateTimeAlta.Value = cnx.DevolverCAMPO(Me.Name, "select now();")
+        DateTimeAlta.Value = DateTimeAlta.MaxDate
 
         ' Facturar is set by the caller before showing the form. It opens an existing purchase
         ' read-only, with only the invoice button active. It is reset afterwards so the next
@@ -328,7 +328,9 @@ Public Class FormCompraGastosProveedor
             For Each row In DataGridServicio.Rows
                 ' CalcularTotales on Compra adds each row into dSUBTOTAL, dDESCUENTO and dIVA,
                 ' which is why they are zeroed first.
-                Compra.CalcularTotales(row.Cells("IMPORTE").Value, row.Cells("IVA").Value, row.Cells("ID_TIPODESCUENTO").Value, row.Cells("DESCUENTO").Value)
+                If row.Cells(10).Value <> 1 Then
+                    Compra.CalcularTotales(row.Cells("IMPORTE").Value, row.Cells("IVA").Value, row.Cells("ID_TIPODESCUENTO").Value, row.Cells("DESCUENTO").Value)
+                End If
             Next
             'display los montos en los controles
             txtSubtotalCompra.Text = Format(Compra.dSUBTOTAL, "##,##0.00")
@@ -808,15 +810,18 @@ Public Class FormCompraGastosProveedor
                     Dim dataread As MySql.Data.MySqlClient.MySqlDataReader
                     dataread = cnx.consulta("select id_compragastodetalle,id_gasto from compragastodetalle" & _
                      " where  id_compragasto = " & txtIDGasto.Text & " and id_sucursal = " & lblIDSuc.Text & " ;")
-                    Do While dataread.Read
-                        .iID_CompraGastoDetalle = dataread.GetValue(0)
-                        .iID_GASTO = dataread.GetValue(1)
-                        .CancelarCompraGastoDetalle()
-                    Loop
-                    ' The reader is closed and the connection released after the loop, before
-                    ' Limpiar runs.
-                    dataread.Close()
-                    cnx.Desconectar()
+                    Try
+                        Do While dataread.Read
+                            .iID_CompraGastoDetalle = dataread.GetValue(0)
+                            .iID_GASTO = dataread.GetValue(1)
+                            .CancelarCompraGastoDetalle()
+                        Loop
+                    Finally
+                        ' The reader is closed and the connection released after the loop, before
+                        ' Limpiar runs.
+                        dataread.Close()
+                        cnx.Desconectar()
+                    End Try
                 End With
                 Limpiar()
             End If
@@ -993,7 +998,7 @@ Public Class FormCompraGastosProveedor
                 End If
                 ' The duplicate check here leaves out the purchase being edited, so it can keep
                 ' its own invoice number.
-                If (cnx.devolverRegistro(Me.Name, "select factura from compragasto where factura='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Trim(txtFolioFacturaProveedor.Text)) & "' and id_proveedor='" & Trim(lblIDProveedor.Text) & "' AND STATUS=1 and id_compragasto <> '" & Trim(txtIDGasto.Text) & "' and id_sucursal='" & Trim(lblIDSuc.Text) & "' LIMIT 1;")) Then
+                If (cnx.devolverRegistro(Me.Name, "select factura from compragasto where factura='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Trim(txtFolioFacturaProveedor.Text)) & "' and id_proveedor='" & Trim(lblIDProveedor.Text) & "' AND STATUS=1 and not (id_compragasto = '" & Trim(txtIDGasto.Text) & "' and id_sucursal='" & Trim(lblIDSuc.Text) & "') LIMIT 1;")) Then
                     ShowMessage.ShowMsg("EL NÚMERO DE FACTURA YA SE HA INGRESADO ANTERIORMENTE.")
                     txtFolioFacturaProveedor.Focus()
                     Exit Sub
