@@ -82,9 +82,8 @@ Public Class FormCompraManual
             articulos = articulos & renglon.Cells("NOMBRE").Value & " " & renglon.Cells("CANTIDAD").Value & " " & renglon.Cells("UNIDAD").Value & " " & "TOTAL: " & Format(renglon.Cells("TOTAL").Value, "#####.00") & vbNewLine
         Next
 
-        mensaje = "¿Desea dar de alta la compra de la siguiente manera?" & vbNewLine & vbNewLine & "El área: " & ComboSucursal.Text & "                    " & vbNewLine & "Compra a: " & ComboSucursalCompra.Text & vbNewLine & "De los siguientes articulos: " & vbNewLine & vbNewLine & articulos & vbNewLine & "Total de la compra: " & Format(CDec(txtTotal.Text), "#####.00")
-
         If (DataGridMovimientoInventario.RowCount > 0) Then
+            mensaje = "¿Desea dar de alta la compra de la siguiente manera?" & vbNewLine & vbNewLine & "El área: " & ComboSucursal.Text & "                    " & vbNewLine & "Compra a: " & ComboSucursalCompra.Text & vbNewLine & "De los siguientes articulos: " & vbNewLine & vbNewLine & articulos & vbNewLine & "Total de la compra: " & Format(CDec(txtTotal.Text), "#####.00")
 
 
             If ShowMessage.ShowMsg(mensaje, "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = Windows.Forms.DialogResult.No Then
@@ -435,7 +434,7 @@ Public Class FormCompraManual
     End Sub
 
     Private Sub MostrarMovimientoInventario()
-        Dim lector As MySqlDataReader
+        Dim lector As MySqlDataReader = Nothing
 
         Try
             lector = cnx.consulta(" select i.id_articulo,a.nombre, i.cantidad,u.unidad, @preciou := if(cpa.preciounitario is null, 0,cpa.preciounitario) as preciounitario, " & _
@@ -448,6 +447,7 @@ Public Class FormCompraManual
                                    " where i.id_inventariomovimiento = " & txtID.Text & " and i.id_sucursal= " & lblIDSucursal.Text & ";")
 
 
+            limpiargrid()
             Do While lector.Read
                 DataGridMovimientoInventario.Rows.Add(lector.GetValue(0), lector.GetValue(1), lector.GetValue(2), lector.GetValue(3), lector.GetValue(4), lector.GetValue(5))
             Loop
@@ -463,6 +463,8 @@ Public Class FormCompraManual
             End If
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "MostrarMovimientoInventario")
+            If lector IsNot Nothing AndAlso Not lector.IsClosed Then lector.Close()
+            cnx.Desconectar()
         End Try
     End Sub
     Private Sub txtID_KeyDown(sender As Object, e As KeyEventArgs) Handles txtID.KeyDown
