@@ -49,8 +49,8 @@ ORDER BY a2.NOMBRE) T2;")
     Private Sub sbGuardar()
         Try
             If Autorizar("PRECIOPACTPROV") Then
-                ' An exception ends the loop. Rows already written stay written, and the message
-                ' and reload are skipped. A cleared PRECIO cell fails at Convert.ToDecimal.
+                ' An exception ends the loop. Rows already written stay written, the success message
+                ' and reload are skipped, and an error message is shown. A cleared PRECIO cell fails at Convert.ToDecimal.
                 For Each Rows As DataRow In dtArticulos.Rows
                     If Rows.RowState <> DataRowState.Unchanged Then
                         Dim precio As Decimal = Convert.ToDecimal(Rows.Item("PRECIO"))
@@ -66,7 +66,8 @@ ORDER BY a2.NOMBRE) T2;")
                 sbLimpiar()
             End If
         Catch ex As Exception
-            cnx.Log(ex.ToString, Me.Name, "sbTraerArticulos")
+            cnx.Log(ex.ToString, Me.Name, "sbGuardar")
+            MsgBox("No se pudieron guardar todos los precios. Verifique los datos e intente de nuevo.", MsgBoxStyle.Critical)
         End Try
     End Sub
 
