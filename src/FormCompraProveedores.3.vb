@@ -66,7 +66,7 @@ Partial Public Class FormCompraProveedores
                     sErrores = "EL AREA DE " & ComboArea.Text & " NO PUEDE VENDER  EL ARTICULO : " & txtCodigo.Text
 
                     '============= VERIFICAR LA COMPRA  DEL AREA DESTINO =================
-                    sql = "SELECT id_articulo FROM inventario WHERE id_sucursal = '" & cmbAreaVenta.SelectedValue & "' AND id_articulo = '" & lblIDArticulo.Text & "'"
+                    sql = "SELECT id_articulo FROM inventario WHERE id_sucursal = '" & cmbAreaVenta.SelectedValue & "' AND id_articulo = '" & lblIDArticulo.Text & "' AND compra = 1"
                     If (cnx.DevolverCAMPO(Me.Name, sql) = "") Then
                         sErrores = sErrores & vbNewLine & "EL AREA DE " & cmbAreaVenta.Text & " NO PUEDE COMPRAR  EL ARTICULO : " & txtCodigo.Text
                     End If
