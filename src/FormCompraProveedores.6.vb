@@ -483,8 +483,10 @@ Partial Public Class FormCompraProveedores
             End If
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "Cancelar")
+            ShowMessage.ShowMsg("Error al cancelar la compra, verifique el estado de la compra", ShowMsgImage.Alert)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Cancelar")
+            ShowMessage.ShowMsg("Error al cancelar la compra, verifique el estado de la compra", ShowMsgImage.Alert)
         End Try
     End Sub
 
