@@ -49,6 +49,7 @@ Partial Public Class FormCompraProveedores
                     DatosVentaInterna.ID_TIPODESCUENTO = Regrow.Cells("TIPODESCUENTO").Value
                     DatosVentaInterna.ELIMINADO = Regrow.Cells("Eliminado").Value
 
+                    DatosVentaInterna.CANTIDADART = 0
                     If Not Regrow.Cells("CANTIDAD").Value Is DBNull.Value Then
                         If Not Trim(Regrow.Cells("CANTIDAD").Value) Is "" Then
                             DatosVentaInterna.CANTIDADART = Regrow.Cells("CANTIDAD").Value
@@ -92,18 +93,17 @@ Partial Public Class FormCompraProveedores
                         Status = 0
                     End If
 
-                    ' Only an active detail (status 1) counts as existing. A line whose detail was
-                    ' set to status 0 earlier falls through to the insert and gets a new detail
-                    ' row.
-                    ExisteDetalleVentaInterna = cnx.devolverRegistro(Me.Name, "Select id_articulo From ventainternadetalle where id_ventainternadetalle = " & DatosVentaInterna.ID_VENTADETALLE & " and id_sucursal = " & DatosVentaInterna.ID_SUCURSAL & " and id_articulo = " & ValorSql(DatosVentaInterna.ID_ARTICULO) & " and status = 1")
+                    ' A detail counts as existing whatever its status. A line whose detail was
+                    ' set to status 0 earlier is updated in place, not inserted again.
+                    ExisteDetalleVentaInterna = cnx.devolverRegistro(Me.Name, "Select id_articulo From ventainternadetalle where id_ventainternadetalle = " & DatosVentaInterna.ID_VENTADETALLE & " and id_sucursal = " & DatosVentaInterna.ID_SUCURSAL & " and id_articulo = " & ValorSql(DatosVentaInterna.ID_ARTICULO))
                     If ExisteDetalleVentaInterna = True Then
                         ' The LEFT JOIN lets the detail update even when no matching inventory
                         ' movement line exists. When one does exist, its cantidad is set to the
                         ' same CANTIDADTOTAL.
                         cnx.manipuladorDatos("update ventainternadetalle v left join inventariomovimientodetalle i on (i.id_sucursal=v.id_sucursal and i.tabla='ventainternadetalle' and i.id_tabla=v.id_ventainternadetalle) set v.cantidad=" & ValorSql(DatosVentaInterna.CANTIDADART) & ",v.cantidadtotal='" & DatosVentaInterna.CANTIDADTOTAL & "', v.preciototal='" & DatosVentaInterna.IMPORTE & "', i.cantidad='" & DatosVentaInterna.CANTIDADTOTAL & "',v.status=" & Status & ",i.status=" & Status & ", v.actualizacion=now(),i.actualizacion=now(), v.id_sucursalactualiza='" & IDSucursal & "' where v.id_ventainternadetalle='" & DatosVentaInterna.ID_VENTADETALLE & "' and v.id_sucursal='" & Trim(DatosVentaInterna.ID_SUCURSAL) & "';", False)
                     Else
-                        ' The inserted detail is always written with status 1, whatever ELIMINADO
-                        ' holds. id_sucursal and id_ventainternasucursal both take the selected
+                        ' The inserted detail is written with the status taken from ELIMINADO.
+                        ' id_sucursal and id_ventainternasucursal both take the selected
                         ' branch.
                         query = "insert into ventainternadetalle set " _
                                                      & " id_ventainterna = " & DatosVentaInterna.IDVENTAINTERNA & ", " _
@@ -114,7 +114,7 @@ Partial Public Class FormCompraProveedores
                                                      & " cantidadtotal = " & DatosVentaInterna.CANTIDADTOTAL & ", " _
                                                      & " preciounitario='" & DatosVentaInterna.PRECIOUNITARIO & "', " _
                                                      & " preciototal = " & DatosVentaInterna.IMPORTE & ", " _
-                                                     & " status = 1, fechaalta = now(); "
+                                                     & " status = " & Status & ", fechaalta = now(); "
 
                         Dim ID_DETALLE As Integer
                         Dim ID_INVENTARIOMOVIMIENTO As Integer
@@ -130,7 +130,7 @@ Partial Public Class FormCompraProveedores
                                                & " id_sucursal = " & DatosVentaInterna.ID_SUCURSAL & "," _
                                                & "id_inventariomovimiento = " & ID_INVENTARIOMOVIMIENTO & "," _
                                                & " fechaalta = now()," _
-                                               & " status = 1, " _
+                                               & " status = " & Status & ", " _
                                                & " id_inventariomovimientosucursal = " & DatosVentaInterna.ID_SUCURSAL & " ," _
                                                & "id_articulo = " & ValorSql(DatosVentaInterna.ID_ARTICULO) & " ," _
                                                & "tabla = '" & "VENTAINTERNADETALLE" & "' " _
@@ -291,6 +291,7 @@ Partial Public Class FormCompraProveedores
         Dim sucursal As String = cmbAreaVenta.Text
 
         Dim impresora As String = cnx.DevolverCAMPO(Me.Name, "select NOMBRETERMICA from impresora;")
+        Dim report As CrystalReportCompraProveedor = Nothing
         Try
             ' The branch, id and status filters sit in the ON clause of the inner join. For an
             ' inner join this restricts rows the same way a WHERE clause would.
@@ -306,7 +307,7 @@ Partial Public Class FormCompraProveedores
                                       & "INNER JOIN ARTICULO a on (a.ID_ARTICULO = cd.id_articulo)  " _
                                       & " where cd.id_compra=" & ID_COMPRA & " and cd.id_sucursal=" & ID_SUCURSAL & " and cd.status in (1,2,3); ").Fill(dataset, "COMPRADETALLE")
 
-            Dim report As New CrystalReportCompraProveedor
+            report = New CrystalReportCompraProveedor
             report.SetDataSource(dataset)
             FormReporte.CrystalReportViewer1.ReportSource = report
 
@@ -326,11 +327,16 @@ Partial Public Class FormCompraProveedores
             Return True
 
         Catch ms As MySqlException
-
+            cnx.Log(ms.Message, Me.Name, "ImprimirTicket")
             Return False
         Catch ex As Exception
-
+            cnx.Log(ex.Message, Me.Name, "ImprimirTicket")
             Return False
+        Finally
+            If report IsNot Nothing Then
+                report.Close()
+                report.Dispose()
+            End If
         End Try
     End Function
 
@@ -339,7 +345,9 @@ Partial Public Class FormCompraProveedores
         If ShowMessage.ShowMsg("¿Desea re-imprimir la factura?", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
             ' lblIDCompra must hold a numeric id. Its text is converted to Integer outside any
             ' Try.
-            ImprimirTicket(lblIDCompra.Text, ComboArea.SelectedValue)
+            If Not ImprimirTicket(lblIDCompra.Text, ComboArea.SelectedValue) Then
+                ShowMessage.ShowMsg("Hubo un problema al imprimir, lo sentimos.", ShowMsgImage.Critical)
+            End If
         End If
     End Sub
     Private Sub txtCancelacion_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
