@@ -106,7 +106,7 @@ Public Class FormConcentradoExtras
             ' rango keeps three decimals and a whole one none. For example, 2.5 shows with three
             ' decimals and 12 shows as 12, each preceded by the range unit and followed by the
             ' base unit.
-            ConsultaTotales = "select * from (select LPAD(area,3,'') as AREA, nombre as ARTICULO, " & _
+            ConsultaTotales = "select * from (select LPAD(area,3,'0') as AREA, nombre as ARTICULO, " & _
                                 "concat(if(ur.unidad is null,'',concat(ur.unidad, ' ')), " & _
                                 " if(art.rango is null,'',concat( if(mod(art.rango,1) > 0,truncate(art.rango,3),truncate(art.rango,0)), '')), ' ' , u.unidad) as UNIDAD " & Consulta & ConsultaTotal & "from " & _
                                  "pedidosucursal p " & _

@@ -145,7 +145,7 @@ Public Class FormConcentradoPedido
             sqlTotalAnt = cnx.DevolverCAMPO(Me.Name, "Select valor from configuracionesauditoria where configuracion like '%HORA PEDIDO%'")
             If (Date.Now.ToString("HH:mm:ss") >= sqlTotalAnt) Then
                 Consulta = "select * from (" & _
-                "select LPAD(area,3,'') as AREA, nombre as ARTICULO, concat(if(ur.unidad is null,'',concat(ur.unidad, ' ')), " & _
+                "select LPAD(area,3,'0') as AREA, nombre as ARTICULO, concat(if(ur.unidad is null,'',concat(ur.unidad, ' ')), " & _
                 " if(art.rango is null,'',concat( if(mod(art.rango,1) > 0,truncate(art.rango,3),truncate(art.rango,0)), ''))," & _
                 " ' ' , u.unidad) as UNIDAD " & Sucursales & ColumnasSuma & _
                 "from " & _
@@ -164,7 +164,7 @@ Public Class FormConcentradoPedido
                 "order by ar.id_area,a.nombre) as p where p.total > 0; "
             Else
                 Consulta = "select * from (" & _
-                "select LPAD(area,3,'') as AREA, nombre as ARTICULO, concat(if(ur.unidad is null,'',concat(ur.unidad, ' ')), " & _
+                "select LPAD(area,3,'0') as AREA, nombre as ARTICULO, concat(if(ur.unidad is null,'',concat(ur.unidad, ' ')), " & _
                 " if(art.rango is null,'',concat( if(mod(art.rango,1) > 0,truncate(art.rango,3),truncate(art.rango,0)), ''))," & _
                 " ' ' , u.unidad) as UNIDAD " & Sucursales & ColumnasSuma & _
                 "from " & _
@@ -376,7 +376,7 @@ Public Class FormConcentradoPedido
                         Hoy & ");" + (vbCrLf) +
                         vbCrLf +
                         "CREATE TEMPORARY TABLE TablaArticulos AS (" & vbCrLf &
-                        "SELECT a.id_articulo, ar.id_area, LPAD(ar.area, 3, '') AS AREA, a.nombre AS ARTICULO," & vbCrLf &
+                        "SELECT a.id_articulo, ar.id_area, LPAD(ar.area, 3, '0') AS AREA, a.nombre AS ARTICULO," & vbCrLf &
                         "       CONCAT(IF(ur.unidad IS NULL, '', CONCAT(ur.unidad, ' ')), IF(art.rango IS NULL, '', CONCAT(IF(MOD(art.rango, 1) > 0, TRUNCATE(art.rango, 3), TRUNCATE(art.rango, 0)), '')), ' ', u.unidad) AS UNIDAD," & vbCrLf &
                         "       a.ID_ANAQUEL, a.ORDENCONCENTRADO" & vbCrLf &
                         "FROM articulo a" & vbCrLf &
@@ -651,7 +651,7 @@ Public Class FormConcentradoPedido
                         Hoy & ");" + (vbCrLf) +
                         vbCrLf +
                         "CREATE TEMPORARY TABLE TablaArticulos AS (" & vbCrLf &
-                        "SELECT a.id_articulo, ar.id_area, LPAD(ar.area, 3, '') AS AREA, a.nombre AS ARTICULO," & vbCrLf &
+                        "SELECT a.id_articulo, ar.id_area, LPAD(ar.area, 3, '0') AS AREA, a.nombre AS ARTICULO," & vbCrLf &
                         "       CONCAT(IF(ur.unidad IS NULL, '', CONCAT(ur.unidad, ' ')), IF(art.rango IS NULL, '', CONCAT(IF(MOD(art.rango, 1) > 0, TRUNCATE(art.rango, 3), TRUNCATE(art.rango, 0)), '')), ' ', u.unidad) AS UNIDAD," & vbCrLf &
                         "       a.ID_ANAQUEL, a.ORDENCONCENTRADO" & vbCrLf &
                         "FROM articulo a" & vbCrLf &
@@ -824,7 +824,7 @@ Public Class FormConcentradoPedido
             Else
                 tablaArticulos.Rows.Clear()
             End If
-            tablaArticulos = cnx.DataTable("select a.id_articulo,LPAD(area,3,'') as area, nombre as articulo, concat(if(ur.unidad is null,'',concat(ur.unidad, ' ')), " & _
+            tablaArticulos = cnx.DataTable("select a.id_articulo,LPAD(area,3,'0') as area, nombre as articulo, concat(if(ur.unidad is null,'',concat(ur.unidad, ' ')), " & _
                                           "if(rango is null,'',concat( if(mod(rango,1) > 0,truncate(rango,3),truncate(rango,0)), ''))," & _
                                           " ' ' , u.unidad) as unidad from articulo a  inner join linea l on (a.id_linea = l.id_linea)  inner join area ar on (ar.id_area = l.id_area)  inner join unidad u on (a.id_unidad = u.id_unidad)  left join articulorango art on (art.id_articulo = a.id_articulo)  left join unidad ur on (ur.id_unidad = art.id_unidad)  where a.status=1 and ar.id_sucursalproveedor='" & ComboConcentrado.SelectedValue & "';")
             For Each ArticulosColumn As Object In tablaArticulos.Columns

@@ -174,7 +174,7 @@ SELECT
     IFNULL(CONCAT(id_rangoetiqueta, '-', r.id_articulo),
             0) AS Etiqueta,
     psd.id_articulo,
-    LPAD(area, 3, '') AS area,
+    LPAD(area, 3, '0') AS area,
     IF(i.id_sucursal IS NULL,
         CONCAT(psd.nombre, ': NO EXISTE EN INVENTARIO'),
         psd.nombre) AS nombre,
