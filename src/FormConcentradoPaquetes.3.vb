@@ -112,14 +112,14 @@ Partial Public Class FormConcentradoPaquetes
                         Else
                             select6 = FechaInicio & " " & row(0) & "-" & row(1) & "_" & FechaFin & " " & row(0) & "-" & row(1)
                         End If
-                        select2 = select2 & "sum(case when vd.id_articulo=a.id_articulo and time(vd.fechaalta) >= '" & row(0) & "' and " _
+                        select2 = select2 & "sum(case when vd.id_articulo=ifnull(vd.id_articulopromo,vd.id_articulo) and time(vd.fechaalta) >= '" & row(0) & "' and " _
                    & " time(vd.fechaalta) < '" & row(1) & "' then " & select1 & " else 0 end) - " _
-                   & "sum(case when vd.id_articulo=a.id_articulo and vd.id_promocion is not null and time(vd.fechaalta) >= '" & row(0) & "' and " _
+                   & "sum(case when vd.id_articulo=ifnull(vd.id_articulopromo,vd.id_articulo) and vd.id_promocion is not null and time(vd.fechaalta) >= '" & row(0) & "' and " _
                    & " time(vd.fechaalta) < '" & row(1) & "' then " & select1 & " else 0 end) - " _
-                   & "sum(case when vd.id_articulopromo=a.id_articulo and vd.id_articulopromo <> vd.id_articulo and vd.id_promocion " _
+                   & "sum(case when vd.id_articulopromo=ifnull(vd.id_articulopromo,vd.id_articulo) and vd.id_articulopromo <> vd.id_articulo and vd.id_promocion " _
                             & "is not null and time(vd.fechaalta) >= '" & row(0) & "' and " _
                             & " time(vd.fechaalta) < '" & row(1) & "' then " & select1 & " else 0 end) + " _
-                            & "sum(case when vd.id_articulopromo=a.id_articulo  and vd.id_articulopromo <> vd.id_articulo and vd.id_promocion " _
+                            & "sum(case when vd.id_articulopromo=ifnull(vd.id_articulopromo,vd.id_articulo)  and vd.id_articulopromo <> vd.id_articulo and vd.id_promocion " _
                             & "is not null and p.ligadoarticulo=1 and p.id_promocion=vd.id_promocion and time(vd.fechaalta) >= '" & row(0) & "' and " _
                             & " time(vd.fechaalta) < '" & row(1) & "' then " & select1 & " else 0 end) as '" & select6 & "', "
                     Next
