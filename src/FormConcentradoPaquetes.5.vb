@@ -45,7 +45,7 @@ Partial Public Class FormConcentradoPaquetes
                                 End If
                             End If
                             cols &= "sum(case when vd.id_articulo=a.id_articulo and vd.id_promocion is not null " & wIntervalos & "then " & campo & " else 0 end)  as '" & rowMes(1) & " " & rowHoras(0) & "-" & rowHoras(1) & "', "
-                            sinTotal &= "case when T.id_sucursal = '" & rowMes(0) & "' then  ROUND(CANTIDAD/CANTIDADESPECIAL,0)  else 0 end  as '" & rowMes(1) & "', "
+                            sinTotal &= "NULL as '" & rowMes(1) & " " & rowHoras(0) & "-" & rowHoras(1) & "', "
                         Next
                     Next
                     query = "select  a.clave as CLAVE, f.familia as FAMILIA, p.nombre as ARTICULO , " & cols &
@@ -70,6 +70,7 @@ Partial Public Class FormConcentradoPaquetes
                                 "WHERE v.status = 1 and vd.status = 1" & vbNewLine &
                                         "        AND DATE(v.fechaalta) BETWEEN '" & FechaInicio & "' and '" & FechaFin & "'" & tipoVenta & vbNewLine &
                                         "        AND p.ligadoarticulo = 1 and p.especial = 1" & vbNewLine &
+                                "GROUP BY p.id_promocion" & vbNewLine &
                                 ") T;"
                     Return query
                 Else
@@ -88,6 +89,7 @@ Partial Public Class FormConcentradoPaquetes
                             End If
                         End If
                         cols &= "sum(case when vd.id_articulo=a.id_articulo and vd.id_promocion is not null " & wIntervalos & "then " & campo & " else 0 end)  as '" & rowMes(1) & "', "
+                        sinTotal &= "NULL as '" & rowMes(1) & "', "
                     Next
                     query = "select  a.clave as CLAVE, f.familia as FAMILIA, p.nombre as ARTICULO , " & cols &
                                 "sum(case when vd.id_articulo=a.id_articulo and vd.id_promocion is not null then " & campo &
@@ -111,6 +113,7 @@ Partial Public Class FormConcentradoPaquetes
                                 "WHERE v.status = 1 and vd.status = 1" & vbNewLine &
                                         "        AND DATE(v.fechaalta) BETWEEN '" & FechaInicio & "' and '" & FechaFin & "'" & tipoVenta & vbNewLine &
                                         "        AND p.ligadoarticulo = 1 and p.especial = 1" & vbNewLine &
+                                "GROUP BY p.id_promocion" & vbNewLine &
                                 ") T;"
                     Return query
                 End If
@@ -140,7 +143,7 @@ Partial Public Class FormConcentradoPaquetes
                             "    nombre AS ARTICULO," & vbNewLine &
                                         sinTotal & vbNewLine &
                                         "#     ROUND(COUNT(id_ventadetalle)/CANTIDADESPECIAL,0) AS '" & s & "'," & vbNewLine &
-                                        "     ROUND(CANTIDAD/CANTIDADESPECIAL,0) AS ACUMULADO," & vbNewLine &
+                                        "     SUM(ROUND(CANTIDAD/CANTIDADESPECIAL,0)) AS ACUMULADO," & vbNewLine &
                                 "                        '0%' AS '% RELATIVO'," & vbNewLine &
                                 "                        '0%' AS '% ACUMULADO'" & vbNewLine &
                                 "FROM(" & vbNewLine &
@@ -152,8 +155,8 @@ Partial Public Class FormConcentradoPaquetes
                                         "        AND DATE(v.fechaalta) BETWEEN '" & FechaInicio & "' and '" & FechaFin & "'" & tipoVenta & vbNewLine &
                                         "        AND p.ligadoarticulo = 1 and p.especial = 1" & vbNewLine &
                                         ColumnasInsertar & vbNewLine &
-                                        "GROUP BY v.id_sucursal" & vbNewLine &
-                                ") T;"
+                                        "GROUP BY v.id_sucursal, p.id_promocion" & vbNewLine &
+                                ") T GROUP BY nombre;"
                     Return query
                 Else
                     For Each fila2 As DataRow In SucursalTable.Rows
@@ -165,9 +168,9 @@ Partial Public Class FormConcentradoPaquetes
                             ColumnasInsertar &= "," & fila2(0)
                         End If
                         If ColumnasSinSubQuery = "" Then
-                            ColumnasSinSubQuery = ColumnasSinSubQuery & "SUM(" & fila2(1) & ")"
+                            ColumnasSinSubQuery = ColumnasSinSubQuery & "SUM(`" & fila2(1) & "`)"
                         Else
-                            ColumnasSinSubQuery = ColumnasSinSubQuery & ",SUM(" & fila2(1) & ")"
+                            ColumnasSinSubQuery = ColumnasSinSubQuery & ",SUM(`" & fila2(1) & "`)"
                         End If
                         If ColumnasSinAcumulado = "" Then
                             ColumnasSinAcumulado = ColumnasSinAcumulado & "case when T.id_sucursal = '" & fila2(0) & "' then  ROUND(CANTIDAD/CANTIDADESPECIAL,0) else 0 end"
@@ -181,7 +184,7 @@ Partial Public Class FormConcentradoPaquetes
                             "from ventadetalle vd " &
                             " inner join venta v on v.id_venta = vd.id_venta and v.id_sucursal = vd.id_ventasucursal inner join promocion p on p.id_promocion=vd.id_promocion inner join articulo a on vd.id_articulo=a.id_articulo INNER JOIN familia f ON a.id_familia = f.id_familia where vd.status=1 and p.especial = 0 and date(vd.fechaalta) between '" & FechaInicio & "' and '" & FechaFin & "' and p.ligadoarticulo=1 " & tipoVenta & [where] & "group by a.id_articulo " &
                             "UNION ALL" & vbNewLine &
-                            "SELECT CLAVE, FAMILIA, ARTICULO," & ColumnasSinSubQuery & ",ACUMULADO, `% RELATIVO`, `% ACUMULADO` FROM(" & vbNewLine &
+                            "SELECT CLAVE, FAMILIA, ARTICULO," & ColumnasSinSubQuery & ",SUM(ACUMULADO) AS ACUMULADO, `% RELATIVO`, `% ACUMULADO` FROM(" & vbNewLine &
                             "SELECT distinct NULL AS CLAVE," & vbNewLine &
                             "NULL AS FAMILIA," & vbNewLine &
                             "    nombre AS ARTICULO," & vbNewLine &
@@ -200,8 +203,8 @@ Partial Public Class FormConcentradoPaquetes
                                         "        AND DATE(v.fechaalta) BETWEEN '" & FechaInicio & "' and '" & FechaFin & "'" & tipoVenta & vbNewLine &
                                         "        AND p.ligadoarticulo = 1 and p.especial = 1" & vbNewLine &
                                         ColumnasInsertar & vbNewLine &
-                                        "GROUP BY v.id_sucursal" & vbNewLine &
-                                ") T) T2;"
+                                        "GROUP BY v.id_sucursal, p.id_promocion" & vbNewLine &
+                                ") T) T2 GROUP BY ARTICULO;"
                     Return query
                 End If
             Else
@@ -235,6 +238,7 @@ Partial Public Class FormConcentradoPaquetes
                             "WHERE v.status = 1 and vd.status = 1" & vbNewLine &
                                     "        AND DATE(v.fechaalta) BETWEEN '" & FechaInicio & "' and '" & FechaFin & "'" & tipoVenta & vbNewLine &
                                     "        AND p.ligadoarticulo = 1 and p.especial = 1" & vbNewLine &
+                            "GROUP BY p.id_promocion" & vbNewLine &
                             ") T;"
                     Return query
                 End If
@@ -263,6 +267,7 @@ Partial Public Class FormConcentradoPaquetes
                     "WHERE v.status = 1 and vd.status = 1" & vbNewLine &
                             "        AND DATE(v.fechaalta) BETWEEN '" & FechaInicio & "' and '" & FechaFin & "'" & tipoVenta & vbNewLine &
                             "        AND p.ligadoarticulo = 1 and p.especial = 1" & vbNewLine &
+                    "GROUP BY p.id_promocion" & vbNewLine &
                     ") T;"
             Return cols
         Catch ex As Exception

@@ -170,6 +170,23 @@ Public Class ReportesVentasTests
                   End Sub))
         Assert.Contains(empresa, empresas)
         Assert.Equal("08:00-21:00", horas)
+        ' The same report on a day with two special promotions sold shows each one on its own row.
+        For Each especial In {New Object() {"UNO", 2, 4}, New Object() {"DOS", 3, 6}}
+            Dim id = Dato("insert into promocion set nombre = @0, especial = 1, ligadoarticulo = 1, cantidadespecial = @1, status = 1", "ESPECIAL " & especial(0) & " J139", especial(1))
+            Dim v = Dato("insert into venta set id_sucursal = 2, id_tipoventa = 1, id_usuario = 5, id_usuariosucursal = 1, pagototal = 10, fechaalta = '2001-03-15 10:30', status = 1")
+            Dato("insert into ventadetalle set id_sucursal = 2, id_venta = @0, id_ventasucursal = 2, id_articulo = @1, id_promocion = @2, cantidad = @3, costo = 1, fechaalta = '2001-03-15 10:30', status = 1", v, art, id, especial(2))
+        Next
+        Dim paquetes As List(Of String) = Nothing
+        Responder(EnMexico(Sub()
+                      Dim p As New FormConcentradoPaquetes
+                      p.Show() : System.Windows.Forms.Application.DoEvents()
+                      p.DateInicio.Value = New Date(2001, 3, 15) : p.DateFin.Value = New Date(2001, 3, 15)
+                      p.TSGenerar.PerformClick()
+                      paquetes = p.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ARTICULO").Value) & " " & CStr(r.Cells("ACUMULADO").Value)).ToList()
+                      p.Close()
+                  End Sub))
+        Assert.Contains("ESPECIAL UNO J139 2", paquetes)
+        Assert.Contains("ESPECIAL DOS J139 2", paquetes)
         ' The promotion report: an article of measure PIEZA in a promotion, 2 sold at branch 2, the first of the sixteen
         ' selling branches (column SUCLO).
         Dim promo = Dato("insert into promocion set nombre = @0, status = 1", "PROMO " & empresa)
