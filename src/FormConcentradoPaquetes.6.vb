@@ -173,7 +173,7 @@ Partial Public Class FormConcentradoPaquetes
             ' Rows with nothing accumulated are dropped, except for the sale type matched below,
             ' where zero rows are kept.
             Dim filtro As String = "acumulado > 0"
-            If cmbTipoVenta.SelectedValue = cnx.DevolverCAMPO(Me.Name, "SELECT id_tipoventa FROM tipoventa WHERE status = 1 AND consumo = 1 OR cortesia = 1;") Then filtro = "acumulado >= 0"
+            If cnx.DataTable("SELECT id_tipoventa FROM tipoventa WHERE status = 1 AND (consumo = 1 OR cortesia = 1) AND id_tipoventa = '" & cmbTipoVenta.SelectedValue & "';").Rows.Count > 0 Then filtro = "acumulado >= 0"
             ' Sorting by family first keeps each family in one contiguous block, which the
             ' subtotal insertion depends on.
             Dim dv As DataView = New DataView(tableArticulos, filtro, "familia asc, acumulado desc", DataViewRowState.CurrentRows)
