@@ -45,6 +45,7 @@ Partial Public Class FormConcentradoPaquetes
             cmbDia.Enabled = True
         Else
             cmbDia.SelectedValue = 0
+            cmbDia.Enabled = False
         End If
     End Sub
 
