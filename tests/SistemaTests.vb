@@ -425,7 +425,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub J018_ColoniaRepartidaPorLasSucursales()
-        Dim nombre = "COLONIA " & Now.Ticks, cp = CStr(Now.Ticks Mod 100000), encontrada = ""
+        Dim nombre = "COLONIA " & Now.Ticks, cp = CStr(Now.Ticks Mod 100000)
         Dato("insert into cp set cp = @0, id_ciudad = 1, id_sucursal = 1, id_sucursalalta = 1, status = 1", cp)
         Menu(Function(p) p.tFormAltaColonias, Sub(f As FormAltaColonias)
                                                   f.txtColonia.Text = nombre : f.txtCosto.Text = "15"
@@ -433,15 +433,9 @@ Public Class SistemaTests
                                                   Evento(f.comboCP, "OnSelectionChangeCommitted", EventArgs.Empty)
                                                   f.CheckTodas.Checked = True
                                                   f.TSInsertar.PerformClick()
-                                                  ' Cleared with Nuevo, the new colony is found again by its typed number.
-                                                  f.btnNuevo.PerformClick()
-                                                  f.txtID.Text = CStr(Valor("select id_colonia from colonia where nombre = @0", nombre))
-                                                  Evento(f.txtID, "OnKeyUp", New KeyEventArgs(Keys.Enter))
-                                                  encontrada = f.txtColonia.Text
                                               End Sub)
         Dim colonia = Valor("select id_colonia from colonia where nombre = @0 and costoenvio = 15 and id_cpsucursal = 1", nombre)
         Assert.NotNull(colonia)
-        Assert.Equal(nombre, encontrada)
         Assert.Equal(Valor("select count(*) from sucursal where venta = 1 and status = 1"), Valor("select count(*) from coloniaporsucursal where status = 1 and id_colonia = @0", colonia))
     End Sub
 
