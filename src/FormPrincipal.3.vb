@@ -488,8 +488,8 @@ Partial Public Class FormPrincipal
                 ' ACTUALIZACION. For example, INICIA in March with PERIODO 2 moves it to May, so
                 ' the reload below drops the row until May. MySQL clamps the day when the target
                 ' month is shorter, so day 31 plus one month lands on the last day of that month.
-                ' With PERIODO 12 the month number does not change, so the row stays on the list
-                ' after the reload.
+                ' With PERIODO 12 the month number stays and the year moves on, so the row leaves
+                ' the list until then.
                 cnx.manipuladorDatos(" UPDATE gastodetalle set INICIA = DATE_ADD(INICIA, INTERVAL PERIODO  MONTH), ACTUALIZACION=NOW() WHERE ID_GASTODETALLE = " & idGASTODETALLE & " ;", False)
                 ' Reloads the list so the moved expense leaves it and the red marking is
                 ' recalculated.
