@@ -65,7 +65,6 @@ Public Class ClassHuella
         Catch ex As Exception
             ' Failures are only logged, and the success message is skipped.
             cnx.Log(ex.Message, "ClassHuella", "GuardarHuella()")
-            cnx.Desconectar()
         End Try
     End Sub
 
@@ -76,7 +75,7 @@ Public Class ClassHuella
     Public Sub VerificarHuella(ByVal user As String, ByVal userSuc As String)
         Dim c As Integer = 0
         Dim rows As Boolean = False
-        Dim myReader As MySqlDataReader = Nothing
+        Dim myReader As MySqlDataReader
 
         Try
             Dim frm As New VerificationForm
@@ -121,8 +120,6 @@ Public Class ClassHuella
         Catch ex As Exception
             cnx.Log(ex.Message, "ClassHuella", "VerificarHuella()")
             validoHuella = 0
-            If myReader IsNot Nothing AndAlso Not myReader.IsClosed Then myReader.Close()
-            cnx.Desconectar()
         End Try
     End Sub
 

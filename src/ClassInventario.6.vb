@@ -112,8 +112,6 @@ GROUP BY ac.ID_ARTICULO;")
         Catch ex As MySqlException
             cnx.Log(ex.Message, "ClassInventario", "ExistenciaArticulosCompuesto")
             MsgBox(ex.Message & "  :ExistenciaArticulosCompuesto ")
-            If consulta IsNot Nothing Then consulta.Close()
-            cnx.Desconectar()
             Return False
         End Try
         'hace una consulta que mande la existencia que hay por cada componentes de acuerdo a sus existencias

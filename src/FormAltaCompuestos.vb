@@ -608,7 +608,7 @@ Public Class FormAltaCompuestos
 
     End Sub
     Private Function RecorrerCompuestos(ByVal iID_ARTICULO As Integer, Optional ByVal Rango As Decimal = 1, Optional ByVal cantidadArt As Decimal = 1) As Decimal
-        Dim drs As MySql.Data.MySqlClient.MySqlDataReader = Nothing
+        Dim drs As MySql.Data.MySqlClient.MySqlDataReader
         Dim i As Integer = 0
         Dim cantidadFila As Decimal = 0
 
@@ -652,10 +652,6 @@ Public Class FormAltaCompuestos
             Return cantidadFila
 
         Catch ex As Exception
-            If drs IsNot Nothing AndAlso Not drs.IsClosed Then
-                drs.Close()
-                cnx.Desconectar()
-            End If
             ArticuloTable.Rows.Clear()
             CompuestosTable.Rows.Clear()
             cnx.Log(ex.Message, Name, "RecorrerCompuestos")

@@ -54,7 +54,6 @@ Public Class FormAltaMensajeTicket
         Try
             lastId = cnx.manipuladorDatos("insert into mensajeticket set mensaje='" & MySqlHelper.EscapeString(Trim(txtMensaje.Text)) & "', id_sucursal='" & ModuloVariablesGlobales.IDSucursal & "', fechaalta=now(), status=1;", True)
         Catch ex As Exception
-            cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "altaMensaje()")
             Return lastId
         End Try

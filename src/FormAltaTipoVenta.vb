@@ -218,8 +218,6 @@ Public Class FormAltaTipoVenta
             cnx.Desconectar()
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "BuscarTipoVenta()")
-            If data IsNot Nothing Then data.Close()
-            cnx.Desconectar()
             MsgBox("No se cargo correctamente el tipo de Venta", MsgBoxStyle.OkOnly, "Puro Pollo")
         End Try
     End Sub

@@ -23,19 +23,14 @@ Public Class FormCancelacionGastosMovtos
         PanelCancelar.Visible = False
     End Sub
 
-    Private Sub CerrarLector(ByVal dr As MySql.Data.MySqlClient.MySqlDataReader)
-        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
-        cnx.Desconectar()
-    End Sub
-
     Private Sub BuscarGastos()
         Dim sql, s, campo As String
         sql = ""
         s = ""
         campo = ""
         DataGridCancelacion.Rows.Clear()
-        Dim dr As MySql.Data.MySqlClient.MySqlDataReader = Nothing
         Try
+            Dim dr As MySql.Data.MySqlClient.MySqlDataReader
 
             ' Rows are added by position: an unchecked box, then the eight selected fields in grid
             ' column order. Reordering the select list shifts values into the wrong columns,
@@ -60,11 +55,9 @@ Public Class FormCancelacionGastosMovtos
             End With
             PanelCancelar.Visible = False
         Catch ex As MySql.Data.MySqlClient.MySqlException
-            CerrarLector(dr)
             cnx.Log(ex.Message, Me.Name, "Buscar")
             ShowMessage.ShowMsg("Error al cargar la información", ShowMsgImage.Alert)
         Catch ex As Exception
-            CerrarLector(dr)
             cnx.Log(ex.Message, Me.Name, "Buscar")
             ShowMessage.ShowMsg("Error al cargar la información", ShowMsgImage.Alert)
         End Try
@@ -76,8 +69,8 @@ Public Class FormCancelacionGastosMovtos
         s = ""
         campo = ""
         DataGridCancelacion.Rows.Clear()
-        Dim dr As MySql.Data.MySqlClient.MySqlDataReader = Nothing
         Try
+            Dim dr As MySql.Data.MySqlClient.MySqlDataReader
 
             dr = cnx.consulta("select fdp.id_faltantedetalle, fdp.id_faltantedetalle as folio, fdp.fechaalta, concat(u.nombre,' ',u.apellido) as Usuario, " &
                    "fdp.fechacobro, fdp.cantidad as cantidad, 'COBRO DE FALTANTE' as Movimiento, ifnull(fdp.OBSERVACION, f.OBSERVACIONCOBRO) as DETALLE " &
@@ -101,10 +94,8 @@ Public Class FormCancelacionGastosMovtos
             End With
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
-            CerrarLector(dr)
             cnx.Log(ex.Message, Me.Name, "Buscar")
         Catch ex As Exception
-            CerrarLector(dr)
             cnx.Log(ex.Message, Me.Name, "Buscar")
         End Try
     End Sub

@@ -434,7 +434,7 @@ Public Class FormCompraManual
     End Sub
 
     Private Sub MostrarMovimientoInventario()
-        Dim lector As MySqlDataReader = Nothing
+        Dim lector As MySqlDataReader
 
         Try
             lector = cnx.consulta(" select i.id_articulo,a.nombre, i.cantidad,u.unidad, @preciou := if(cpa.preciounitario is null, 0,cpa.preciounitario) as preciounitario, " & _
@@ -463,8 +463,6 @@ Public Class FormCompraManual
             End If
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "MostrarMovimientoInventario")
-            If lector IsNot Nothing AndAlso Not lector.IsClosed Then lector.Close()
-            cnx.Desconectar()
         End Try
     End Sub
     Private Sub txtID_KeyDown(sender As Object, e As KeyEventArgs) Handles txtID.KeyDown
