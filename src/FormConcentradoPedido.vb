@@ -448,9 +448,10 @@ Public Class FormConcentradoPedido
     Private Function ImprimirTicket() As Boolean
         Dim fecha As String
         Dim Impresora As String
+        Dim FrmRpt As CRConcentradoPedido = Nothing
         Try
             Impresora = ""
-            Dim FrmRpt As New CRConcentradoPedido
+            FrmRpt = New CRConcentradoPedido
             'Usuario
             CType(FrmRpt.ReportDefinition.ReportObjects.Item("txtUsuario"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = Usuario 'Usuario Log
             fecha = UCase(Format(DateTimePedido.Value, "dddd, dd MMMM 'del' yyyy"))
@@ -468,6 +469,7 @@ Public Class FormConcentradoPedido
             FrmRpt.Refresh()
             FrmRpt.Dispose()
             FrmRpt.Close()
+            FrmRpt = Nothing
 
             If Trim(Impresora).Length > 0 Then
                 Return True
@@ -475,9 +477,18 @@ Public Class FormConcentradoPedido
                 Return False
             End If
         Catch ex As MySqlException
+            cnx.Log(ex.Message, Me.Name, "ImprimirTicket")
+            ShowMessage.ShowMsg("Surgió un problema al imprimir." + vbNewLine + ex.Message, ShowMsgImage.Critical)
             Return False
         Catch ex As Exception
+            cnx.Log(ex.Message, Me.Name, "ImprimirTicket")
+            ShowMessage.ShowMsg("Surgió un problema al imprimir." + vbNewLine + ex.Message, ShowMsgImage.Critical)
             Return False
+        Finally
+            If FrmRpt IsNot Nothing Then
+                FrmRpt.Close()
+                FrmRpt.Dispose()
+            End If
         End Try
     End Function
 
@@ -761,8 +772,12 @@ Public Class FormConcentradoPedido
                 Return False
             End If
         Catch ex As MySqlException
+            cnx.Log(ex.Message, Me.Name, "ImprimirTicketProduccion")
+            ShowMessage.ShowMsg("Surgió un problema al imprimir." + vbNewLine + ex.Message, ShowMsgImage.Critical)
             Return False
         Catch ex As Exception
+            cnx.Log(ex.Message, Me.Name, "ImprimirTicketProduccion")
+            ShowMessage.ShowMsg("Surgió un problema al imprimir." + vbNewLine + ex.Message, ShowMsgImage.Critical)
             Return False
         End Try
     End Function
@@ -1002,6 +1017,10 @@ Public Class FormConcentradoPedido
             TSGenerar.Enabled = True
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSGenerar_Click")
+            funciones.quitarSplashEspera()
+            Me.Enabled = True
+            TSGenerar.Enabled = True
+            ShowMessage.ShowMsg("Surgió un problema al cargar el concentrado." + vbNewLine + "Intentelo de nuevo por favor", ShowMsgImage.Critical)
         Finally
             cnx.FlushMemory()
         End Try
@@ -1016,7 +1035,7 @@ Public Class FormConcentradoPedido
             End If
         End If
 
-        If e.KeyCode = Keys.F1 Then
+        If e.KeyCode = Keys.F1 AndAlso TSGenerar.Enabled Then
             TSGenerar_Click(sender, e)
         End If
 
