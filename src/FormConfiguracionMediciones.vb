@@ -115,12 +115,12 @@ Public Class FormConfiguracionMediciones
             holgura2 = txtHolguraTardeAgua.Text
             costo = txtCostoAgua.Text
 
-            cnx.manipuladorDatos(" update configuracionmediciones set consumo1 = " & consumo &
+            If cnx.manipuladorDatos(" update configuracionmediciones set consumo1 = " & consumo &
                                  ",  holgura1 = " & holgura &
                                  ",  consumo2 = " & precio &
                                  ",  holgura2 = " & holgura2 &
                                  ",  costo = " & costo &
-                                 ",  fechamodificacion = now() where id_sucursal = " & id_sucursal & " and servicio = " & 1 & ";", False)
+                                 ",  fechamodificacion = now() where id_sucursal = " & id_sucursal & " and servicio = " & 1 & ";", False) = 0 Then InsertarServicio(id_sucursal, 1, consumo, holgura, precio, holgura2, costo)
 
             consumo = txtConsumoMañanaGas.Text
             holgura = txtHolguraMañanaGas.Text
@@ -128,12 +128,12 @@ Public Class FormConfiguracionMediciones
             holgura2 = txtHolguraTardeGas.Text
             costo = txtCostoGas.Text
 
-            cnx.manipuladorDatos(" update configuracionmediciones set consumo1 = " & consumo &
+            If cnx.manipuladorDatos(" update configuracionmediciones set consumo1 = " & consumo &
                                  ",  holgura1 = " & holgura &
                                  ",  consumo2 = " & precio &
                                  ",  holgura2 = " & holgura2 &
                                  ",  costo = " & costo &
-                                 ",  fechamodificacion = now() where id_sucursal = " & id_sucursal & " and servicio = " & 2 & ";", False)
+                                 ",  fechamodificacion = now() where id_sucursal = " & id_sucursal & " and servicio = " & 2 & ";", False) = 0 Then InsertarServicio(id_sucursal, 2, consumo, holgura, precio, holgura2, costo)
 
             consumo = txtConsumoMañanaLuz.Text
             holgura = txtHolguraMañanaLuz.Text
@@ -141,12 +141,12 @@ Public Class FormConfiguracionMediciones
             holgura2 = txtHolguraTardeLuz.Text
             costo = txtCostoLuz.Text
 
-            cnx.manipuladorDatos(" update configuracionmediciones set consumo1 = " & consumo &
+            If cnx.manipuladorDatos(" update configuracionmediciones set consumo1 = " & consumo &
                                  ",  holgura1 = " & holgura &
                                  ",  consumo2 = " & precio &
                                  ",  holgura2 = " & holgura2 &
                                  ",  costo = " & costo &
-                                 ",  fechamodificacion = now() where id_sucursal = " & id_sucursal & " and servicio = " & 3 & ";", False)
+                                 ",  fechamodificacion = now() where id_sucursal = " & id_sucursal & " and servicio = " & 3 & ";", False) = 0 Then InsertarServicio(id_sucursal, 3, consumo, holgura, precio, holgura2, costo)
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Name, "InsertarInfo")
@@ -154,6 +154,19 @@ Public Class FormConfiguracionMediciones
             cnx.Log(ex.Message, Name, "InsertarInfo")
         End Try
 
+    End Sub
+    Private Sub InsertarServicio(id_sucursal As Int16, servicio As Integer, consumo As Decimal, holgura As Decimal, consumo2 As Decimal, holgura2 As Decimal, costo As Decimal)
+        Dim comando = cnx.creadorSentencia("insert into configuracionmediciones set id_sucursal = ?id_sucursal, servicio = ?servicio, consumo1 = ?consumo1, holgura1 = ?holgura1, consumo2 = ?consumo2, holgura2 = ?holgura2, costo = ?costo, fechaalta = now();")
+        comando.Parameters.AddWithValue("?id_sucursal", id_sucursal)
+        comando.Parameters.AddWithValue("?servicio", servicio)
+        comando.Parameters.AddWithValue("?consumo1", consumo)
+        comando.Parameters.AddWithValue("?holgura1", holgura)
+        comando.Parameters.AddWithValue("?consumo2", consumo2)
+        comando.Parameters.AddWithValue("?holgura2", holgura2)
+        comando.Parameters.AddWithValue("?costo", costo)
+        cnx.Conectar()
+        comando.ExecuteNonQuery()
+        cnx.Desconectar()
     End Sub
     Private Sub ObtenerMedidasSucursal()
         Dim dt As DataTable
@@ -260,8 +273,8 @@ WHERE id_sucursal = " & cmbSucursal.SelectedValue & ";")
                 CheckedListSucursal.SelectedIndex = value
                 id_sucursal = CheckedListSucursal.SelectedValue
                 ' Any stored row for the branch, whatever its servicio, sends it to
-                ' ActualizarInfo. An UPDATE that matches no row changes nothing, so services
-                ' missing for that branch get no row here.
+                ' ActualizarInfo, which inserts a row for any service still missing for that
+                ' branch.
                 If cnx.DevolverCAMPO(Name, "SELECT id_configuracionmediciones FROM configuracionmediciones WHERE id_sucursal = " & id_sucursal & " limit 1;") = "" Then
                     InsertarInfo(id_sucursal)
                 Else

@@ -149,6 +149,21 @@ Public Class ReportesVentasTests
                   End Sub, DialogResult.Yes)
         Assert.Equal("2.5000", CStr(Valor("select group_concat(costo order by servicio) from configuracionmediciones where id_sucursal = 5 and servicio = 3")))
         Assert.Contains("120", luz)
+        ' A branch with a stored row for water only gets the other services' rows on the next save.
+        Dato("delete from configuracionmediciones where id_sucursal = 5 and servicio <> 1")
+        Responder(Sub()
+                      Dim f As New FormConfiguracionMediciones
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      For i = 0 To f.CheckedListSucursal.Items.Count - 1
+                          f.CheckedListSucursal.SetItemChecked(i, CInt(f.CheckedListSucursal.Items(i)("id_sucursal")) = 5)
+                      Next
+                      For Each t In {f.txtConsumoMañanaAgua, f.txtConsumoTardeAgua, f.txtCostoAgua, f.txtConsumoMañanaGas, f.txtConsumoTardeGas, f.txtCostoGas, f.txtConsumoMañanaLuz, f.txtConsumoTardeLuz, f.txtCostoLuz}
+                          t.Text = "10"
+                      Next
+                      f.TSGuardar.PerformClick()
+                      f.Close()
+                  End Sub, DialogResult.Yes)
+        Assert.Equal("3", CStr(Valor("select count(distinct servicio) from configuracionmediciones where id_sucursal = 5")))
     End Sub
 
     <Fact>
