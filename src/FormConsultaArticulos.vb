@@ -11,8 +11,8 @@ Public Class FormConsultaArticulos
         DataGridProveedores.ShowCellErrors = False
         Dim i As Integer = 0
         If DataGridProveedores.Columns.Count > 0 And DataGridProveedores.Rows.Count > 0 Then
-            For i = 0 To (i < DataGridProveedores.Columns.Count)
-                If DataGridProveedores.Item(i, 0).Value.GetType().UnderlyingSystemType.FullName.Equals("System.Byte()") = True Then
+            For i = DataGridProveedores.Columns.Count - 1 To 0 Step -1
+                If DataGridProveedores.Item(i, 0).Value.GetType().UnderlyingSystemType.FullName.Equals("System.Byte[]") = True Then
                     DataGridProveedores.Columns.Remove(DataGridProveedores.Columns(i))
                 End If
             Next
