@@ -46,9 +46,9 @@ Public Class FormConsultaArticulos
         If Me.DataGridProveedores.DataSource IsNot Nothing Then
             Dim Selected As DataGridViewSelectedRowCollection = Me.DataGridProveedores.SelectedRows
             If Selected.Count > 0 Then
-                tb.Text = Selected(0).Cells(iEncuentra).Value
-                lb.Text = Selected(0).Cells(iTexto).Value
-                If iTextoU.ToString.Length > 0 And Not IsNothing(tbU) Then tbU.Text = Selected(0).Cells(iTextoU).Value
+                tb.Text = Convert.ToString(Selected(0).Cells(iEncuentra).Value)
+                lb.Text = Convert.ToString(Selected(0).Cells(iTexto).Value)
+                If iTextoU.ToString.Length > 0 And Not IsNothing(tbU) Then tbU.Text = Convert.ToString(Selected(0).Cells(iTextoU).Value)
             End If
         End If
     End Sub

@@ -23,8 +23,8 @@ Public Class FormConsultaGeneral
         Dim i As Integer = 0
 
         If gridBusqueda.Columns.Count > 0 And gridBusqueda.Rows.Count > 0 Then
-            For i = 0 To i < gridBusqueda.Columns.Count Step 1
-                If gridBusqueda(i, 0).Value.GetType().UnderlyingSystemType.FullName.Equals("System.Byte()") Then
+            For i = gridBusqueda.Columns.Count - 1 To 0 Step -1
+                If TypeOf gridBusqueda(i, 0).Value Is Byte() Then
                     gridBusqueda.Columns.Remove(gridBusqueda.Columns(i))
                 End If
             Next i
@@ -92,7 +92,7 @@ Public Class FormConsultaGeneral
                         ' Controls and column indexes are paired by position, so columnaBusqueda
                         ' needs at least as many entries as controles. For example, controles(1)
                         ' gets the cell at column columnasBuscar(1).
-                        c(i).Text = .Item(0).Cells(columnasBuscar(i)).Value
+                        c(i).Text = Convert.ToString(.Item(0).Cells(columnasBuscar(i)).Value)
                     Next i
 
                     If iTextoU.ToString.Length > 0 And (tbU Is Nothing) = False Then
@@ -126,7 +126,7 @@ Public Class FormConsultaGeneral
         btnBuscar.PerformClick()
     End Sub
 
-    Private Sub txtBuscar_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtBuscar_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBuscar.KeyDown
         If e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up Then
             gridBusqueda.Focus()
         End If

@@ -53,8 +53,8 @@ Public Class FormConsultaSucursal
             Dim slctDatos As DataGridViewSelectedRowCollection = DataGridProveedores.SelectedRows
 
             If slctDatos.Count > 0 Then
-                tb.Text = slctDatos(0).Cells(iEncuentra).Value
-                lb.Text = slctDatos(0).Cells(iTexto).Value
+                tb.Text = Convert.ToString(slctDatos(0).Cells(iEncuentra).Value)
+                lb.Text = Convert.ToString(slctDatos(0).Cells(iTexto).Value)
             End If
         End If
 
