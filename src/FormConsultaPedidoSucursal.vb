@@ -12,7 +12,7 @@ Public Class FormConsultaPedidoSucursal
             Dim fecha As String = ""
             ' Subtracting one shifts to the previous day's column: on Monday (DayOfWeek 1) the
             ' index is 0 and spa.domingo is read. Saturday (6) gives 5, "viernes"; Case 6 is never
-            ' reached because the index tops out at 5.
+            ' reached by index 6; Sunday (0) gives -1, which shares that case.
             Select Case Date.Now.DayOfWeek - 1
                 Case 0
                     fecha = "domingo"
@@ -26,7 +26,7 @@ Public Class FormConsultaPedidoSucursal
                     fecha = "jueves"
                 Case 5
                     fecha = "viernes"
-                Case 6
+                Case 6, -1
                     fecha = "viernes"
             End Select
             ' fecha is pasted into the SQL as a column name, so it must match a column of

@@ -24,7 +24,7 @@ Partial Public Class FormSurtirPedido
                         dia = "jueves"
                     Case DayOfWeek.Saturday
                         dia = "viernes"
-                    Case 7
+                    Case 7, DayOfWeek.Sunday
                         dia = "viernes"
                 End Select
                 ' The first half lists branches scheduled for automatic supply as folio-0 rows. A
