@@ -15,8 +15,8 @@ Public Class FormConsultaPedidosEspeciales
         gridBusqueda.ShowCellErrors = False
         Dim i As Integer = 0
         If gridBusqueda.Columns.Count > 0 And gridBusqueda.Rows.Count > 0 Then
-            For i = 0 To i < gridBusqueda().Columns.Count
-                If gridBusqueda(i, 0).Value.GetType().UnderlyingSystemType.FullName.Equals("System.Byte()") Then
+            For i = gridBusqueda().Columns.Count - 1 To 0 Step -1
+                If gridBusqueda(i, 0).Value IsNot Nothing AndAlso gridBusqueda(i, 0).Value.GetType().UnderlyingSystemType.FullName.Equals("System.Byte[]") Then
                     gridBusqueda.Columns.Remove(gridBusqueda.Columns(i))
                 End If
             Next
@@ -75,7 +75,7 @@ Public Class FormConsultaPedidosEspeciales
                     ' columnasBuscar(i) is the grid column whose value goes into c(i), so both
                     ' arrays are paired by position and columnasBuscar needs at least as many
                     ' entries as c.
-                    c(i).Text = CStr(seleccion(0).Cells(columnasBuscar(i)).Value)
+                    c(i).Text = Convert.ToString(seleccion(0).Cells(columnasBuscar(i)).Value)
                 Next
                 If iTextoU.ToString.Length > 0 And tbU IsNot Nothing Then
                     tbU.Text = CStr(seleccion(0).Cells(iTextoU).Value)
@@ -103,7 +103,7 @@ Public Class FormConsultaPedidosEspeciales
         Me.btnBuscar.PerformClick()
     End Sub
 
-    Private Sub txtBuscar_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtBuscar_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBuscar.KeyDown
         If (e.KeyCode = Keys.Down) Or (e.KeyCode = Keys.Up) Then Me.gridBusqueda.Focus()
     End Sub
 
