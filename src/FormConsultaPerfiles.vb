@@ -16,8 +16,8 @@ Public Class FormConsultaPerfiles
         Dim indice As Integer
         indice = 0
         If DataGridPromociones.Columns.Count > 0 And DataGridPromociones.Rows.Count > 0 Then
-            For indice = 0 To indice < DataGridPromociones.Columns.Count
-                If DataGridPromociones.Item(indice, 0).Value.GetType().UnderlyingSystemType.FullName.Equals("System.Byte()") Then
+            For indice = DataGridPromociones.Columns.Count - 1 To 0 Step -1
+                If DataGridPromociones.Item(indice, 0).Value.GetType().UnderlyingSystemType.FullName.Equals("System.Byte[]") Then
                     DataGridPromociones.Columns.Remove(DataGridPromociones.Columns.Item(indice))
                 End If
             Next
@@ -68,9 +68,9 @@ Public Class FormConsultaPerfiles
         If Not DataGridPromociones.DataSource Is Nothing Then
             With DataGridPromociones.SelectedRows
                 If .Count > 0 Then
-                    tb.Text = .Item(0).Cells(iEncuentra).Value
-                    lb.Text = .Item(0).Cells(iTexto).Value
-                    Exlb.Text = .Item(0).Cells(iEx).Value
+                    tb.Text = Convert.ToString(.Item(0).Cells(iEncuentra).Value)
+                    lb.Text = Convert.ToString(.Item(0).Cells(iTexto).Value)
+                    Exlb.Text = Convert.ToString(.Item(0).Cells(iEx).Value)
                 End If
             End With
         End If
