@@ -16,8 +16,8 @@ Public Class FormConsultaProduccion
         DataGridPromociones.ShowCellErrors = False
         Dim i As Integer = 0
         If DataGridPromociones.Columns.Count > 0 And DataGridPromociones.Rows.Count > 0 Then
-            For i = 0 To i < DataGridPromociones.Columns.Count
-                If DataGridPromociones.Item(i, 0).Value.GetType.UnderlyingSystemType.FullName.Equals("System.Byte()") Then
+            For i = DataGridPromociones.Columns.Count - 1 To 0 Step -1
+                If DataGridPromociones.Item(i, 0).Value.GetType.UnderlyingSystemType.FullName.Equals("System.Byte[]") Then
                     DataGridPromociones.Columns.Remove(DataGridPromociones.Columns(i))
                 End If
             Next
@@ -69,9 +69,9 @@ Public Class FormConsultaProduccion
             If Fila.Count > 0 Then
                 ' The indexes count grid columns, so removing a grid column shifts which value
                 ' each field receives.
-                tb.Text = CStr(Fila.Item(0).Cells(iEncuentra).Value)
-                lb.Text = CStr(Fila.Item(0).Cells(iTexto).Value)
-                Exlb.Text = CStr(Fila.Item(0).Cells(iEx).Value)
+                tb.Text = Convert.ToString(Fila.Item(0).Cells(iEncuentra).Value)
+                lb.Text = Convert.ToString(Fila.Item(0).Cells(iTexto).Value)
+                Exlb.Text = Convert.ToString(Fila.Item(0).Cells(iEx).Value)
             End If
         End If
     End Sub
