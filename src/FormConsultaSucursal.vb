@@ -17,8 +17,8 @@ Public Class FormConsultaSucursal
         Dim r As Integer = 0
 
         If DataGridProveedores.Columns.Count > 0 And DataGridProveedores.Rows.Count > 0 Then
-            For r = 0 To r < DataGridProveedores.Columns.Count
-                If DataGridProveedores.Item(r, 0).Value.GetType().UnderlyingSystemType.FullName.Equals("System.Byte()") Then
+            For r = DataGridProveedores.Columns.Count - 1 To 0 Step -1
+                If DataGridProveedores.Item(r, 0).Value.GetType().UnderlyingSystemType.FullName.Equals("System.Byte[]") Then
                     DataGridProveedores.Columns.Remove(DataGridProveedores.Columns.Item(r))
                 End If
             Next
