@@ -658,6 +658,7 @@ Public Class ClassCompra
             ContraReciboCuentaPorPagar()
         Catch ex As MySqlException
             cnx.Log(ex.Message, "ClassCompra", "AltaContraReciboDetalles")
+            Throw
         End Try
     End Sub
 

@@ -310,8 +310,10 @@ Public Class FormContraRecibos
             End If
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "AltaContraRecibo")
+            ShowMessage.ShowMsg("SURGIÓ UN ERROR AL TRATAR DE GUARDAR CONTRARECIBO. Favor de Verificar.", ShowMsgImage.Critical)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "AltaContraRecibo")
+            ShowMessage.ShowMsg("SURGIÓ UN ERROR AL TRATAR DE GUARDAR CONTRARECIBO. Favor de Verificar.", ShowMsgImage.Critical)
         End Try
     End Sub
     Private Sub DataGridFacturas_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridFacturas.CurrentCellDirtyStateChanged
@@ -591,6 +593,7 @@ Public Class FormContraRecibos
         Dim ds As New DataSetTicketContrarecibo
 
         Dim impresora As String = ""
+        Dim oRpt As CrystalReportContraRec = Nothing
 
         Try
             cnx.DataAdapter(" select c.id_contrarecibo,c.id_proveedor,c.total,date_format(c.fechaalta, '%d/%m/%Y') as fechaalta,date_format(c.fechapago, '%d/%m/%Y') as fechapago," &
@@ -606,7 +609,7 @@ Public Class FormContraRecibos
                             " inner join cuentaporpagar cp on (cp.id_cuentaporpagar = cd.id_cuentaporpagar) " &
                             " where cd.id_contrarecibo =  " & ID_Contrarecibo & " ").Fill(ds, "CONTRARECIBODETALLES")
 
-            Dim oRpt As New CrystalReportContraRec
+            oRpt = New CrystalReportContraRec
 
             oRpt.Refresh()
             oRpt.SetDataSource(ds)
@@ -630,6 +633,10 @@ Public Class FormContraRecibos
             Return True
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "ImprimirTicket(" & ID_Contrarecibo & ")")
+            If oRpt IsNot Nothing Then
+                oRpt.Close()
+                oRpt.Dispose()
+            End If
             Return False
         End Try
     End Function
@@ -717,7 +724,7 @@ Public Class FormContraRecibos
 
                     ' A withdrawal is recorded only when this lookup finds a movement type.
                     idTpoMovTesoreria = cnx.DevolverCAMPO(Me.Name, "select id_tesoreriatipomovimiento from tesoreriatipomovimiento where clave = 'SAL';")
-                    If cnx.devolverRegistro(Me.Name, "select *  from tesoreriasaldo where date(Fechaalta)>=" & fechaPago & " and id_tesoreriacuenta=" & ComboCuenta.SelectedValue & "") Then
+                    If cnx.devolverRegistro(Me.Name, "select * from tesoreriacorte tc inner join tesoreriasaldo ts on (tc.id_tesoreriacorte = ts.corte) where date(tc.fechaalta)>=date(" & fechaPago & ") and id_tesoreriacuenta=" & ComboCuenta.SelectedValue & "") Then
                         funciones.Mensaje("Ya existe corte en la fecha que quiere guardar el Pago. (Si realmente desea guardar con esta fecha CANCELE el CORTE y despues guarde el movimiento).", 1)
                         Exit Sub
                     End If

@@ -197,7 +197,7 @@ Public Class FormCuentasporPagar
 
                 idTipoMovimiento = cnx.DevolverCAMPO(Me.Name, "select id_tesoreriatipomovimiento from tesoreriatipomovimiento where clave = 'SAL';")
                 If cnx.devolverRegistro(Me.Name, "select * from tesoreriacorte tc inner join tesoreriasaldo ts on (tc.id_tesoreriacorte = ts.corte)" &
-                     " where date(tc.fechaalta) >= " & sFechaini & " and id_tesoreriacuenta = " & ComboCuenta.SelectedValue & "") = True Then
+                     " where date(tc.fechaalta) >= date(" & sFechaini & ") and id_tesoreriacuenta = " & ComboCuenta.SelectedValue & "") = True Then
 
                     funciones.Mensaje("Ya existe corte en la fecha que quiere guardar el Pago. (Si realmente desea guardar con esta fecha CANCELE el CORTE y despues guarde el movimiento).", 1)
                     Exit Sub

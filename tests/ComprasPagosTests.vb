@@ -73,10 +73,14 @@ Public Class ComprasPagosTests
     Public Sub J048_ContraReciboImpresoYPagado()
         Proveedor(96048, "PROV J048")
         Cuenta(96048, "CTA J048", 1000)
+        ' An account whose cut was made today (FormSaldosCuentas; removed after use): a payment from it would fall in the closed day.
+        Cuenta(96148, "CTA J148", 1000)
+        Dato("insert into tesoreriacorte set id_tesoreriacorte = 96148, fechaalta = curdate(), status = 1")
+        Dato("update tesoreriasaldo set corte = 96148 where id_tesoreriacuenta = 96148")
         Dato("insert into sucursalfactura set id_sucursalfactura = 96048, razonsocial = 'RAZON J048', status = 1")
         Dato("insert into cuentaporpagar set id_cuentaporpagar = 96048, id_proveedor = 96048, id_sucursal = 1, factura = 'F048', total = 250, status = 1, pagado = 0")
-        Dim ticket = "", folio = ""
-        Menu(Ventanas.FormPrincipal.tFormContraRecibos,
+        Dim ticket = "", folio = "", pagadaEnCorte = -1
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormContraRecibos,
             Sub(f)
                 Dim c As FormContraRecibos = f
                 c.txtProveedor.Text = "PROV J048"
@@ -88,9 +92,15 @@ Public Class ComprasPagosTests
                 c.txtID.Text = folio
                 Enter(c.txtID)
                 c.CheckTodos.Checked = True
+                c.ComboCuenta.SelectedValue = 96148
+                c.TSPagar.PerformClick()
+                pagadaEnCorte = CInt(Valor("select pagado from cuentaporpagar where id_cuentaporpagar = 96048"))
+                Dato("delete from tesoreriacorte where id_tesoreriacorte = 96148")
                 c.ComboCuenta.SelectedValue = 96048
                 c.TSPagar.PerformClick()
             End Sub)
+        Assert.Equal(0, pagadaEnCorte)
+        Assert.Contains(textos, Function(t) t.StartsWith("Ya existe corte en la fecha"))
         Assert.Contains("RAZON J048", ticket)
         Assert.Contains("F048", ticket)
         Assert.Equal(folio, CStr(Valor("select id_contrarecibo from contrarecibodetalles where id_cuentaporpagar = 96048")))
