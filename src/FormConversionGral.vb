@@ -307,10 +307,15 @@ Public Class FormConversionGral
                                             cantidadproducir = CStr(0)
                                         End If
 
-                                        compra.dPRECIOUNITARIO = cantidadproducir / dgvRow.Cells("CANTIDAD2").Value
+                                        If CDec(dgvRow.Cells("CANTIDAD2").Value) <> 0 Then
+                                            compra.dPRECIOUNITARIO = cantidadproducir / dgvRow.Cells("CANTIDAD2").Value
+                                        Else
+                                            compra.dPRECIOUNITARIO = 0
+                                        End If
                                         compra.dCANTIDADTOTAL = dgvRow.Cells("CANTIDAD2").Value
                                         compra.iID_SUCURSAL = cmbSucursal.SelectedValue
                                         compra.iID_ARTICULO = dgvRow.Cells("ID_ARTICULOCONVERTIR").Value
+                                        idcompra = 0
                                         If (compra.AltaPrecioArticulo("", 2)) Then
                                             .iID_INVENTARIOMOVIMIENTO = IDMovimiento
 
@@ -340,7 +345,7 @@ Public Class FormConversionGral
                                         If porcentaje.ToString.Length > 0 Then
                                             porcentaje = CStr(1 + (porcentaje / 100))
                                             CPU = CStr(costo) * CStr(porcentaje)
-                                        Else
+                                        ElseIf Prod_Convertir <> 0 Then
                                             CPU = CStr(costo) * Convert.ToDouble(Prod_Base / Prod_Convertir)
                                         End If
 
@@ -421,6 +426,8 @@ Public Class FormConversionGral
                                             .dCANTIDADTOTAL = dgvRow.Cells("CANTIDAD2").Value
                                             .AltaDetallesMovimientoInventario("", 0, False, "", "", 1, "", "")
                                         Catch ex As Exception
+                                            ShowMsg("Error en el row " & CStr(dgvRow.Index))
+                                            cnx.Log(ex.Message, Me.Name, "AltaMerma()")
 
                                         End Try
                                     End If
@@ -478,7 +485,7 @@ Public Class FormConversionGral
                                 If dgvRow.Cells(dcol.Index).Value IsNot Nothing Then 'si venta a X tine algun valor, osease no tiene vacio, imposile pivotear en esta tabla sino simepre ene este punto romperá
                                     If CDec(dgvRow.Cells(dcol.Index).Value) > 0 Then
                                         'Se monta la tabla que descontará producto a las sucursales 
-                                        dtArtVenta.Rows.Add(dgvRow.Cells("ID_ARTICULOCONVERTIR").Value, dgvRow.Cells("PRODUCTOACONVERTIR").Value, dgvRow.Cells(dcol.Index).Value, idSucVenta)
+                                        dtArtVenta.Rows.Add(dgvRow.Cells("ID_ARTICULOCONVERTIR").Value, dgvRow.Cells("PRODUCTOACONVERTIR").Value, dgvRow.Cells(dcol.Index).Value, "", idSucVenta)
 
                                         sDetalleVenta = sDetalleVenta & dgvRow.Cells(dcol.Index).Value.ToString + " - " + dgvRow.Cells("PRODUCTOACONVERTIR").Value.ToString + vbNewLine
                                     End If
@@ -533,6 +540,9 @@ Public Class FormConversionGral
                                                 .InsertarVentaInternaDetalle(False, 0, 0, 1, "", "")
                                             Next
                                         Catch ex As Exception
+                                            ShowMsg("No se pudo guardar el detalle de la venta a " & SDestino)
+                                            cnx.Log(ex.Message, Me.Name, "AltaVentas()")
+                                            dtArtVenta.Rows.Clear()
                                             GoTo SaltoFuera
                                         End Try
                                         cnx.manipuladorDatos("update ventainterna set status=1, actualizacion=now(), pagototal='" & CStr(subtotal) & "', " & "id_sucursalactualiza='" & IDSucursal & "' " & " where id_ventainterna='" & CStr(idventa) & "' " & "and id_sucursal='" & cmbSucursal.SelectedValue & "' and status=0; ", False)
@@ -752,7 +762,10 @@ SaltoFuera:
             CompuestosTable.Rows.Clear()
             Return costos
         Catch ex As Exception
-            Return costos
+            cnx.Log(ex.Message, Me.Name, "RecorrerCompuestos")
+            ArticuloTable.Rows.Clear()
+            CompuestosTable.Rows.Clear()
+            Return 0
         End Try
     End Function
     Private Sub TieneCompuesto(Optional ByVal Inicio As Integer = 0, Optional ByVal CantidadArt As Decimal = 1, Optional ByVal ranArt As Decimal = 1)
@@ -831,8 +844,8 @@ SaltoFuera:
                         "and u.id_usuario='" & IDUsuario & "' " & _
                         "and u.id_usuariosucursalalta='" & IDUsuarioSucursal & "'; ", _
                         cmbSucursal, "nombre", "id_sucursal")
-        llenarLineas()
         cmbSucursal.SelectedValue = IDSucursal
+        llenarLineas()
 
     End Sub
     Private Sub llenarLineas()
