@@ -352,6 +352,7 @@ Public Class FormConversionPorCompuesto
             End If
         Catch ex As Exception
             cnx.Log(ex.ToString, Me.Name, "sbConvertir")
+            Throw
         End Try
     End Sub
 
@@ -420,7 +421,7 @@ Public Class FormConversionPorCompuesto
                                             " set ID_SUCURSAL = " & cmbArea.SelectedValue & ", " & vbNewLine & _
                                             " ID_CONVERSIONPORCOMPUESTO = " & IDConversionPorCompuesto & ", " & vbNewLine & _
                                             " ID_ARTICULOCOMPUESTO =" & Fila.Item("ID_ARTICULO") & ", " & vbNewLine & _
-                                            " CANTIDAD = " & Fila.Item("CANTIDAD") * txtTotalArticuloFinal.Text & ", " & vbNewLine & _
+                                            " CANTIDAD = " & fnCantidadSql(Fila.Item("CANTIDAD") * txtTotalArticuloFinal.Text) & ", " & vbNewLine & _
                                             " FECHAALTA = now(), " & vbNewLine & _
                                             " STATUS = 1, " & vbNewLine & _
                                             " ESMATERIAPRIMA = 0 " & vbNewLine & _
@@ -454,6 +455,7 @@ Public Class FormConversionPorCompuesto
             End If
         Catch ex As Exception
             cnx.Log(ex.ToString, Me.Name, "sbProducir")
+            Throw
         End Try
     End Sub
 
@@ -964,10 +966,10 @@ Public Class FormConversionPorCompuesto
         End Try
     End Sub
 
-    Private Sub cmbArea_ValueMemberChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbArea.ValueMemberChanged
+    Private Sub cmbArea_ValueMemberChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbArea.ValueMemberChanged, cmbArea.SelectionChangeCommitted
         Try
             ' Maximums and article lists depend on the area, so the form is cleared. This runs
-            ' when the combo's ValueMember is set.
+            ' when the combo's ValueMember is set and when the user picks another area.
             sbLimpiar()
         Catch ex As Exception
             cnx.Log(ex.ToString, Me.Name, "cmbArea_ValueMemberChanged")
