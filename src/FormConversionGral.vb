@@ -325,7 +325,7 @@ Public Class FormConversionGral
                                         End If
 
                                         .iID_COMPRAPRECIOARTICULO = idcompra
-                                        .dPRECIOUNITARIO = cantidadproducir
+                                        .dPRECIOUNITARIO = compra.dPRECIOUNITARIO
                                     Else
 
                                         porcentaje = cnx.DevolverCAMPO(Me.Name, " select porcentaje from articuloporcentajemerma where id_articulo=" & dgvRow.Cells("ID_ARTICULOBASE").Value & " and status=1 LIMIT 1;")

@@ -225,7 +225,7 @@ Public Class FormConversionTres
                                 ' Producir returns the total cost of the batch, so dividing by
                                 ' CANTIDAD gives the unit cost. For example, a cost of 80 for 8
                                 ' units gives 10.
-                                compra.dPRECIOUNITARIO = CostoMerma / ROW.Cells("CANTIDAD").Value
+                                compra.dPRECIOUNITARIO = If(CDec(ROW.Cells("CANTIDAD").Value) > 0, CostoMerma / ROW.Cells("CANTIDAD").Value, 0)
                                 compra.dCANTIDADTOTAL = CDec(ROW.Cells("CANTIDAD").Value)
                                 compra.iID_SUCURSAL = ComboArea.SelectedValue
                                 compra.iID_ARTICULO = CInt(ROW.Cells("ID_ARTICULO").Value)
@@ -234,7 +234,7 @@ Public Class FormConversionTres
                                 'ACTUALIAZDOS LOS CAMBIOS DE LA PRODUCCION EN INVENTARIO
                                 .iID_INVENTARIOMOVIMIENTO = IDInventarioMovimiento
                                 .iID_COMPRAPRECIOARTICULO = IDCambios
-                                .dPRECIOUNITARIO = CostoMerma
+                                .dPRECIOUNITARIO = compra.dPRECIOUNITARIO
                             Else 'si no es producir
                                 ' Product that is not a production article. Its cost comes from
                                 ' the latest active purchase price of the raw material, with 0
@@ -253,7 +253,7 @@ Public Class FormConversionTres
                                 If RangoArt1.ToString.Length > 0 Then
                                     RangoArt1 = 1 + (RangoArt1 / 100)
                                     costo = unidades * RangoArt1
-                                Else
+                                ElseIf conservador > 0 Then
                                     costo = (unidades * unidadesMerma) / conservador
                                 End If
                                 compra.dPRECIOUNITARIO = costo
@@ -543,7 +543,10 @@ Public Class FormConversionTres
                 For Each r As DataRow In TablaProduccion.Rows
                     ' Column 2 becomes the cost of the component: its unit cost (a whole recipe
                     ' walk for compounds) times the quantity needed.
-                    r(2) = EsCompuesto(r(0), r(1)) * r(1)
+                    ' The raw material keeps 0 here, since its cost is added below.
+                    If CInt(r(0)) <> IDArtBase Then
+                        r(2) = EsCompuesto(r(0), r(1)) * r(1)
+                    End If
                 Next
                 For Each row As DataRow In TablaProduccion.Rows
                     CantidadProducida += row(2)
