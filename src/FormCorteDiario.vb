@@ -393,6 +393,7 @@ Public Class FormCorteDiario
         Catch ex As Exception
             ' Errors are logged and not raised again. The grid keeps whatever rows were added
             ' before the failure.
+            funciones.quitarSplashEspera()
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "corteDiario(" & fecha & ")")
         End Try
