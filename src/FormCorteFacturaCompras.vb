@@ -144,8 +144,12 @@ Public Class FormCorteFacturaCompras
 
             Return True
         Catch ex As MySqlException
+            cnx.Log(ex.Message, Me.Name, "ImprimirTicket")
+            MessageBox.Show(ex.Message)
             Return False
         Catch ex As Exception
+            cnx.Log(ex.Message, Me.Name, "ImprimirTicket")
+            MessageBox.Show(ex.Message)
             Return False
         End Try
 
