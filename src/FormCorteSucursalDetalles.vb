@@ -10,7 +10,7 @@ Public Class FormCorteSucursalDetalles
 
     ''' <summary>
     ''' Rebuilds the corte report for the selected branch and date. Both grids are cleared first, so
-    ''' an early exit or a failed query leaves them empty or partly filled, never showing the
+    ''' an early exit leaves them empty and a failed query empties them again, never showing the
     ''' previous selection.
     ''' </summary>
     Sub mostrarCorte()
@@ -241,9 +241,12 @@ Public Class FormCorteSucursalDetalles
             DataGridView1.Focus()
 
         Catch ex As Exception
-            ' Errors are only logged. The grids keep whatever rows were added before the failure,
-            ' and the user gets no message.
+            ' Errors are logged, the grids are emptied so no incomplete report is shown, and the
+            ' user is told the report could not be generated.
             cnx.Log(ex.Message, Me.Name, "mostrarCorte()")
+            DataGridView1.Rows.Clear()
+            DataGridView2.Rows.Clear()
+            lbMensaje.Text = "NO SE PUDO GENERAR EL CORTE DE LA SUCURSAL " & cmbSucursal.Text
         End Try
     End Sub
 
