@@ -120,13 +120,13 @@ Public Class FormCortesias
     Private Sub txtCantidadCortesias_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCantidadCortesias.KeyPress
         funciones.TAB(e)
         funciones.SoloNumeros(e)
-        funciones.SoloUnPunto(txtCantidad.Text, e)
+        funciones.SoloUnPunto(txtCantidadCortesias.Text, e)
     End Sub
 
     Private Sub txtCantidadGrupo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCantidadGrupo.KeyPress
         funciones.TAB(e)
         funciones.SoloNumeros(e)
-        funciones.SoloUnPunto(txtCantidad.Text, e)
+        funciones.SoloUnPunto(txtCantidadGrupo.Text, e)
     End Sub
 
     Private Sub txtCantidad_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCantidad.KeyPress
@@ -226,7 +226,7 @@ Public Class FormCortesias
                         cnx.Desconectar()
 
                         ultimo_id = AgregarCortesia(txtNombre.Text, txtCantidad.Text, ID_USUARIO, ID_SUCURSAL, ID_ARTICULO)
-                        Imprimir(ultimo_id, 0, 0)
+                        If ultimo_id > 0 Then Imprimir(ultimo_id, 0, 0)
                         Cortesia()
 
                     Else
@@ -258,7 +258,7 @@ Public Class FormCortesias
                         For i = 0 To Total - 1
                             ultimo_id = AgregarCortesia(txtNombreGrupo.Text, txtCantidadGrupo.Text, ID_USUARIO, ID_SUCURSAL, ID_ARTICULO)
                         Next
-                        Imprimir(0, ultimo_id, Total)  ' se pone el parametro ultimo_id - total, para que imprima SALTANDO los registros
+                        If ultimo_id > 0 Then Imprimir(0, ultimo_id, Total)  ' se pone el parametro ultimo_id - total, para que imprima SALTANDO los registros
                         Cortesia()
                     End If
                 End If
@@ -405,7 +405,7 @@ Public Class FormCortesias
         Try
             Call ClassBusquedas.MuestraProveedor(cnx.DataTable(" select id_cortesia as folio, c.id_sucursal, empresa,/*s.nombre as sucursal,*/cantidad,a.nombre from cortesia c " &
                                                                "/*inner join sucursal s on (s.id_sucursal = c.id_sucursalcanje)*/ " &
-                                                               " inner join articulo a on (a.id_articulo = c.id_articulo) " &
+                                                               " left join articulo a on (a.id_articulo = c.id_articulo) " &
                                                                " where c.status=1"), lblFolio, txtFolio, 1, 0, Me, 5)
 
             MostrarCortesia()
@@ -423,7 +423,7 @@ Public Class FormCortesias
         Dim ID_USUARIOAUTORIZA, ID_USUARIOAUTORIZASUCURSAL As String
         Dim consulta As MySqlDataReader = cnx.consulta(" select c.id_sucursalcanje,c.empresa, c.id_articulo,a.nombre, cantidad, canjeado, id_usuarioautoriza,id_usuarioautorizasucursal " &
                                                        " from cortesia c " &
-                                                       " inner join articulo a on (c.id_articulo =a.id_articulo) " &
+                                                       " left join articulo a on (c.id_articulo =a.id_articulo) " &
                                                        " where id_cortesia=" & txtFolio.Text & " and c.id_sucursal=" & lblFolio.Text & ";")
         If consulta.HasRows = True Then 'si esta en la bd
             consulta.Read()
@@ -431,9 +431,9 @@ Public Class FormCortesias
             TSGuardar.Visible = True
             TSEliminar.Visible = True
             txtNombre.Text = consulta.GetValue(1)
-            lblIDArticulo.Text = consulta.GetValue(2)
+            lblIDArticulo.Text = consulta.GetValue(2).ToString()
             BuscarCortesia = False
-            txtArticulo.Text = consulta.GetValue(3)
+            txtArticulo.Text = consulta.GetValue(3).ToString()
             BuscarCortesia = True
             txtCantidad.Text = consulta.GetValue(4)
             If consulta.GetValue(5) = 1 Then 'si ya lo canjeo
@@ -443,6 +443,9 @@ Public Class FormCortesias
             End If
         Else
             Activar()
+            consulta.Close()
+            cnx.Desconectar()
+            Exit Sub
         End If
 
         If consulta.GetValue(6) IsNot DBNull.Value Then
@@ -619,7 +622,7 @@ Public Class FormCortesias
                 Dim row As DataGridViewRow
                 row = DataGridSucursal.Rows(e.RowIndex)
                 Dim chkcell As DataGridViewCheckBoxCell = TryCast(row.Cells("APLICA"), DataGridViewCheckBoxCell)
-                DataGridSucursal.Item(3, DataGridSucursal.CurrentRow.Index).Value = 1
+                row.Cells(3).Value = 1
             End If
         End If
 

@@ -69,7 +69,7 @@ Public Class FormReporteCortesias
         ' The left join keeps pending vouchers that have no branch; the column aliases must match
         ' the grid columns' DataPropertyName values.
         DataGridCortesia.DataSource = cnx.DataTable(" select c.id_cortesia,c.id_articulo,cantidad,empresa, a.nombre,canjeado, s.nombre as sucursalcanje,s.id_sucursal as id_sucursalcanje, c.fechacanje  from cortesia c  " & _
-                                                    " inner join articulo a on (c.id_articulo = a.id_articulo)  left join sucursal s on (s.id_sucursal = c.id_sucursalcanje) where c.status=1 " & whereadicional & " ;")
+                                                    " left join articulo a on (c.id_articulo = a.id_articulo)  left join sucursal s on (s.id_sucursal = c.id_sucursalcanje) where c.status=1 " & whereadicional & " ;")
 
     End Sub
 

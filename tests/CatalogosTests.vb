@@ -471,6 +471,20 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
+    Public Sub J034_CortesiaSinProductoSeBuscaYSeAplicaATodas()
+        Dim id = Dato("insert into cortesia set id_sucursal = 1, empresa = 'SIN PRODUCTO J034', cantidad = 1, status = 1")
+        Dato("insert into cortesiasucursal (id_cortesia, id_sucursal, status) select @0, id_sucursal, 0 from sucursal where status = 1 and venta = 1", id)
+        Menu(Ventanas.FormPrincipal.tFormCortesias,
+            Sub(f)
+                Dim c As FormCortesias = f
+                Elegir(Sub() c.btnBuscarFolio.PerformClick(), "SIN PRODUCTO J034")
+                c.CheckTodas.Checked = True
+                c.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal(Valor("select count(*) from sucursal where status = 1 and venta = 1"), Valor("select count(*) from cortesiasucursal where status = 1 and id_cortesia = @0", id))
+    End Sub
+
+    <Fact>
     Public Sub J041_TrazabilidadDeUnLote()
         Dim art = Articulo("POLLO J041")
         Dim lote = Dato("insert into lote set num_lote = 'L041', id_familia = (select id_familia from articulo where id_articulo = @0), status = 1", art)
