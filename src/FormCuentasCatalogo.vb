@@ -189,9 +189,11 @@ Public Class FormCuentasCatalogo
                                            " ; ", False)
                     Else
                         ShowMessage.ShowMsg("Favor de seleccionar un banco para guardar la cuenta.", ShowMsgImage.Alert)
+                        Exit Sub
                     End If
                 Else
                     ShowMessage.ShowMsg("Favor de escribir la cuenta.", ShowMsgImage.Alert)
+                    Exit Sub
                 End If
                 limpiar()
             End If
@@ -276,7 +278,7 @@ Public Class FormCuentasCatalogo
         End If
         reader = cnx.DevolverCAMPO(Me.Name, " select  truncate(ifnull((select importe from tesoreriasaldo ts where ts.id_tesoreriacuenta = tc.id_tesoreriacuenta and status=1  " &
                   " and id_tesoreriasaldo=(select MAX(id_tesoreriasaldo)  " &
-                                                             "from tesoreriasaldo where  id_tesoreriacuenta = tc.id_tesoreriacuenta " & fecha_where & ")),0) " &
+                                                             "from tesoreriasaldo where  id_tesoreriacuenta = tc.id_tesoreriacuenta and status=1 " & fecha_where & ")),0) " &
                   " +  ifnull((select sum(importe) from tesoreriamovimientocuenta tmc where tmc.id_tesoreriacuentadeposito = " &
                   "tc.ID_TESORERIACUENTA and status=1 " & fecha & " ), 0) " &
                   " -  ifnull((select sum(importe) from tesoreriamovimientocuenta tmc where tmc.id_tesoreriacuentamovimiento = " &
