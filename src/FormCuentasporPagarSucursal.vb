@@ -347,7 +347,7 @@ Public Class FormCuentasporPagarSucursal
         Dim cadena As String = ""
         Try
             ' The button stays disabled while the query runs, which blocks repeated F1 or clicks.
-            ' It is enabled again on an empty query and on success.
+            ' It is enabled again on an empty query, on success and on an error.
             TSGenerar.Enabled = False
             If cmbProveedor.SelectedValue = 0 Then
                 proveedor = " TODOS LOS PROVEEDORES "
@@ -394,6 +394,7 @@ Public Class FormCuentasporPagarSucursal
         Catch ex As Exception
             ' The query text is logged with the error.
             cnx.Log(ex.Message & " " & cadena, Me.Name, "TSGenerar_Click")
+            TSGenerar.Enabled = True
         End Try
     End Sub
     Private Sub FormCuentasporPagarSucursal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
