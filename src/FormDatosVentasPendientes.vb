@@ -204,7 +204,7 @@ Public Class FormDatosVentasPendientes
     ''' </summary>
     Private Sub gridPendientes_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridPendientes.CellClick
         Try
-            If gridPendientes.Rows.Count > 0 Then
+            If gridPendientes.Rows.Count > 0 AndAlso e.RowIndex >= 0 Then
                 If gridPendientes.Columns(e.ColumnIndex).Name = "boton" Then
                     mostrarDetalles()
                 End If
@@ -267,19 +267,34 @@ Public Class FormDatosVentasPendientes
     ''' </summary>
     Private Sub txtBusqueda_KeyDown(sender As Object, e As KeyEventArgs) Handles txtBusqueda.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If Trim(txtBusqueda.Text).Length > 0 And gridPendientes.RowCount > 0 Then
+            If Trim(txtBusqueda.Text).Length > 0 And gridPendientes.DataSource IsNot Nothing Then
                 Dim bindingsource1 As New BindingSource
                 bindingsource1.DataSource = gridPendientes.DataSource
                 ' Doubling single quotes keeps the typed text inside the filter's string literal,
                 ' so O'HARA is matched as 'O''HARA'. Only detalles_de_venta is searched, so text
                 ' that appears only in the folio or branch columns finds nothing.
-                bindingsource1.Filter = " detalles_de_venta like '%" & Trim(txtBusqueda.Text).Replace("'", "''") & "%' "
+                bindingsource1.Filter = " detalles_de_venta like '%" & EscaparFiltro(Trim(txtBusqueda.Text)) & "%' "
                 gridPendientes.DataSource = bindingsource1
             ElseIf Trim(txtBusqueda.Text).Length = 0 Then
                 Me.consultaPendientes(True, True)
             End If
         End If
     End Sub
+
+    Private Function EscaparFiltro(texto As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In texto
+            Select Case c
+                Case "*"c, "%"c, "["c, "]"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString
+    End Function
 
     ''' <summary>
     ''' Loads the logo from the imagen rows with status 1. If several rows match, the last one wins.

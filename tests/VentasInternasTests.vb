@@ -102,6 +102,11 @@ Public Class VentasInternasTests
                 Assert.Contains("2 POLLO CLIENTE J125", CStr(fila.Cells("detalles_de_venta").Value))
                 Assert.Contains("TOTAL VENTA: $250", CStr(fila.Cells("detalles_de_venta").Value))
                 Assert.Equal("PEDIDO NACIONAL - SUCURSAL 26", fila.Cells("sucursales").Value)
+                ' A search with a percent sign that finds nothing, then another search, finds the sale.
+                For Each texto In {"50% J125", "CLIENTE J125"}
+                    f.txtBusqueda.Text = texto : Evento(f.txtBusqueda, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                Next
+                Assert.Contains(f.gridPendientes.Rows.Cast(Of DataGridViewRow), Function(r) CInt(r.Cells("folio").Value) = venta)
                 IDSucursal = 26
                 f.TSTodos.PerformClick()
                 Assert.Contains(f.gridPendientes.Rows.Cast(Of DataGridViewRow), Function(r) CInt(r.Cells("folio").Value) = venta)
