@@ -142,6 +142,7 @@ Public Class FormDescripcionTicket
     Sub BuscarDescripcion()
         Try
             If lbl_IDArticulo.Text <> "" Then
+                dgvDetalles.Rows.Clear()
                 Dim objDatos As DataTable
                 ' Only active lines (status = 1) are loaded. Deleted lines are kept with status 0
                 ' and stay hidden.
@@ -180,7 +181,7 @@ Public Class FormDescripcionTicket
                     ' Only rows whose ID cell is empty get inserted. btnAgregar adds new rows with
                     ' an empty ID, while rows loaded by BuscarDescripcion carry their database id,
                     ' so existing lines are never inserted twice.
-                    If dgvDetalles.Rows(i).Cells(0).Value = "" Then
+                    If CStr(dgvDetalles.Rows(i).Cells(0).Value) = "" Then
                         ' The quantity is re-parsed with the same rules and written back in
                         ' invariant form, so the SQL always gets '.' as the decimal separator.
                         ' Backslashes and quotes in the description are doubled to keep it inside

@@ -304,6 +304,19 @@ Public Class CatalogosTests
             End Sub)
         Assert.Equal({"Es necesario capturar la cantidad. Favor de verificar", "Información Guardada Correctamente."}, textos)
         Assert.Equal("PIEZAS DE POLLO", Valor("select descripcion from descripciondetalle where status = 1 and cantidad = 2 and id_articulo = @0", id))
+        ' Looked up twice, the stored line shows once; a line added to it is saved.
+        textos = Menu(Ventanas.FormPrincipal.tFormDescripcionTicket,
+            Sub(f)
+                Dim d As FormDescripcionTicket = f
+                Elegir(Sub() d.btnBuscar.PerformClick(), id)
+                Elegir(Sub() d.btnBuscar.PerformClick(), id)
+                Assert.Equal(1, d.dgvDetalles.Rows.Count)
+                d.txtCantidad.Text = "1" : d.txtDescripcion.Text = "REFRESCO"
+                d.btnAgregar.PerformClick()
+                d.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"Información Guardada Correctamente."}, textos)
+        Assert.Equal("2", Valor("select count(*) from descripciondetalle where status = 1 and id_articulo = @0", id))
         textos = Menu(Ventanas.FormPrincipal.tFormAltaMensajeTicket,
             Sub(f)
                 Dim m As FormAltaMensajeTicket = f
