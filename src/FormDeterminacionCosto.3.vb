@@ -36,12 +36,14 @@ ALTER TABLE TMPSUCURSAL ADD INDEX (ID_SUCURSAL);
 #COSTOS DE LOS ARTICULOS
 DROP TEMPORARY TABLE IF EXISTS `TablaArticulosCostos`;
 CREATE TEMPORARY TABLE TablaArticulosCostos AS (
-SELECT id_articulo, preciounitario, fechaalta
-			FROM (SELECT ID_ARTICULO,PRECIOUNITARIO,FECHAALTA
+SELECT c.id_articulo, MAX(c.preciounitario) preciounitario, MAX(c.fechaalta) fechaalta
+			FROM compraprecioarticulo c
+			INNER JOIN (SELECT ID_ARTICULO, MAX(FECHAALTA) FECHAALTA
                    FROM compraprecioarticulo
                     where status in (1,2) and date(fechaalta) <= date('" & fechaFin & "') and PRECIOUNITARIO <> 0
-                    order by fechaalta desc) as ids
-			group by id_articulo
+                    group by ID_ARTICULO) as ids ON ids.ID_ARTICULO = c.ID_ARTICULO AND ids.FECHAALTA = c.FECHAALTA
+			where c.status in (1,2) and c.PRECIOUNITARIO <> 0
+			group by c.id_articulo
 );
 
 #INVENTARIO DE SUCURSALES FILTRADO
@@ -111,8 +113,8 @@ SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 1 THEN IFNULL(im.cantidad, 0) ELS
 SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 10 THEN IFNULL(im.cantidad, 0) ELSE 0 END) AS 'MERMA',
 SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 12 AND im.produccion = 1 THEN IFNULL(im.cantidad, 0) ELSE 0 END) AS 'PRODUCCION_AUMENTA',
 SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 12 AND im.produccion = 0 THEN IFNULL(im.cantidad, 0) ELSE 0 END) AS 'PRODUCCION_DESCUENTA',
-SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND im.conversion = 1 THEN IFNULL(im.cantidad, 0) ELSE 0 END) AS 'CONVERSION_AUMENTA',
-SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND im.produccion = 0 THEN IFNULL(im.cantidad, 0) ELSE 0 END) AS 'CONVERSION_DESCUENTA',
+SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND im.conversion = 0 THEN IFNULL(im.cantidad, 0) ELSE 0 END) AS 'CONVERSION_AUMENTA',
+SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND im.conversion = 1 THEN IFNULL(im.cantidad, 0) ELSE 0 END) AS 'CONVERSION_DESCUENTA',
 SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 14 THEN IFNULL(im.cantidad, 0) ELSE 0 END) AS 'AJUSTE_AUMENTA',
 SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 17 THEN IFNULL(im.cantidad, 0) ELSE 0 END) AS 'AJUSTE_DESCUENTA'
 FROM TMPINVENTARIOMOVIMIENTODET im
@@ -161,7 +163,7 @@ ORDER BY i.VENTA DESC, i.ID_SUCURSAL ASC;"
 
 
         Catch ex As Exception
-            dr.Close()
+            If dr IsNot Nothing Then dr.Close()
             ' Errors are logged and not rethrown, and any rows already added stay in the grid.
             cnx.Log(ex.Message, Me.Name, "InventarioFinalOptimizado")
         End Try
