@@ -53,6 +53,9 @@ Partial Public Class FormDeterminacionCosto
             SucursalTable = cnx.DataTable("select id_sucursal,nombre,venta,INVPERPETUO from sucursal where status = 1 and id_sucursal not in (1,24,23,22) order by venta desc, id_sucursal asc;")
 
             For Each filaSucursal In SucursalTable.Rows
+                BanderaInvFisicoAnterior = False
+                BanderaInvFisicoPosterior = False
+                RagoSumarRestarInventarioFisico = 1
 
                 ' Sale branches check type 8 movements and may fall back to a count after the
                 ' report date. Other branches use type 20 movements.
@@ -89,7 +92,7 @@ Partial Public Class FormDeterminacionCosto
                             ' inventory rows whose article type is the first active type flagged
                             ' costo=1. Prices here include status 1 or 2, exclude zero, and are
                             ' dated on or before fecha1. An article with no price or no quantity
-                            ' adds 0, and the outer IFNULL turns an empty sum into 0.
+                            ' adds 0, and a batch with no priced article returns no row.
                             ComandoSql = cnx.consulta("#INVENTARIO FISICO" & vbNewLine &
                             "DROP TEMPORARY TABLE IF EXISTS `TablaInventariofisico`;" & vbNewLine &
                             "CREATE TEMPORARY TABLE TablaInventariofisico AS (" & vbNewLine &
@@ -161,7 +164,7 @@ Partial Public Class FormDeterminacionCosto
                             " inner join articulo a on (a.id_articulo=i.id_articulo) " & vbNewLine &
                             "left join TablaArticulosCostos as c on c.id_articulo=a.id_articulo " & vbNewLine &
                             " where i.id_sucursal='" & filaSucursal(0) & "' and i.status=1 " & vbNewLine &
-                            "and a.ID_TIPOARTICULO=@tipoarticulo;")
+                            "and a.ID_TIPOARTICULO=@tipoarticulo having count(c.preciounitario) > 0;")
                             ' If the perpetual batch returns no rows, the branch falls back to
                             ' valuing its physical count from the day before.
                             If Not ComandoSql.HasRows Then
@@ -342,7 +345,7 @@ Partial Public Class FormDeterminacionCosto
                                                             "as c on c.id_articulo=a.id_articulo " &
                                                             "where i.id_sucursal='" & filaSucursal(0) & "' " &
                                                             "and date(i.fechaalta)=date(date_add('" & FECHAACTUALSINHORAS & "', " &
-                                                              "interval -" & RagoSumarRestarInventarioFisico & " day)) and i.status=1 and a.id_tipoarticulo=1;")
+                                                              "interval -1 day)) and i.status=1 and a.id_tipoarticulo=1;")
                     Else
                         ' Non-sale branches with no count on the day before use the same batch
                         ' shape, but they anchor on type 20 movements. The anchor cut-off is fixed
@@ -469,7 +472,7 @@ Partial Public Class FormDeterminacionCosto
         Catch ex As Exception
             ' Any other failure is logged with the method name. Branch rows already added stay in
             ' the grid, but the blank row and the total row are not added.
-            ComandoSql.Close()
+            If ComandoSql IsNot Nothing Then ComandoSql.Close()
             cnx.Log(ex.Message, Me.Name, "InventarioInicialPlanta")
         End Try
 
