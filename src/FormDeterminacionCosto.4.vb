@@ -437,12 +437,13 @@ Partial Public Class FormDeterminacionCosto
                             ' column, and 1 in SUMA so the total loop picks the row up. That loop
                             ' converts this text back to Decimal, so any change to the format must
                             ' keep it convertible.
-                            DataGridCosto.Rows.Add(New Object() {ComandoSql.GetValue(0), Format(ComandoSql.GetValue(1), "$#,#0.00"), "", 1})
+                            DataGridCosto.Rows.Add(New Object() {ComandoSql.GetValue(0), Format(If(ComandoSql.IsDBNull(1), 0D, ComandoSql.GetValue(1)), "$#,#0.00"), "", 1})
                         End While
                     End If
                     ComandoSql.Close()
                     cnx.Desconectar()
                 Catch ex As Exception
+                    cnx.Log(ex.Message, Me.Name, "InventarioInicialPlanta")
                     ComandoSql.Close()
                     cnx.Desconectar()
                 End Try

@@ -42,6 +42,9 @@ Partial Public Class FormDeterminacionCosto
                 ' The name is escaped because it is placed in each query as a quoted literal and
                 ' comes back as the SUCURSAL column.
                 Dim nombresucursal As String = MySqlHelper.EscapeString(dtRow(1).ToString())
+                inventariofisicovalido = False
+                inventariofisicovalido2 = False
+                restarfechafinal = 1
                 ' venta = 1 takes the paths built on type 8 movements. Any other value uses the
                 ' count or the type 20 script.
                 If dtRow(2) = 1 Then
@@ -413,7 +416,7 @@ Partial Public Class FormDeterminacionCosto
                             ' the total and the tag 3. The total is formatted with "$#,#0.00", so
                             ' 1234.5 shows as "$1,234.50". The tag 3 is what the summing loop
                             ' below looks for.
-                            DataGridCosto.Rows.Add(reader.GetValue(0), "", Format((reader.GetValue(1)), "$#,#0.00"), 3)
+                            DataGridCosto.Rows.Add(reader.GetValue(0), "", Format(If(reader.IsDBNull(1), 0D, reader.GetValue(1)), "$#,#0.00"), 3)
                         End While
                     End If
                     reader.Close()
@@ -421,6 +424,7 @@ Partial Public Class FormDeterminacionCosto
                 Catch ex As Exception
                     ' On a read failure the reader is still closed and cnx disconnected, and the
                     ' loop moves on to the next branch. Rows already added stay in the grid.
+                    cnx.Log(ex.Message, Me.Name, "InventarioInicialPlanta")
                     reader.Close()
                     cnx.Desconectar()
                 End Try
@@ -445,7 +449,7 @@ Partial Public Class FormDeterminacionCosto
             DataGridCosto.Rows.Add("INVENTARIO FINAL", "", Format(costo2, "$#,#0.00"), 8)
 
         Catch ex As Exception
-            reader.Close()
+            If reader IsNot Nothing Then reader.Close()
             ' Errors are logged under the name "InventarioInicialPlanta" and not rethrown. The
             ' grid keeps whatever rows were added before the failure.
             cnx.Log(ex.Message, Me.Name, "InventarioInicialPlanta")

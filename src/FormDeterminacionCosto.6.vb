@@ -157,6 +157,7 @@ Partial Public Class FormDeterminacionCosto
                 Catch exLector As Exception
                     ' If reading fails, that branch gets no row and the loop continues with the
                     ' next branch.
+                    cnx.Log(exLector.Message, Me.Name, "InventarioFinal")
                     lector.Close()
                     cnx.Desconectar()
                 End Try
