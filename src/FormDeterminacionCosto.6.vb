@@ -168,7 +168,7 @@ Partial Public Class FormDeterminacionCosto
             For Each renglon In DataGridCosto.Rows
                 If renglon.Cells("SUMA").Value IsNot DBNull.Value Then
                     If renglon.Cells("SUMA").Value = "3" Then
-                        If renglon.Cells("COSTO2").Value IsNot DBNull.Value Then
+                        If renglon.Cells("COSTO2").Value IsNot DBNull.Value AndAlso Convert.ToString(renglon.Cells("COSTO2").Value) <> "" Then
                             total += CDec(renglon.cells("COSTO2").value)
                         End If
                     End If
