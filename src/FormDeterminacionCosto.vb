@@ -319,7 +319,7 @@ Partial Public Class FormDeterminacionCosto
 
             If Cmd.HasRows Then
                 Do While Cmd.Read
-                    Me.DataGridCosto.Rows.Add("TOTAL DE COMPRAS", Format(Cmd.GetValue(0), "$#,#0.00"), "", 7)
+                    Me.DataGridCosto.Rows.Add("TOTAL DE COMPRAS", Format(IIf(Cmd.IsDBNull(0), 0D, Cmd.GetValue(0)), "$#,#0.00"), "", 7)
                 Loop
             Else
                 Me.DataGridCosto.Rows.Add("TOTAL DE COMPRAS", 0, "", 7)

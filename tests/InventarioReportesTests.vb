@@ -194,6 +194,24 @@ Public Class InventarioReportesTests
     End Sub
 
     <Fact>
+    Public Sub J094_CostoDeUnPeriodoSinCompras()
+        Dim g As FormDeterminacionCosto = Nothing
+        EnMexico(Sub()
+                     g = Ventanas.FormDeterminacionCosto
+                     g.Show()
+                     g.DateInicio.Value = Today.AddDays(-430) : g.DateFin.Value = Today.AddDays(-429)
+                     g.TSGenerar.PerformClick()
+                 End Sub)
+        Espera()
+        EnMexico(Sub()
+                     Dim filas = g.DataGridCosto.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(r) CStr(r.Cells(0).Value) & r.Index, Function(r) r.Cells(1).Value)
+                     Assert.Equal("$0.00", filas.First(Function(p) p.Key.StartsWith("TOTAL DE COMPRAS")).Value)
+                     Assert.Contains(filas.Keys, Function(k) k.StartsWith("% DE COSTO: "))
+                     g.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J095_FactorDeProductividadDeUnAreaEnUnPeriodoDeInventario()
         Dato("insert into articulo (id_articulo,nombre,id_tipoarticulo,status) values (99540,'ALA PRODUCTIVA',1,1)")
         Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99540,1,20,curdate()-interval 310 day,1)")
