@@ -57,13 +57,13 @@ Public Class FormEntrasSalidasDeInventario
                     "ifnull(c.preciounitario,0) as COSTO " +
                     "from inventario i " +
                     "inner join articulo a on a.id_articulo=i.id_articulo  " +
-                    "left join (SELECT id_articulo, preciounitario, fechaalta " +
-                    "FROM ( " +
-                    "SELECT ID_ARTICULO,PRECIOUNITARIO,FECHAALTA " +
+                    "left join (SELECT p.id_articulo, p.preciounitario, p.fechaalta " +
+                    "FROM compraprecioarticulo p inner join ( " +
+                    "SELECT ID_ARTICULO, MAX(FECHAALTA) as FECHAALTA " +
                     "FROM compraprecioarticulo where status=1 " +
                     "and date(fechaalta) <= date(date_add('" & fechaFinal & "', interval -1 day)) " +
-                    "order by fechaalta desc) as ids " +
-                    "group by id_articulo) " +
+                    "group by id_articulo) as ids on ids.id_articulo=p.id_articulo and ids.fechaalta=p.fechaalta " +
+                    "where p.status=1 group by p.id_articulo) " +
                     "as c on c.id_articulo=a.id_articulo " +
                     "where i.id_sucursal='" & cmbSucursal.SelectedValue & "' and i.status=1 " & filtro2 & ";"))
 
@@ -91,6 +91,9 @@ Public Class FormEntrasSalidasDeInventario
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "btnGenerar_Click")
+            funciones.quitarSplashEspera()
+            Me.Enabled = True
+            ShowMessage.ShowMsg("No se pudo generar el reporte.", ShowMsgImage.Alert)
         Finally
             cnx.FlushMemory()
         End Try

@@ -96,6 +96,22 @@ Public Class CajaInventarioTests
                        Assert.Equal({3.5D, 140D}, {CDec(fila.Cells(1).Value), CDec(fila.Cells(3).Value)})
                        f.Close()
                    End Sub)
+        ' Entradas y salidas: the cost is the latest price up to the day before the end date.
+        Dato("insert into articulo (id_articulo,nombre,status) values (9013,'ALA COSTO',1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,status) values (9013,16,1)")
+        Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (9013,1,30,curdate()-interval 3 day,1),(9013,1,45,curdate()-interval 1 second,1)")
+        Dim e As FormEntrasSalidasDeInventario = Nothing
+        Correr(Sub()
+                   e = Ventanas.FormEntrasSalidasDeInventario
+                   e.Show()
+                   e.cmbSucursal.SelectedValue = 16
+                   e.btnGenerar.PerformClick()
+               End Sub)
+        Espera()
+        Correr(Sub()
+                   Assert.Equal("$45.00", e.gridInventarios.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = "ALA COSTO").Cells(5).Value)
+                   e.Close()
+               End Sub)
     End Sub
 
     <Fact>
