@@ -93,6 +93,13 @@ Public Class FormEtiquetas
                                       "where etiqueta = 1 And id_sucursal = 17 and f.id_familia = " & comboFamilia.SelectedValue)
 
         cnx.LlenarCombo(stringcombo, comboProducto, "nombre", "id_articulo")
+        btnLimpiar_Click(sender, e)
+
+    End Sub
+
+    Private Sub comboProducto_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles comboProducto.SelectionChangeCommitted
+
+        btnLimpiar_Click(sender, e)
 
     End Sub
 
@@ -111,6 +118,12 @@ Public Class FormEtiquetas
         Dim variableContador
 
         variableContador = ContadorEtiqueta()
+
+        If variableContador = "" Then
+            ShowMessage.ShowMsg("No se pudo obtener el contador de la etiqueta.", ShowMsgImage.Alert)
+            btnLimpiar_Click(sender, e)
+            Exit Sub
+        End If
 
         'Uniqname te trae el número a acumular en código
         Dim Uniqname As String = cnx.DevolverCAMPO(Me.Name, "select cantidad from rangoetiqueta where id_articulo = " & comboProducto.SelectedValue _
@@ -251,6 +264,7 @@ Public Class FormEtiquetas
                 End If
 
                 cant = Convert.ToInt32(cant)
+                impresora = funciones.selecImpresora(Nothing)
 
                 For i As Integer = 1 To cant
 
@@ -278,6 +292,11 @@ Public Class FormEtiquetas
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            CRCodigoCaja.Close()
+            CRCodigoCaja.Dispose()
+            CRCodigoIndividual.Close()
+            CRCodigoIndividual.Dispose()
         End Try
 
 
@@ -345,7 +364,7 @@ Public Class FormEtiquetas
             End If
 
         Catch ex As Exception
-            ' On failure an empty counter is returned, so the code comes out 3 characters short.
+            ' On failure an empty counter is returned, and TSGenerar_Click builds no code.
             cnx.Log(ex.Message, Me.Name, "ContadorEtiqueta")
         End Try
 
@@ -368,7 +387,7 @@ Public Class FormEtiquetas
 
         Try
 
-            If cnx.devolverRegistro(Me.Name, "select codigo from codigosdebarras where codigo = " & Value) Then
+            If cnx.devolverRegistro(Me.Name, "select codigo from codigosdebarras where codigo = '" & Value & "'") Then
                 Exit Sub
             End If
 
@@ -396,7 +415,8 @@ Public Class FormEtiquetas
 
         Catch ex As Exception
 
-            MsgBox(ex.Message)
+            ' The caller shows the message and stops printing.
+            Throw
 
         End Try
 

@@ -146,7 +146,7 @@ Public Class DispositivosTests
 
     <Fact>
     Public Sub Etiquetas_FormEtiquetasMuestraElCodigoEnCode128()
-        Dim lote As String = "", imagen As Drawing.Image = Nothing
+        Dim lote As String = "", imagen As Drawing.Image = Nothing, limpia = False
         Valor("insert into rangoetiqueta (id_articulo, tipoetiqueta, cantidad, status) values (945, '1', 6, 1)")
         Try
             Responder(Sub()
@@ -159,6 +159,9 @@ Public Class DispositivosTests
                           f.TSGenerar.PerformClick()
                           lote = f.lblLote.Text
                           imagen = f.PanelIndividual.BackgroundImage
+                          ' Another product chosen: the code generated for the first is not printed.
+                          Evento(f.comboProducto, "OnSelectionChangeCommitted", EventArgs.Empty)
+                          limpia = f.PanelIndividual.BackgroundImage Is Nothing
                           f.Close()
                       End Sub)
         Finally
@@ -168,6 +171,7 @@ Public Class DispositivosTests
         Dim leido = New ZXing.BarcodeReader().Decode(CType(imagen, Drawing.Bitmap))
         Assert.Equal(ZXing.BarcodeFormat.CODE_128, leido.BarcodeFormat)
         Assert.StartsWith(lote & "03945", leido.Text)
+        Assert.True(limpia)
     End Sub
 
     <Fact>
