@@ -236,6 +236,8 @@ Public Class FormEventos
                     'Antes de cargar la información validamos que no venga sin apellidos
                     If (Registrado = False) Then
                         If dr.GetValue(1) = "" Then
+                            dr.Close()
+                            cnx.Desconectar()
                             ShowMessage.ShowMsg("EL CLIENTE SELECCIONADO NO CUENTA CON APELLIDOS REGISTRADOS")
                             FormAltaClientesAdministrativo.Show()
                             FormAltaClientesAdministrativo.formularioRetorna = Me.Name
@@ -248,7 +250,7 @@ Public Class FormEventos
                     'Asignamos los valores a los campos
                     txtNombre.Text = dr.GetValue(0) 'nombre
                     txtCalle.Text = dr.GetValue(2) 'calle
-                    txtColonia.Text = dr.GetValue(3)
+                    txtColonia.Text = dr.GetValue(3).ToString()
                     txtNumero.Text = dr.GetValue(4) 'numero
                     txtTelefono.Text = dr.GetValue(5) 'telefono
                 End If
@@ -540,6 +542,11 @@ Public Class FormEventos
 
             If Trim(txtPaquete.Text).Length <= 0 Then
                 ShowMessage.ShowMsg("PORFAVOR INGRESE LOS PRODUCTOS DEL EVENTO")
+                Return False
+            End If
+
+            If Not IsNumeric(Trim(txtAnticipo.Text)) Or Not IsNumeric(Trim(txtCotizacion.Text)) Then
+                ShowMessage.ShowMsg("PORFAVOR INGRESE UNA COTIZACIÓN Y UN ANTICIPO VÁLIDOS")
                 Return False
             End If
 
