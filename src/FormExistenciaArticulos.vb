@@ -32,8 +32,9 @@ Public Class FormExistenciaArticulos
                     Return
                 End If
 
-                where = "and inv.id_articulo in (" & id_articulo.Text & ")"
-                whereDetalle = "and imd.id_articulo in (" & id_articulo.Text & ")"
+                Dim idsArticulo As String = String.Join(",", Array.ConvertAll(Of String, String)(id_articulo.Text.Split(","c), Function(s) Long.Parse(s.Trim()).ToString()))
+                where = "and inv.id_articulo in (" & idsArticulo & ")"
+                whereDetalle = "and imd.id_articulo in (" & idsArticulo & ")"
             Else
                 where = "and inv.id_articulo in (" & auxArticulos & ")"
                 whereDetalle = "and imd.id_articulo in (" & auxArticulos & ")"
@@ -59,7 +60,7 @@ Public Class FormExistenciaArticulos
                                                      "ifnull(i.traspasos_de_salida,0) AS 'T. DE SALIDA',ifnull(i.MERMA,0) as MERMA, " & _
                                                      "ifnull(i.produccion_aumenta,0) AS 'PRODUCCION (+)',ifnull(i.produccion_descuenta,0) AS 'PRODUCCION (-)', " & _
                                                      "ifnull(i.ajuste_aumenta,0) AS 'AJUSTE (+)',ifnull(i.ajuste_descuenta,0) AS 'AJUSTE (-)', " & _
-                                                     "@final := truncate(ifnull(@inicial,0) + ifnull(i.inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " & _
+                                                     "@final := truncate(ifnull(@inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " & _
                                                      "+ ifnull(i.traspasos_de_entrada,0) - ifnull(i.traspasos_de_salida,0) - " & _
                                                      "ifnull(i.merma,0) + ifnull(i.produccion_aumenta,0) - ifnull(i.produccion_descuenta,0) + ifnull(i.conversion_aumenta,0) - " & _
                                                      "ifnull(i.conversion_descuenta,0) + ifnull(i.ajuste_aumenta,0) - ifnull(i.ajuste_descuenta,0),3) as FINAL, " & _
@@ -87,9 +88,9 @@ Public Class FormExistenciaArticulos
                                                      "/*produccion disminuye*/ " & _
                                                      "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=12 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'PRODUCCION_DESCUENTA', " & _
                                                      "/*conversion aumenta */ " & _
-                                                     "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " & _
+                                                     "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " & _
                                                      "/*conversion disminuye*/ " & _
-                                                     "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " & _
+                                                     "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " & _
                                                      "/*ajuste de suma*/ " & _
                                                      "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=14 then ifnull(imd.cantidad,0) else 0 end) as 'AJUSTE_AUMENTA', " & _
                                                      "/*ajuste de resta*/ " & _
@@ -113,7 +114,7 @@ Public Class FormExistenciaArticulos
                                                      "ifnull(i.traspasos_de_salida,0) AS 'T. DE SALIDA',ifnull(i.MERMA,0) as MERMA, " & _
                                                      "ifnull(i.produccion_aumenta,0) AS 'PRODUCCION (+)',ifnull(i.produccion_descuenta,0) AS 'PRODUCCION (-)', " & _
                                                      "ifnull(i.ajuste_aumenta,0) AS 'AJUSTE (+)',ifnull(i.ajuste_descuenta,0) AS 'AJUSTE (-)', " & _
-                                                     "@final := truncate(ifnull(@inicial,0) + ifnull(i.inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " & _
+                                                     "@final := truncate(ifnull(@inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " & _
                                                      "+ ifnull(i.traspasos_de_entrada,0) - ifnull(i.traspasos_de_salida,0) - " & _
                                                      "ifnull(i.merma,0) + ifnull(i.produccion_aumenta,0) - ifnull(i.produccion_descuenta,0) + ifnull(i.conversion_aumenta,0) - " & _
                                                      "ifnull(i.conversion_descuenta,0) + ifnull(i.ajuste_aumenta,0) - ifnull(i.ajuste_descuenta,0),3) as FINAL, " & _
@@ -141,9 +142,9 @@ Public Class FormExistenciaArticulos
                                                      "/*produccion disminuye*/ " & _
                                                      "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=12 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'PRODUCCION_DESCUENTA', " & _
                                                      "/*conversion aumenta */ " & _
-                                                     "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " & _
+                                                     "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " & _
                                                      "/*conversion disminuye*/ " & _
-                                                     "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " & _
+                                                     "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " & _
                                                      "/*ajuste de suma*/ " & _
                                                      "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=14 then ifnull(imd.cantidad,0) else 0 end) as 'AJUSTE_AUMENTA', " & _
                                                      "/*ajuste de resta*/ " & _
@@ -193,7 +194,7 @@ Public Class FormExistenciaArticulos
                                                          "ifnull(i.traspasos_de_salida,0) AS 'T. DE SALIDA',ifnull(i.MERMA,0) as MERMA, " & _
                                                          "ifnull(i.produccion_aumenta,0) AS 'PRODUCCION (+)',ifnull(i.produccion_descuenta,0) AS 'PRODUCCION (-)', " & _
                                                          "ifnull(i.ajuste_aumenta,0) AS 'AJUSTE (+)',ifnull(i.ajuste_descuenta,0) AS 'AJUSTE (-)', " & _
-                                                         "@final := truncate(ifnull(@inicial,0) + ifnull(i.inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " & _
+                                                         "@final := truncate(ifnull(@inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " & _
                                                          "+ ifnull(i.traspasos_de_entrada,0) - ifnull(i.traspasos_de_salida,0) - " & _
                                                          "ifnull(i.merma,0) + ifnull(i.produccion_aumenta,0) - ifnull(i.produccion_descuenta,0) + ifnull(i.conversion_aumenta,0) - " & _
                                                          "ifnull(i.conversion_descuenta,0) + ifnull(i.ajuste_aumenta,0) - ifnull(i.ajuste_descuenta,0),3) as FINAL, " & _
@@ -220,9 +221,9 @@ Public Class FormExistenciaArticulos
                                                          "/*produccion disminuye*/ " & _
                                                          "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=12 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'PRODUCCION_DESCUENTA', " & _
                                                          "/*conversion aumenta */ " & _
-                                                         "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " & _
+                                                         "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " & _
                                                          "/*conversion disminuye*/ " & _
-                                                         "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " & _
+                                                         "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " & _
                                                          "/*ajuste de suma*/ " & _
                                                          "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=14 then ifnull(imd.cantidad,0) else 0 end) as 'AJUSTE_AUMENTA', " & _
                                                          "/*ajuste de resta*/ " & _
@@ -246,7 +247,7 @@ Public Class FormExistenciaArticulos
                                                          "ifnull(i.traspasos_de_salida,0) AS 'T. DE SALIDA',ifnull(i.MERMA,0) as MERMA, " & _
                                                          "ifnull(i.produccion_aumenta,0) AS 'PRODUCCION (+)',ifnull(i.produccion_descuenta,0) AS 'PRODUCCION (-)', " & _
                                                          "ifnull(i.ajuste_aumenta,0) AS 'AJUSTE (+)',ifnull(i.ajuste_descuenta,0) AS 'AJUSTE (-)', " & _
-                                                         "@final := truncate(ifnull(@inicial,0) + ifnull(i.inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " & _
+                                                         "@final := truncate(ifnull(@inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " & _
                                                          "+ ifnull(i.traspasos_de_entrada,0) - ifnull(i.traspasos_de_salida,0) - " & _
                                                          "ifnull(i.merma,0) + ifnull(i.produccion_aumenta,0) - ifnull(i.produccion_descuenta,0) + ifnull(i.conversion_aumenta,0) - " & _
                                                          "ifnull(i.conversion_descuenta,0) + ifnull(i.ajuste_aumenta,0) - ifnull(i.ajuste_descuenta,0),3) as FINAL, " & _
@@ -273,9 +274,9 @@ Public Class FormExistenciaArticulos
                                                          "/*produccion disminuye*/ " & _
                                                          "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=12 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'PRODUCCION_DESCUENTA', " & _
                                                          "/*conversion aumenta */ " & _
-                                                         "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " & _
+                                                         "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " & _
                                                          "/*conversion disminuye*/ " & _
-                                                         "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " & _
+                                                         "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " & _
                                                          "/*ajuste de suma*/ " & _
                                                          "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=14 then ifnull(imd.cantidad,0) else 0 end) as 'AJUSTE_AUMENTA', " & _
                                                          "/*ajuste de resta*/ " & _
@@ -340,7 +341,7 @@ Public Class FormExistenciaArticulos
                     .AlternatingRowsDefaultCellStyle.BackColor = Color.LightGoldenrodYellow
 
                     'FORMATEO DE CELDAS
-                    dgvExistencia.CurrentCell = dgvExistencia.Rows(0).Cells(1)
+                    dgvExistencia.CurrentCell = dgvExistencia.Rows(0).Cells(2)
                     For i As Integer = 2 To .ColumnCount - 1
                         .Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                     Next

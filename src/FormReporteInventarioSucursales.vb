@@ -150,8 +150,8 @@ SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 1 THEN IFNULL(imd.cantidad, 0) EL
 SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 10 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'MERMA',
 SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 12 AND imd.produccion = 1 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'PRODUCCION_AUMENTA',
 SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 12 AND imd.produccion = 0 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'PRODUCCION_DESCUENTA',
-SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND imd.conversion = 1 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'CONVERSION_AUMENTA',
-SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND imd.produccion = 0 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'CONVERSION_DESCUENTA',
+SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND imd.conversion = 0 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'CONVERSION_AUMENTA',
+SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND imd.conversion = 1 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'CONVERSION_DESCUENTA',
 SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 14 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'AJUSTE_AUMENTA',
 SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 17 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'AJUSTE_DESCUENTA'
 FROM inventariomovimiento im
@@ -172,7 +172,7 @@ AND inv.status = 1 ORDER BY a.nombre ASC) T" & nothing_seethis & ";")
                             "ifnull(i.traspasos_de_salida,0) AS 'T. DE SALIDA',ifnull(i.MERMA,0) as MERMA, " &
                             "ifnull(i.produccion_aumenta,0) AS 'PRODUCCION (+)',ifnull(i.produccion_descuenta,0) AS 'PRODUCCION (-)', " &
                             "ifnull(i.ajuste_aumenta,0) AS 'AJUSTE (+)',ifnull(i.ajuste_descuenta,0) AS 'AJUSTE (-)', " &
-                            "@final := truncate(ifnull(@inicial,0) + ifnull(i.inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " &
+                            "@final := truncate(ifnull(@inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " &
                             "+ ifnull(i.traspasos_de_entrada,0) - ifnull(i.traspasos_de_salida,0) - " &
                             "ifnull(i.merma,0) + ifnull(i.produccion_aumenta,0) - ifnull(i.produccion_descuenta,0) + ifnull(i.conversion_aumenta,0) - " &
                             "ifnull(i.conversion_descuenta,0) + ifnull(i.ajuste_aumenta,0) - ifnull(i.ajuste_descuenta,0),3) as FINAL, " &
@@ -199,9 +199,9 @@ AND inv.status = 1 ORDER BY a.nombre ASC) T" & nothing_seethis & ";")
                             "/*produccion disminuye*/ " &
                             "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=12 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'PRODUCCION_DESCUENTA', " &
                             "/*conversion aumenta */ " &
-                            "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " &
+                            "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " &
                             "/*conversion disminuye*/ " &
-                            "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " &
+                            "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " &
                             "/*ajuste de suma*/ " &
                             "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=14 then ifnull(imd.cantidad,0) else 0 end) as 'AJUSTE_AUMENTA', " &
                             "/*ajuste de resta*/ " &
@@ -222,7 +222,7 @@ AND inv.status = 1 ORDER BY a.nombre ASC) T" & nothing_seethis & ";")
                             "ifnull(i.traspasos_de_salida,0) AS 'T. DE SALIDA',ifnull(i.MERMA,0) as MERMA, " &
                             "ifnull(i.produccion_aumenta,0) AS 'PRODUCCION (+)',ifnull(i.produccion_descuenta,0) AS 'PRODUCCION (-)', " &
                             "ifnull(i.ajuste_aumenta,0) AS 'AJUSTE (+)',ifnull(i.ajuste_descuenta,0) AS 'AJUSTE (-)', " &
-                            "@final := truncate(ifnull(@inicial,0) + ifnull(i.inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " &
+                            "@final := truncate(ifnull(@inicial,0) - ifnull(i.ventas,0) + ifnull(i.compras,0) " &
                             "+ ifnull(i.traspasos_de_entrada,0) - ifnull(i.traspasos_de_salida,0) - " &
                             "ifnull(i.merma,0) + ifnull(i.produccion_aumenta,0) - ifnull(i.produccion_descuenta,0) + ifnull(i.conversion_aumenta,0) - " &
                             "ifnull(i.conversion_descuenta,0) + ifnull(i.ajuste_aumenta,0) - ifnull(i.ajuste_descuenta,0),3) as FINAL, " &
@@ -249,9 +249,9 @@ AND inv.status = 1 ORDER BY a.nombre ASC) T" & nothing_seethis & ";")
                             "/*produccion disminuye*/ " &
                             "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=12 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'PRODUCCION_DESCUENTA', " &
                             "/*conversion aumenta */ " &
-                            "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " &
+                            "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_AUMENTA', " &
                             "/*conversion disminuye*/ " &
-                            "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.produccion=0 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " &
+                            "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=11 and imd.conversion=1 then ifnull(imd.cantidad,0) else 0 end) as 'CONVERSION_DESCUENTA', " &
                             "/*ajuste de suma*/ " &
                             "sum(case when im.ID_TIPOMOVIMIENTOINVENTARIO=14 then ifnull(imd.cantidad,0) else 0 end) as 'AJUSTE_AUMENTA', " &
                             "/*ajuste de resta*/ " &
@@ -414,8 +414,8 @@ Left Join
            SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 10 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'MERMA',
            SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 12 AND imd.produccion = 1 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'PRODUCCION_AUMENTA',
            SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 12 AND imd.produccion = 0 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'PRODUCCION_DESCUENTA',
-           SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND imd.conversion = 1 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'CONVERSION_AUMENTA',
-           SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND imd.produccion = 0 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'CONVERSION_DESCUENTA',
+           SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND imd.conversion = 0 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'CONVERSION_AUMENTA',
+           SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 11 AND imd.conversion = 1 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'CONVERSION_DESCUENTA',
            SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 14 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'AJUSTE_AUMENTA',
            SUM(CASE WHEN im.ID_TIPOMOVIMIENTOINVENTARIO = 17 THEN IFNULL(imd.cantidad, 0) ELSE 0 END) AS 'AJUSTE_DESCUENTA'
            FROM inventariomovimiento im

@@ -138,8 +138,8 @@ Public Class CajaInventarioTests
         Dato("insert into articulo (id_articulo,nombre,status) values (9091,'ALITA EXISTENCIA',1)")
         Dato("insert into inventario (id_articulo,id_sucursal,reporte,status) values (9091,5,1,1)")
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (9091,5,7,curdate()-interval 7 day,1)")
-        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (9091,5,15,curdate()-interval 6 day,1)")
-        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (5,9091,5,9091,2,1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (9091,5,15,curdate()-interval 6 day,1),(9092,5,8,curdate()-interval 6 day,1),(9093,5,11,curdate()-interval 6 day,1)")
+        Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,conversion,status) values (5,9091,5,9091,2,0,1),(5,9092,5,9091,3,0,1),(5,9093,5,9091,4,0,1),(5,9093,5,9091,1,1,1)")
         Correr(Sub()
                       Dim f = Ventanas.FormExistenciaArticulos
                       f.Show()
@@ -148,7 +148,8 @@ Public Class CajaInventarioTests
                       f.dtpFecha.Value = Today.AddDays(-6)
                       f.TSGenerar.PerformClick()
                       Dim fila = f.dgvExistencia.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("nombre").Value) = "ALITA EXISTENCIA")
-                      Assert.Equal({7D, 2D, 5D}, {CDec(fila.Cells("inicial").Value), CDec(fila.Cells("ventas").Value), CDec(fila.Cells("final").Value)})
+                      ' An initial entry of 3 adds to the count of 7 once; the conversion brings in 4 and takes out 1.
+                      Assert.Equal({10D, 2D, 11D}, {CDec(fila.Cells("inicial").Value), CDec(fila.Cells("ventas").Value), CDec(fila.Cells("final").Value)})
                       f.Close()
                   End Sub)
     End Sub
