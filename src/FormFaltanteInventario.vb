@@ -72,6 +72,7 @@ Public Class FormFaltanteInventario
                                                  "tipofaltante='" & tipo & "', " & _
                                                  "fechafaltante='" & valorSql(fechaFal) & "', " & _
                                                  "cobrado=0,fechaalta=now(),status=1,sobrante=0;", False)
+                            Me.DataGridView1.Rows(i).Cells(3).Value = 0
 
                         End If
                     End If
@@ -89,9 +90,10 @@ Public Class FormFaltanteInventario
             End If
 
         Catch ex As Exception
-            ' Errors are only logged after the connection is closed; no message reaches the user.
+            ' Errors are logged after the connection is closed and the user is notified.
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "guardarFaltante()")
+            ShowMessage.ShowMsg("OCURRIÓ UN ERROR AL GUARDAR LA INFORMACIÓN, VERIFIQUE LOS DATOS POR FAVOR", ShowMsgImage.Alert)
         End Try
     End Sub
 
@@ -353,7 +355,7 @@ Public Class FormFaltanteInventario
 
             ' Checks run in this order: branch, selected ids, a non-empty non-zero amount, then a
             ' numeric amount.
-            If Trim(Me.txtCantidad.Text).Length = 0 OrElse Trim(Me.txtCantidad.Text) = 0 Then
+            If Trim(Me.txtCantidad.Text).Length = 0 OrElse (IsNumeric(Trim(Me.txtCantidad.Text)) AndAlso Trim(Me.txtCantidad.Text) = 0) Then
                 ShowMessage.ShowMsg("INTRODUCE LA CANTIDAD DEL FALTANTE POR FAVOR", ShowMsgImage.Alert)
                 Me.txtCantidad.Focus()
                 Exit Sub
@@ -365,13 +367,13 @@ Public Class FormFaltanteInventario
                 Exit Sub
             End If
 
-            ' A person counts as already listed when the user id is found in ID_USUARIO and the
-            ' branch id is found in ID_SUCURSAL.
-            If funciones.BuscarTextoGrid(Trim(Me.txtIDUsuario.Text), "ID_USUARIO", Me.DataGridView1) Then
-                If funciones.BuscarTextoGrid(Trim(Me.lbIDUsuarioSuc.Text), "ID_SUCURSAL", Me.DataGridView1) Then
+            ' A person counts as already listed when the user id and the branch id are found
+            ' together in the same row.
+            For Each fila As DataGridViewRow In Me.DataGridView1.Rows
+                If Trim(Convert.ToString(fila.Cells(0).Value)) = Trim(Me.txtIDUsuario.Text) AndAlso Trim(Convert.ToString(fila.Cells(1).Value)) = Trim(Me.lbIDUsuarioSuc.Text) Then
                     tieneExistencia = True
                 End If
-            End If
+            Next
 
             If Not tieneExistencia Then
                 ' The amount is stored as Decimal; the hidden id fields are cleared so the next
