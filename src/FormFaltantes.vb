@@ -375,7 +375,7 @@ Public Class FormFaltantes
                                             "id_sucursalactualiza='" & ModuloVariablesGlobales.IDSucursal & "' " & _
                                             "where id_faltante='" & Row.Cells("id_faltante").Value & "' and id_sucursal='" & Row.Cells("id_sucursal").Value & "';", False)
                         'Cancela los pagos asociados si existieron
-                        cnx.manipuladorDatos("Update faltantedetallepago set id_usuarioactualiza= " & ModuloVariablesGlobales.IDUsuario & " ,id_usuarioactualizasucursal = " & ModuloVariablesGlobales.IDSucursal & ",actualizacion=now()," &
+                        cnx.manipuladorDatos("Update faltantedetallepago set id_usuarioactualiza= " & ModuloVariablesGlobales.IDUsuario & " ,id_usuarioactualizasucursal = " & ModuloVariablesGlobales.IDUsuarioSucursal & ",actualizacion=now()," &
                                              " status = 0 Where id_faltante='" & Row.Cells("id_faltante").Value & "' and id_faltantesucursal='" & Row.Cells("id_sucursal").Value & "';", False)
                         'Regresa a la tesorería el monto del faltante y los pagos asociados en caso de existir
                         cnx.manipuladorDatos("Update tesoreriasaldo set importe = importe + ifnull((Select cantidad From faltante Where id_faltante = " & Row.Cells("id_faltante").Value & " and id_sucursal = " & Row.Cells("id_sucursal").Value & "),0) " &
