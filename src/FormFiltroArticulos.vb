@@ -48,9 +48,9 @@ Public Class FormFiltroArticulos
                             & "' AND id_tiporeporte = '" & cmbTipoReporte.SelectedValue _
                             & "' AND id_sucursal ='" & cmbArea.SelectedValue & "'"
                     Else
-                        sql = "INSERT INTO filtroarticulos (id_articulo, id_tiporeporte, fechaalta, id_sucursal) VALUES('" _
+                        sql = "INSERT INTO filtroarticulos (id_articulo, id_tiporeporte, fechaalta, id_sucursal, status) VALUES('" _
                             & DataGridFiltro.Rows(i).Cells.Item("id_articulo").Value & "', '" & cmbTipoReporte.SelectedValue _
-                            & "' , NOW(), '" & cmbArea.SelectedValue & "')"
+                            & "' , NOW(), '" & cmbArea.SelectedValue & "', '" & DataGridFiltro.Rows(i).Cells.Item("seleccion").Value & "')"
                         ' Marked as existing so a second save without a new search updates this
                         ' row instead of inserting another.
                         DataGridFiltro.Rows(i).Cells.Item("existe").Value = 1
@@ -115,7 +115,7 @@ Public Class FormFiltroArticulos
                     "INNER JOIN inventario i ON (a.id_articulo = i.id_articulo AND i.status = 1) " & _
                     "WHERE a.status = 1 " & _
                         where & _
-                    " ORDER BY a.id_articulo;"
+                    " GROUP BY a.id_articulo ORDER BY a.id_articulo;"
 
             Dim dt As DataTable = cnx.DataTable(sql)
             DataGridFiltro.DataSource = dt
@@ -179,7 +179,9 @@ Public Class FormFiltroArticulos
 
     End Sub
 
-    Private Sub cmbTipoReporte_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbTipoReporte.SelectedIndexChanged
-
+    Private Sub cmbTipoReporte_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbTipoReporte.SelectedIndexChanged, cmbArea.SelectedIndexChanged
+        ' The grid's existe flags belong to the report type and area of the last search.
+        Me.TSGuardar.Enabled = False
+        DataGridFiltro.DataSource = Nothing
     End Sub
 End Class

@@ -221,6 +221,7 @@ Public Class CatalogosTests
     Public Sub J032_ArticuloFiltradoParaUnReporteYExcluidoDeAuditorias()
         Dim id = Articulo("MOLLEJA J032")
         Dato("insert into inventario set id_articulo = @0, id_sucursal = 16, existencia = 0, status = 1", id)
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = 17, existencia = 0, status = 1", id)
         Dim reporte As Integer = Dato("insert into tiporeporte set nombre = 'REPORTE J032', status = 1")
         Dim textos = Menu(Ventanas.FormPrincipal.tFormFiltroArticulos,
             Sub(f)
@@ -230,9 +231,15 @@ Public Class CatalogosTests
                 r.btnBuscarArticulos.PerformClick()
                 GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(r.DataGridFiltro, {New DataGridViewCellEventArgs(2, 0)})
                 r.TSGuardar.PerformClick()
+                ' With no area the article, stocked in two areas, is listed once; ticked and unticked it is saved unticked.
+                r.cmbArea.SelectedValue = 0 : r.btnBuscarArticulos.PerformClick()
+                Assert.Equal(1, r.DataGridFiltro.RowCount)
+                For Each vez In {1, 2} : Evento(r.DataGridFiltro, "OnCellClick", New DataGridViewCellEventArgs(2, 0)) : Next
+                r.TSGuardar.PerformClick()
             End Sub)
-        Assert.Equal({"LOS CAMBIOS SE HAN REALIZADO"}, textos)
+        Assert.Equal({"LOS CAMBIOS SE HAN REALIZADO", "LOS CAMBIOS SE HAN REALIZADO"}, textos)
         Assert.Equal("1", Valor("select status from filtroarticulos where id_sucursal = 16 and id_tiporeporte = @0 and id_articulo = @1", reporte, id))
+        Assert.Equal("0", Valor("select group_concat(status) from filtroarticulos where id_sucursal = 0 and id_tiporeporte = @0 and id_articulo = @1", reporte, id))
         textos = Menu(Ventanas.FormPrincipal.tFormArticulosExluidos,
             Sub(f)
                 Dim x As FormArticulosExluidos = f
