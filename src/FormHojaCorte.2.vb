@@ -26,7 +26,7 @@ Partial Public Class FormHojaCorte
         request.Headers.Add("SOAPAction", "http://ws.ventas.example/ws-ventas.wsdl#save")
         Dim creds As String = Convert.ToBase64String(System.Text.Encoding.ASCII.GetBytes("YOUR_USER:YOUR_PASSWORD"))
         request.Headers.Add("Authorization", "Basic " & creds)
-        request.ContentType = "text/xml;charset=""""UTF-8"""""
+        request.ContentType = "text/xml;charset=""UTF-8"""
         request.Accept = "text/xml"
         request.Method = "POST"
         Return request
