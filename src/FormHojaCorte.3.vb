@@ -56,6 +56,7 @@ Partial Public Class FormHojaCorte
 
         Catch ex As Exception
             Dim resultado As String = ""
+            cnx.Log(ex.Message, Me.Name, "sendToWS")
 
         End Try
 
@@ -391,10 +392,10 @@ Partial Public Class FormHojaCorte
 "WHERE id_sucursal = " & cmbSucursal.SelectedValue & "" & vbNewLine &
 "AND DATE(fechaalta) = '" & funciones.ConvertirFechaaMysql(funciones.ConvertirFechaaMysql(dtpFecha.Value.ToString)) & "'" & vbNewLine &
 "limit 1;")
+            ' Clearing before the read keeps an earlier sheet out of this export.
+            grdHojaCorteVirtual.Rows.Clear()
             If dr.HasRows Then
                 While dr.Read
-                    ' Clearing inside the loop rebuilds the grid from the one matching sheet.
-                    grdHojaCorteVirtual.Rows.Clear()
                     grdHojaCorteVirtual.Rows.Add(cmbSucursal.Text, "")
                     grdHojaCorteVirtual.Rows.Add("FECHA: " + dtpFecha.Value.ToShortDateString(), "")
                     ' The row labels follow the column indexes of the query, so the two lists must
