@@ -15,7 +15,7 @@ Partial Public Class FormHojaCorte
             If cmbSucursal.SelectedValue > 0 Then
                 If ShowMessage.ShowMsg("Hoja de Corte Virtual de la fecha " & dtpFecha.Value.ToString("dd-MM-yyyy") & vbCrLf & "¿Desea continuar?", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button3) = DialogResult.Yes Then
                     Dim dr As MySqlDataReader = Consultar()
-                    If dr.HasRows Then
+                    If dr IsNot Nothing AndAlso dr.HasRows Then
                         ' Every row returned builds its own report, opens its own modal viewer and
                         ' shows its own success message.
                         While dr.Read
@@ -95,12 +95,15 @@ Partial Public Class FormHojaCorte
                             ' ShowDialog blocks, so the success message appears only after the
                             ' viewer is closed.
                             My.Forms.FormReporte.ShowDialog()
+                            My.Forms.FormReporte.CrystalReportViewer1.ReportSource = Nothing
+                            objReporte.Close()
+                            objReporte.Dispose()
                             ShowMessage.ShowMsg("Hoja de Corte Virtual Impresa Correctamente", ShowMsgImage.Info)
                         End While
                     Else
                         ShowMessage.ShowMsg("No existe información para la sucursal y fecha seleccionada.", ShowMsgImage.Alert)
                     End If
-                    dr.Close()
+                    If dr IsNot Nothing Then dr.Close()
                     cnx.Desconectar()
                 End If
             Else
