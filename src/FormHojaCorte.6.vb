@@ -21,7 +21,7 @@ Partial Public Class FormHojaCorte
                 If ShowMessage.ShowMsg("Hoja de Corte Virtual de la fecha " & dtpFecha.Value.ToString("dd-MM-yyyy") & vbCrLf & "¿Desea continuar?", , ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button3) = Windows.Forms.DialogResult.Yes Then
                     Dim dr As MySql.Data.MySqlClient.MySqlDataReader = Consultar()
 
-                    If dr.HasRows Then
+                    If dr IsNot Nothing AndAlso dr.HasRows Then
                         While dr.Read
                             Dim ticket As New CRTicketHojaCorteVirtual
                             ticket.Refresh()
@@ -139,7 +139,7 @@ Partial Public Class FormHojaCorte
 
                     ' Reaching this point requires the user to have answered Yes. Any exception
                     ' earlier skips this close.
-                    dr.Close()
+                    If dr IsNot Nothing Then dr.Close()
                     cnx.Desconectar()
                 End If
             Else
@@ -187,7 +187,7 @@ Partial Public Class FormHojaCorte
                             ' name from drDet(1), not the combo text.
                             Dim dr As MySql.Data.MySqlClient.MySqlDataReader = ConsultarTodasSucursales(drDet(0))
 
-                            If dr.HasRows Then
+                            If dr IsNot Nothing AndAlso dr.HasRows Then
                                 While dr.Read
                                     Dim ticket As New CRTicketHojaCorteVirtual
                                     ticket.Refresh()
@@ -280,7 +280,7 @@ Partial Public Class FormHojaCorte
                             End If
                             ' The reader is closed and the connection released per branch before
                             ' the next branch's queries.
-                            dr.Close()
+                            If dr IsNot Nothing Then dr.Close()
                             cnx.Desconectar()
                         Next
                         ' The wait screen is removed before any summary message is shown.
@@ -293,6 +293,8 @@ Partial Public Class FormHojaCorte
                             noImpresos = "No existe información para las sucursales: " & vbCrLf & noImpresos
                             ShowMessage.ShowMsg(noImpresos, ShowMsgImage.Alert)
                         End If
+                    Else
+                        funciones.quitarSplashEspera()
                     End If
 
                     ' The success message appears only when at least one branch had data.
