@@ -22,14 +22,17 @@ Public Class FormInventarioCocina
         ' allows at most one such row per article.
         Dim cn As MySqlDataReader = cnx.consulta(" select nombre,produccion  from inventario i inner join articulo a on (a.id_articulo = i.id_articulo)  where id_sucursal = 19 And produccion = 1  and (select id_articulo from inventario i2 where id_articulo = i.id_articulo and id_sucursal=21) is null")
 
+        Try
         If cn.HasRows Then
             While cn.Read
                 ' Values follow grid column order; CANTIDAD starts at 0.
                 DataInventario.Rows.Add(cn.GetValue(0), cn.GetValue(1), 0, cn.GetValue(2))
             End While
         End If
+        Finally
         cn.Close()
         cnx.Desconectar()
+        End Try
 
 
     End Sub
