@@ -81,8 +81,9 @@ Public Class FormInventarioFisicoPlanta
                                 "inner join unidad u on (u.id_unidad = a.id_unidad) " &
                                 "left join (SELECT id_articulo, preciounitario, fechaalta FROM ( " &
                                                 "SELECT id_articulo, preciounitario, fechaalta " &
-                                                "FROM compraprecioarticulo where status=1 GROUP BY id_articulo,fechaalta desc) as ids " &
-                                                "where fechaalta <= date('" & fecha & "') group by id_articulo)  as c on c.id_articulo=iv.id_articulo " &
+                                                "FROM compraprecioarticulo p where status=1 and fechaalta = (select max(p2.fechaalta) from compraprecioarticulo p2 " &
+                                                "where p2.id_articulo=p.id_articulo and p2.status=1 and p2.fechaalta <= date('" & fecha & "'))) as ids " &
+                                                "group by id_articulo)  as c on c.id_articulo=iv.id_articulo " &
                                 "where iv.id_sucursal = '" & ComboArea.SelectedValue & "' and  iv.status=1 and iv.inventariable = 1 " & id_tipo & "order by a.nombre asc;")
                 If dt.Rows.Count > 0 Then
                     For Each row As DataRow In dt.Rows
