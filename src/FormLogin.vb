@@ -227,7 +227,8 @@ Public Class FormLogin
                 MsgBox("Hubo un error con la base de datos, favor de contactar al Departamento de Sistemas Ext 110.")
 
                 Catch ex As Exception
-                    cnx.Log(ex.Message, Me.Name, "Formlogin_Load")
+                    cnx.Log(ex.Message, Me.Name, "btbaceptar_Click")
+                    MsgBox("Ocurrió un error al iniciar sesión, favor de contactar al Departamento de Sistemas Ext 110.")
             End Try
         End If
         Catch ex As Exception
@@ -260,17 +261,19 @@ Public Class FormLogin
     Private Sub FormLogin_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Dim data As New DataTable
-        Lversion.Text = "Versión {1}.{1:" + Version_System + "}"
+        Lversion.Text = "Versión " + Version_System
         Call lectura_ip()
 
-        data = cnx.DataTable("SELECT img FROM imagen WHERE status = 1")
+        If cnx IsNot Nothing Then
+            data = cnx.DataTable("SELECT img FROM imagen WHERE status = 1")
 
-        For Each img In data.Rows
+            For Each img In data.Rows
 
-            imglogo = funciones.Bytes_Imagen(img(0))
+                imglogo = funciones.Bytes_Imagen(img(0))
 
-        Next
-        PictureBox5.BackgroundImage = imglogo
+            Next
+            PictureBox5.BackgroundImage = imglogo
+        End If
     End Sub
 
     Private Sub FormLogin_Shown(sender As Object, e As EventArgs) Handles Me.Shown
