@@ -90,6 +90,8 @@ Public Class FormLotes
             Call ShowMessage.ShowMsg("Información Guardada Correctamente.")
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSInsertar_Click")
+            ShowMessage.ShowMsg("No se pudo guardar la información. Favor de Verificar")
+            Exit Sub
         End Try
 
         gpb2.Enabled = True
@@ -178,6 +180,7 @@ Public Class FormLotes
             txtIDLote.Focus()
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSGuardar_Click")
+            ShowMessage.ShowMsg("No se pudo actualizar el registro. Favor de Verificar")
         End Try
     End Sub
 
