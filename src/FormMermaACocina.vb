@@ -240,7 +240,7 @@ Public Class FormMermaACocina
                     End If
                 End If
                 ' With all text selected, the box is emptied so the typed key replaces it.
-                If isValidKeyToBeAdded And txtBox.SelectionLength = txtBox.TextLength Then
+                If isValidKeyToBeAdded And Not Char.IsControl(e.KeyChar) And txtBox.SelectionLength = txtBox.TextLength Then
                     ' textBox Selected all content therefore replace it
                     txtBox.Text = [String].Empty
                 End If
@@ -329,14 +329,14 @@ Public Class FormMermaACocina
                         Else
                             .iID_SUCURSAL = comboArea.SelectedValue 'Con el area se llena el inventariomovimiento
                             ' One movement header per save, for the area in comboArea. It is
-                            ' created on the first unlinked row and shared by every detail added
-                            ' in this loop.
-                            If movimientoID = "" Then movimientoID = Inventario.AltaMovimientoInventario("", "AJUSTE SUMA", 0, "", 1, comboArea.SelectedValue)
+                            ' created on the first edited unlinked row and shared by every detail
+                            ' added in this loop.
                             If dgvMerma.Rows(i).Cells(6).Value > 0 Then
                                 ' Only rows whose quantity was edited to a nonzero value since
                                 ' loading get a detail. A row left as loaded, or edited back to
                                 ' zero, is skipped.
                                 If dgvMerma.Rows(i).Cells(7).Value = 1 Then
+                                    If movimientoID = "" Then movimientoID = Inventario.AltaMovimientoInventario("", "AJUSTE SUMA", 0, "", 1, comboArea.SelectedValue)
                                     .iID_INVENTARIOMOVIMIENTO = movimientoID 'Con el area se llena el inventariomovimiento
                                     .iID_SUCURSAL = comboArea.SelectedValue
                                     .iID_ARTICULO = lbl_IDArticuloSuma.Text
@@ -403,7 +403,7 @@ Public Class FormMermaACocina
         ' Only a real change touches modificado: a nonzero value marks the row for saving, and
         ' zero unmarks it. Example: 0 to 2.5 sets 1; 2.5 back to 0 sets 0.
         If valornew <> tmp Then
-            If CDbl(valornew) <> 0 Then
+            If valornew <> "" AndAlso CDbl(valornew) <> 0 Then
                 dgvMerma.CurrentRow.Cells(7).Value = 1
             Else
                 dgvMerma.CurrentRow.Cells(7).Value = 0
