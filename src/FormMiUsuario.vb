@@ -43,6 +43,12 @@ Public Class FormMiUsuario
                 Exit Sub
             End If
 
+            If txtContraNueva.Text.Length = 0 Then
+                ShowMessage.ShowMsg("Favor de poner su contraseña nueva.", ShowMsgImage.Alert)
+                txtContraNueva.Focus()
+                Exit Sub
+            End If
+
             If txtContraNueva.Text <> txtContraConfirmar.Text Then
                 ShowMessage.ShowMsg("Las contraseñas no coinciden.", ShowMsgImage.Alert)
                 lblError.Text = "Las Contraseñas no coinciden"

@@ -258,6 +258,13 @@ Public Class SistemaTests
         Assert.Equal("Las contraseñas no coinciden.", textos.First())
         Assert.Equal("Se actualizó correctamente.", textos.Last())
         Assert.Equal("1", CStr(Valor("select count(*) from usuario where password = md5('nueva') and id_usuario = @0", id)))
+        ' Empty new and confirmation boxes leave the password as it is.
+        textos = Menu(Function(p) p.tFormMiUsuario, Sub(f As FormMiUsuario)
+                                                        f.txtContraActual.Text = "nueva"
+                                                        f.TSGuardar.PerformClick()
+                                                    End Sub, DialogResult.Yes)
+        Assert.Equal({"Favor de poner su contraseña nueva."}, textos)
+        Assert.Equal("1", CStr(Valor("select count(*) from usuario where password = md5('nueva') and id_usuario = @0", id)))
         Dim temporal As String = Nothing
         Menu(Function(p) p.tFormClaveTemporal, Sub(f As FormClaveTemporal)
                                                    f.btnBusquedaArticulo.PerformClick()
