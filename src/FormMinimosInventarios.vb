@@ -24,7 +24,7 @@ Public Class FormMinimosInventarios
         ' Clearing first keeps the reload after a save from doubling the rows.
         gridArticulos.Rows.Clear()
 
-        strsql = "SELECT 1 AS seleccione,a.id_articulo,a.nombre,u.unidad ,ar.rango,m.rangominimo,m.rangomaximo " &
+        strsql = "SELECT CAST(IFNULL(m.seleccion, 1) AS UNSIGNED) AS seleccione,a.id_articulo,a.nombre,u.unidad ,ar.rango,m.rangominimo,m.rangomaximo " &
                  "FROM inventario i " &
                  "LEFT JOIN minimoarticulo m ON m.id_articulo = i.id_articulo " &
                  "INNER JOIN articulo a ON a.id_articulo = i.id_articulo " &
@@ -58,7 +58,7 @@ Public Class FormMinimosInventarios
         Dim column As Integer = gridArticulos.CurrentCell.ColumnIndex
         Dim columnName As String = gridArticulos.Columns(gridArticulos.CurrentCell.ColumnIndex).Name
         Dim Selected As Boolean
-        Selected = gridArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+        If column = 0 Then Selected = gridArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
 
         If columnName = "RangoMinimo" Or columnName = "RangoMaximo" Then
 
@@ -92,14 +92,13 @@ Public Class FormMinimosInventarios
     End Sub
 
     ''' <summary>
-    ''' Column 0 is the seleccion checkbox. The click toggles it by hand and flags the row so the
+    ''' Column 0 is the seleccion checkbox. The grid toggles it and the click flags the row so the
     ''' save loop picks it up.
     ''' </summary>
     Private Sub gridArticulos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles gridArticulos.CellClick
-        If gridArticulos.CurrentCell.ColumnIndex = 0 Then
+        If gridArticulos.CurrentCell.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
             Dim Selected As Boolean
             Selected = gridArticulos.Rows(e.RowIndex).Cells("seleccion").Value
-            gridArticulos.Rows(e.RowIndex).Cells("seleccion").Value = Not Selected
             Dim Modificado As DataGridViewCell = gridArticulos.Rows(e.RowIndex).Cells("Modificado")
             Modificado.Value = 1
 
@@ -107,7 +106,7 @@ Public Class FormMinimosInventarios
     End Sub
 
     Private Sub TSGuardar_Click(sender As Object, e As EventArgs) Handles TSGuardar.Click
-        Dim success As Boolean = False
+        Dim success As Boolean = True
         Dim i As Integer
 
         For i = 0 To gridArticulos.Rows.Count - 1
@@ -134,7 +133,7 @@ Public Class FormMinimosInventarios
 
                     End If
 
-                    success = guardarArticulo(gridArticulos.Rows(i).Cells("seleccion").Value, gridArticulos.Rows(i).Cells("id_articulo").Value, gridArticulos.Rows(i).Cells("rangominimo").Value, gridArticulos.Rows(i).Cells("rangomaximo").Value)
+                    success = guardarArticulo(gridArticulos.Rows(i).Cells("seleccion").Value, gridArticulos.Rows(i).Cells("id_articulo").Value, gridArticulos.Rows(i).Cells("rangominimo").Value, gridArticulos.Rows(i).Cells("rangomaximo").Value) AndAlso success
 
                 Else
                     ShowMessage.ShowMsg("SE DEBE ESCRIBIR EL MAXIMO DEL ARTICULO")
@@ -167,11 +166,21 @@ Public Class FormMinimosInventarios
 
         Try
             ' CInt(True) is -1 in VB, so Math.Abs stores 1 for checked and 0 for unchecked. An
-            ' article with no minimoarticulo row matches nothing here.
+            ' article with no minimoarticulo row gets one from the insert below.
             Dim updateSelected As String = "UPDATE minimoarticulo SET seleccion = '" & Math.Abs(CInt(seleccion)) & "',rangominimo = '" & MySqlHelper.EscapeString(minimo) & "', rangomaximo = '" & MySqlHelper.EscapeString(maximo) & "' WHERE id_articulo = '" & MySqlHelper.EscapeString(idArticulo) & "'"
-            cnx.manipuladorDatos(updateSelected, False)
+            If cnx.manipuladorDatos(updateSelected, False) = 0 Then
+                Dim insertMissing = cnx.creadorSentencia("INSERT INTO minimoarticulo SET id_articulo = ?id_articulo, seleccion = ?seleccion, rangominimo = ?rangominimo, rangomaximo = ?rangomaximo")
+                insertMissing.Parameters.AddWithValue("?id_articulo", idArticulo)
+                insertMissing.Parameters.AddWithValue("?seleccion", Math.Abs(CInt(seleccion)))
+                insertMissing.Parameters.AddWithValue("?rangominimo", minimo)
+                insertMissing.Parameters.AddWithValue("?rangomaximo", maximo)
+                cnx.Conectar()
+                insertMissing.ExecuteNonQuery()
+                cnx.Desconectar()
+            End If
             guardarArticulo = True
         Catch ex As Exception
+            cnx.Log(ex.Message, Me.Name, "guardarArticulo")
             guardarArticulo = False
         End Try
     End Function

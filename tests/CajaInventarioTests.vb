@@ -230,7 +230,8 @@ Public Class CajaInventarioTests
                    m.Close()
                End Sub)
         Assert.Equal({"SE DEBE ESCRIBIR EL MINIMO DEL ARTICULO"}, textos)
-        Assert.Equal("2.0000 8.0000 1", Valor("select concat(rangominimo,' ',rangomaximo,' ',seleccion) from minimoarticulo where id_articulo=9096"))
+        ' The article's stored selection (unticked) is kept.
+        Assert.Equal("2.0000 8.0000 0", Valor("select concat(rangominimo,' ',rangomaximo,' ',seleccion) from minimoarticulo where id_articulo=9096"))
     End Sub
 
     <Fact>
