@@ -109,9 +109,11 @@ Public Class FormMisComprasProveedor
             cnx.Desconectar()
 
         Catch ex As Exception
-            ' On any error, the message is logged and the grid keeps whatever rows were added
-            ' before the failure.
+            ' On any error, the message is logged, the grid is emptied and the user is told the
+            ' search did not complete.
             cnx.Log(ex.Message, Me.Name, "MostrarCompra")
+            DataGridCompra.Rows.Clear()
+            MessageBox.Show("No se pudo realizar la búsqueda de compras.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
