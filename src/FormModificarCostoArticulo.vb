@@ -61,7 +61,7 @@ Public Class FormModificarCostoArticulo
                 'insertar auditoria
                 cnx.manipuladorDatos(" insert into auditoria set id_sucursal= " & IDUsuarioSucursal & ", ventana = 'MODIFICAR COSTO ARTICULO', " &
                                        " id_usuario = " & IDUsuario & ", id_usuariosucursal= " & IDUsuarioSucursal & ", " &
-                                       " sistema = 'ADMINISTRATIVO', movimiento = 'Consulta de precios de la fecha: " & fecha & " de la linea: " & cmbLinea.SelectedText & " ', fechaalta = now(), status = 1;", False)
+                                       " sistema = 'ADMINISTRATIVO', movimiento = 'Consulta de precios de la fecha: " & fecha & " de la linea: " & MySqlHelper.EscapeString(cmbLinea.Text) & " ', fechaalta = now(), status = 1;", False)
 
                 ' One row per article in the line that has a non-zero-status cost record on or
                 ' before the date. CS is the latest such cost, CA the latest with status 1, and FA
@@ -192,7 +192,7 @@ Public Class FormModificarCostoArticulo
     End Sub
 
 
-    Private Sub DataGridModificarCosto_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub DataGridModificarCosto_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridModificarCosto.EditingControlShowing
 
         Try
             ' Keeping the editing control here is what makes cellTextBox_KeyPress receive
@@ -223,7 +223,7 @@ Public Class FormModificarCostoArticulo
         Dim verificarnumero As Boolean
         'evaluar si estamos en una columna específica
         Try
-            If columna = 3 Then
+            If columna = 4 Then
                 'Si el control que lanzó el evento no es un TextBox terminamos
                 If tb Is Nothing Then
                     e.Handled = True
@@ -300,9 +300,9 @@ Public Class FormModificarCostoArticulo
             ShowMessage.ShowMsg("Elija primero una linea", ShowMsgImage.Alert)
             Exit Sub
         Else
-            ' Stops only when NUEVOPRECIO adds up to zero across all rows.
+            ' Stops only when no row is flagged in MODIFICADO.
             For Each fila In DataGridModificarCosto.Rows
-                guarda = guarda + fila.cells("NUEVOPRECIO").value
+                guarda = guarda + fila.cells("MODIFICADO").value
             Next
         End If
         If Convert.ToDouble(guarda) = 0 Then
@@ -375,6 +375,7 @@ Public Class FormModificarCostoArticulo
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "btnAceptar_Click")
+            ShowMessage.ShowMsg("No se pudieron guardar todos los costos", ShowMsgImage.Alert)
         End Try
     End Sub
 
@@ -412,7 +413,8 @@ Public Class FormModificarCostoArticulo
 
     Private Sub btnBuscar_Click(sender As Object, e As EventArgs) Handles btnBuscar.Click
         ' MostrarCosto picks the mode from the inputs; the argument feeds only the line query.
-        MostrarCosto(0)
+        Dim id_linea = cmbLinea.SelectedValue
+        MostrarCosto(id_linea)
     End Sub
 
     Private Sub txtPalabra_KeyDown(sender As Object, e As KeyEventArgs) Handles txtPalabra.KeyDown

@@ -260,11 +260,15 @@ Public Class CatalogosTests
         Dim linea = CInt(Valor("select id_linea from articulo where id_articulo = @0", id))
         Dato("insert into compraprecioarticulo set id_sucursal = 1, id_articulo = @0, cantidad = 1, preciounitario = 10, fechaalta = now() - interval 1 day, status = 1", id)
         Dato("insert into inventariomovimiento set id_sucursal = 16, id_tipomovimientoinventario = 20, fechaalta = now() - interval 2 day, status = 1")
+        Dim filas = 0
         Dim textos = Menu(Ventanas.FormPrincipal.tFormModificarCostoArticulo,
             Sub(f)
                 Dim m As FormModificarCostoArticulo = f
                 m.TSGuardar.PerformClick()
                 m.cmbLinea.SelectedValue = linea
+                m.btnBuscar.PerformClick()
+                filas = m.DataGridModificarCosto.Rows.Count
+                m.TSGuardar.PerformClick()
                 GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.cmbLinea, {EventArgs.Empty})
                 Dim g = m.DataGridModificarCosto
                 g.CurrentCell = g.Rows(0).Cells("NUEVOPRECIO")
@@ -274,7 +278,10 @@ Public Class CatalogosTests
                 m.txtJustificacion.Text = "AJUSTE J030"
                 m.btnAceptar.PerformClick()
             End Sub, DialogResult.Yes)
-        Assert.Equal({"Elija primero una linea", "¿Desea modificar los costos de los articulos?"}, textos)
+        ' The search button lists the chosen line; saving with no price changed is refused.
+        Assert.Equal(1, filas)
+        Assert.Equal({"Elija primero una linea", "No ha modificado ningun precio", "¿Desea modificar los costos de los articulos?"}, textos)
+        Assert.EndsWith("de la linea: " & CStr(Valor("select linea from linea where id_linea = @0", linea)) & " ", CStr(Valor("select movimiento from auditoria where movimiento like 'Consulta de precios%' order by 1 desc limit 1")))
         Assert.Equal(12.5D, CDec(Valor("select preciounitario from compraprecioarticulo where status = 1 and id_articulo = @0 order by fechaalta desc limit 1", id)))
     End Sub
 
