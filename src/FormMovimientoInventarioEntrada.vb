@@ -94,6 +94,7 @@ Public Class FormMovimientoInventarioEntrada
                     Next
                     limpiar()
                     CargarFolio()
+                    ComboTipoMovimientoInventario.Enabled = True
                 End With
             End If
         Else
@@ -243,6 +244,7 @@ Public Class FormMovimientoInventarioEntrada
         limpiar()
         LlenarCombo()
         CargarFolio()
+        ComboTipoMovimientoInventario.Enabled = True
     End Sub
 
     Private Sub CargarFolio()
