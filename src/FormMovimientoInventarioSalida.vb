@@ -112,7 +112,7 @@ Public Class FormMovimientoInventarioSalida
             Me.txtCantidad.Focus()
             Exit Sub
         End If
-        If CDec(Me.txtCantidad.Text) <= 0 Then
+        If Not IsNumeric(Me.txtCantidad.Text) OrElse CDec(Me.txtCantidad.Text) <= 0 Then
             ShowMessage.ShowMsg("LA CANTIDAD DEBE SER MAYOR A 0", ShowMsgImage.Alert)
             Me.txtCantidad.Focus()
             Exit Sub
@@ -188,7 +188,7 @@ Public Class FormMovimientoInventarioSalida
         'aqui solo se muestran los articulos disponibles en el inventario para esa sucursal y donde su cantidad sean mayor a 0
         inventario.iID_SUCURSAL = ComboSucursal.SelectedValue
         ClassBusquedas.MuestraMovimientoInventario(inventario.InventarioArticulo(False), lblIDArticulo, txtNombreArticulo, 0, 1, Me, 5)
-        Me.Mostrarunidad()
+        If lblIDArticulo.Text.Length > 0 Then Me.Mostrarunidad()
 
         If lblIDArticulo.Text.Length > 0 Then
             txtCantidad.Focus()
@@ -294,7 +294,7 @@ Public Class FormMovimientoInventarioSalida
             dataR = cnx.consulta(" select i.id_articulo,a.nombre, i.cantidad,u.unidad from inventariomovimientodetalle i  " &
                                  " inner join articulo a on (i.id_articulo = a.id_articulo) " &
                                  " left join unidad u on (a.id_unidad= u.id_unidad) " &
-                                 " where i.id_inventariomovimiento = " & txtID.Text & " and id_sucursal= " & lblIDSucursal.Text & ";")
+                                 " where i.id_inventariomovimiento = " & txtID.Text & " and id_sucursal= " & lblIDSucursal.Text & " and i.status = 1;")
             While dataR.Read()
                 DataGridMovimientoInventario.Rows.Add(dataR.GetValue(0), dataR.GetValue(1), dataR.GetValue(2), dataR.GetValue(3))
             End While
@@ -354,7 +354,7 @@ Public Class FormMovimientoInventarioSalida
                                 " from inventariomovimiento im  " & _
                                 " inner join inventariomovimientodetalle imd on (im.ID_INVENTARIOMOVIMIENTO = imd.id_inventariomovimiento and im.id_sucursal = imd.ID_SUCURSAL) " & _
                                 " inner join articulo a on (a.id_articulo = imd.ID_ARTICULO)  " & _
-                                " where im.ID_TIPOMOVIMIENTOINVENTARIO = (select ID_TIPOMOVIMIENTOINVENTARIO from tipomovimientoinventario where merma=1 and status=1) " & _
+                                " where im.ID_TIPOMOVIMIENTOINVENTARIO = (select ID_TIPOMOVIMIENTOINVENTARIO from tipomovimientoinventario where merma=1 and status=1 limit 1) " & _
                                 " and im.id_sucursal=" & ComboSucursal.SelectedValue & " and date(im.fechaalta)=date(now()) and im.status=1 and imd.status = 1" & _
                                 " order by imd.fechaalta desc; ")
             funciones.AlternarColoresGrid(DataGridMermaDia)
@@ -424,7 +424,7 @@ Public Class FormMovimientoInventarioSalida
             If e.KeyCode = Keys.Delete Then
                 If funciones.MensajeRespuesta("¿DESEA ELIMINAR ESTE ARTICULO DE LA MERMA CON FOLIO " & DataGridMermaDia.CurrentRow.Cells("Folio").Value & "?") = MsgBoxResult.Ok Then
 
-                    If DataGridMermaDia.RowCount > 1 Then
+                    If ContarFolioMermaDia(DataGridMermaDia.CurrentRow.Cells("Folio").Value) > 1 Then
                         cnx.Desconectar()
                         stSQLDetalle = "UPDATE inventariomovimientodetalle SET Status = 0 WHERE id_inventariomovimientodetalle = " & DataGridMermaDia.CurrentRow.Cells("id_inventariodetalle").Value & " and id_sucursal = " & ComboSucursal.SelectedValue
                         id_inventariodetalle = DataGridMermaDia.CurrentRow.Cells("id_inventariodetalle").Value 'identificador del detalle a eliminar
@@ -452,16 +452,26 @@ Public Class FormMovimientoInventarioSalida
             dt4 = cnx.consulta("select * from inventariomovimientodetalle WHERE id_inventariomovimientodetalle = " & id_inventariodetalle & " and id_sucursal = " & ComboSucursal.SelectedValue)
             If dt4.HasRows Then
                 While dt4.Read()
-                    stSQL4 = st3 & "UPDATE inventario SET existencia = Existencia + " & dt4.GetValue(7) & ",actualizacion = '" & Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & "' WHERE id_articulo = " & dt4.GetValue(4) & ";"
+                    stSQL4 = st3 & "UPDATE inventario SET existencia = Existencia + " & dt4.GetValue(7) & ",actualizacion = '" & Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & "' WHERE id_articulo = " & dt4.GetValue(4) & " and id_sucursal = " & ComboSucursal.SelectedValue & ";"
                     st3 = stSQL4
                 End While
                 dt4.Close()
                 cnx.Desconectar()
                 cnx.manipuladorDatos(st3, True)
+            Else
+                dt4.Close()
+                cnx.Desconectar()
             End If
         Catch ex As Exception
             ShowMessage.ShowMsg("Surgio un error al guardar la Información", ShowMsgImage.Alert)
 
         End Try
     End Sub
+    Private Function ContarFolioMermaDia(ByVal folio As Object) As Integer
+        Dim total As Integer = 0
+        For Each fila As DataGridViewRow In DataGridMermaDia.Rows
+            If Object.Equals(fila.Cells("Folio").Value, folio) Then total += 1
+        Next
+        Return total
+    End Function
 End Class

@@ -124,6 +124,18 @@ Public Class InventarioMovimientosTests
         Assert.Equal(5.5D, CDec(Valor("select existencia from inventario where id_articulo=98083 and id_sucursal=36")))
         Assert.Equal("10 2.5000", Movimiento(98083))
         Assert.Contains("HIGADO MERMA", IO.File.ReadAllText(IO.Path.Combine(spool, "TICKETS.txt")))
+        ' Deleting the line from the day's grid gives the 2.5 back to this area only.
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (98083,16,8,1)")
+        Responder(Sub()
+                      Dim f = Ventanas.FormMovimientoInventarioSalida
+                      f.Show()
+                      f.ComboSucursal.SelectedValue = 36
+                      Evento(f.ComboSucursal, "OnSelectionChangeCommitted", EventArgs.Empty)
+                      f.DataGridMermaDia.CurrentCell = f.DataGridMermaDia.Rows(0).Cells("ARTICULO")
+                      Evento(f.DataGridMermaDia, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                      f.Close()
+                  End Sub)
+        Assert.Equal("16:8.0000 36:8.0000", Valor("select group_concat(id_sucursal,':',existencia order by id_sucursal separator ' ') from inventario where id_articulo=98083"))
     End Sub
 
     <Fact>
