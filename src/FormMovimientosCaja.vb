@@ -26,7 +26,7 @@ Public Class FormMovimientosCaja
         cnx.LlenarCombo("select id_caja,id_caja as descripcion from caja where status=1", cmbCaja, "descripcion", "id_caja")
         cmbCaja.SelectedValue = 0
 
-        cnx.LlenarCombo("select id_tipomovimientocaja,id_caja as descripcion from tipomovimientocaja where status=1", cmbMovimiento, "descripcion", "id_tipomovimientocaja")
+        cnx.LlenarCombo("select id_tipomovimientocaja,descripcion from tipomovimientocaja where status=1", cmbMovimiento, "descripcion", "id_tipomovimientocaja")
         cmbMovimiento.SelectedValue = 0
 
 
