@@ -123,6 +123,7 @@ Public Class FormPedidoPorPrecio
 
             End If
         Catch ex As Exception
+            cnx.Log(ex.Message, Me.Name, "MostrarArticulosPedido")
         End Try
     End Sub
 
@@ -142,8 +143,9 @@ Public Class FormPedidoPorPrecio
 
                 End While
             End If
+            da.Close()
         Catch ex As Exception
-
+            cnx.Log(ex.Message, Me.Name, "PedidoHistorico")
         End Try
     End Sub
     Private Sub MostrarSucursalPedido()
@@ -197,7 +199,7 @@ Public Class FormPedidoPorPrecio
     End Sub
 
     Public Sub General(ByVal Fecha As String)
-        Dim piezastotales As Integer
+        Dim piezastotales As Double
         Dim totalpromedio As Double
         Dim Articulos As String = ""
         Dim Query As String = ""
@@ -278,7 +280,7 @@ Public Class FormPedidoPorPrecio
         ' Component ids are collected here for the stock lookup below.
         For Each ventafila As DataRow In DTVentas.Rows
             For Each dw As DataRow In DTCompuestos.Rows
-                If Not Articulos.Contains(dw("id_articulo")) Then
+                If Not ("," & Articulos).Contains("," & CStr(dw("id_articulo")) & ",") Then
                     Articulos = Articulos & CStr(dw("id_articulo")) & ","
                 End If
                 If ventafila("id_articulo") = dw("id_articulocompuesto") Then
@@ -354,6 +356,7 @@ Public Class FormPedidoPorPrecio
             ' Gives the percentage gap between the average sale and the requested total. An
             ' average of 1000 with a target of 1200 gives -20, which means increase by 20%. A
             ' target of 800 gives 20, which means decrease.
+            If lblTotalPromedio.Text = "" OrElse txtPedir.Text = "" OrElse CDbl(lblTotalPromedio.Text) = 0 Then Exit Sub
             Porcentaje = ((CDbl(lblTotalPromedio.Text) - CDbl(txtPedir.Text)) / CDbl(lblTotalPromedio.Text)) * 100
             Porcentaje = Math.Round(Porcentaje, 2)
             If Porcentaje < 0 Then
@@ -423,7 +426,11 @@ Public Class FormPedidoPorPrecio
                 LlenarGrid(Fechas(i))
             Next
             General(Query)
-            tbc.SelectedTab = tbc.TabPages(4)
+            If DTVentas.Rows.Count - 1 <= 0 Then
+                tbc.SelectedTab = tbc.TabPages(3)
+            Else
+                tbc.SelectedTab = tbc.TabPages(4)
+            End If
             TSEnviar.Visible = True
         End If
 
@@ -454,6 +461,7 @@ Public Class FormPedidoPorPrecio
         Dim id_pedidosucursal As Integer = 0
         Dim strMsg As String = ""
         Dim r As DataGridViewRow
+        Dim guardado As Boolean = False
 
         Try
             If Enviado = True Then
@@ -474,6 +482,7 @@ Public Class FormPedidoPorPrecio
                         .iID_sucursalpedido = cmbArea.SelectedValue
                         id = .AltaPedido(id_pedidosucursal, 0)
                         If id > 0 Then
+                            txtFolio.Text = id
                             For Each r In dtgCompuesto.Rows
 
                                 .iID_PEDIDOSUCURSAL = id
@@ -504,6 +513,7 @@ Public Class FormPedidoPorPrecio
                                 End If
                                 .AltaPedidoDetalle(id_pedidosucursal)
                             Next
+                            guardado = True
                         Else
                             ShowMessage.ShowMsg("SURGIÓ UN ERROR: NO SE GUARDÓ EL PEDIDO", ShowMsgImage.Critical)
                         End If
@@ -545,6 +555,7 @@ Public Class FormPedidoPorPrecio
                             End If
                             .ActualizarPedidoDetalle(0)
                         Next
+                        guardado = True
                         TSEnviar.Visible = False
                         TSGuardar.Visible = False
 
@@ -552,7 +563,7 @@ Public Class FormPedidoPorPrecio
 
                 End If
             End If
-            ShowMessage.ShowMsg("Información Guardada Correctamente")
+            If guardado Then ShowMessage.ShowMsg("Información Guardada Correctamente")
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "GuardarPedido(" & Enviado & ")")
         Catch ex As Exception
@@ -599,5 +610,7 @@ Public Class FormPedidoPorPrecio
     Public Sub Limpiar()
         txtFolio.Text = ""
         lblPedidoEnviado.Text = ""
+        dtgCompuesto.DataSource = Nothing
+        dtgCompuesto.Rows.Clear()
     End Sub
 End Class
