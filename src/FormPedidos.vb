@@ -316,8 +316,9 @@ Public Class FormPedidos
                     ' Rows from the query with no supplier hold DBNull here and are skipped. A
                     ' supplier chosen in the combo replaces the DBNull with an id.
                     If row.Cells("ID_PROVEEDOR").Value IsNot DBNull.Value Then
-                        ' vTipoArticulo is not reset for each row, so a row whose type is DBNull
-                        ' is saved with the value from the previous saved row.
+                        ' vTipoArticulo is reset for each row, so a row whose type is DBNull
+                        ' is saved with an empty type.
+                        vTipoArticulo = ""
                         If row.Cells("TIPOARTICULO").Value IsNot DBNull.Value Then
                             vTipoArticulo = row.Cells("TIPOARTICULO").Value
                         End If
@@ -400,8 +401,8 @@ Public Class FormPedidos
             ' Column 12 is PROVEEDORCAMBIO. EndEdit commits the combo choice at once instead of
             ' waiting for the cell to lose focus.
             If DataGridPedido.CurrentCell.ColumnIndex = 12 Then
-                Trigger_Combo_Event(DataGridPedido.CurrentCell.Value)
                 DataGridPedido.EndEdit()
+                Trigger_Combo_Event(DataGridPedido.CurrentCell.Value)
             End If
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "DataGridFacturas_CurrentCellDirtyStateChanged")
@@ -431,6 +432,7 @@ Public Class FormPedidos
     End Sub
 
     Private Sub DataGridPedido_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridPedido.CellDoubleClick
+        If e.ColumnIndex < 0 Then Exit Sub
 
         If Me.DataGridPedido.Columns(e.ColumnIndex).Name = "PRESENTACION" Then
             FormProveedorArticulo.limpiar()
