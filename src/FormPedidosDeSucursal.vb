@@ -388,6 +388,7 @@ Public Class FormPedidosDeSucursal
                     'AltaPedido(tipopedido,mermaprevia)
                     idPedido = .AltaPedido(1, contReg)
                     If idPedido > 0 Then
+                        Try
                         For Each reglon As DataGridViewRow In gridPedido.Rows
                             ' The inventario fields are reused on every pass. Each one, including
                             ' the header id and the suggested quantity, is set again per row so no
@@ -404,6 +405,17 @@ Public Class FormPedidosDeSucursal
                             .dRango = reglon.Cells("RANGO").Value
                             .AltaPedidoDetalle(1)
                         Next
+                        Catch erDetalle As Exception
+                            cnx.Log(erDetalle.Message, Me.Name, "guardarPedido()")
+                            funciones.Mensaje("No se guardó correctamente el pedido", 1)
+                            cnx.Conectar()
+                            Dim cmdBaja As New MySql.Data.MySqlClient.MySqlCommand("update pedidosucursal set status=0 where id_pedidosucursal=@id and id_sucursal=@sucursal;", cnx.conexion)
+                            cmdBaja.Parameters.AddWithValue("@id", idPedido)
+                            cmdBaja.Parameters.AddWithValue("@sucursal", cmbSucursal.SelectedValue)
+                            cmdBaja.ExecuteNonQuery()
+                            cnx.Desconectar()
+                            Exit Sub
+                        End Try
                         limpiar()
                         funciones.Mensaje("Se guardó correctamente el pedido", 1)
                     Else
