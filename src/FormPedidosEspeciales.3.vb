@@ -54,7 +54,7 @@ Partial Public Class FormPedidosEspeciales
             ' This must run after the insert. The WHERE matches id_sucursal = IDSucursal, which is
             ' the value the insert just wrote. It then moves the advance to the branch selected in
             ' cmbSucursal and records the current branch as the updater.
-            cadena = "UPDATE anticipos SET id_sucursal = '" & cmbSucursal.SelectedValue & "', id_sucursalactualiza = '" & IDSucursal & "'" & " WHERE id_anticipos = '" & IDUltimo & "' AND id_sucursal = '" & IDSucursal & "' AND id_pedidoespecial = '" & MySqlHelper.EscapeString(IDPedidoEspecial) & "'" & " AND id_pedidoespecialsucursal = '" & IDUsuarioSucursal & "'"
+            cadena = "UPDATE anticipos SET id_sucursal = '" & cmbSucursal.SelectedValue & "', id_sucursalactualiza = '" & IDSucursal & "'" & " WHERE id_anticipos = '" & IDUltimo & "' AND id_sucursal = '" & IDSucursal & "' AND id_pedidoespecial = '" & MySqlHelper.EscapeString(IDPedidoEspecial) & "'" & " AND id_pedidoespecialsucursal = '" & MySqlHelper.EscapeString(IDSucursalPedido) & "'"
             cnx.manipuladorDatos(cadena, False)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "guardarAnticipo")
@@ -115,7 +115,7 @@ Partial Public Class FormPedidosEspeciales
 
             ' The query has no status filter, so it still finds the detail rows that were set to
             ' status 0 just above. DevolverCAMPO yields a single field.
-            valorOriginal = cnx.DevolverCAMPO(Me.Name, "SELECT cantidad FROM pedidoespecialdetalle WHERE id_pedidoespecial = '" & MySqlHelper.EscapeString(lblIdOrden.Text) & "' AND id_pedidoespecialsucursal = '" & MySqlHelper.EscapeString(txtIdOrdenSucursal.Text) & "'")
+            valorOriginal = cnx.DevolverCAMPO(Me.Name, "SELECT IFNULL(SUM(cantidad),0) FROM pedidoespecialdetalle WHERE id_pedidoespecial = '" & MySqlHelper.EscapeString(lblIdOrden.Text) & "' AND id_pedidoespecialsucursal = '" & MySqlHelper.EscapeString(txtIdOrdenSucursal.Text) & "' AND id_articulo = '598'")
 
             ' The quantity read above is added back to the active global setting whose name
             ' contains ROLLOS PARA VENTA.
@@ -167,10 +167,12 @@ Partial Public Class FormPedidosEspeciales
             ticket.Refresh()
             ticket.Dispose()
             ticketTermica.Refresh()
-            ticketTermica.Dispose()
             ds.Dispose()
             ticket.Close()
-            ticketTermica.Close()
+            AddHandler FormReporte.FormClosed, Sub()
+                                                   ticketTermica.Close()
+                                                   ticketTermica.Dispose()
+                                               End Sub
             Return True
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "imprimirTicket")
@@ -233,6 +235,7 @@ Partial Public Class FormPedidosEspeciales
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "llenarTicket")
+            Throw
         End Try
 
         Return ds
@@ -268,7 +271,7 @@ Partial Public Class FormPedidosEspeciales
             End If
             ' '# orden' counts down from COUNT(*) + 1 over all orders, not just the filtered ones.
             ' For example, with 10 orders the first value produced is 10.
-            sql = "SELECT p.id_pedidoespecial,p.id_sucursal,@contador := @contador - 1 AS '# orden',CONCAT(c.nombre,' ',c.apellido) AS Nombre,t.telefono, (SELECT IFNULL(SUM(anticipo),0.00) FROM anticipos WHERE id_pedidoespecial = p.id_pedidoespecial AND id_pedidoespecialsucursal = p.id_sucursal AND status = 1) AS ANTICIPO,pagototal,IFNULL(fechaentrega,'-') AS 'Fecha entrega'   ,p.id_pedidoespecial AS 'orden sucursal' ,s.nombre AS 'enviado a' ,id_sucursalenviar FROM pedidoespecial p INNER JOIN sucursal s ON s.id_sucursal = p.id_sucursalenviar INNER JOIN (SELECT @contador := (SELECT COUNT(*) + 1 FROM pedidoespecial)) c INNER JOIN cliente c ON c.id_cliente = p.id_cliente AND c.id_sucursal = p.id_clientesucursal INNER JOIN telefono t ON t.id_telefono  = c.id_telefono AND t.id_sucursal = c.id_telefonosucursal WHERE p.status in(1,2) " & condicion & " ORDER BY p.id_pedidoespecial DESC;"
+            sql = "SELECT p.id_pedidoespecial,p.id_sucursal,@contador := @contador - 1 AS '# orden',CONCAT(c.nombre,' ',c.apellido) AS Nombre,t.telefono, (SELECT IFNULL(SUM(anticipo),0.00) FROM anticipos WHERE id_pedidoespecial = p.id_pedidoespecial AND id_pedidoespecialsucursal = p.id_sucursal AND status = 1) AS ANTICIPO,pagototal,IFNULL(fechaentrega,'-') AS 'Fecha entrega'   ,p.id_pedidoespecial AS 'orden sucursal' ,s.nombre AS 'enviado a' ,id_sucursalenviar FROM pedidoespecial p INNER JOIN sucursal s ON s.id_sucursal = p.id_sucursalenviar INNER JOIN (SELECT @contador := (SELECT COUNT(*) + 1 FROM pedidoespecial)) cont INNER JOIN cliente c ON c.id_cliente = p.id_cliente AND c.id_sucursal = p.id_clientesucursal INNER JOIN telefono t ON t.id_telefono  = c.id_telefono AND t.id_sucursal = c.id_telefonosucursal WHERE p.status in(1,2) " & condicion & " ORDER BY p.id_pedidoespecial DESC;"
 
             Dim control() As Control = {Me.txtIdOrdenSucursal, Me.txtOrden, Me.lblIdOrden}
             Dim opcion() As Integer = {1, 0, 0}
