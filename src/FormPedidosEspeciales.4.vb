@@ -29,7 +29,7 @@ Partial Public Class FormPedidosEspeciales
                 If variable = 1 Then
                     ' The stored price may carry a leading "$", which is stripped so the cost
                     ' column receives a bare number.
-                    sSQLModificacion = "UPDATE pedidoespecialdetalle SET cantidad = '" & ValorSQL(FilaGrid.Cells("cantidad").Value) & "', costo = '" & ValorSQL((FilaGrid.Cells("precio").Value.ToString()).TrimStart("$")) & "', actualizacion = NOW()" & " ,id_sucursalactualiza = '" & ModuloVariablesGlobales.IDSucursal & "'" & " ,id_usuarioactualiza = '" & ModuloVariablesGlobales.IDUsuario & "',id_usuariosucursalactualiza = '" & ModuloVariablesGlobales.IDUsuarioSucursal & "'" & " WHERE id_pedidoespecial = '" & ValorSQL(lblIdOrden.Text) & "' AND id_articulo = '" & ValorSQL(FilaGrid.Cells("id_articulo").Value) & "' AND id_sucursal = '" & ValorSQL(txtIdOrdenSucursal.Text) & "'"
+                    sSQLModificacion = "UPDATE pedidoespecialdetalle SET cantidad = '" & ValorSQL(FilaGrid.Cells("cantidad").Value) & "', costo = '" & ValorSQL((FilaGrid.Cells("precio").Value.ToString()).TrimStart("$")) & "', actualizacion = NOW()" & " ,id_sucursalactualiza = '" & ModuloVariablesGlobales.IDSucursal & "'" & " ,id_usuarioactualiza = '" & ModuloVariablesGlobales.IDUsuario & "',id_usuariosucursalactualiza = '" & ModuloVariablesGlobales.IDUsuarioSucursal & "'" & " WHERE id_pedidoespecial = '" & ValorSQL(lblIdOrden.Text) & "' AND id_articulo = '" & ValorSQL(FilaGrid.Cells("id_articulo").Value) & "' AND id_pedidoespecialsucursal = '" & ValorSQL(txtIdOrdenSucursal.Text) & "'"
                     cnx.manipuladorDatos(sSQLModificacion, False)
                 ElseIf variable = 2 Then
                     ' id_sucursal is always the current branch. id_pedidoespecialsucursal is the
@@ -329,12 +329,14 @@ Partial Public Class FormPedidosEspeciales
                             FormAltaClientesAdministrativo.lblIDCliente.Text = lblIdCliente.Text
                             FormAltaClientesAdministrativo.lblIDClienteSuc.Text = lblIdClienteSucursal.Text
                             FormAltaClientesAdministrativo.Buscarcliente()
+                            rDatos.Close()
+                            cnx.Desconectar()
                             Return
                         End If
                     End If
                     txtNombre.Text = rDatos.GetValue(0)
                     txtCalle.Text = rDatos.GetValue(2)
-                    txtColonia.Text = rDatos.GetValue(3)
+                    txtColonia.Text = Convert.ToString(rDatos.GetValue(3))
                     txtNumero.Text = rDatos.GetValue(4)
                     txtTelefono.Text = rDatos.GetValue(5)
 

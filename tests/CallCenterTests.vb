@@ -241,4 +241,33 @@ Public Class CallCenterTests
         Assert.Equal("300.0000|5|" & Today.AddDays(2).ToString("yyyy-MM-dd") & " 11:00:00|2.0000|150.0000|100.0000|1", CStr(Valor("select concat(p.pagototal, '|', p.id_sucursalenviar, '|', p.fechaentrega, '|', d.cantidad, '|', d.costo, '|', a.anticipo, '|', a.id_tipopagoventa) from pedidoespecial p inner join pedidoespecialdetalle d on d.id_pedidoespecial = p.id_pedidoespecial inner join anticipos a on a.id_pedidoespecial = p.id_pedidoespecial where p.id_cliente = @0", cli)))
     End Sub
 
+    <Fact>
+    Public Sub J133_PedidoEspecial_DeClienteSinColonia_ConSuAnticipoEnLaSucursalDeEnvio()
+        IDUsuarioSucursal = 3
+        Dim cli = Cliente("45" & (Now.Ticks Mod 100000000))
+        Dato("update cliente set id_colonia = null where id_cliente = @0", cli)
+        Dim art = Dato("insert into articulo set nombre = @0, precioventa = 150, venta = 1, status = 1", "PASTEL " & Now.Ticks)
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormPedidosEspeciales
+                                   f.Show() : System.Windows.Forms.Application.DoEvents()
+                                   f.lblIdCliente.Text = CStr(cli) : f.lblIdClienteSucursal.Text = "1"
+                                   f.buscarCliente(True)
+                                   f.btnProducto.PerformClick()
+                                   f.txtCantidad.Text = "2"
+                                   f.btnAgregarProducto.PerformClick()
+                                   f.cmbSucursal.SelectedValue = 5 : f.chkEntrega.Checked = True
+                                   f.dtFechaEntrega.Value = Today.AddDays(2) : f.cmbHorarios.SelectedValue = "3"
+                                   f.btnCobrar.PerformClick() : f.btnPagoEfectivo.PerformClick()
+                                   f.txtEfectivo.Text = "100" : f.btnEfectivo.PerformClick() : f.btnGuardar.PerformClick()
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes, Sub(d)
+                                                               CType(d, FormConsultaArticulos).DataGridProveedores.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(art)).Selected = True
+                                                               d.Close()
+                                                           End Sub)
+        ' The client's phone is read past the empty colony, and the advance moves to the branch the order goes to.
+        Assert.Equal("EL PEDIDO HA SIDO REGISTRADO", textos.Last())
+        Assert.Equal("5", CStr(Valor("select a.id_sucursal from anticipos a join pedidoespecial p on p.id_pedidoespecial = a.id_pedidoespecial where p.id_cliente = @0", cli)))
+    End Sub
+
 End Class
