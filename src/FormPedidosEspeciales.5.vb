@@ -278,9 +278,9 @@ Partial Public Class FormPedidosEspeciales
                     Exit Sub
                 End If
 
-                reader.Close()
-                cnx.Desconectar()
             End If
+            reader.Close()
+            cnx.Desconectar()
 
         End If
 
@@ -417,6 +417,7 @@ Partial Public Class FormPedidosEspeciales
             End If
             If Trim(txtTelefono.Text).Length <= 0 Then
                 ShowMessage.ShowMsg("PORFAVOR SELECCION UN TELEFONO DEL CLIENTE")
+                Return True
             End If
 
             If chkEntrega.Checked = False Then
@@ -480,6 +481,10 @@ Partial Public Class FormPedidosEspeciales
         ' fields before actualizarAnticipo runs.
         If actualizable Then
             actualizarPedido()
+            If errorActualizarPedido Then
+                ShowMessage.ShowMsg("HA OCURRIDO UN PROBLEMA AL MODIFICAR EL PEDIDO,COMUNIQUESE CON EL DEPARTAMENTO DE SISTEMAS.")
+                Exit Sub
+            End If
             actualizarArticulos()
             actualizarAnticipo()
         Else
@@ -497,9 +502,12 @@ Partial Public Class FormPedidosEspeciales
         limpiar()
     End Sub
 
+    Private errorActualizarPedido As Boolean
+
     Private Sub actualizarPedido()
         Dim Display As String
         Dim adicional As String
+        errorActualizarPedido = False
         Try
             Display = ""
             adicional = " ,pagado = 0"
@@ -525,6 +533,7 @@ Partial Public Class FormPedidosEspeciales
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "actualizarPedido")
+            errorActualizarPedido = True
 
         End Try
 
