@@ -481,11 +481,11 @@ Partial Public Class FormPedidosEspeciales
         ' fields before actualizarAnticipo runs.
         If actualizable Then
             actualizarPedido()
+            If Not errorActualizarPedido Then actualizarArticulos()
             If errorActualizarPedido Then
                 ShowMessage.ShowMsg("HA OCURRIDO UN PROBLEMA AL MODIFICAR EL PEDIDO,COMUNIQUESE CON EL DEPARTAMENTO DE SISTEMAS.")
                 Exit Sub
             End If
-            actualizarArticulos()
             actualizarAnticipo()
         Else
             ShowMessage.ShowMsg("DEBE HABER ARTICULOS EN EL PEDIDO PARA QUE PUEDA SER MODIFICADO")

@@ -10,7 +10,7 @@ Partial Public Class FormPedidosEspeciales
     ''' <summary>
     ''' The value in "modificado" picks the action for each row: 1 calls guardarArticulo, 2 rewrites
     ''' the quantity and adjusts stock, 3 sets status 0. Rows with any other value are left alone.
-    ''' One failure stops the loop, and it is only logged.
+    ''' One failure stops the loop; it is logged and flagged in errorActualizarPedido for the caller.
     ''' </summary>
     Private Sub actualizarArticulos()
         Try
@@ -41,6 +41,7 @@ Partial Public Class FormPedidosEspeciales
             Next row
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name(), "actualizarArticulos")
+            errorActualizarPedido = True
         End Try
     End Sub
 
@@ -101,7 +102,7 @@ Partial Public Class FormPedidosEspeciales
     Private Sub btnGuardar_Click(sender As Object, e As EventArgs) Handles btnGuardar.Click
         Try
             Dim total As Decimal
-            If txtTotalRecibido.Text.Length <= 0 Then
+            If txtTotalRecibido.Text.Length <= 0 OrElse CDec(txtTotalRecibido.Text) <= 0 Then
                 ShowMessage.ShowMsg("PORFAVOR, CAPTURE EL IMPORTE RECIBIDO")
                 txtEfectivo.Focus()
                 Exit Sub
