@@ -113,6 +113,7 @@ Partial Public Class FormPedidosEspeciales
             cnx.manipuladorDatos(campoAdicional, False)
             ShowMessage.ShowMsg("EL PEDIDO HA SIDO MARCADO COMO ENVIADO")
             limpiar()
+            Return True
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TerminarVenta")
             Return False
@@ -135,9 +136,9 @@ Partial Public Class FormPedidosEspeciales
                 Return False
             End If
 
-            ' Only a delivery date whose day of the month equals today's reaches the time check.
+            ' Only a delivery date equal to today's date reaches the time check.
             ' Any other day, or a later month or year, returns False.
-            If dtFechaEntrega.Value.Day = DateTime.Now.Day Then
+            If dtFechaEntrega.Value.Date = DateTime.Now.Date Then
                 fechaActual = DateTime.Now
                 fechaActual = fechaActual.AddHours(2)
                 fechatemp = DateTime.Now.Year & "/" & DateTime.Now.Month & "/" & DateTime.Now.Day & " " & Hora
@@ -224,7 +225,7 @@ Partial Public Class FormPedidosEspeciales
         Dim rollosRestantesVentaFinal As Integer = CInt(rollosTotalesDisponibles) + CInt(ValorOriginalRollos)
 
         For Each row As DataGridViewRow In gridProducto.Rows
-            If row.Cells.Item("id_articulo").Value = "598" Then
+            If row.Index = gridProducto.CurrentRow.Index AndAlso row.Cells.Item("id_articulo").Value = "598" Then
                 ''busca en el grid los rollos que hay actualmente y los resta
                 Dim rollosEnGrid As Integer = CInt(rollosTotalesDisponibles) - CInt(row.Cells.Item("cantidad").Value)
                 If rollosEnGrid < 0 Then
