@@ -134,8 +134,9 @@ Public Class FormPresupuestos
             Dim numeromes As Integer = dtpFecha.Value.Month
             Dim id_sucursal As Integer = 0
             Dim importe As Decimal = 0.0
-            ' Existence is checked by year only. If any row for the year exists, every branch goes
-            ' through the UPDATE branch below; otherwise every branch gets a new row.
+            ' Existence is checked by year first. If any row for the year exists, each branch is
+            ' checked again below and is updated, or gets a new row when it has none; otherwise
+            ' every branch gets a new row.
             Dim existepresupuesto As String = cnx.DevolverCAMPO(Me.Name, "SELECT id_presupuesto FROM presupuestos WHERE año = " & año & ";")
             If existepresupuesto = "" Then
                 For i = 0 To grdPresupuestos.Rows.Count - 2 Step 1
@@ -153,7 +154,7 @@ Public Class FormPresupuestos
                         cnx.manipuladorDatos("SET @numeromes = " & numeromes & ";" & vbNewLine & _
                                              "SET @id_sucursal = " & id_sucursal & ";" & vbNewLine & _
                                              "SET @anio = " & año & ";" & vbNewLine & _
-                                             "SET @importe = " & importe & ";" & vbNewLine & vbNewLine & _
+                                             "SET @importe = " & importe.ToString(System.Globalization.CultureInfo.InvariantCulture) & ";" & vbNewLine & vbNewLine & _
                                              "SELECT (CASE @numeromes" & vbNewLine & _
                                              vbTab & vbTab & vbTab & vbTab & "WHEN 1 THEN 'ENERO'" & vbNewLine & _
                                              "                WHEN 2 THEN 'FEBRERO'" & vbNewLine & _
@@ -182,10 +183,16 @@ Public Class FormPresupuestos
                     id_sucursal = grdPresupuestos.Rows(i).Cells(1).Value
                     importe = grdPresupuestos.Rows(i).Cells(3).Value
                     If id_sucursal <> 0 Then
+                        Dim comando = cnx.creadorSentencia("SELECT id_presupuesto FROM presupuestos WHERE año = ?anio AND id_sucursal = ?id_sucursal;")
+                        comando.Parameters.AddWithValue("?anio", año)
+                        comando.Parameters.AddWithValue("?id_sucursal", id_sucursal)
+                        cnx.Conectar()
+                        existepresupuesto = Convert.ToString(comando.ExecuteScalar())
+                        cnx.Desconectar()
                         cnx.manipuladorDatos("SET @numeromes = " & numeromes & ";" & vbNewLine & _
                                              "SET @id_sucursal = " & id_sucursal & ";" & vbNewLine & _
                                              "SET @anio = " & año & ";" & vbNewLine & _
-                                             "SET @importe = " & importe & ";" & vbNewLine & vbNewLine & _
+                                             "SET @importe = " & importe.ToString(System.Globalization.CultureInfo.InvariantCulture) & ";" & vbNewLine & vbNewLine & _
                                              "SELECT (CASE @numeromes" & vbNewLine & _
                                              vbTab & vbTab & vbTab & vbTab & "WHEN 1 THEN 'ENERO'" & vbNewLine & _
                                              "                WHEN 2 THEN 'FEBRERO'" & vbNewLine & _
@@ -200,7 +207,8 @@ Public Class FormPresupuestos
                                              "                WHEN 11 THEN 'NOVIEMBRE'" & vbNewLine & _
                                              "                WHEN 12 THEN 'DICIEMBRE'" & vbNewLine & _
                                              vbTab & vbTab & "END) INTO @mes;" & vbNewLine & vbNewLine & _
-                                             "SET @consulta = (SELECT CONCAT('UPDATE presupuestos SET ',@mes,' = ',@importe,', fechamodificacion = CURDATE(), id_usuariomodificacion = " & IDUsuario & " WHERE id_sucursal = ',@id_sucursal,' AND año = ' ,@anio,';'));" & vbNewLine & vbNewLine & _
+                                             If(existepresupuesto = "", "SET @consulta = (SELECT CONCAT('INSERT INTO presupuestos SET id_sucursal = ',@id_sucursal,', año = ' ,@anio,', ',@mes,' = ',@importe,', fechaalta = CURDATE(), status = 1, id_usuarioalta = " & IDUsuario & ";'));", _
+                                                "SET @consulta = (SELECT CONCAT('UPDATE presupuestos SET ',@mes,' = ',@importe,', fechamodificacion = CURDATE(), id_usuariomodificacion = " & IDUsuario & " WHERE id_sucursal = ',@id_sucursal,' AND año = ' ,@anio,';'));") & vbNewLine & vbNewLine & _
                                              "PREPARE statement FROM @consulta;" & vbNewLine & _
                                              "EXECUTE statement;" & vbNewLine & _
                                              "DEALLOCATE PREPARE statement;", True)
@@ -245,6 +253,9 @@ Public Class FormPresupuestos
                         presupuesto.SetDataSource(dtReporte)
                         FormReporte.CrystalReportViewer1.ReportSource = presupuesto
                         FormReporte.ShowDialog()
+                        FormReporte.CrystalReportViewer1.ReportSource = Nothing
+                        presupuesto.Close()
+                        presupuesto.Dispose()
                         ShowMessage.ShowMsg("Presupuesto Impreso Correctamente", ShowMsgImage.Info)
                     Else
                         ShowMessage.ShowMsg("No existe información para el año seleccionado.", ShowMsgImage.Alert)
@@ -335,7 +346,7 @@ Public Class FormPresupuestos
 
                 End Select
 
-                If vPermitido = True Then
+                If vPermitido = True AndAlso Char.IsControl(e.KeyChar) = False Then
                     ' When the whole text is selected, it is cleared first so the typed character
                     ' replaces it instead of being appended.
                     If ctbox.SelectionLength = ctbox.TextLength Then
@@ -394,6 +405,7 @@ Public Class FormPresupuestos
     End Sub
 
     Private Sub TSGuardar_Click(sender As Object, e As System.EventArgs) Handles TSGuardar.Click
+        grdPresupuestos.EndEdit()
         ' Saving is offered only after a month has been loaded into the grid.
         If grdPresupuestos.Rows.Count > 0 Then
             If ShowMessage.ShowMsg("¿DESEA GUARDAR EL PRESUPUESTO?", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = DialogResult.Yes Then Guardar()

@@ -42,6 +42,8 @@ Public Class ComprasTesoreriaTests
 
     <Fact>
     Public Sub J069_PresupuestoDelMesPorSucursalEImpreso()
+        ' Another branch already has this year's row; branch 2 has none and gets its own.
+        Dato("insert into presupuestos set id_sucursal = 96069, año = year(curdate()), status = 1")
         Dim reporte As String = ""
         Dim textos = Menu(Ventanas.FormPrincipal.PresupuestoToolStripMenuItem,
             Sub(f)
