@@ -117,8 +117,11 @@ Public Class FormProduccion
                 Next
                 CostoTotal()
             End If
-        Catch ex As MySqlException
+        Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "MostrarArticulosCompuesto")
+            lblRango.Text = ""
+            lblTotal.Text = ""
+            ShowMessage.ShowMsg("Error al calcular el costo de la producción", ShowMsgImage.Alert)
         End Try
     End Sub
     Private Sub CostoTotal()
@@ -221,10 +224,14 @@ Public Class FormProduccion
 
                         .MostrarArticulosCompuesto(DataGridProduccion)
                     End With
-                    Producir()
+                    If Not Producir() Then
+                        ShowMessage.ShowMsg("Error al registrar la producción", ShowMsgImage.Alert)
+                        Return False
+                    End If
                     AltaProduccionExtra()
                 Else
                     funciones.Mensaje("Debe producir al menos 1", 1)
+                    Return False
                 End If
 
             End If
@@ -388,8 +395,10 @@ Public Class FormProduccion
             End If
         Catch ex As MySqlException
             cnx.Log(ex.Message, "FormProduccion", "Producir")
+            Throw
         Catch ex As Exception
             cnx.Log(ex.Message, "FormProduccion", "Producir")
+            Throw
         End Try
 
     End Sub
@@ -485,7 +494,7 @@ Public Class FormProduccion
         Total = 0
         Extras = 0
         Cantidad = 0
-        If lblIDCompuesto.Text.Length > 0 Then
+        If lblIDCompuesto.Text.Length > 0 And lblRango.Text.Length > 0 Then
             If txtExtras.Text.Length = 0 Then
                 Extras = 0
             Else
@@ -688,6 +697,7 @@ Public Class FormProduccion
                 Dim cantidadreturn As Double = CDbl(txtCantidad.Text)
                 tablaArticulo = cnx.DataTable("select id_temporalventa, cantidad from temporalventa" &
                                                   " where id_articulo = " & lblIDCompuesto.Text &
+                                                  " and id_area = " & ComboSucursal.SelectedValue &
                                                   " and status = 1 order by fechaalta desc")
 
 
@@ -879,7 +889,8 @@ Public Class FormProduccion
             CompuestosTable.Rows.Clear()
             Return costofinal
         Catch ex As Exception
-            Return costofinal
+            cnx.Log(ex.Message, Me.Name, "RecorrerCompuestos")
+            Throw
 
         End Try
     End Function

@@ -73,6 +73,25 @@ Public Class ProduccionTests
     End Sub
 
     <Fact>
+    Public Sub J100_ProduccionEnCeroNoSeDaPorExitosa()
+        Dato("insert into unidad (id_unidad,unidad,status) values (99110,'PZA CERO',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,compuesto,produccion,status) values (99110,'TORTA CERO',99110,1,1,1),(99111,'PAN CERO',99110,0,0,1)")
+        Dato("insert into compuestodetalle (id_articulocompuesto,id_articulo,cantidad,status) values (99110,99111,1,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,maximo,status) values (99110,16,0,50,1),(99111,16,20,50,1)")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormProduccion
+                                   f.Show()
+                                   f.ComboSucursal.SelectedValue = 16
+                                   f.btnBuscar.PerformClick()
+                                   f.txtCantidad.Text = "0"
+                                   Enter(f.txtCantidad)
+                                   f.TSInsertar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes, Dialogos(99110))
+        Assert.Equal("Debe producir al menos 1", textos.Last())
+    End Sub
+
+    <Fact>
     Public Sub J102_ConversionDeArticuloEnLaCocina()
         Dato("insert into unidad (id_unidad,unidad,status) values (99120,'KG CONV',1)")
         Dato("insert into articulo (id_articulo,nombre,id_unidad,id_linea,status) values (99121,'POLLO CONV',99120,10,1),(99122,'PIERNA CONV',99120,0,1)")
