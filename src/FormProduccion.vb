@@ -665,7 +665,7 @@ Public Class FormProduccion
                 cnx.manipuladorDatos("update temporalventa set status= 0, FECHAACTUALIZA = now(), ID_USUARIOACTUALIZA = '" & IDUsuario & "', " &
                                         " ID_USUARIOACTUALIZASUCURSAL = '" & IDUsuarioSucursal & "', " &
                                         " ID_SUCURSALACTUALIZA = '" & IDSucursal & "', justificacion = concat(ifnull(JUSTIFICACION, ''), ' Producción Cancelada por: " & IDUsuario & " ') " &
-                                        " where id_articulo = " & lblIDCompuesto.Text & " and status = 1 " &
+                                        " where id_articulo = " & lblIDCompuesto.Text & " and id_area = " & ComboSucursal.SelectedValue & " and status = 1 " &
                                         " and date(fechaalta) = date(now()) and justificacion = 'PRODUCTO DE VENTA CANCELADA'; ", False)
 
 

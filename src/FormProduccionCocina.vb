@@ -110,6 +110,10 @@ Public Class FormProduccionCocina
 
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             cnx.Log(myerror.Message, Me.Name, "MostrarArticulosCompuesto")
+        Catch ex As Exception
+            cnx.Log(ex.Message, Me.Name, "MostrarArticulosCompuesto")
+            ShowMsg("No se pudo calcular el costo del artículo", ShowMsgImage.Critical)
+            Limpiar()
         End Try
 
     End Sub
@@ -198,7 +202,10 @@ Public Class FormProduccionCocina
                         .iID_SUCURSAL = ComboSucursal.SelectedValue
                         .MostrarArticulosCompuesto(DataGridProduccion)
                     End With
-                    Producir()
+                    If Not Producir() Then
+                        ShowMsg("No se pudo completar la producción", ShowMsgImage.Critical)
+                        Return False
+                    End If
                     AltaProduccionExtra()
                     ShowMsg("Producción Exitosa", ShowMsgImage.Info)
                     Limpiar()
@@ -212,6 +219,9 @@ Public Class FormProduccionCocina
             Return True
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             cnx.Log(myerror.Message, Me.Name, "Alta")
+            Return False
+        Catch ex As Exception
+            cnx.Log(ex.Message, Me.Name, "Alta")
             Return False
         End Try
     End Function
@@ -341,8 +351,10 @@ Public Class FormProduccionCocina
             End If
         Catch myerror As MySql.Data.MySqlClient.MySqlException
             cnx.Log(myerror.Message(), "FormProduccion", "Producir")
+            Throw
         Catch ex As Exception
             cnx.Log(ex.Message(), "FormProduccion", "Producir")
+            Throw
         End Try
     End Sub
 
@@ -405,7 +417,7 @@ Public Class FormProduccionCocina
     End Sub
 
     Private Sub SubTotal()
-        If lblIDCompuesto.Text.Length > 0 Then
+        If lblIDCompuesto.Text.Length > 0 AndAlso lblRango.Text.Length > 0 Then
             Dim dSubTotal As Decimal
             Dim Extras As Decimal
             Dim cantidad As Decimal
@@ -487,7 +499,12 @@ Public Class FormProduccionCocina
                                             & " where tmi.produccion=1 and im.status=1 and imd.produccion=1 and im.id_sucursal = " & ComboSucursal.SelectedValue & fechafolio _
                                             & "  order by fechaalta desc ;"), txtID, txtNombre, txtCantidad, 0, 1, 2, Me, 5)
             If Trim(txtID.Text).Length > 0 Then
-                lblIDCompuesto.Text = Trim(txtID.Text)
+                Dim comando = cnx.creadorSentencia("select imd.id_articulo from inventariomovimientodetalle imd where imd.id_inventariomovimiento = ?id_inventariomovimiento and imd.id_sucursal = ?id_sucursal and imd.produccion = 1 limit 1;")
+                comando.Parameters.AddWithValue("?id_inventariomovimiento", CInt(Trim(txtID.Text)))
+                comando.Parameters.AddWithValue("?id_sucursal", ComboSucursal.SelectedValue)
+                cnx.Conectar()
+                lblIDCompuesto.Text = Convert.ToString(comando.ExecuteScalar())
+                cnx.Desconectar()
                 MostrarProduccion()
             End If
         Catch ex As Exception
@@ -573,7 +590,7 @@ Public Class FormProduccionCocina
                                      & " ID_USUARIOACTUALIZASUCURSAL = '" & IDUsuarioSucursal & "', " _
                                      & " ID_SUCURSALACTUALIZA = '" & IDSucursal & "', " _
                                      & " justificacion = concat(ifnull(JUSTIFICACION, ''), ' Producción Cancelada por: " & IDUsuario & " ') " _
-                                     & " where id_articulo = " & idArticulo & " and status = 1 " _
+                                     & " where id_articulo = " & idArticulo & " and id_area = " & ComboSucursal.SelectedValue & " and status = 1 " _
                                      & " and date(fechaalta) = date(now()) " _
                                      & "and justificacion = 'PRODUCTO DE VENTA CANCELADA'; ", False)
             Else
@@ -613,7 +630,7 @@ Public Class FormProduccionCocina
 
                     Dim dt As New DataTable("tablaArticulo")
                     Dim cantidad As Double = txtCantidad.Text
-                    dt = cnx.DataTable("select id_temporalventa, cantidad from temporalventa where id_articulo = " & idArticulo & " and status = 1 order by fechaalta desc")
+                    dt = cnx.DataTable("select id_temporalventa, cantidad from temporalventa where id_articulo = " & idArticulo & " and id_area = " & ComboSucursal.SelectedValue & " and status = 1 order by fechaalta desc")
                     For Each row As Object In dt.Rows
                         cnx.manipuladorDatos("update temporalventa set cantidad = cantidad - " & cantidad & ", FECHAACTUALIZA = now(), ID_USUARIOACTUALIZA = '" & IDUsuario & "', " _
                                              & " ID_USUARIOACTUALIZASUCURSAL = '" & IDUsuarioSucursal & "', " _
@@ -766,7 +783,7 @@ Public Class FormProduccionCocina
             CompuestosTable.Rows.Clear()
             Return Costo
         Catch ex As Exception
-            Return Costo
+            Throw New Exception(ex.Message, ex)
         End Try
 
     End Function

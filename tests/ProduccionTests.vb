@@ -91,6 +91,37 @@ Public Class ProduccionTests
         Assert.Equal("Debe producir al menos 1", textos.Last())
     End Sub
 
+    ''' <summary>Cancelling a kitchen production takes its quick-sale quantity back in its own area; another area's pending row stays.</summary>
+    <Fact>
+    Public Sub J101_CancelarProduccionCocinaSoloEnSuArea()
+        Dato("insert into unidad (id_unidad,unidad,status) values (99108,'KG CALDO',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,compuesto,produccion,status) values (99108,'CALDO CANCELA',99108,1,1,1),(99109,'HUESO CANCELA',99108,0,0,1)")
+        Dato("insert into compuestodetalle (id_articulocompuesto,id_articulo,cantidad,status) values (99108,99109,1,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,maximo,venta,status) values (99108,19,0,100,1,1),(99109,19,10,100,0,1)")
+        Dato("insert into temporalventa (id_area,id_articulo,id_sucursal,cantidad,tipoarticulo,fechaalta,status) values (16,99108,1,7,2,now() + interval 1 hour,1)")
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormProduccionCocina
+                                   f.Show()
+                                   f.btnBuscar.PerformClick()
+                                   f.txtCantidad.Text = "3"
+                                   Enter(f.txtCantidad)
+                                   f.TSInsertar.PerformClick()
+                                   f.btnBuscarProduccion.PerformClick()
+                                   f.TSEliminar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes, Sub(d)
+                                                              If TypeOf d Is FormConsultaPerfiles Then
+                                                                  CType(d, FormConsultaPerfiles).DataGridPromociones.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = "CALDO CANCELA").Selected = True
+                                                                  d.Close()
+                                                              Else
+                                                                  Dialogos(99108)(d)
+                                                              End If
+                                                          End Sub)
+        Assert.StartsWith("Producción con el folio", textos.Last())
+        Assert.Equal("0", CStr(Valor("select group_concat(distinct im.status) from inventariomovimiento im join inventariomovimientodetalle d on d.id_inventariomovimiento=im.id_inventariomovimiento and d.id_sucursal=im.id_sucursal where d.id_articulo=99108")))
+        Assert.Equal("16 7.0000 1", Valor("select group_concat(id_area,' ',cantidad,' ',status) from temporalventa where id_articulo=99108 and status=1"))
+    End Sub
+
     <Fact>
     Public Sub J102_ConversionDeArticuloEnLaCocina()
         Dato("insert into unidad (id_unidad,unidad,status) values (99120,'KG CONV',1)")
