@@ -328,6 +328,7 @@ Public Class FormPromociones
       estado = 0
     End If
 
+    Dim ultimoid As Integer = 0
     Try
       ' Nothing is written unless the user confirms.
       If funciones.MensajeRespuesta("¿Desea guardar la promoción?") = MsgBoxResult.Ok Then
@@ -361,7 +362,7 @@ Public Class FormPromociones
         cmd.ExecuteNonQuery()
         ' Every detail, branch, trigger-article and day row below hangs off this id. It is read
         ' before Desconectar, and the number shown in txtID is not used for them.
-        Dim ultimoid As Integer = cnx.GetLastInsertId
+        ultimoid = cnx.GetLastInsertId
         cnx.Desconectar()
 
         'GUARDAR DETALLE DE PROMOCION
@@ -406,10 +407,16 @@ Public Class FormPromociones
 
         Limpiar()
       End If
-    Catch ex As MySqlException
-      cnx.Log(ex.Message, Me.Name, "Alta")
     Catch ex As Exception
       cnx.Log(ex.Message, Me.Name, "Alta")
+      If ultimoid > 0 Then
+        Dim baja = cnx.creadorSentencia("update promocion set status = 0, actualizacion = now() where id_promocion = ?id_promocion;")
+        baja.Parameters.AddWithValue("?id_promocion", ultimoid)
+        cnx.Conectar()
+        baja.ExecuteNonQuery()
+        cnx.Desconectar()
+      End If
+      funciones.Mensaje("No fue posible guardar la promoción.", 2)
     End Try
   End Sub
   Private Sub DataGridBusquedaCodigo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DataGridBusquedaCodigo.KeyPress
@@ -545,6 +552,7 @@ Public Class FormPromociones
       " inner join articulo a on (a.id_articulo = p.id_articulo) where id_promocion = " & idPromocion & " ")
 
 
+    funciones.limpiarchecklistbox(CheckedListSucursal)
     dr = cnx.consulta("select id_promocion,id_sucursal,status from promocionsucursal where id_promocion='" & idPromocion & "' and status = 1;")
 
     While dr.Read() = True
@@ -568,10 +576,11 @@ Public Class FormPromociones
                    " inner join articulo a on (a.id_articulo = p.id_articulo) " & _
                    " where id_promocion = " & idPromocion & " ;", CheckedListArticulo, "nombre", "id_articulo")
 
+    chkAplicaDias.Checked = False
     dr = cnx.consulta("select id_promocion,id_dia,status from promociondias where id_promocion='" & idPromocion & "';")
     ' Checking chkAplicaDias first is what fills the day list through its handler; the loop below
-    ' needs those items. If the box was already checked, no handler runs and the list keeps its
-    ' current checks.
+    ' needs those items. The box is unchecked before the query, so the list is always refilled
+    ' without earlier checks.
     If dr.HasRows Then
       chkAplicaDias.Checked = True
       While dr.Read() = True
@@ -660,6 +669,12 @@ Public Class FormPromociones
   End Sub
 
   Private Sub dtpHoraFin_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles dtpHoraFin.PreviewKeyDown
+    If dtpHoraFin.Value < dtpHoraInicio.Value Then
+      dtpHoraInicio.Value = dtpHoraFin.Value
+    End If
+  End Sub
+
+  Private Sub dtpHoraFin_ValueChanged(sender As Object, e As EventArgs) Handles dtpHoraFin.ValueChanged
     If dtpHoraFin.Value < dtpHoraInicio.Value Then
       dtpHoraInicio.Value = dtpHoraFin.Value
     End If

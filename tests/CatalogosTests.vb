@@ -453,6 +453,10 @@ Public Class CatalogosTests
     Public Sub J033_PromocionDeUnArticuloEnUnaSucursal()
         Dim art = Articulo("ALAS J033")
         Dato("update articulo set venta = 1 where id_articulo = @0", art)
+        For Each s In {2, 5}
+            Dato("insert into promocionsucursal set id_promocion = @0, id_sucursal = @1, status = 1", Dato("insert into promocion set nombre = @0, status = 1", "SUCURSAL " & s & " J033"), s)
+        Next
+        Dim sucursales As New List(Of Integer)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormPromociones,
             Sub(f)
                 Dim p As FormPromociones = f
@@ -462,8 +466,16 @@ Public Class CatalogosTests
                 p.txtCantidad.Text = "2"
                 p.btnAgregar.PerformClick()
                 p.CheckedListSucursal.SetItemChecked(p.CheckedListSucursal.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CInt(r("id_sucursal")) = 2), True)
+                ' An end hour set before the start hour moves the start back to it.
+                p.chkAplicaHora.Checked = True : p.dtpHoraInicio.Value = Today.AddHours(10) : p.dtpHoraFin.Value = Today.AddHours(9)
                 p.TSInsertar.PerformClick()
+                ' A promotion looked up after another shows only its own branches.
+                Elegir(Sub() p.btnBuscarPromo.PerformClick(), "SUCURSAL 2 J033")
+                Elegir(Sub() p.btnBuscarPromo.PerformClick(), "SUCURSAL 5 J033")
+                sucursales = p.CheckedListSucursal.CheckedItems.Cast(Of DataRowView).Select(Function(r) CInt(r("id_sucursal"))).ToList()
             End Sub)
+        Assert.Equal({5}, sucursales)
+        Assert.Equal("09:00:00 09:00:00", Valor("select concat(horainicio, ' ', horafin) from promocion where nombre = 'PROMO J033'"))
         Assert.StartsWith("Este campo es requerido", textos(0))
         Assert.Equal("¿Desea guardar la promoción?", textos.Last())
         Dim promo = Valor("select id_promocion from promocion where status = 1 and nombre = 'PROMO J033'")
