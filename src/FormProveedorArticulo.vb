@@ -304,13 +304,39 @@ Public Class FormProveedorArticulo
                             wproveedorartenvio = ""
                         End If
                         If row.Cells("BD").Value = 0 Then
+                            wid_unidad = ""
+                            wpiezas = ""
+                            wid_unidadpiezas = ""
+                            wrango = ""
+                            If Not row.Cells("ID_UNIDAD").Value Is Nothing And Not row.Cells("ID_UNIDAD").Value Is "" Then
+                                wid_unidad = " ID_UNIDAD = " & row.Cells("ID_UNIDAD").Value & ", "
+                            End If
+                            If Not row.Cells("PIEZAS").Value Is Nothing And Not row.Cells("PIEZAS").Value Is "" Then
+                                wpiezas = " PIEZAS = " & row.Cells("PIEZAS").Value & ", "
+                            End If
+                            If Not row.Cells("ID_UNIDADPIEZAS").Value Is Nothing And Not row.Cells("ID_UNIDADPIEZAS").Value Is "" Then
+                                wid_unidadpiezas = " ID_UNIDADPIEZAS = " & row.Cells("ID_UNIDADPIEZAS").Value & ", "
+                            End If
+                            If Not row.Cells("RANGO").Value Is Nothing And Not row.Cells("RANGO").Value Is "" Then
+                                wrango = " RANGO = " & row.Cells("RANGO").Value & ",  "
+                            End If
 
                             If cnx.devolverRegistro(Me.Name, "select id_articulo from articuloproveedor where id_articulo='" & Trim(row.Cells("id_articulo").Value) & "' and id_proveedor='" & Trim(row.Cells("id_proveedor").Value) & "';") Then
                                 cnx.manipuladorDatos(" update articuloproveedor set " & _
+                                                         wproveedorartenvio & _
                                                          " actualizacion = now(), " & _
                                                          " status = 1 " & _
                                                          " where id_articulo = " & row.Cells("id_articulo").Value & _
                                                          " and id_proveedor = " & row.Cells("id_proveedor").Value & ";", False)
+                                cnx.manipuladorDatos(" update compraunidad set " & _
+                                                         wid_unidad & _
+                                                         wpiezas & _
+                                                         wid_unidadpiezas & _
+                                                         wrango & _
+                                                         " actualizacion = now(), " & _
+                                                         " status = 1 " & _
+                                                         " where id_proveedor = " & row.Cells("id_proveedor").Value & _
+                                                         " and id_articulo = " & row.Cells("id_articulo").Value & ";", False)
                             Else
 
                                 cnx.manipuladorDatos(" insert into articuloproveedor set " & _
@@ -320,18 +346,6 @@ Public Class FormProveedorArticulo
                                                             " fechaalta = now(), " & _
                                                             " status = 1 " & ";", True)
 
-                                If Not row.Cells("ID_UNIDAD").Value Is Nothing And Not row.Cells("ID_UNIDAD").Value Is "" Then
-                                    wid_unidad = " ID_UNIDAD = " & row.Cells("ID_UNIDAD").Value & ", "
-                                End If
-                                If Not row.Cells("PIEZAS").Value Is Nothing And Not row.Cells("PIEZAS").Value Is "" Then
-                                    wpiezas = " PIEZAS = " & row.Cells("PIEZAS").Value & ", "
-                                End If
-                                If Not row.Cells("ID_UNIDADPIEZAS").Value Is Nothing And Not row.Cells("ID_UNIDADPIEZAS").Value Is "" Then
-                                    wid_unidadpiezas = " ID_UNIDADPIEZAS = " & row.Cells("ID_UNIDADPIEZAS").Value & ", "
-                                End If
-                                If Not row.Cells("RANGO").Value Is Nothing And Not row.Cells("RANGO").Value Is "" Then
-                                    wrango = " RANGO = " & row.Cells("RANGO").Value & ",  "
-                                End If
                                 UltimoID = cnx.manipuladorDatos(" insert into compraunidad set " & _
                                                             " id_sucursal = " & IDSucursal & ", " & _
                                                             " id_articulo = " & row.Cells("id_articulo").Value & ", " & _
@@ -377,6 +391,7 @@ Public Class FormProveedorArticulo
             End If
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "Agregar")
+            ShowMessage.ShowMsg("Ocurrió un error al guardar. Algunos cambios pueden no haberse guardado.", ShowMsgImage.Alert)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Agregar")
         End Try
@@ -435,6 +450,7 @@ Public Class FormProveedorArticulo
         If e.KeyCode = Keys.Delete Then eliminarGrid()
     End Sub
     Private Sub eliminarGrid()
+        If DataGridProveedorArticulo.CurrentRow Is Nothing Then Exit Sub
         If DataGridProveedorArticulo(3, DataGridProveedorArticulo.CurrentRow.Index).Value = 1 Then
             If funciones.MensajeRespuesta("¿Desea MARCAR esta relación Articulo - Proveedor para eliminar?") = MsgBoxResult.Ok Then
                 DataGridProveedorArticulo(4, DataGridProveedorArticulo.CurrentRow.Index).Value = 1

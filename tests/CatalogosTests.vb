@@ -434,6 +434,10 @@ Public Class CatalogosTests
     Public Sub J036_ArticuloDeUnProveedorConSuRango()
         Dim art = Articulo("POLLO J036")
         Dim prov = Dato("insert into proveedor set nombre = 'PROVEEDOR J036', status = 1")
+        ' A relation removed earlier, added again with a new range.
+        Dim viejo = Articulo("ALAS J036")
+        Dato("insert into articuloproveedor set id_articulo = @0, id_proveedor = @1, status = 0", viejo, prov)
+        Dato("insert into compraunidad set id_articulo = @0, id_proveedor = @1, rango = 5, status = 0", viejo, prov)
         Dim textos = Menu(Ventanas.FormPrincipal.tFormProveedorArticulo,
             Sub(f)
                 Dim p As FormProveedorArticulo = f
@@ -442,11 +446,15 @@ Public Class CatalogosTests
                 p.btnAgregar.PerformClick()
                 p.txtCantidad.Text = "1" : p.txtRango.Text = "10"
                 p.btnAgregar.PerformClick()
+                Elegir(Sub() p.btnBuscarProvArt.PerformClick(), viejo)
+                p.txtRango.Text = "20"
+                p.btnAgregar.PerformClick()
                 p.TSInsertar.PerformClick()
             End Sub)
         Assert.Equal({"Favor de poner un rango.", "¿Desea guardar los cambios?"}, textos)
         Assert.Equal("1", Valor("select status from articuloproveedor where id_proveedor = @0 and id_articulo = @1", prov, art))
         Assert.Equal(10D, CDec(Valor("select rango from compraunidad where status = 1 and id_proveedor = @0 and id_articulo = @1", prov, art)))
+        Assert.Equal(20D, CDec(Valor("select rango from compraunidad where status = 1 and id_proveedor = @0 and id_articulo = @1", prov, viejo)))
     End Sub
 
     <Fact>
