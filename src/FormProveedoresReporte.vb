@@ -75,6 +75,9 @@ AND (p.status = " & status & ")"
 
                 FormReporte.CrystalReportViewer1.ReportSource = report
                 FormReporte.ShowDialog()
+                FormReporte.CrystalReportViewer1.ReportSource = Nothing
+                report.Close()
+                report.Dispose()
 
                 txtBuscar.Text = ""
                 Dim status As Integer = 1
