@@ -111,14 +111,14 @@ Public Class FormConversion
                                     .iPRODUCCION = 1
                                     Dim PRECIOUNITARIO As String = Producir(Row.Cells.Item("ID_ARTICULO").Value, Row.Cells.Item("CANTIDAD").Value, IdInventarioMovimiento, Row.Cells.Item("ID_ARTICULO1").Value)
                                     If PRECIOUNITARIO.Length = 0 Then PRECIOUNITARIO = 0
-                                    compra.dPRECIOUNITARIO = PRECIOUNITARIO / Row.Cells.Item("CANTIDAD").Value
+                                    compra.dPRECIOUNITARIO = If(CDec(Row.Cells.Item("CANTIDAD").Value) > 0, PRECIOUNITARIO / Row.Cells.Item("CANTIDAD").Value, 0)
                                     compra.dCANTIDADTOTAL = Row.Cells.Item("CANTIDAD").Value
                                     compra.iID_SUCURSAL = ComboArea.SelectedValue
                                     compra.iID_ARTICULO = Row.Cells.Item("ID_ARTICULO").Value
                                     Dim IDPRECIOARTICULO As Integer = compra.AltaPrecioArticulo("", 1)
                                     .iID_INVENTARIOMOVIMIENTO = IdInventarioMovimiento
                                     .iID_COMPRAPRECIOARTICULO = IDPRECIOARTICULO
-                                    .dPRECIOUNITARIO = PRECIOUNITARIO
+                                    .dPRECIOUNITARIO = compra.dPRECIOUNITARIO
                                 End If
 
                                 .iID_INVENTARIOMOVIMIENTO = IdInventarioMovimiento
