@@ -125,7 +125,7 @@ Public Class FormConversionArticulo
                                 PrecioUnitarioCompuesto = 0
                             End If
                             'guarda precio articulo
-                            compra.dPRECIOUNITARIO = CDec(PrecioUnitarioCompuesto / rowAltaArticulo.Cells("CANTIDAD").Value)
+                            compra.dPRECIOUNITARIO = If(rowAltaArticulo.Cells("CANTIDAD").Value > 0, CDec(PrecioUnitarioCompuesto / rowAltaArticulo.Cells("CANTIDAD").Value), 0)
                             compra.dCANTIDADTOTAL = rowAltaArticulo.Cells("CANTIDAD").Value
                             compra.iID_SUCURSAL = ComboArea.SelectedValue
                             compra.iID_ARTICULO = CInt(rowAltaArticulo.Cells("ID_ARTICULO").Value)
@@ -133,7 +133,10 @@ Public Class FormConversionArticulo
 
                             .iID_INVENTARIOMOVIMIENTO = IdInventarioMovimientoOrigen
                             .iID_COMPRAPRECIOARTICULO = IDPrecioArticulo
-                            .dPRECIOUNITARIO = PrecioUnitarioCompuesto
+                            .dPRECIOUNITARIO = compra.dPRECIOUNITARIO
+                            .iID_ARTICULO = rowAltaArticulo.Cells("ID_ARTICULO").Value
+                            .dCANTIDAD = rowAltaArticulo.Cells("CANTIDAD").Value
+                            .dCANTIDADTOTAL = rowAltaArticulo.Cells("CANTIDAD").Value
                             'Actualiza en inventario en relacion a la cantidad dada
                             .ActualizaAumentaInventario()
                         Else   'No es compuesto solo se compra
@@ -193,7 +196,7 @@ Public Class FormConversionArticulo
                             .sDETALLES = "MERMA DEL ARTICULO " & txtIDArticulo.Text & " DEL MOVIMIENTO: " & IdInventarioMovimientoOrigen
                             'alta movimiento inventario
                             'funcion alta merma
-                            IdInventarioMovimientoOrigen = .AltaMovimientoInventario("", "MERMA SIN UTILIZAR", 0, "", 1, 0)
+                            .AltaMovimientoInventario("", "MERMA SIN UTILIZAR", 0, "", 1, 0)
 
                             .iCONVERSION = 1  'para que descuente inventario compuesto manualmente porque se esta utilizando
                             .iPRODUCCION = 0

@@ -146,6 +146,31 @@ Public Class ProduccionTests
     End Sub
 
     <Fact>
+    Public Sub J102_ConversionEnArticuloDeProduccionSubeSuExistenciaAlCostoUnitario()
+        Dato("insert into unidad (id_unidad,unidad,status) values (99123,'KG PROD',1)")
+        Dato("insert into articulo (id_articulo,nombre,id_unidad,id_linea,compuesto,produccion,status) values (99123,'POLLO PROD',99123,10,0,0,1),(99124,'ALITA PROD',99123,0,1,1,1),(99125,'SALSA PROD',99123,0,0,0,1),(99126,'TORTA PROD',99123,0,1,1,1)")
+        Dato("insert into articuloconversion (id_articulo,id_articuloconvertir,status) values (99123,99124,1),(99123,99126,1)")
+        Dato("insert into compuestodetalle (id_articulocompuesto,id_articulo,cantidad,status) values (99124,99125,0.5,1)")
+        Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99125,19,4,now()-interval 1 day,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,existencia,status) values (99123,19,10,1),(99124,19,0,1),(99125,19,5,1),(99126,19,0,1)")
+        ' Two wings from a recipe of half a sauce each, the cake left at zero.
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormConversionArticulo
+                                   f.Show()
+                                   f.btnBusquedaArticulo.PerformClick()
+                                   Dim g = f.DataGridConversion, r = g.Rows.Cast(Of DataGridViewRow).Single(Function(x) CInt(x.Cells("ID_ARTICULO").Value) = 99124)
+                                   r.Cells("CANTIDAD").Value = 2
+                                   g.CurrentCell = r.Cells("CANTIDAD")
+                                   GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, r.Index)})
+                                   f.TSInsertar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.Yes, Dialogos(99123))
+        Assert.Equal("Conversión Exitosa", textos.Last())
+        Assert.Equal("8.0000 2.0000 5.0000 0.0000", Valor("select group_concat(existencia order by id_articulo separator ' ') from inventario where id_articulo in (99123,99124,99125,99126) and id_sucursal=19"))
+        Assert.Equal("2.0000", CStr(Valor("select group_concat(preciounitario) from inventariomovimientodetalleprecio where id_articulo=99124")))
+    End Sub
+
+    <Fact>
     Public Sub J103_ConversionPorCompuestoSobreElMaximoConHuellaYTicket()
         Dato("insert into unidad (id_unidad,unidad,status) values (99130,'KG COMP',1)")
         Dato("insert into articulo (id_articulo,nombre,id_unidad,compuesto,esprodconv,status) values (99131,'MILANESA COMP',99130,1,1,1),(99132,'PECHUGA COMP',99130,0,0,1),(99133,'PAN COMP',99130,0,0,1)")
