@@ -402,7 +402,7 @@ Public Class FormConversionCompuestos
                                          ";", False)
                     ProduccionCombo()
                     ConversionSegundaParte()
-                    GuardarMerma()
+                    GuardarMerma(IDInventarioMovimiento)
 
                     Limpiar()
                 End With
@@ -437,15 +437,15 @@ Public Class FormConversionCompuestos
                 For Each Row As DataGridViewRow In DataGridCompuestos.Rows
                     If Row.Cells("ID_ARTICULO").Value <> txtIDArticulo.Text Then
                         .iID_ARTICULO = Row.Cells("ID_ARTICULO").Value
-                        If Not cnx.devolverRegistro(Me.Name, " select * from inventario where id_articulo = " & comboArticuloCovertir.SelectedValue & " " & _
+                        If Not cnx.devolverRegistro(Me.Name, " select * from inventario where id_articulo = " & Row.Cells("ID_ARTICULO").Value & " " & _
                                                     " and id_sucursal = " & ComboArea.SelectedValue & ";") Then
-                            cnx.manipuladorDatos(" insert into inventario set  id_articulo = " & comboArticuloCovertir.SelectedValue & ", " & _
+                            cnx.manipuladorDatos(" insert into inventario set  id_articulo = " & Row.Cells("ID_ARTICULO").Value & ", " & _
                                                         " id_sucursal = " & ComboArea.SelectedValue & ", " & _
                                                         " existencia= 0,id_tiposalida=1,reorden=1,minimo=1,maximo=1,status=1,fechaalta=now(),recordar=0 ;", False)
-                            .dCANTIDAD = Row.Cells("CANTIDAD").Value
-                            .dCANTIDADTOTAL = .dCANTIDAD
-                            .iPRODUCCION = 0
                         End If
+                        .dCANTIDAD = Row.Cells("CANTIDAD").Value
+                        .dCANTIDADTOTAL = .dCANTIDAD
+                        .iPRODUCCION = 0
                         .AltaDetallesMovimientoInventario("", 0, True, "", "", 1, "", "")
                     End If
                 Next
@@ -458,15 +458,14 @@ Public Class FormConversionCompuestos
             End With
         Catch sqlex As MySqlException
             cnx.Log(sqlex.Message, Me.Name, "ProduccionCombo")
-            funciones.MensajeRespuesta("Hubo un error al guardar, favor de comunicarse al departamento de Sistemas, Ext. 110")
+            Throw
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "ProduccionCombo")
-            funciones.MensajeRespuesta("Hubo un error al guardar, favor de comunicarse al departamento de Sistemas, Ext. 110")
+            Throw
         End Try
     End Sub
-    Private Sub GuardarMerma()
+    Private Sub GuardarMerma(ByVal IDInventarioMovimiento As Integer)
 
-        Dim IDInventarioMovimiento As Integer
         Dim IDTipoMerma As String
         Dim IDTipoMermaConv As String
         Try
@@ -476,7 +475,7 @@ Public Class FormConversionCompuestos
                     .iID_TIPOMOVIMIENTOINVENTARIO = IDTipoMerma
                     .iID_SUCURSAL = ComboArea.SelectedValue
                     .sDETALLES = "MERMA DEL ARTICULO " & txtIDArticulo.Text & " DEL MOVIMIENTO: " & IDInventarioMovimiento
-                    IDInventarioMovimiento = .AltaMovimientoInventario("", "", 0, "", 1, 0)
+                    .AltaMovimientoInventario("", "", 0, "", 1, 0)
                     .iCONVERSION = 0
                     .iPRODUCCION = 0
                     .iID_ARTICULO = txtIDArticulo.Text
@@ -490,7 +489,7 @@ Public Class FormConversionCompuestos
                     .iID_TIPOMOVIMIENTOINVENTARIO = IDTipoMermaConv
                     .iID_SUCURSAL = ComboArea.SelectedValue
                     .sDETALLES = "MERMA DEL ARTICULO " & comboArticuloCovertir.SelectedValue & " DEL MOVIMIENTO: " & IDInventarioMovimiento
-                    IDInventarioMovimiento = .AltaMovimientoInventario("", "", 0, "", 1, 0)
+                    .AltaMovimientoInventario("", "", 0, "", 1, 0)
                     .iCONVERSION = 0
                     .iPRODUCCION = 0
                     .iID_ARTICULO = comboArticuloCovertir.SelectedValue
@@ -503,10 +502,10 @@ Public Class FormConversionCompuestos
             End With
         Catch sqlex As MySqlException
             cnx.Log(sqlex.Message, Me.Name, "GuardarMerma")
-            funciones.Mensaje("Hubo un error al guardar, favor de comunicarse al departamento de Sistemas, Ext. 110", 1)
+            Throw
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "GuardarMerma")
-            funciones.Mensaje("Hubo un error al guardar, favor de comunicarse al departamento de Sistemas, Ext. 110", 1)
+            Throw
         End Try
 
     End Sub
@@ -577,7 +576,7 @@ Public Class FormConversionCompuestos
                                 IDCompra = compra.AltaPrecioArticulo("", 1)
                                 .iID_INVENTARIOMOVIMIENTO = IDInventarioMovimiento
                                 .iID_COMPRAPRECIOARTICULO = IDCompra
-                                .dPRECIOUNITARIO = IDProd
+                                .dPRECIOUNITARIO = compra.dPRECIOUNITARIO
 
                             Else
                                 Dim Porcentaje As String
@@ -612,10 +611,10 @@ Public Class FormConversionCompuestos
             End If
         Catch sqlex As MySqlException
             cnx.Log(sqlex.Message, Me.Name, "ConversionSegundaParte")
-            funciones.Mensaje("Hubo un error al guardar, favor de comunicarse al departamento de Sistemas, Ext. 110", 1)
+            Throw
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "ConversionSegundaParte")
-            funciones.Mensaje("Hubo un error al guardar, favor de comunicarse al departamento de Sistemas, Ext. 110", 1)
+            Throw
         End Try
     End Sub
     Private Function ExistenCantidad() As Boolean
@@ -715,10 +714,10 @@ Public Class FormConversionCompuestos
             End With
         Catch sqlex As MySqlException
             cnx.Log(sqlex.Message, Me.Name, "Producir")
-            Return 0
+            Throw
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Producir")
-            Return 0
+            Throw
         End Try
         Return Costo
     End Function
