@@ -345,7 +345,7 @@ Public Class FormNotaCredito
             For Each registro In DataGridCompra.Rows
 
 
-                If Not registro.Cells("DEVOLVER") Is DBNull.Value Then
+                If Trim(Convert.ToString(registro.Cells("DEVOLVER").Value)) <> "" Then
                     If registro.Cells("DEVOLVER").Value > 0 Then
                         devuelveAlgo = True
                         Exit For
@@ -413,7 +413,7 @@ Public Class FormNotaCredito
 
             ' se inserta la nota detalle 
             For Each row As DataGridViewRow In DataGridCompra.Rows
-                If Not row.Cells("DEVOLVER") Is DBNull.Value Then
+                If Trim(Convert.ToString(row.Cells("DEVOLVER").Value)) <> "" Then
                     If row.Cells("DEVOLVER").Value > 0 Then
 
                         Try
@@ -454,7 +454,7 @@ Public Class FormNotaCredito
             comentario = "ACTUALIZO LA COMPRA"
 
             For Each row As DataGridViewRow In DataGridCompra.Rows
-                If Not row.Cells("DEVOLVER") Is DBNull.Value Then
+                If Trim(Convert.ToString(row.Cells("DEVOLVER").Value)) <> "" Then
                     If row.Cells("DEVOLVER").Value > 0 Then
                         cnx.manipuladorDatos("update compradetalle set importe='" & Format(CDec(row.Cells("IMPORTE").Value), "###0.00") & "',  " &
                                              "iva='" & Format(CDec(row.Cells("IVA").Value), "###0.00") & "', " &

@@ -255,6 +255,8 @@ Public Class ComprasPagosTests
         Dato("insert into articulo set id_articulo = 96047, nombre = 'HARINA J047', clave = 'HARINA J047', status = 1")
         Dato("insert into compra set id_compra = 96047, id_proveedor = 96047, id_sucursal = 1, factura = 'F047', subtotal = 100, total = 100, facturado = 1, status = 1")
         Dato("insert into compradetalle set id_compradetalle = 96047, id_compra = 96047, id_comprasucursal = 1, id_sucursal = 1, id_articulo = 96047, id_iva = 2, id_tipodescuento = 1, cantidad = 10, cantidadtotal = 10, preciounitario = 10, importe = 100, status = 1")
+        ' A second line whose return is refused as too large; its cell is left empty.
+        Dato("insert into compradetalle set id_compradetalle = 96147, id_compra = 96047, id_comprasucursal = 1, id_sucursal = 1, id_articulo = 96047, id_iva = 2, id_tipodescuento = 1, cantidad = 1, cantidadtotal = 1, preciounitario = 0, importe = 0, status = 1")
         Dato("insert into cuentaporpagar set id_cuentaporpagar = 96047, id_compra = 96047, id_comprasucursal = 1, id_proveedor = 96047, id_sucursal = 1, factura = 'F047', importe = 100, total = 100, status = 1, pagado = 0")
         Dim ticket = ""
         Menu(Ventanas.FormPrincipal.tFormNotaCredito,
@@ -262,10 +264,12 @@ Public Class ComprasPagosTests
                 Dim n As FormNotaCredito = f
                 Dialogo(Of FormConsultaArticulos)(Sub() n.btnBuscarCompra.PerformClick(),
                     Sub(d) Fila(d.DataGridProveedores, 0, "96047").Selected = True)
-                Dim r = Fila(n.DataGridCompra, "id_compradetalle", "96047")
-                n.DataGridCompra.CurrentCell = r.Cells("DEVOLVER")
-                r.Cells("DEVOLVER").Value = 3
-                GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(n.DataGridCompra, {New DataGridViewCellEventArgs(20, r.Index)})
+                For Each d In {"96147 50", "96047 3"}
+                    Dim r = Fila(n.DataGridCompra, "id_compradetalle", d.Split(" "c)(0))
+                    n.DataGridCompra.CurrentCell = r.Cells("DEVOLVER")
+                    r.Cells("DEVOLVER").Value = CDec(d.Split(" "c)(1))
+                    GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(n.DataGridCompra, {New DataGridViewCellEventArgs(20, r.Index)})
+                Next
                 n.TSGuardar.PerformClick()
                 n.txtMotivo.Text = "CADUCADA"
                 ticket = Imprimiendo(Sub() n.btnGuardar.PerformClick())
