@@ -279,7 +279,7 @@ Public Class FormOrdenServicio
                        "id_sucursal = '" & IDSucursal & "' ," &
                        "id_usuariosolicita = " & IDUsuario & " ," &
                        "id_usuariosucursalsolicita = " & IDUsuarioSucursal & " ," &
-                       "id_sucursalrealiza = '" & lblIdSucursal.Text & "'" & " ,descripcionsolicitado = '" & MySqlHelper.EscapeString(txtTrabajoSolicitado.Text) & "' ," &
+                       "id_sucursalrealiza = '" & MySqlHelper.EscapeString(id_sucursal) & "'" & " ,descripcionsolicitado = '" & MySqlHelper.EscapeString(txtTrabajoSolicitado.Text) & "' ," &
                        "id_departamentos =  " & cmbDepartamento.SelectedValue & ";"
                 mensaje = cnx.manipuladorDatos(query, True)
 

@@ -122,6 +122,16 @@ Public Class ReportesVentasTests
                       r.Close()
                   End Sub)
         Assert.Equal({"SUCURSAL 5"}, areas)
+        ' A branch typed by its name, not picked from the list, is the one the order is for.
+        Responder(Sub()
+                      Dim f As New FormOrdenServicio
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.BusquedaArt = True : f.txtProblema.Text = "SUCURSAL 5" : f.cmbDepartamento.SelectedValue = CInt(depto)
+                      f.txtTrabajoSolicitado.Text = "LA CAMPANA DE LA COCINA NO SACA EL HUMO"
+                      f.TSGenerar.PerformClick()
+                      f.Close()
+                  End Sub, DialogResult.Yes)
+        Assert.Equal("5", Valor("select id_sucursalrealiza from ordenservicio where descripcionsolicitado like 'LA CAMPANA%'"))
     End Sub
 
     <Fact>
