@@ -668,13 +668,7 @@ Public Class FormPromociones
     End If
   End Sub
 
-  Private Sub dtpHoraFin_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles dtpHoraFin.PreviewKeyDown
-    If dtpHoraFin.Value < dtpHoraInicio.Value Then
-      dtpHoraInicio.Value = dtpHoraFin.Value
-    End If
-  End Sub
-
-  Private Sub dtpHoraFin_ValueChanged(sender As Object, e As EventArgs) Handles dtpHoraFin.ValueChanged
+  Private Sub dtpHoraFin_PreviewKeyDown(sender As Object, e As EventArgs) Handles dtpHoraFin.PreviewKeyDown, dtpHoraFin.ValueChanged
     If dtpHoraFin.Value < dtpHoraInicio.Value Then
       dtpHoraInicio.Value = dtpHoraFin.Value
     End If
