@@ -57,8 +57,6 @@ Public Class FormMinimosInventarios
     Private Sub gridArticulos_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles gridArticulos.CellEndEdit
         Dim column As Integer = gridArticulos.CurrentCell.ColumnIndex
         Dim columnName As String = gridArticulos.Columns(gridArticulos.CurrentCell.ColumnIndex).Name
-        Dim Selected As Boolean
-        If column = 0 Then Selected = gridArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
 
         If columnName = "RangoMinimo" Or columnName = "RangoMaximo" Then
 
@@ -97,8 +95,6 @@ Public Class FormMinimosInventarios
     ''' </summary>
     Private Sub gridArticulos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles gridArticulos.CellClick
         If gridArticulos.CurrentCell.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
-            Dim Selected As Boolean
-            Selected = gridArticulos.Rows(e.RowIndex).Cells("seleccion").Value
             Dim Modificado As DataGridViewCell = gridArticulos.Rows(e.RowIndex).Cells("Modificado")
             Modificado.Value = 1
 
