@@ -408,10 +408,10 @@ Public Class FormPedidosDeSucursal
                         Catch erDetalle As Exception
                             cnx.Log(erDetalle.Message, Me.Name, "guardarPedido()")
                             funciones.Mensaje("No se guardó correctamente el pedido", 1)
+                            Dim cmdBaja = cnx.creadorSentencia("update pedidosucursal set status=0 where id_pedidosucursal=?id and id_sucursal=?sucursal;")
+                            cmdBaja.Parameters.AddWithValue("?id", idPedido)
+                            cmdBaja.Parameters.AddWithValue("?sucursal", cmbSucursal.SelectedValue)
                             cnx.Conectar()
-                            Dim cmdBaja As New MySql.Data.MySqlClient.MySqlCommand("update pedidosucursal set status=0 where id_pedidosucursal=@id and id_sucursal=@sucursal;", cnx.conexion)
-                            cmdBaja.Parameters.AddWithValue("@id", idPedido)
-                            cmdBaja.Parameters.AddWithValue("@sucursal", cmbSucursal.SelectedValue)
                             cmdBaja.ExecuteNonQuery()
                             cnx.Desconectar()
                             Exit Sub
