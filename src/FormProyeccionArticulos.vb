@@ -65,7 +65,16 @@ Public Class FormProyeccionArticulos
             totales.Rows.Clear()
 
             'elimina las tabs de periodos diferentes
+            Dim paginas As List(Of TabPage) = TabControl1.TabPages.Cast(Of TabPage)().ToList()
             TabControl1.Controls.Clear()
+            For Each pagina As TabPage In paginas
+                For Each ctl As Control In pagina.Controls.Cast(Of Control)().ToList()
+                    Dim fuente As Font = ctl.Font
+                    ctl.Dispose()
+                    fuente.Dispose()
+                Next
+                pagina.Dispose()
+            Next
 
             'guarda los días seleccionados
             For Each drv In ListBox1.SelectedItems
@@ -106,7 +115,7 @@ Public Class FormProyeccionArticulos
                 ' One SUM column per branch, aliased with the branch nombre. That alias becomes
                 ' the DataTable column name, the key in totales and the value matched against the
                 ' "sucursal" column of gridProyeccion, so all three must stay the same text.
-                select_promedio += ", sum(CASE WHEN i.id_sucursal ='" & row(0) & "' " & "and date(i.fecha)=date(fechas) THEN ifnull(i.cantidad,0) ELSE 0 END) AS '" & row(1) & "' "
+                select_promedio += ", sum(CASE WHEN i.id_sucursal ='" & row(0) & "' " & "and date(i.fecha)=date(fechas) THEN ifnull(i.cantidad,0) ELSE 0 END) AS '" & EscaparSql(row(1).ToString) & "' "
             Next
             ' Builds every date from 1900-01-01 plus 0 to 99,999 days (ten digits per cross join,
             ' five joins), which reaches roughly the year 2173; later dates give no rows. Months
@@ -183,6 +192,7 @@ Public Class FormProyeccionArticulos
                 ' Starts at 1 to skip the DIA text column.
                 For j As Integer = 1 To datos.Columns.Count - 1
                     prom_inventario = 0
+                    total_sucursal = 0
                     decimales = 0
                     ' Stops before the last row so the "Promedio:" row is left out of its own sum.
                     For k As Integer = 0 To datos.Rows.Count - 2
@@ -202,7 +212,7 @@ Public Class FormProyeccionArticulos
 
                     'guarda los totales por sucursal
                     Dim row_t As DataRow
-                    row_t = totales.Select("sucursal = '" & datos.Columns(j).ColumnName.ToString() & "'").FirstOrDefault()
+                    row_t = totales.Select("sucursal = '" & Replace(datos.Columns(j).ColumnName.ToString(), "'", "''") & "'").FirstOrDefault()
                     If row_t IsNot Nothing Then
                         ' Registro encontrado, puedes acceder a sus propiedades
                         With row_t
@@ -225,12 +235,12 @@ Public Class FormProyeccionArticulos
                     Catch ex As Exception
                         f = -1
                     End Try
-                    If f >= 0 Then
+                    If f >= 0 AndAlso count > 0 Then
                         ' totales and count grow across months, so each pass overwrites the
                         ' projection with total sold divided by days seen so far; the last month's
                         ' pass covers the whole range. Example: 40 units over 16 days gives 2.5,
-                        ' which Math.Round to even makes 2. A count of zero makes this division
-                        ' throw, and the outer Catch ends the report.
+                        ' which Math.Round to even makes 2. While count is still zero the
+                        ' projection is left for a later month.
                         proyeccion = Math.Round((row_l(1) / count))
                         gridProyeccion.Item("proyeccion", f).Value = proyeccion
                         'calcula porcentajes
@@ -261,6 +271,13 @@ Public Class FormProyeccionArticulos
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSReporte_Click")
+            For Each fila As DataGridViewRow In gridProyeccion.Rows
+                fila.Cells("proyeccion").Value = 0
+                fila.Cells("porcentaje30").Value = 0
+                fila.Cells("porcentaje50").Value = 0
+                fila.Cells("porcentaje20").Value = 0
+            Next
+            ShowMsg("No se pudo generar el reporte.", ShowMsgImage.Alert)
         End Try
     End Sub
 
@@ -400,10 +417,8 @@ cellTextBox.KeyPress
         Try
             If row.Index = -1 Then Exit Sub
 
-            If Trim(row.Cells("proyeccion").Value) Is DBNull.Value Then
-                If Trim(row.Cells("proyeccion").Value).Length = 0 Then
-                    row.Cells("proyeccion").Value = 0
-                End If
+            If Trim(Convert.ToString(row.Cells("proyeccion").Value)).Length = 0 Then
+                row.Cells("proyeccion").Value = 0
             End If
 
             Try
@@ -430,6 +445,7 @@ cellTextBox.KeyPress
                 ' porcentaje20.
                 If gridProyeccion.Item("porcentaje30", row.Index).Value = 0 And gridProyeccion.Item("porcentaje50", row.Index).Value = 0 Then
                     gridProyeccion.Item("porcentaje30", row.Index).Value = (proyeccion) - (gridProyeccion.Item("porcentaje30", row.Index).Value) - (gridProyeccion.Item("porcentaje50", row.Index).Value)
+                    gridProyeccion.Item("porcentaje20", row.Index).Value = 0
                 Else
                     gridProyeccion.Item("porcentaje20", row.Index).Value = (proyeccion) - (gridProyeccion.Item("porcentaje30", row.Index).Value) - (gridProyeccion.Item("porcentaje50", row.Index).Value)
                 End If
