@@ -65,9 +65,10 @@ Public Class FormPruebaNOUTILIZABLE
             If cnn.State = ConnectionState.Open Then
                 cmd.ExecuteNonQuery()
             End If
-            cnn.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If cnn IsNot Nothing Then cnn.Close()
         End Try
     End Sub
 
@@ -115,7 +116,7 @@ Public Class FormPruebaNOUTILIZABLE
             Dim ms As New System.IO.MemoryStream()
             ' The picture is always re-encoded as JPEG, whatever format the file had.
             Imagen.Save(ms, Drawing.Imaging.ImageFormat.Jpeg)
-            Return ms.GetBuffer
+            Return ms.ToArray()
         Else
             Return Nothing
         End If
@@ -127,8 +128,8 @@ Public Class FormPruebaNOUTILIZABLE
     ''' </summary>
     Private Sub BtnBuscarBD_Click_1(sender As Object, e As EventArgs) Handles BtnBuscarBD.Click
 
+        Dim leer As MySqlDataReader = Nothing
         Try
-            Dim leer As MySqlDataReader
             Dim consulta As String = "select * from tbl_imagenes where id=?id"
             cnn = New MySqlConnection(StrConexion)
             cnn.Open()
@@ -144,9 +145,11 @@ Public Class FormPruebaNOUTILIZABLE
                     PictureBox1.Image = Bytes_Imagen(img)
                 End While
             End If
-            cnn.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If leer IsNot Nothing Then leer.Close()
+            If cnn IsNot Nothing Then cnn.Close()
         End Try
 
     End Sub
