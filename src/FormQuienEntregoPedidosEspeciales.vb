@@ -28,16 +28,20 @@ Public Class FormQuienEntregoPedidosEspeciales
 
             ' The combo holds only display names, so the person is found again by full name.
             sql = " SELECT id_usuario, id_sucursal FROM usuario WHERE CONCAT(nombre,' ',apellido) = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(cmbRepartidor.Text) & "'"
-            dr = cnx.consulta(sql)
-            If dr.HasRows Then
-                dr.Read()
-                ' A person is keyed by the id_usuario and id_sucursal pair, matching the join
-                ' below.
-                condRep = " AND u.id_usuario = '" & dr.GetValue(0) & "' AND u.id_sucursal = '" & dr.GetValue(1) & "'"
-                dr.Close()
-                cnx.Desconectar()
+            dr = Nothing
+            Try
+                dr = cnx.consulta(sql)
+                If dr.HasRows Then
+                    dr.Read()
+                    ' A person is keyed by the id_usuario and id_sucursal pair, matching the join
+                    ' below.
+                    condRep = " AND u.id_usuario = '" & dr.GetValue(0) & "' AND u.id_sucursal = '" & dr.GetValue(1) & "'"
 
-            End If
+                End If
+            Finally
+                If dr IsNot Nothing Then dr.Close()
+                cnx.Desconectar()
+            End Try
         End If
 
 
@@ -53,7 +57,7 @@ Public Class FormQuienEntregoPedidosEspeciales
                 " FROM historialenviorollos h" &
                 " INNER JOIN usuario u ON u.id_usuario = h.id_usuario  AND u.id_sucursal = h.id_usuariosucursal" &
                 " WHERE h.status = 1 AND u.status = 1" & condRep &
-                " GROUP BY u.id_usuario ORDER BY nombre"
+                " GROUP BY u.id_usuario, u.id_sucursal ORDER BY nombre"
         dt = cnx.DataTable(sql)
 
         ' For 2 people and 3 branches this gives 2 SUM columns with 3 WHEN cases each.
@@ -87,7 +91,7 @@ Public Class FormQuienEntregoPedidosEspeciales
 
         Dim sql As String
 
-        sql = " SELECT 'SELECCIONE REPARTIDOR' AS REPARTIDOR UNION SELECT CONCAT(u.nombre,' ',u.apellido) AS REPARTIDOR FROM historialenviorollos h INNER JOIN usuario u ON u.id_usuario = h.id_usuario AND u.id_sucursal = h.id_usuariosucursal GROUP BY u.id_usuario;"
+        sql = " SELECT 'SELECCIONE REPARTIDOR' AS REPARTIDOR UNION SELECT CONCAT(u.nombre,' ',u.apellido) AS REPARTIDOR FROM historialenviorollos h INNER JOIN usuario u ON u.id_usuario = h.id_usuario AND u.id_sucursal = h.id_usuariosucursal GROUP BY u.id_usuario, u.id_sucursal;"
         cnx.LlenarCombo(sql, cmbRepartidor, "REPARTIDOR", "")
 
         sql = " SELECT 0 AS id_sucursal, 'SELECCIONE SUCURSAL' AS nombre UNION  SELECT id_sucursal,nombre FROM sucursal WHERE venta = 1 AND status = 1; "
