@@ -132,7 +132,7 @@ Public Class FormRangoArticulo
         ClassBusquedas.MuestraArticulo(cnx.DataTable(" select id_articulo as num, nombre, clave,unidad from articulo a left join unidad u on (u.id_unidad = a.id_unidad)" & _
                                 " where a.status=1;"), lblIDArticulo, txtNombre, 0, 1, Me, 5, Nothing, 0)
 
-        MostrarRango()
+        If lblIDArticulo.Text.Length > 0 Then MostrarRango()
     End Sub
 
     Public Sub Mostrarunidad()
@@ -194,8 +194,8 @@ Public Class FormRangoArticulo
                     ' and limpiargrid is skipped so the list remains on screen.
                     cnx.manipuladorDatos("insert into articulorango set id_articulo = " & FILA.Cells("id_articulo").Value & ", " & " id_unidad = " & FILA.Cells("id_unidad").Value & ", " & " rango = '" & MySqlHelper.EscapeString(Convert.ToString(FILA.Cells("rangosalida").Value)) & "', " & " fechaalta = now(), " & " status = 1" & ";", False)
                 Next
+                limpiargrid()
             End If
-            limpiargrid()
 
         Catch Mye As MySqlException
             cnx.Log(Mye.Message, Me.Name, "Insertar")
