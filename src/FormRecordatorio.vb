@@ -13,7 +13,7 @@ Public Class FormRecordatorio
             MyBase.OnPaint(e)
             Dim borderWidth As Integer = 2
             Dim borderColor As Color = Color.Navy
-            ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, _
+            ControlPaint.DrawBorder(e.Graphics, Me.ClientRectangle, _
             borderColor, borderWidth, ButtonBorderStyle.Solid, _
             borderColor, borderWidth, ButtonBorderStyle.Solid, _
             borderColor, borderWidth, ButtonBorderStyle.Solid, _
