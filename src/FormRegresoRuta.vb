@@ -29,7 +29,7 @@ Public Class FormRegresoRuta
             ' one filled give "X FOLIO:15," then "X FOLIO:15 ".
             Dim dtReader As MySqlDataReader = cnx.consulta(" select r.id_ruta, concat(u.nombre,' ',u.apellido) as repartidor, " & _
                                                             "(select group_concat(nombre) from sucursal s  " & _
-                                                            "inner join rutadetalle rd on (rd.id_sucursal = s.id_sucursal) where ID_RUTA=r.ID_RUTA) as sucursales, " & _
+                                                            "inner join rutadetalle rd on (rd.id_sucursal = s.id_sucursal) where ID_RUTA=r.ID_RUTA and rd.id_rutasucursal=r.id_rutasucursal) as sucursales, " & _
                                                             "r.id_usuarioacepta, " & _
                                                             "r.id_usuarioaceptasucursal, " & _
                                                             "r.id_rutasucursal, " & _
@@ -173,7 +173,11 @@ Public Class FormRegresoRuta
             If CBool(Cell1.Value) = True Then
                 DataGridRuta.CurrentRow.DefaultCellStyle.BackColor = Color.LightBlue
             Else
-                DataGridRuta.CurrentRow.DefaultCellStyle.BackColor = Color.White
+                If row.Cells("NS").Value = "" Then
+                    row.DefaultCellStyle.BackColor = Color.LightGreen
+                Else
+                    row.DefaultCellStyle.BackColor = Color.DarkOrange
+                End If
             End If
         End If
     End Sub
