@@ -39,7 +39,7 @@ Public Class FormReimpresionCodigos
 
     Private Sub dgvCodigos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvCodigos.CellClick
         ' Column 1 is the chk column; a RowIndex of -1 means the header was clicked.
-        If dgvCodigos.CurrentCell.ColumnIndex = 1 AndAlso e.RowIndex >= 0 Then
+        If e.RowIndex >= 0 AndAlso dgvCodigos.CurrentCell IsNot Nothing AndAlso dgvCodigos.CurrentCell.ColumnIndex = 1 Then
             If dgvCodigos.Rows(e.RowIndex).Cells(1).Value = True Then
                 dgvCodigos.Rows(e.RowIndex).Cells(1).Value = False
             Else
@@ -77,6 +77,7 @@ Public Class FormReimpresionCodigos
 
         If dgvCodigos.Rows.Count = 0 Then
             ShowMessage.ShowMsg("NO HAY ETIQUETAS PARA IMPRIMIR. FAVOR DE VERIFICAR", ShowMsgImage.Alert)
+            escritor.Close()
             Exit Sub
         End If
 
