@@ -109,7 +109,7 @@ Public Class FormReimpresionDeTickets
 
                 ' The inner join on the authorizing user drops movements with no matching
                 ' authorizer row.
-                SQL = "select c.ID_MOVIMIENTOCAJA as FOLIO,c.ID_SUCURSAL,s.nombre as SUCURSAL,concat(t.descripcion,' ',if(c.id_tipoventa=1,'CAJA','REPARTIDOR')) as MOVIMIENTO, c.CANTIDAD,c.FECHAALTA as FECHA,concat(u.nombre,' ',ifnull(u.apellido,'')) as USUARIO,concat(u2.nombre,ifnull(u2.apellido,'')) as AUTORIZA,c.STATUS as ESTADO" &
+                SQL = "select c.ID_MOVIMIENTOCAJA as FOLIO,c.ID_SUCURSAL,s.nombre as SUCURSAL,concat(t.descripcion,' ',if(c.id_tipoventa=1,'CAJA','REPARTIDOR')) as MOVIMIENTO, c.CANTIDAD,c.FECHAALTA as FECHA,concat(u.nombre,' ',ifnull(u.apellido,'')) as USUARIO,concat(u2.nombre,ifnull(u2.apellido,'')) as AUTORIZA,if(c.status=1,'ACTIVO','CANCELADO') as ESTADO" &
                 " from cajamovimiento c " &
                 "inner join tipomovimientocaja t on (t.id_tipomovimientocaja=c.id_tipomovimientocaja) " &
                 "inner join usuario u on (u.id_usuario=c.id_usuario and u.id_sucursal=c.id_usuariosucursal) " &
@@ -140,13 +140,13 @@ Public Class FormReimpresionDeTickets
                          "inner join articulo a on (a.id_articulo=cd.id_articulo) " &
                          "inner join proveedor p on (p.id_proveedor = c.id_proveedor) " &
                          "inner join sucursal s on (s.id_sucursal=c.id_sucursal) " &
-                         "where " & condicion & condicionSucursal & "and c.status=1 " &
+                         "where " & condicion & condicionSucursal & condicionFolio & "and c.status=1 " &
                          "group by c.id_compra " &
                          "union " &
                          "select id_movimientocaja AS FOLIO,id_movimientocajasucursal AS ID_SUCURSAL,s.nombre as SUCURSAL, id_gasto as FOLIO," &
                          "observacion AS DETALLES, gasto AS IMPORTE,'GASTO' as detalle,c.fechaalta as FECHA, 'GASTO' as TIPO " &
                          "from gastosucursal c inner join sucursal s on (s.id_sucursal=c.id_sucursal) " &
-                         "where " & condicion & condicionSucursal & "and c.status=1; "
+                         "where " & condicion & condicionSucursal & If(condicionFolio.Length > 0, " and c.id_movimientocaja='" & MySqlHelper.EscapeString(Trim(txtFolio.Text)) & "' ", "") & "and c.status=1; "
 
             End If
 
@@ -287,6 +287,7 @@ Public Class FormReimpresionDeTickets
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSReimprimir_Click")
+            TSReimprimir.Enabled = True
         End Try
     End Sub
 
@@ -328,8 +329,8 @@ Public Class FormReimpresionDeTickets
 
                 ' Lines are filtered by both folio and branch id from the clicked row. A promotion
                 ' line shows the promotion name instead of the article name. TOTAL is quantity
-                ' times the formatted cost, for example 3 × 12.50 = 37.50.
-                DataGridView2.DataSource = cnx.DataTable("SELECT vd.cantidad, case  when vd.id_promocion is null then a.nombre else (select nombre from promocion where id_promocion=vd.id_promocion and status=1)  end as articulo, format(vd.costo,2) as precio, vd.cantidad * format(vd.costo,2) as TOTAL " &
+                ' times the cost rounded to two decimals, for example 3 × 12.50 = 37.50.
+                DataGridView2.DataSource = cnx.DataTable("SELECT vd.cantidad, case  when vd.id_promocion is null then a.nombre else (select nombre from promocion where id_promocion=vd.id_promocion and status=1)  end as articulo, format(vd.costo,2) as precio, vd.cantidad * round(vd.costo,2) as TOTAL " &
                 "FROM ventadetalle vd  inner join articulo a on (vd.id_articulo = a.ID_ARTICULO)  where vd.ID_VENTA ='" & DataGridView1.Rows(e.RowIndex).Cells("FOLIO").Value & "' " &
                 "and vd.id_sucursal='" & DataGridView1.Rows(e.RowIndex).Cells("ID_SUCURSAL").Value & "';")
 
