@@ -36,8 +36,9 @@ Public Class FormReporteAjustesInventario
             funciones.AlternarColoresGrid(grdAjustes)
 
         Catch ex As Exception
-            ' Errors are only logged, so on failure the grid keeps whatever the previous search
-            ' showed.
+            ' On failure the error is logged and the grid is emptied, so no earlier results stay
+            ' on screen.
+            grdAjustes.DataSource = Nothing
             cnx.Log(ex.ToString, Me.Name, "sbBuscar")
         End Try
     End Sub
@@ -87,6 +88,9 @@ Public Class FormReporteAjustesInventario
             FormReporte.CrystalReportViewer1.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
             FormReporte.CrystalReportViewer1.ReportSource = rp
             FormReporte.ShowDialog()
+            FormReporte.CrystalReportViewer1.ReportSource = Nothing
+            rp.Close()
+            rp.Dispose()
 
         Catch ex As Exception
             cnx.Log(ex.ToString, Me.Name, "sbImprimir")
