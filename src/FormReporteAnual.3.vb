@@ -84,8 +84,10 @@ Partial Public Class FormReporteAnual
             ' one row and rows arrive in product order.
             DataVentaDesplazamiento.Sort(TOTALVENTA, System.ComponentModel.ListSortDirection.Descending)
         Catch ex As Exception
-            ' Errors are only logged, and rows already added stay in the grid.
+            ' Errors are logged, the partial rows are removed and the user is told the report failed.
             cnx.Log(ex.Message, Me.Name, "VentaDesplazamiento()")
+            DataVentaDesplazamiento.Rows.Clear()
+            ShowMsg("No se pudo generar el reporte", ShowMsgImage.Alert)
         End Try
     End Sub
     ''' <summary>
