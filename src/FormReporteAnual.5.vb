@@ -156,7 +156,7 @@ Partial Public Class FormReporteAnual
                 ' Quantities are truncated, not rounded: 2.75 becomes 2. Article id 6 is always
                 ' excluded.
                 query = " select * from (select a.nombre as NOMBRE, /*a.precioventa,*/  @MES := ifnull((select truncate(sum(vd.cantidad),0) from ventadetalle vd  where vd.id_articulo = a.id_articulo " & filterSucursalColonia & "And year(vd.fechaalta)='" & year & "'  " & _
-                        "and month(vd.fechaalta)= " & mes & " and vd.status=1),0) as " & mesSeleccionado & "  from articulo a   where id_articulo <> 6 ) as A  group by " & mesSeleccionado & "  desc;"
+                        "and month(vd.fechaalta)= " & mes & " and vd.status=1),0) as " & mesSeleccionado & "  from articulo a   where id_articulo <> 6 ) as A  order by " & mesSeleccionado & "  desc;"
 
                 'Ticket Promedio
             ElseIf RadioTicketPromedio.Checked Then
@@ -253,7 +253,7 @@ Partial Public Class FormReporteAnual
                 DataMes.Visible = True
                 ReporteMes()
 
-            ElseIf RadioVentaDes.Checked And CheckMes.Checked = False Then
+            ElseIf RadioVentaDes.Checked And CheckMes.Checked = False And ckbTodas.Checked = False Then
                 DataTicketPromedio.Visible = False
                 DataColonia.Visible = False
                 DataMes.Visible = False
