@@ -98,8 +98,10 @@ Partial Public Class FormReporteAnual
             Next
 
         Catch ex As Exception
-            ' Errors are only logged, so the user sees no message.
+            ' Errors are logged, the grid is cleared and the user is told.
             cnx.Log(ex.Message, Me.Name, "ReporteColoniaPeriodo()")
+            DataMes.DataSource = Nothing
+            ShowMsg("No se pudo generar el reporte", ShowMsgImage.Alert)
         End Try
     End Sub
 #End Region
