@@ -88,6 +88,8 @@ Public Class FormReporteCancelacionVentas
     End Sub
 
     Private Sub DateInicio_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateInicio.ValueChanged
+        ' Clears the old results so they are not shown against a different start date.
+        funciones.limpiarGrid(dgv_cancelacion)
     End Sub
 
     Private Sub DateFin_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateFin.ValueChanged
