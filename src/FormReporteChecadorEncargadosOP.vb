@@ -78,9 +78,9 @@ WHERE DATE(A.FECHAALTA) BETWEEN '" & funciones.ConvertirFechaaMysql(dtFechaInici
             If gridChecador.RowCount > 0 Then
                 ' The id columns are removed from the grid itself, so the export gets only the
                 ' named columns.
-                gridChecador.Columns.Remove("ID_ASISTENCIAS_ENCARGADOOP")
-                gridChecador.Columns.Remove("ID_SUCURSAL")
-                gridChecador.Columns.Remove("ID_USUARIO")
+                If gridChecador.Columns.Contains("ID_ASISTENCIAS_ENCARGADOOP") Then gridChecador.Columns.Remove("ID_ASISTENCIAS_ENCARGADOOP")
+                If gridChecador.Columns.Contains("ID_SUCURSAL") Then gridChecador.Columns.Remove("ID_SUCURSAL")
+                If gridChecador.Columns.Contains("ID_USUARIO") Then gridChecador.Columns.Remove("ID_USUARIO")
                 pnlExcel.Visible = True
                 funciones.Centrar(pnlExcel)
                 funciones.GuardarExcel(ProgressBarAreas, gridChecador, lblPorcentaje, "", True, True)
