@@ -66,6 +66,9 @@ Public Class FormReporteCompraDia
             End If
             ' The supplier id is appended unquoted, so it must be the numeric ID_PROVEEDOR bound
             ' as the combo's value.
+            If ComboProveedor.SelectedValue Is Nothing Then
+                Exit Sub
+            End If
             sql = sql & condicion & "  p.id_proveedor = " & ComboProveedor.SelectedValue & "  "
         End If
 
