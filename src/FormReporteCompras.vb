@@ -91,7 +91,7 @@ Public Class FormReporteCompras
     End Sub
 
     ''' <summary>
-    ''' Builds one row per active supplier: cost items (tipoarticulo.costo = 1) and expense items
+    ''' Builds one row per active supplier (only the selected one when a supplier is chosen): cost items (tipoarticulo.costo = 1) and expense items
     ''' (costo = 0), each summed as importe + iva. Suppliers with no purchases in the range get 0.
     ''' </summary>
     Public Sub MostrarReporte()
@@ -132,7 +132,7 @@ Public Class FormReporteCompras
                           " as gasto, " & _
                           "  ifnull(truncate(@costo + @gasto,4),0) as total " & _
                           " from  proveedor p " & _
-                          " where p.STATUS=1;")
+                          " where p.STATUS=1" & If(lblIDProveedor.Text.Length > 0, " and p.id_proveedor = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(lblIDProveedor.Text) & "'", "") & ";")
             If .HasRows Then
                 Do While .Read
                     ' Column 4 is the total, so suppliers with no purchases in the range are left
