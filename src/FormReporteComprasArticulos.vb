@@ -73,14 +73,14 @@ Public Class FormReporteComprasArticulos
                                   " from compradetalle cd " & _
                                   " inner join compra c on (cd.id_compra = c.id_compra and c.id_sucursal=cd.id_sucursal)" & _
                                   " where  c.status=1 and ID_ARTICULO=a.id_articulo " & _
-                                  " AND c.fechaalta between date('" & FechaInicio & "') and" & _
+                                  " AND c.fechaalta >= date('" & FechaInicio & "') and c.fechaalta <" & _
                                   " date_add(date('" & FechaFin & "'), interval 1 day) )" & _
                                   " as FRECUENCIA, " & _
                                   " @importe := " & _
                                   " (SELECT truncate(sum(importe + cd.iva),2) from compradetalle cd " & _
                                   " inner join compra c on (cd.id_compra = c.id_compra and c.id_sucursal=cd.id_sucursal)" & _
                                   " where  c.status=1 and ID_ARTICULO=a.id_articulo " & _
-                                  " AND c.fechaalta between date('" & FechaInicio & "') and" & _
+                                  " AND c.fechaalta >= date('" & FechaInicio & "') and c.fechaalta <" & _
                                   " date_add(date('" & FechaFin & "'), interval 1 day))" & _
                                   " as IMPORTE, " & _
                                   " @media := if(mod(@importe / @frecuencia,1) > 0,truncate(@importe / @frecuencia,4),truncate(@importe / @frecuencia,0)) as MEDIA " & _
@@ -89,7 +89,7 @@ Public Class FormReporteComprasArticulos
                                   " and ((SELECT sum(cantidadtotal) from compradetalle cd  " & _
                                   " inner join compra c on (cd.id_compra = c.id_compra and c.id_sucursal=cd.id_sucursal) " & _
                                   "where  c.status=1 and ID_ARTICULO=a.id_articulo  " & _
-                                  " AND c.fechaalta between date('" & FechaInicio & "') and" & _
+                                  " AND c.fechaalta >= date('" & FechaInicio & "') and c.fechaalta <" & _
                                   " date_add(date('" & FechaFin & "'), interval 1 day))) is not null " & _
                                   " order by a.id_tipoarticulo,a.clave; ")
                 If dr.HasRows Then
@@ -114,14 +114,14 @@ Public Class FormReporteComprasArticulos
                 ' @FRECUENCIA being set earlier in the same row.
                 dr = cnx.consulta(" SELECT p.id_proveedor,p.HOMOCLAVE,p.NOMBRE , " & _
                                   " @FRECUENCIA := (select count(id_compra) from compra where id_proveedor=p.id_proveedor and status=1 AND fechaalta " & _
-                                  "between date('" & FechaInicio & "') and" & _
+                                  ">= date('" & FechaInicio & "') and fechaalta <" & _
                                   " date_add(date('" & FechaFin & "'), interval 1 day)) as FRECUENCIA, " & _
                                   " @TOTAL := (select if(mod(SUM(TOTAL),1) > 0,truncate(SUM(TOTAL),2),truncate(SUM(TOTAL),2)) from compra where id_proveedor=p.id_proveedor and status=1 " & _
-                                  " AND fechaalta between date('" & FechaInicio & "') and" & _
+                                  " AND fechaalta >= date('" & FechaInicio & "') and fechaalta <" & _
                                   " date_add(date('" & FechaFin & "'), interval 1 day)) as TOTAL, " & _
                                   " @MEDIA := if(mod((@TOTAL / @FRECUENCIA),1) > 0,truncate((@TOTAL / @FRECUENCIA),2),truncate((@TOTAL / @FRECUENCIA),2)) AS MEDIA " & _
                                   " FROM PROVEEDOR p WHERE p.INSUMO = 1 AND  (select if(mod(SUM(TOTAL),1) > 0,truncate(SUM(TOTAL),2),truncate(SUM(TOTAL),2)) from compra where id_proveedor=p.id_proveedor and status=1 " & _
-                                  " AND fechaalta between date('" & FechaInicio & "') and" & _
+                                  " AND fechaalta >= date('" & FechaInicio & "') and fechaalta <" & _
                                   " date_add(date('" & FechaFin & "'), interval 1 day)) " & _
                                   " IS NOT NULL  ;")
                 If dr.HasRows Then
@@ -138,8 +138,9 @@ Public Class FormReporteComprasArticulos
                 Totales(True)
             End If
         Catch ex
-            ' Errors are only logged, and the grids stay cleared.
+            ' Errors are logged and shown to the user, and the grids stay cleared.
             cnx.Log(ex.Message, Me.Name, "MostrarReporte")
+            ShowMessage.ShowMsg("Error al generar el reporte: " & ex.Message, ShowMsgImage.Critical)
         End Try
     End Sub
 
@@ -171,9 +172,8 @@ Public Class FormReporteComprasArticulos
     End Sub
 
     Private Sub TSExcel_Click(sender As Object, e As EventArgs) Handles TSExcel.Click
-        ' The grid to export is chosen from the radio state at export time, not from the last
-        ' search.
-        If RadioArticulo.Checked = True Then
+        ' The grid to export is the one currently shown, set by the last search.
+        If DataGridArt.Visible = True Then
             funciones.GuardarExcel(ProgressBarAreas, DataGridArt, lblPorcentaje, "", True, True)
         Else
             funciones.GuardarExcel(ProgressBarAreas, DataGridProveedor, lblPorcentaje, "", True, True)
