@@ -81,6 +81,7 @@ Public Class FormReporteComprasPorAreas
             cnx.Desconectar()
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "MostrarCompra()")
+            ShowMessage.ShowMsg("No se pudo consultar las compras: " & ex.Message, ShowMsgImage.Critical)
         End Try
     End Sub
     ''' <summary>
