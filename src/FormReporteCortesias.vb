@@ -28,6 +28,8 @@ Public Class FormReporteCortesias
         ElseIf CheckNoCanjeado.Checked Then
             CheckFechaCanje.Enabled = False
             CheckSucursal.Enabled = False
+            CheckFechaCanje.Checked = False
+            CheckSucursal.Checked = False
             CheckCanjeado.Checked = False
         End If
         ' The combo must be filled and given a selection before ReporteCortesia runs, because the
@@ -59,10 +61,10 @@ Public Class FormReporteCortesias
         fechainicio = funciones.ConvertirFechaaMysql(DateInicio.Text)
         fechafin = funciones.ConvertirFechaaMysql(DateFin.Text)
 
-        ' The end bound is the day after the picked end date, so picking day 10 ends the range at
-        ' midnight starting day 11 and keeps every hour of day 10.
-        If CheckFechaAlta.Checked Then whereadicional += "  and c.fechaalta between date('" + fechainicio + "') and date_add(date('" + fechafin + "'), interval 1 day) "
-        If CheckFechaCanje.Checked Then whereadicional += "  and c.fechacanje between date('" + fechainicio + "') and date_add(date('" + fechafin + "'), interval 1 day) "
+        ' The end bound is the day after the picked end date, excluded, so picking day 10 ends the range
+        ' before midnight starting day 11 and keeps every hour of day 10.
+        If CheckFechaAlta.Checked Then whereadicional += "  and c.fechaalta >= date('" + fechainicio + "') and c.fechaalta < date_add(date('" + fechafin + "'), interval 1 day) "
+        If CheckFechaCanje.Checked Then whereadicional += "  and c.fechacanje >= date('" + fechainicio + "') and c.fechacanje < date_add(date('" + fechafin + "'), interval 1 day) "
 
         If CheckSucursal.Checked Then whereadicional = whereadicional & " and c.id_sucursalcanje = " & ComboSucursal.SelectedValue & " "
 
