@@ -91,13 +91,13 @@ Public Class FormReporteCuentasPagadas
                          " left join compra c ON (c.id_compra = cp.id_compra and c.id_sucursal = cp.ID_SUCURSAL)" & _
                          " left join compradetalle cd ON (c.id_compra = cd.id_compra and c.id_sucursal = cd.id_comprasucursal)" & _
                          " left join tipoarticulo t2 ON (cd.id_tipoarticulo = t2.id_tipoarticulo)" & _
-                         " WHERE PAGADO = 1 and date(cp.fechapago) between '" & inicio & "' and '" & final & "' group by p.id_proveedor order by p.id_proveedor;")
+                         " WHERE PAGADO = 1 and date(cp.fechapago) between '" & inicio & "' and '" & final & "' " & filtroproveedor & " group by p.id_proveedor order by p.id_proveedor;")
                 proveedorcuentas = cnx.DataTable("SELECT p.id_proveedor, p.razonsocial, truncate((cp.importe), 2), truncate((cp.descuento), 2), truncate((cp.iva), 2), truncate((cp.total), 2), @costo:=sum(if(t2.costo = 1, (cd.importe + cd.iva), if(t2.costo is null and t2.gasto is null, truncate(cp.total, 2), 0))) as 'Costo', @Gasto:=sum(if(t2.gasto = 1, (cd.importe + cd.iva), 0)) as 'Gasto' " & _
                                               "FROM cuentaporpagar cp inner join proveedor p ON (cp.id_proveedor = p.id_proveedor) " & _
                                               "left join compra c ON (c.id_compra = cp.id_compra and c.id_sucursal = cp.ID_SUCURSAL) " & _
                                               "left join compradetalle cd ON (c.id_compra = cd.id_compra and c.id_sucursal = cd.id_comprasucursal) " & _
                                               "left join tipoarticulo t2 ON (cd.id_tipoarticulo = t2.id_tipoarticulo) " & _
-                                              "WHERE PAGADO = 1 and date(cp.fechapago) between '" & inicio & "' and '" & final & "' group by id_cuentaporpagar order by p.id_proveedor;")
+                                              "WHERE PAGADO = 1 and date(cp.fechapago) between '" & inicio & "' and '" & final & "' " & filtroproveedor & " group by id_cuentaporpagar order by p.id_proveedor;")
                 For Each row1 As DataRow In proveedores.Rows
                     Dim id As Integer = row1(0)
                     For Each row2 As DataRow In proveedorcuentas.Rows
@@ -179,7 +179,7 @@ Public Class FormReporteCuentasPagadas
                     Dim textoproveedor As String = txtProveedor.Text.Replace("\", "\\").Replace("'", "''")
                     mClassProveedor.LlenarGrid(cnx.DataTable(" SELECT id_proveedor AS clave,nombre,razonsocial,homoclave,email FROM proveedor " & _
                                                              " WHERE status=1 AND insumo = 1 AND " & _
-                                                             " nombre LIKE '%" & textoproveedor & "%' OR razonsocial LIKE '%" & textoproveedor & "%' ORDER BY id_proveedor;"))
+                                                             " (nombre LIKE '%" & textoproveedor & "%' OR razonsocial LIKE '%" & textoproveedor & "%') ORDER BY id_proveedor;"))
                     mClassProveedor.m_DataGridView.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
                     mClassProveedor.showList()
                 Else
