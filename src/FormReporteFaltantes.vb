@@ -330,6 +330,8 @@ Public Class FormReporteFaltantes
         Catch ex As Exception
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "llenadoGrid()")
+            funciones.quitarSplashEspera()
+            Me.Enabled = True
         End Try
 
     End Sub
