@@ -67,10 +67,12 @@ Public Class FormReporteGastoDiario
             Leer.Close()
             cnx.Desconectar()
         Catch ex As MySqlException
-            ' Failures are only logged, which leaves the grid empty.
+            ' Failures are logged and shown to the user.
             cnx.Log(ex.Message, Me.Name, "MostrarReporteGasto")
+            ShowMessage.ShowMsg(ex.Message, ShowMsgImage.Critical)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "MostrarReporteGasto")
+            ShowMessage.ShowMsg(ex.Message, ShowMsgImage.Critical)
         End Try
     End Sub
 
