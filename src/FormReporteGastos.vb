@@ -217,11 +217,13 @@ Public Class FormReporteGastos
             Next
 
         Catch ex As MySqlException
-            ' Errors are logged and swallowed, so a type whose query fails adds no rows, or only
+            ' Errors are logged and shown to the user, so a type whose query fails adds no rows, or only
             ' those copied before the failure. The search goes on with the next type.
             cnx.Log(ex.Message, Me.Name, "LlenarGrid")
+            ShowMessage.ShowMsg("No se pudo obtener el tipo de gasto " & GASTO & ". Los totales mostrados están incompletos.", ShowMsgImage.Alert)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "LlenarGrid")
+            ShowMessage.ShowMsg("No se pudo obtener el tipo de gasto " & GASTO & ". Los totales mostrados están incompletos.", ShowMsgImage.Alert)
         End Try
     End Sub
     ''' <summary>
@@ -373,8 +375,8 @@ Public Class FormReporteGastos
                                     "left join proveedor p on (cg.id_proveedor = p.id_proveedor)  " + _
                                     "where cgd.id_gastoempresa = (select ID_GASTOEMPRESA from gastoempresa where empresa='" & campoSql & "')  " & _
                                     " and cg.status=1 and id_gasto = (select id_gasto from gasto where gasto='" & cadenaSql & "') " + _
-                                    " and date(cg.fechaalta) between date('" & funciones.ConvertirFechaaMysql(DateTimeInicio.Value) & "')  " & _
-                                    " and date_add(date('" & funciones.ConvertirFechaaMysql(DateTimeFin.Value) & "'), interval 1 day) ; ")
+                                    " and date(cg.fechapago) between date('" & funciones.ConvertirFechaaMysql(DateTimeInicio.Value) & "')  " & _
+                                    " and date('" & funciones.ConvertirFechaaMysql(DateTimeFin.Value) & "') and cgd.status=1 ; ")
             If myReader.HasRows Then
                 While myReader.Read
                     DataDetalles.Rows.Add(myReader.GetValue(0), myReader.GetValue(1), myReader.GetValue(2), myReader.GetValue(3), myReader.GetValue(4))
@@ -410,8 +412,8 @@ Public Class FormReporteGastos
                                         "inner join proveedor p on (p.id_proveedor = gp.id_proveedor)   " + _
                                         "inner join cuentaporpagar cp3 on (cp3.id_compra = c3.id_compra and cp3.id_sucursal = c3.id_sucursal)  " + _
                                         "where t3.costo = 0   and c3.status=1  and gp.ID_GASTO=(select id_gasto from gasto where gasto='" & cadenaSql & "') " + _
-                                        " and /*c3.fechaalta*/ cp3.fechapago between date('" & funciones.ConvertirFechaaMysql(DateTimeInicio.Value) & "') " & _
-                                        " and date_add(date('" & funciones.ConvertirFechaaMysql(DateTimeFin.Value) & "'), interval 1 day) group by c3.ID_COMPRA ")
+                                        " and /*c3.fechaalta*/ date(cp3.fechapago) between date('" & funciones.ConvertirFechaaMysql(DateTimeInicio.Value) & "') " & _
+                                        " and date('" & funciones.ConvertirFechaaMysql(DateTimeFin.Value) & "') group by c3.ID_COMPRA ")
                 If myReader.HasRows Then
                     While myReader.Read
                         DataDetalles.Rows.Add(myReader.GetValue(0), myReader.GetValue(1), myReader.GetValue(2), myReader.GetValue(3), myReader.GetValue(4))
