@@ -92,6 +92,8 @@ Public Class FormReporteGastosAcreedores
         Dim Fecha1 As String = funciones.ConvertirFechaaMysql(DateIngresoInicio.Text)
         Dim Fecha2 As String = funciones.ConvertirFechaaMysql(DateIngresoFin.Text)
         Limpiar()
+        Dim filtroProveedor As String = ""
+        If lblIDProveedor.Text.Length > 0 Then filtroProveedor = " and p.id_proveedor = '" + lblIDProveedor.Text + "' "
 
         Dim dr As MySqlDataReader = cnx.consulta("select p.id_proveedor, p.nombre as proveedor, " + _
                      "  @costo := 0 as costo, " + _
@@ -99,9 +101,9 @@ Public Class FormReporteGastosAcreedores
                      "   from compragastodetalle cgd " + _
                      "  inner join compragasto cg on (cg.id_compragasto = cgd.id_compragasto and cg.ID_SUCURSAL=cgd.id_compragastosucursal) " + _
                      " where cg.id_proveedor = p.id_proveedor and cg.status=1 and cgd.status=1 " + _
-                     " and cg.fechaalta between date('" + Fecha1 + "') and date_add(date('" + Fecha2 + "'), interval 1 day)  ),0)  as gasto, " + _
+                     " and cg.fechaalta >= date('" + Fecha1 + "') and cg.fechaalta < date_add(date('" + Fecha2 + "'), interval 1 day)  ),0)  as gasto, " + _
                       "  ifnull(truncate(@costo + @gasto,4),0) as total " + _
-                     " from  proveedor p  where p.STATUS=1 group by p.id_proveedor;")
+                     " from  proveedor p  where p.STATUS=1 " + filtroProveedor + " group by p.id_proveedor;")
 
         If (dr.HasRows) Then
             While dr.Read
