@@ -50,8 +50,8 @@ Public Class FormReporteGraficoVentasCallCenter
             sFecha2 = funciones.ConvertirFechaaMysql(fecha2.Value)
             horaI = funciones.ConvertirHoraaMysql(hora1.Value)
             horaF = funciones.ConvertirHoraaMysql(hora2.Value)
-            Dim ho1 As String = String.Format("{0:HH:mm tt}", hora1.Value)
-            Dim ho2 As String = String.Format("{0:HH:mm tt}", hora2.Value)
+            Dim ho1 As String = String.Format("{0:hh:mm tt}", hora1.Value)
+            Dim ho2 As String = String.Format("{0:hh:mm tt}", hora2.Value)
             Chart1.Titles.Clear()
             ' "0" is the all-users row added in limpiar. Every other value is
             ' "id_usuario-id_sucursal", matched against the same concat in the query.
@@ -124,9 +124,9 @@ Public Class FormReporteGraficoVentasCallCenter
             End With
 
         Catch ex As Exception
-            ' Errors are only logged. The grid may be left partly filled with no message to the
-            ' user.
+            ' Errors are logged and shown to the user. The grid may be left partly filled.
             cnx.Log(ex.Message, Me.Name, "grafico()")
+            ShowMessage.ShowMsg(ex.Message, ShowMsgImage.Critical)
         End Try
     End Sub
     Private Sub FormReporteGraficoVentasCallCenter_Load(sender As Object, e As EventArgs) Handles Me.Load
