@@ -51,14 +51,14 @@ Public Class FormReporteIncidenciasSucursal
                     ' Adds one column per day, named by its MySQL date string, holding 1 when the
                     ' incident date matches that day and null otherwise. A range from the 3rd to
                     ' the 5th gives three day columns.
-                    sus = sus & ", if(date(i.fechaalta)='" & funciones.ConvertirFechaaMysql(aux1) & "',1,null) as '" & funciones.ConvertirFechaaMysql(aux1) & "' "
+                    sus = sus & ", max(if(date(i.fechaalta)='" & funciones.ConvertirFechaaMysql(aux1) & "',1,null)) as '" & funciones.ConvertirFechaaMysql(aux1) & "' "
                     aux1 = aux1.AddDays(1)
                 End While
             End If
 
             ' Gives one row per user and branch pair. ASISTENCIAS stays null, not zero, when the
             ' employee has no incident row.
-            today = "select trim(concat(ifnull(u.apellido,''),' ',u.nombre)) as NOMBRE " & sus & ", if(i.id_incidencias_sucursal is null,null,count(i.id_incidencias_sucursal)) as ASISTENCIAS from usuario u left join incidencias_sucursal i on (i.id_usuario=u.id_usuario and i.id_usuariosucursal=u.id_sucursal) where u.status=1 " & where & " group by concat(u.id_usuario,'-',u.id_sucursal) order by nombre asc; "
+            today = "select trim(concat(ifnull(u.apellido,''),' ',u.nombre)) as NOMBRE " & sus & ", if(i.id_incidencias_sucursal is null,null,count(i.id_incidencias_sucursal)) as ASISTENCIAS from usuario u left join incidencias_sucursal i on (i.id_usuario=u.id_usuario and i.id_usuariosucursal=u.id_sucursal and date(i.fechaalta) between '" & funciones.ConvertirFechaaMysql(Convert.ToDateTime(date1.Value)) & "' and '" & funciones.ConvertirFechaaMysql(Convert.ToDateTime(date2.Value)) & "') where u.status=1 " & where & " group by concat(u.id_usuario,'-',u.id_sucursal) order by nombre asc; "
 
             DataGridView1.DataSource = cnx.DataTable(today)
 
