@@ -57,6 +57,8 @@ Public Class FormReporteMermaArea
                 AlternarColores()
             Catch ex As Exception
                 cnx.Log(ex.Message, Me.Name, "TSGenerar_Click")
+                dgvMerma.DataSource = Nothing
+                ShowMessage.ShowMsg("No se pudo generar el reporte.", ShowMsgImage.Alert)
             End Try
         End If
     End Sub
@@ -106,7 +108,7 @@ Public Class FormReporteMermaArea
     Private Sub txtArticulo_TextChanged(sender As Object, e As EventArgs) Handles txtArticulo.TextChanged
         Try
             With mClassArticulo
-                If ComboArea.SelectedIndex = -1 Then ' Si no ha seleccionado el sucursal a la que hará la venta ...
+                If ComboArea.SelectedIndex <= 0 Then ' Si no ha seleccionado el sucursal a la que hará la venta ...
                     If txtArticulo.Text <> "" Then ' Asegura que si no ha seleccionado contenga algo antes de mostrar el mensaje
                         ShowMessage.ShowMsg("Seleccione la sucursal a la que se hará la venta interna. Por favor.", ShowMsgImage.Alert)
                         txtArticulo.Text = "" ' Borra el mensaje del cuadro de texto Nombre Articulo
