@@ -159,6 +159,10 @@ Public Class FormReporteMovimientodeCuentas
             filtroSaldoInicial = ""
         End If
 
+        If ComboCuenta.SelectedValue Is Nothing Then
+            Exit Sub
+        End If
+
         filtro = " and (tc.id_tesoreriacuentamovimiento = " & ComboCuenta.SelectedValue & " or tc.id_tesoreriacuentadeposito = " & ComboCuenta.SelectedValue & ")"
 
         filtroEntrada = " and tc.id_tesoreriacuentamovimiento = " & ComboCuenta.SelectedValue & " and @cargo =0 "
