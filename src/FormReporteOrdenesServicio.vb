@@ -133,7 +133,7 @@ Public Class FormReporteOrdenesServicio
         Try
             For Each row As DataGridViewRow In gridReporte.Rows
                 With row
-                    Select Case (.Cells("ESTADO").Value)
+                    Select Case (Convert.ToString(.Cells("ESTADO").Value))
                         Case ("ACTIVO")
                             .DefaultCellStyle.BackColor = Color.IndianRed
                             .DefaultCellStyle.ForeColor = Color.White
