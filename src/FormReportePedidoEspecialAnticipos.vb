@@ -97,6 +97,17 @@ Public Class FormReportePedidoEspecialAnticipos
         End Try
     End Function
 
+    Private Function IdArticuloSeleccionado() As String
+        Dim encontrado As String = ""
+        For Each rw As DataRow In DataTableArticulos(True).Rows
+            If Trim(rw("nombre").ToString()) = Trim(txtArticulo.Text) Then
+                If rw("id_articulo").ToString() = lblIDArt.Text Then Return lblIDArt.Text
+                If encontrado = "" Then encontrado = rw("id_articulo").ToString()
+            End If
+        Next
+        Return encontrado
+    End Function
+
     Private Sub txtArticulo_TextChanged(sender As Object, e As EventArgs) Handles txtArticulo.TextChanged
         Try
             ' When the flag is True, one text change does not open the list. The flag is cleared
@@ -147,6 +158,8 @@ Public Class FormReportePedidoEspecialAnticipos
             ShowMessage.ShowMsg("SELEECIONE UN ARTICULO PARA BUSCAR")
             Exit Sub
         End If
+
+        lblIDArt.Text = IdArticuloSeleccionado()
 
         Dim fechas As String = ""
         Dim estatus As String = ""
@@ -230,8 +243,8 @@ Public Class FormReportePedidoEspecialAnticipos
             CasesHoras &= " ,SUM(CASE WHEN TIME(p.fechaentrega) = '" & funciones.ConvertirHoraaMysql(rw(0)) & "' THEN a.anticipo /*ELSE 0*/ END) AS '" & rw(0) & "'"
         Next
 
-        ' lblIDArt is filled by the search dialog, which maps column 0 to the label and column 1
-        ' to the text box. Results are grouped one row per destination branch.
+        ' lblIDArt holds the id of the article whose name is in the text box, resolved before the
+        ' search. Results are grouped one row per destination branch.
         sql = "SELECT s.nombre AS 'ENVIADO A'" & CasesHoras & " FROM pedidoespecial p INNER JOIN pedidoespecialdetalle pd ON pd.id_pedidoespecial = p.id_pedidoespecial AND pd.id_pedidoespecialsucursal = p.id_sucursal INNER JOIN anticipos a on a.id_pedidoespecial = p.id_pedidoespecial AND a.id_pedidoespecialsucursal = p.id_sucursal  INNER JOIN sucursal s ON s.id_sucursal = p.id_sucursalenviar WHERE s.venta = 1 " & sucursal & fechas & estatus & " AND p.status = 1 AND a.anticipo > 0 AND pd.id_articulo = '" & lblIDArt.Text & "' GROUP BY p.id_sucursalenviar;"
         Dim data2 As DataTable = cnx.DataTable(sql)
 
