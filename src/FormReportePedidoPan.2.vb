@@ -166,7 +166,9 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 1 DAY)) AS INVENTARIO
             ' total stays "0" when there is no food truck row.
             For Each row As DataRow In informacion.Rows
                 If row(0) = "FOOD TRUCK" Then
-                    If row(2) <> "Sin inventario" Then
+                    If row(2) = "No se necesita pan" Then
+                        total = "0"
+                    ElseIf row(2) <> "Sin inventario" Then
                         total = row(2)
                     Else
                         total = "Sin inventario"
@@ -178,9 +180,14 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 1 DAY)) AS INVENTARIO
                     row(0) = "BICENTENARIO/FOOD TRUCK"
                     If row(2) <> "Sin inventario" Then
                         If total <> "Sin inventario" Then
-                            row(2) += CInt(total)
-                            ' The loaf count is recomputed from the merged bag count.
-                            row(1) = row(2) * 6
+                            If row(2) = "No se necesita pan" AndAlso CInt(total) > 0 Then
+                                row(2) = "0"
+                            End If
+                            If row(2) <> "No se necesita pan" Then
+                                row(2) += CInt(total)
+                                ' The loaf count is recomputed from the merged bag count.
+                                row(1) = row(2) * 6
+                            End If
                         Else
                             row(0) += " *FT sin inventario"
                         End If
@@ -218,8 +225,10 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 1 DAY)) AS INVENTARIO
             funciones.AlternarColoresGrid(dgvPedido)
 
         Catch ex As Exception
-            ' Errors are only logged, and no message is shown.
+            ' Errors are logged, the grid is cleared and a message is shown.
+            dgvPedido.DataSource = Nothing
             cnx.Log(ex.Message, Name, "Buscar")
+            ShowMessage.ShowMsg("No se pudo generar el pedido: " & ex.Message)
         End Try
 
         funciones.quitarSplashEspera()
