@@ -183,7 +183,7 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 1 DAY)) AS INVENTARIO
             For Each sucursal In informacion.Rows
                 If sucursal(0) = "FOOD TRUCK" Then
                     If sucursal(2) <> "Sin inventario" Then
-                        numerocolumnas = sucursal(2)
+                        numerocolumnas = If(sucursal(2) = "No se necesita", "0", sucursal(2))
                     Else
                         numerocolumnas = "Sin inventario"
                     End If
@@ -195,7 +195,7 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 1 DAY)) AS INVENTARIO
                     sucursal(0) = "BICENTENARIO/FOOD TRUCK"
                     If sucursal(2) <> "Sin inventario" Then
                         If numerocolumnas <> "Sin inventario" Then
-                            sucursal(2) = sucursal(2) + CInt(numerocolumnas)
+                            sucursal(2) = If(sucursal(2) = "No se necesita", 0, sucursal(2)) + CInt(numerocolumnas)
                             ' Bread is recomputed from the combined bags.
                             sucursal(1) = sucursal(2) * 6
                         Else
