@@ -53,7 +53,7 @@ Partial Public Class FormReportePedidoPan
             Me.Enabled = False
             FormPrincipal.bgwEspera.RunWorkerAsync()
 
-            ' For a date D, movements from D-28 through D-5 count. Each weekday sum is divided by
+            ' For a date D, movements from D-28 through D-5 (D-3 on Saturday) count. Each weekday sum is divided by
             ' 4 and rounded up, e.g. 10+12+9+11 = 42 / 4 = 10.5 -> 11. Branches with no movements
             ' still get a row of zeros through the LEFT JOIN.
             sql = "DROP TEMPORARY TABLE IF EXISTS tmp_inventario;
@@ -68,7 +68,7 @@ ON i.id_inventariomovimiento = id.id_inventariomovimiento AND i.id_sucursal = id
 WHERE i.status = 1 AND id.status = 1
 AND i.id_tipomovimientoinventario = 15
 AND id.id_articulo = 217
-AND DATE(i.fechaalta) BETWEEN (DATE_SUB('" & fecha & "', INTERVAL 28 DAY)) AND (DATE_ADD(DATE_SUB('" & fecha & "', INTERVAL 7 DAY), INTERVAL 2 DAY));
+AND DATE(i.fechaalta) BETWEEN (DATE_SUB('" & fecha & "', INTERVAL 28 DAY)) AND (DATE_ADD(DATE_SUB('" & fecha & "', INTERVAL 7 DAY), INTERVAL " & indiceDiaSiguiente & " DAY));
 SELECT
 s.nombre AS SUCURSAL,
 CEIL((SUM(CASE WHEN DAYOFWEEK(i.fechaalta) IN (" & dias(0) & ") THEN i.cantidad ELSE 0 END) / 4)) AS " & diasTexto(0) & ",
@@ -291,9 +291,12 @@ AND DATE('" + fechaNueva + "') BETWEEN ap.fecha_inicio AND ap.fecha_fin"
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "panColchon")
+            funciones.quitarSplashEspera()
+            dgvPedido.DataSource = Nothing
+            ShowMessage.ShowMsg("No se pudo generar el pedido.")
         End Try
 
-        ' Also runs after a caught exception, since the Catch only logs.
+        ' Also runs after a caught exception.
         funciones.quitarSplashEspera()
     End Sub
 
