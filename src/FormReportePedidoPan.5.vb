@@ -216,6 +216,9 @@ AND DATE('" & fecha & "') BETWEEN ap.fecha_inicio AND ap.fecha_fin"
             funciones.AlternarColoresGrid(dgvPedido)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Tortilla")
+            funciones.quitarSplashEspera()
+            dgvPedido.DataSource = Nothing
+            ShowMessage.ShowMsg("No se pudo generar el pedido.")
         End Try
 
     End Sub
