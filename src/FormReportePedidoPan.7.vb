@@ -205,6 +205,9 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 2 DAY)) AS INVENTARIO
 
         Catch ex As Exception
             cnx.Log(ex.Message, Name, "Buscar")
+            funciones.quitarSplashEspera()
+            dgvPedido.DataSource = Nothing
+            ShowMessage.ShowMsg("No se pudo generar el pedido.")
         End Try
 
         ' This runs after the Catch, so the splash is removed on errors too.
@@ -255,23 +258,23 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 2 DAY)) AS INVENTARIO
 
             If reporte.Rows.Count > 0 Then
 
-                Dim cr As New CRPedidoPan
+                Using cr As New CRPedidoPan
                 cr.Refresh()
 
-                diaSemana = dtpFecha.Value.DayOfWeek.ToString()
+                diaSemana = fechaActiva.DayOfWeek.ToString()
 
                 ' Only Saturday, Wednesday and Friday produce a report, and any other day exits
                 ' silently. A Saturday title spans Monday to Wednesday.
                 Select Case diaSemana
                     Case = "Saturday"
-                        fechaA = funciones.ConvertirFechaaMysql(dtpFecha.Value.AddDays(2))
-                        fechaB = funciones.ConvertirFechaaMysql(dtpFecha.Value.AddDays(4))
+                        fechaA = funciones.ConvertirFechaaMysql(fechaActiva.AddDays(2))
+                        fechaB = funciones.ConvertirFechaaMysql(fechaActiva.AddDays(4))
                     Case = "Wednesday"
-                        fechaA = funciones.ConvertirFechaaMysql(dtpFecha.Value.AddDays(1))
-                        fechaB = funciones.ConvertirFechaaMysql(dtpFecha.Value.AddDays(2))
+                        fechaA = funciones.ConvertirFechaaMysql(fechaActiva.AddDays(1))
+                        fechaB = funciones.ConvertirFechaaMysql(fechaActiva.AddDays(2))
                     Case = "Friday"
-                        fechaA = funciones.ConvertirFechaaMysql(dtpFecha.Value.AddDays(1))
-                        fechaB = funciones.ConvertirFechaaMysql(dtpFecha.Value.AddDays(2))
+                        fechaA = funciones.ConvertirFechaaMysql(fechaActiva.AddDays(1))
+                        fechaB = funciones.ConvertirFechaaMysql(fechaActiva.AddDays(2))
                     Case Else
                         Exit Sub
                 End Select
@@ -282,6 +285,7 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 2 DAY)) AS INVENTARIO
                 cr.SetDataSource(reporte)
                 FormReporte.CrystalReportViewer1.ReportSource = cr
                 FormReporte.ShowDialog()
+                End Using
             Else
                 ShowMessage.ShowMsg("No existe información.", ShowMsgImage.Alert)
             End If
@@ -300,15 +304,16 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 2 DAY)) AS INVENTARIO
 
             If reporte.Rows.Count > 0 Then
 
-                Dim cr As New CRPedidoTortilla
+                Using cr As New CRPedidoTortilla
                 cr.Refresh()
-                fecha = funciones.ConvertirFechaaMysql(dtpFecha.Value)
+                fecha = funciones.ConvertirFechaaMysql(fechaActiva)
                 CType(cr.ReportDefinition.ReportObjects("txtUsuario"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = Usuario
                 CType(cr.ReportDefinition.ReportObjects("txtTitulo"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = "Pedido de Tortilla del día " & fecha & tituloAumento
 
                 cr.SetDataSource(reporte)
                 FormReporte.CrystalReportViewer1.ReportSource = cr
                 FormReporte.ShowDialog()
+                End Using
             Else
                 ShowMessage.ShowMsg("No existe información.", ShowMsgImage.Alert)
             End If
@@ -327,15 +332,16 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 2 DAY)) AS INVENTARIO
 
             If reporte.Rows.Count > 0 Then
 
-                Dim cr As New CRPedidoBaguette
+                Using cr As New CRPedidoBaguette
                 cr.Refresh()
-                fecha = funciones.ConvertirFechaaMysql(dtpFecha.Value)
+                fecha = funciones.ConvertirFechaaMysql(fechaActiva)
                 CType(cr.ReportDefinition.ReportObjects("txtUsuario"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = Usuario
                 CType(cr.ReportDefinition.ReportObjects("txtTitulo"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = "Pedido de Baguette del día " & fecha
 
                 cr.SetDataSource(reporte)
                 FormReporte.CrystalReportViewer1.ReportSource = cr
                 FormReporte.ShowDialog()
+                End Using
             Else
                 ShowMessage.ShowMsg("No existe información.", ShowMsgImage.Alert)
             End If
@@ -381,8 +387,8 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fecha & "', INTERVAL 2 DAY)) AS INVENTARIO
     Private Sub TSImprimir_Click(sender As Object, e As EventArgs) Handles TSImprimir.Click
 
         If dgvPedido.Rows.Count > 0 Then
-            ' Printing follows the product selected now, not the one stored in producto.
-            Select Case cmbProducto.SelectedItem
+            ' Printing follows the product stored in producto when the order was built.
+            Select Case cmbProducto.Items(producto)
                 Case "PAN COLCHON"
                     ImprimirPan()
                 Case "TORTILLA"
