@@ -93,16 +93,18 @@ ORDER BY s.nombre"
             If nombreDia <> "Saturday" Then
                 ' The zero rows give every active selling branch except 26 a row. A branch without
                 ' yesterday's count then sums to 0 instead of dropping out.
-                consulta = "SELECT SUCURSAL, SUM(INVENTARIO) AS INVENTARIO FROM
+                consulta = "SELECT SUCURSAL, SUM(INVENTARIO) AS INVENTARIO, SUM(REGISTROS) AS REGISTROS FROM
 (SELECT
 s.nombre AS SUCURSAL,
-0 AS INVENTARIO
+0 AS INVENTARIO,
+0 AS REGISTROS
 FROM sucursal s
 WHERE s.status = 1 AND s.venta = 1 AND s.id_sucursal <> 26
 UNION ALL
 SELECT
 s.nombre AS SUCURSAL,
-ROUND(i.fisico) AS INVENTARIO
+ROUND(i.fisico) AS INVENTARIO,
+1 AS REGISTROS
 FROM inventariofisico i
 INNER JOIN sucursal s ON i.id_sucursal = s.id_sucursal
 WHERE i.status = 1 AND s.status = 1 AND s.venta = 1
@@ -112,8 +114,8 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fechaReporte & "', INTERVAL 1 DAY)) AS INV
                 inventario = cnx.DataTable(consulta)
 
                 ' Rows are matched by name below, not by position. The calculation only proceeds
-                ' when both tables have the same number of rows.
-                If informacion.Rows.Count = inventario.Rows.Count Then
+                ' when every listed selling branch has a count for yesterday.
+                If Not FaltaInventario() Then
                     For Each fila As DataRow In informacion.Rows
                         Dim filasInventario() As DataRow
 
@@ -208,13 +210,25 @@ AND DATE(i.fechaalta) = DATE_SUB('" & fechaReporte & "', INTERVAL 1 DAY)) AS INV
 
             funciones.AlternarColoresGrid(dgvPedido)
         Catch ex As Exception
-            ' Errors are only logged and the user sees no message. If the failure comes before the
-            ' grid is bound, the grid keeps what it showed before.
+            ' Errors are logged, the user sees a message and the grid is cleared.
             cnx.Log(ex.Message, Me.Name, "Buscar")
+            dgvPedido.DataSource = Nothing
+            Call ShowMessage.ShowMsg("No se pudo generar el pedido.")
         End Try
 
         funciones.quitarSplashEspera()
     End Sub
+
+
+    Private Function FaltaInventario() As Boolean
+        For Each fila As DataRow In informacion.Rows
+            Dim filasInventario() As DataRow = inventario.Select("SUCURSAL = '" & fila(0).ToString().Replace("'", "''") & "'")
+            If filasInventario.Length > 0 AndAlso Convert.ToDecimal(filasInventario(0)("REGISTROS")) = 0 Then
+                Return True
+            End If
+        Next
+        Return False
+    End Function
 
 
     ''' <summary>
