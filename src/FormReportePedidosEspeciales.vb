@@ -180,7 +180,7 @@ Public Class FormReportePedidosEspeciales
             ' @anticipo carries the advance total into FALTANTE in the same row; an order with no
             ' active anticipos gives NULL in both columns.
             QueryBuscarPedidos = "SELECT p.id_pedidoespecial AS 'id_pedidoespecial',p.id_sucursal AS 'sucursal',s.nombre AS 'SUCURSAL ALTA' ,CONCAT(c.nombre,' ',c.apellido) AS CLIENTE ,IFNULL(DATE(p.fechaentrega), '-') AS 'FECHA ENTREGA',IF(pagado = 1, 'PAGADO', 'SIN PAGAR') AS ESTADO ,s2.nombre AS 'ENVIADO A '," &
-                "a.nombre AS 'PRODUCTO',pd.cantidad AS CANTIDAD ,@anticipo := FORMAT((SELECT SUM(anticipo) FROM anticipos WHERE id_pedidoespecial = p.id_pedidoespecial AND " &
+                "a.nombre AS 'PRODUCTO',pd.cantidad AS CANTIDAD ,FORMAT(@anticipo := (SELECT SUM(anticipo) FROM anticipos WHERE id_pedidoespecial = p.id_pedidoespecial AND " &
                 "id_pedidoespecialsucursal = p.id_sucursal AND status = 1),2) AS ANTICIPO ,p.pagototal AS TOTAL,FORMAT((p.pagototal - @anticipo),2) AS FALTANTE,IFNULL(p.observaciones,'-') AS OBSERVACIONES " &
                 "FROM pedidoespecial p " &
                 "INNER JOIN pedidoespecialdetalle pd ON pd.id_pedidoespecial = p.id_pedidoespecial AND pd.id_pedidoespecialsucursal = p.id_sucursal " &
