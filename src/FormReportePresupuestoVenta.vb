@@ -60,6 +60,7 @@ Public Class FormReportePresupuestoVenta
             funciones.quitarSplashEspera()
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Buscar")
+            funciones.quitarSplashEspera()
         End Try
     End Sub
     Private Sub buscarPeriodos()
@@ -72,9 +73,9 @@ Public Class FormReportePresupuestoVenta
             Dim año As Integer = Now.AddDays(-1).Year
             Dim sql As String = "CALL periodopresupuestoventa('" & mes & "', '" & año & "');"
             Dim dt As DataTable = cnx.DataTable(sql)
-            ' With no rows the grid keeps whatever it showed before. The print button then still
-            ' sees those old rows.
+            ' With no rows the grid is cleared, so the print button then prints only the budget.
             If dt.Rows.Count <= 0 Then
+                dgvPeriodos.DataSource = Nothing
                 ShowMsg("No se ha registrado información de periodos.", ShowMsgImage.Alert)
                 Exit Sub
             End If
@@ -118,6 +119,9 @@ Public Class FormReportePresupuestoVenta
                     reporte.Database.Tables(0).SetDataSource(dta)
                     FormReporte.CrystalReportViewer1.ReportSource = reporte
                     FormReporte.ShowDialog()
+                    FormReporte.CrystalReportViewer1.ReportSource = Nothing
+                    reporte.Close()
+                    reporte.Dispose()
                     ShowMsg("Presupuesto de Venta Impreso Correctamente", ShowMsgImage.Info)
                 Else
                     ShowMsg("No existe información, verifique por favor.", ShowMsgImage.Alert)
@@ -145,6 +149,9 @@ Public Class FormReportePresupuestoVenta
                 reporte.Subreports("PeriodoPresupuestoVenta").SetDataSource(dta2)
                 FormReporte.CrystalReportViewer1.ReportSource = reporte
                 FormReporte.ShowDialog()
+                FormReporte.CrystalReportViewer1.ReportSource = Nothing
+                reporte.Close()
+                reporte.Dispose()
                 ShowMsg("Presupuesto de Venta Impreso Correctamente", ShowMsgImage.Info)
             End If
         Catch ex As Exception
