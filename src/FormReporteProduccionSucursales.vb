@@ -237,7 +237,9 @@ Public Class FormReporteProduccionSucursales
     End Sub
 
     Private Sub TSGenerar_Click(sender As Object, e As EventArgs) Handles TSGenerar.Click
-        mostrarReporte()
+        If Not mostrarReporte() Then
+            ShowMessage.ShowMsg("OCURRIO UN ERROR AL GENERAR EL REPORTE, LA INFORMACION MOSTRADA PUEDE ESTAR INCOMPLETA.", ShowMsgImage.Alert)
+        End If
     End Sub
 
     Private Sub btnBuscar_Click(sender As Object, e As EventArgs) Handles btnBuscar.Click
