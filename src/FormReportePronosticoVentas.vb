@@ -69,15 +69,28 @@ Public Class FormReportePronosticoVentas
 
             ' Resets state shared across runs. llenado must be False so llenadoGrid rebuilds the
             ' antepasado rows.
+            Dim paginasAnteriores As New List(Of TabPage)
+            For Each pagina As TabPage In Me.tbReporte.TabPages
+                paginasAnteriores.Add(pagina)
+            Next
             Me.tbReporte.TabPages.Clear()
+            For Each pagina As TabPage In paginasAnteriores
+                Dim fuentes As New List(Of Font)
+                For Each c As Control In pagina.Controls
+                    fuentes.Add(c.Font)
+                Next
+                pagina.Dispose()
+                For Each fuente As Font In fuentes
+                    fuente.Dispose()
+                Next
+            Next
             tableGeneral.Clear()
             tableGeneral.Columns.Clear()
             repeticion = False
             repeticion2 = False
             llenado = False
 
-            ' True means a query returned no rows. An exception returns False, and generation
-            ' continues.
+            ' True means a query returned no rows or failed, and generation stops.
             If consulta() = True Then Exit Sub
 
             crearTabs()
@@ -200,7 +213,7 @@ Public Class FormReportePronosticoVentas
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "consulta")
-            Return False
+            Return True
         End Try
 
         Return False
@@ -715,7 +728,7 @@ Public Class FormReportePronosticoVentas
             Me.tbReporte.SelectedIndex = 0
 
         Catch ex As Exception
-            cnx.Log(Me.Name, Me.Name, "seleccionarTodo")
+            cnx.Log(ex.Message, Me.Name, "seleccionarTodo")
         End Try
     End Sub 'ok
 
