@@ -47,8 +47,9 @@ Public Class FormReportePuntero
             End If
             
         Catch ex As Exception
-            ' Errors are only logged here; the user sees no message.
+            ' Errors are logged here and the user is shown a message.
             cnx.Log(ex.Message, Me.Name, "obtenerPunteroSucursales")
+            ShowMessage.ShowMsg("No se pudo obtener la información.", ShowMsgImage.Alert)
         End Try
     End Sub
 
@@ -59,7 +60,7 @@ Public Class FormReportePuntero
             Dim reporteControl As New CRReportePuntero()
             Dim fecha As String = ""
 
-            If dgvPunteroSucursales.Rows.Count > 0 Then
+            If punteroSucursales.Rows.Count > 0 Then
 
                 ' Built from the table of the last load, not read back from the grid.
                 pivotPunteroSucursales = pivotDataTable(punteroSucursales)
@@ -78,6 +79,10 @@ Public Class FormReportePuntero
                 FormReporte.CrystalReportViewer1.ReportSource = reporteControl
 
                 FormReporte.ShowDialog()
+
+                FormReporte.CrystalReportViewer1.ReportSource = Nothing
+                reporteControl.Close()
+                reporteControl.Dispose()
             Else
                 ShowMessage.ShowMsg("No hay información.", ShowMsgImage.Alert)
             End If
