@@ -241,7 +241,7 @@ Public Class FormReporteQuejas
 
                 For j = 0 To dtConsult.Columns.Count - 1
                     ' Adds unnamed grid columns as needed so every pivot column has a cell.
-                    If j >= gridQuejas.Columns.Count - 1 Then
+                    If j >= gridQuejas.Columns.Count Then
                         gridQuejas.Columns.Add("", "")
                     End If
                     gridQuejas(j, pos).Value = dtConsult.Columns(j).ColumnName
@@ -277,7 +277,7 @@ Public Class FormReporteQuejas
             ' by the no-complaints message. The detail table built above is dropped.
             If drSucursal.HasRows Then
                 While drSucursal.Read
-                    sqlrows += " SUM(CASE id_sucursalqueja WHEN " & drSucursal.GetValue(0) & " THEN 1 ELSE 0 end) AS '" & drSucursal.GetValue(1).ToString().Replace("\", "\\").Replace("'", "''") & "',"
+                    sqlrows += " IFNULL(SUM(CASE id_sucursalqueja WHEN " & drSucursal.GetValue(0) & " THEN 1 ELSE 0 end),0) AS '" & drSucursal.GetValue(1).ToString().Replace("\", "\\").Replace("'", "''") & "',"
                 End While
                 drSucursal.Close()
                 cnx.Desconectar()
