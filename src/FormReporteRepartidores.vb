@@ -93,8 +93,10 @@ Public Class FormReporteRepartidores
             funciones.AlternarColoresGrid(DataGridView1)
 
         Catch ex As Exception
-            ' Errors are only logged; the grid keeps its previous contents.
+            ' Errors are logged, the grid is cleared and the user is told the report failed.
             cnx.Log(ex.Message, Me.Name, "TSReporte_Click")
+            DataGridView1.DataSource = Nothing
+            ShowMessage.ShowMsg("No se pudo generar el reporte.", ShowMsgImage.Critical)
         End Try
     End Sub
 
