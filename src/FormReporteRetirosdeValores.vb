@@ -25,7 +25,7 @@ Public Class FormReporteRetirosdeValores
             End If
             sql = "SELECT 
 v.id_valoresretiros AS IDVALORES, 
-s.id_sucursal AS IDSUCURSAL, 
+v.id_sucursalalta AS IDSUCURSAL, 
 s.nombre AS SUCURSAL, 
 CONCAT(u.nombre, ' ', IFNULL(u.apellido, '')) AS 'NOMBRE VALORES', 
 v.totalentregado AS 'ENTREGADOS EN SUC', 
@@ -84,11 +84,11 @@ WHERE v.status = 1 " & condicionfecha & " " & condicionsucursal
             If dgvRetirosValores.Rows.Count > 0 Then
                 For Each row In dgvRetirosValores.Rows
 
-                    ' If either treasury cell is empty, both are written as NULL, so a row with
-                    ' only one of them filled loses both.
-                    If Not (row.Cells(7).Value Is DBNull.Value Or row.Cells(8).Value Is DBNull.Value) Then
+                    ' An empty treasury cell is written as NULL on its own, and the other keeps
+                    ' its value; both are NULL only when both are empty.
+                    If Not (row.Cells(7).Value Is DBNull.Value And row.Cells(8).Value Is DBNull.Value) Then
                         ' Every row in the grid is rewritten, not only the ones that were edited.
-                        sql = "UPDATE valoresretiros SET RETIROSRECIBIDOS = '" & TextoSql(row.Cells(7).Value) & "', OBSERVACIONTESORERIA = '" & TextoSql(row.Cells(8).Value) & "' WHERE (ID_VALORESRETIROS = '" & TextoSql(row.Cells(0).Value) & "') and (ID_SUCURSALALTA = '" & TextoSql(row.Cells(1).Value) & "');"
+                        sql = "UPDATE valoresretiros SET RETIROSRECIBIDOS = " & If(row.Cells(7).Value Is DBNull.Value, "NULL", "'" & TextoSql(row.Cells(7).Value) & "'") & ", OBSERVACIONTESORERIA = " & If(row.Cells(8).Value Is DBNull.Value, "NULL", "'" & TextoSql(row.Cells(8).Value) & "'") & " WHERE (ID_VALORESRETIROS = '" & TextoSql(row.Cells(0).Value) & "') and (ID_SUCURSALALTA = '" & TextoSql(row.Cells(1).Value) & "');"
                         cnx.manipuladorDatos(sql, False)
                     Else
                         sql = "UPDATE valoresretiros SET RETIROSRECIBIDOS = NULL, OBSERVACIONTESORERIA = NULL WHERE (ID_VALORESRETIROS = '" & TextoSql(row.Cells(0).Value) & "') and (ID_SUCURSALALTA = '" & TextoSql(row.Cells(1).Value) & "');"
@@ -96,14 +96,15 @@ WHERE v.status = 1 " & condicionfecha & " " & condicionsucursal
                     End If
                 Next
 
-                ' An exception partway through leaves earlier rows saved and skips the rest, with
-                ' only the log recording it.
+                ' An exception partway through leaves earlier rows saved and skips the rest; the
+                ' error is logged and shown to the user.
                 ShowMessage.ShowMsg("Modificado correctamente.", ShowMsgImage.Info)
                 mostrarValores()
             End If
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "modificarValores")
+            ShowMessage.ShowMsg(ex.Message, ShowMsgImage.Critical, "Error")
         End Try
     End Sub
 
