@@ -247,10 +247,10 @@ Public Class FormReporteSatisfacionTiempos
             If gridSatisfacion.RowCount > 0 Then
                 'calcular el porcentaje de retardos y temprano del mismo periodo
                 gridSatisfacion.Rows(track).Cells(5).Value = Format((gridSatisfacion.Rows(track).Cells(4).Value / gridSatisfacion.Rows(track).Cells(2).Value) * 100, "0.00") & "%"
-                ' A zero period-1 total makes 0/0, which formats as NaN, and this turns it into
+                ' A zero period-1 total makes NaN or infinity, and this turns it into
                 ' 0.00%. Cell 5 is the order difference over the period-1 count, e.g. 12 over 60
                 ' gives 20.00%.
-                If gridSatisfacion.Rows(track).Cells(5).Value = "NaN%" Then gridSatisfacion.Rows(track).Cells(5).Value = "0.00%"
+                If gridSatisfacion.Rows(track).Cells(2).Value = 0 Then gridSatisfacion.Rows(track).Cells(5).Value = "0.00%"
                 ' This is the share of period-1 orders within the limit, e.g. 45 of 60 gives
                 ' 75.00%. Cell 9 does the same for period 2 with cells 8 and 3.
                 gridSatisfacion.Rows(track).Cells(7).Value = Format((gridSatisfacion.Rows(track).Cells(6).Value / gridSatisfacion.Rows(track).Cells(2).Value) * 100, "0.00") & "%"
@@ -269,8 +269,9 @@ Public Class FormReporteSatisfacionTiempos
                 gridSatisfacion.Rows(track).Cells(15).Value = Format(Double.Parse(Mid(gridSatisfacion.Rows(track).Cells(14).Value, 1, Len(gridSatisfacion.Rows(track).Cells(14).Value) - 1)) - Double.Parse(Mid(gridSatisfacion.Rows(track).Cells(12).Value, 1, Len(gridSatisfacion.Rows(track).Cells(12).Value) - 1)), "0.00") & "%"
             End If
         Catch ex As Exception
-            ' Errors from the search are only logged, under the name btnBuscar_Click.
+            ' Errors from the search are logged under the name btnBuscar_Click and shown to the user.
             cnx.Log(ex.Message, Me.Name, "btnBuscar_Click")
+            ShowMessage.ShowMsg("OCURRIO UN ERROR AL GENERAR EL REPORTE")
         End Try
 
     End Sub
