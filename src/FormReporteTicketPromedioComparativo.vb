@@ -29,7 +29,7 @@ Public Class FormReporteTicketPromedioComparativo
             e.KeyChar = ""
         End If
     End Sub
-    Private Sub txtDomicilio_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtDomicilio_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtDomicilio.KeyPress
         If (InStr(1, "0123456789" & Chr(8), e.KeyChar, 0) = 0) Then
 
             e.KeyChar = ""
@@ -61,9 +61,8 @@ Public Class FormReporteTicketPromedioComparativo
                 Exit Sub
             End If
 
-            ' The periods may not overlap. An end equal to period 2's start still passes, and that
-            ' day is then counted in both periods.
-            If Periodo1Fin.Value > Periodo2Inicio.Value Then
+            ' The periods may not overlap, so period 1 must end before period 2 starts.
+            If Periodo1Fin.Value.Date >= Periodo2Inicio.Value.Date Then
                 ShowMessage.ShowMsg("LA FECHA DEL PERIODO 1 DEBE SER MENOR QUE LA DEL PERIODO 2")
 
                 Exit Sub
@@ -75,8 +74,10 @@ Public Class FormReporteTicketPromedioComparativo
                 Exit Sub
             End If
             Dim dteZona As DataTable = cnx.DataTable("SELECT id_zona,descripcion FROM zona WHERE status = 1")
+            Dim zonas As String = ""
             tbReporte.TabPages.Clear()
             For Each row As DataRow In dteZona.Rows
+                zonas &= If(zonas = "", "", ",") & row(0).ToString
                 llenarTodo(row(0))
                 tipoVenta(row(0))
                 especifico(row(0))
@@ -88,8 +89,8 @@ Public Class FormReporteTicketPromedioComparativo
             ' list of ids.
             todo.Clear()
             todo.Columns.Clear()
-            llenarTodo("1,2")
-            tipoVenta("1,2")
+            llenarTodo(zonas)
+            tipoVenta(zonas)
             crearTabs("ZONA GENERAL")
             seleccionarTodo()
             formatoGrid()
@@ -258,16 +259,16 @@ Public Class FormReporteTicketPromedioComparativo
                 worktable2.Rows.Add(" ", periodo1 & " AL " & periodo2, desde & " AL " & hasta, "DIFERENCIA", "%")
                 ' In general, rows 0 and 2 are domicilio and mostrador sales, and rows 1 and 3 are
                 ' their tickets. Columns 1 and 2 are period 2 and period 1. If only one sale type
-                ' came back, general has two rows, row 2 throws, and the catch skips the merge for
-                ' this zone. Example: 600 + 500 gives $1,100.00.
-                worktable2.Rows.Add("VENTAS", Format(CDec(general.Rows(0).Item(1)) + CDec(general.Rows(2).Item(1)), "$##,##0.00"), Format(CDec(general.Rows(0).Item(2)) + CDec(general.Rows(2).Item(2)), "$##,##0.00"))
+                ' came back, general has two rows and the totals use that type alone. Example:
+                ' 600 + 500 gives $1,100.00.
+                worktable2.Rows.Add("VENTAS", Format(sumaGeneral(0, 1), "$##,##0.00"), Format(sumaGeneral(0, 2), "$##,##0.00"))
 
                 Dim contenedor As Integer = worktable2.Rows.Count - 1
                 ' Example: 1,100 against 1,000 gives $100.00, and 0.1 shown with "###0.00%" is
                 ' 10.00%.
                 worktable2.Rows(contenedor)(3) = Format(worktable2.Rows(contenedor)(1) - worktable2.Rows(contenedor)(2), "$##,##0.00")
                 worktable2.Rows(contenedor)(4) = Format(worktable2.Rows(contenedor)(1) / worktable2.Rows(contenedor)(2) - 1, "###0.00%")
-                worktable2.Rows.Add("PERSONAS", CDec(general.Rows(1).Item(1)) + CDec(general.Rows(3).Item(1)), CDec(general.Rows(1).Item(2)) + CDec(general.Rows(3).Item(2)))
+                worktable2.Rows.Add("PERSONAS", sumaGeneral(1, 1), sumaGeneral(1, 2))
                 contenedor = worktable2.Rows.Count - 1
                 worktable2.Rows(contenedor)(3) = worktable2.Rows(contenedor)(1) - worktable2.Rows(contenedor)(2)
                 worktable2.Rows(contenedor)(4) = Format(worktable2.Rows(contenedor)(1) / worktable2.Rows(contenedor)(2) - 1, "###0.00%")
@@ -282,6 +283,13 @@ Public Class FormReporteTicketPromedioComparativo
             cnx.Log(ex.Message, Me.Name, "tipoVenta")
         End Try
     End Sub
+    Private Function sumaGeneral(ByVal inicio As Integer, ByVal columna As Integer) As Decimal
+        Dim suma As Decimal = 0
+        For i As Integer = inicio To general.Rows.Count - 1 Step 2
+            suma += CDec(general.Rows(i).Item(columna))
+        Next
+        Return suma
+    End Function
     Public Sub especifico(ByVal zona As String)
         Try
             Dim worktable As New DataTable, presupuesto As New DataTable
@@ -296,7 +304,7 @@ Public Class FormReporteTicketPromedioComparativo
             Dim sql As String = ""
 
             Dim numrow As Integer = 1, anterior() As String
-            sql = "SELECT nombre FROM sucursal where id_zona IN( " & zona & ") and status = 1"
+            sql = "SELECT nombre FROM sucursal where id_zona IN( " & zona & ") and status = 1 and venta = 1 ORDER BY id_sucursal"
             lector = cnx.consulta(sql)
 
 
@@ -360,7 +368,7 @@ Public Class FormReporteTicketPromedioComparativo
                     " INNER JOIN tiempo t ON (t.id_sucursal = v.id_sucursal AND t.id_venta = v.id_venta)  " & _
                     "  WHERE DATE(v.fechaalta) BETWEEN  ('" & periodo1 & "') " & _
                     "AND ('" & periodo2 & "') AND v.status = 1 GROUP BY v.id_sucursal) AS p2 " & _
-                    " ON p2.id_sucursal=s.id_sucursal  WHERE s.venta=1 AND s.status=1 AND s.id_zona IN( " & zona & ");"
+                    " ON p2.id_sucursal=s.id_sucursal  WHERE s.venta=1 AND s.status=1 AND s.id_zona IN( " & zona & ") ORDER BY s.id_sucursal;"
 
             presupuesto = cnx.DataTable(sql)
 
@@ -381,7 +389,7 @@ Public Class FormReporteTicketPromedioComparativo
 
             'Venta Serv. Domicilio
             numrow = 1
-            sql = "SELECT nombre FROM sucursal where id_zona IN( " & zona & ") and status = 1"
+            sql = "SELECT nombre FROM sucursal where id_zona IN( " & zona & ") and status = 1 and venta = 1 ORDER BY id_sucursal"
             lector = cnx.consulta(sql)
             worktable.Rows.Add()
             worktable.Rows(worktable.Rows.Count - 1).Item(0) = "SERVICIO A DOMICILIO"
@@ -409,7 +417,7 @@ Public Class FormReporteTicketPromedioComparativo
 
             'Venta SErv Mostrador
             numrow = 1
-            sql = "SELECT nombre FROM sucursal where id_zona IN( " & zona & ") and status = 1"
+            sql = "SELECT nombre FROM sucursal where id_zona IN( " & zona & ") and status = 1 and venta = 1 ORDER BY id_sucursal"
             lector = cnx.consulta(sql)
             worktable.Rows.Add()
             worktable.Rows(worktable.Rows.Count - 1).Item(0) = "SERVICIO A MOSTRADOR"
@@ -496,7 +504,7 @@ Public Class FormReporteTicketPromedioComparativo
             Next
             tbReporte.SelectedIndex = 0
         Catch ex As Exception
-            cnx.Log(Me.Name, Me.Name, "seleccionarTodo")
+            cnx.Log(ex.Message, Me.Name, "seleccionarTodo")
         End Try
     End Sub
     Private Sub TSExcel_Click(sender As Object, e As EventArgs) Handles TSExcel.Click
