@@ -23,6 +23,7 @@ Public Class FormReporteTiempoReparto
         Dim tabla As DataTable
         Dim sucursales As String = ""
         Dim suma As Integer = 0
+        Dim vistos As New List(Of String)
         Try
             lblTotal.Visible = False
             Dim total As Integer = 0
@@ -58,11 +59,11 @@ Public Class FormReporteTiempoReparto
                 DgvDatos.Visible = False
                 DgvDetallado.Visible = True
                 DgvDatos.DataSource = Nothing
-                ' Only the time-of-day parts of both stamps are compared, and the limit is the
+                ' The filter compares the full date and time of both stamps, and the limit is the
                 ' h:m:s text from txtTiempo's 00:00:00 mask.
                 consulta = "SELECT s.nombre AS SUCURSAL,CONCAT(u.nombre, ' ', IFNULL(u.apellido, '')) AS REPARTIDOR, " +
-                      "c.fechaalta, c.fecharegreso, TIMEDIFF(DATE_FORMAT(c.fecharegreso, '%H:%i:%s'), " +
-                      "DATE_FORMAT(c.fechaalta, '%H:%i:%s')) as DIFERENCIA FROM callcenter_status_pedidos c " +
+                      "c.fechaalta, c.fecharegreso, TIMEDIFF(c.fecharegreso, " +
+                      "c.fechaalta) as DIFERENCIA FROM callcenter_status_pedidos c " +
                       "INNER JOIN ventatmp v ON v.id_venta = c.id_ventatmp AND v.id_sucursal = c.id_ventatmpsucursal " +
                       "INNER JOIN ventatmpdetalle vd ON vd.id_venta = v.id_venta AND vd.id_ventasucursal = v.id_sucursal " +
                       "INNER JOIN venta v2 ON v2.id_venta = c.id_venta AND v2.id_sucursal = c.id_ventasucursal " +
@@ -74,7 +75,7 @@ Public Class FormReporteTiempoReparto
                       "WHERE DATE(c.fechaalta) BETWEEN '" + fechainicio + "' AND '" + fechafin + "' " +
                       "AND v.id_sucursalenvia IN (" + sucursales + ") " +
                       "AND c.id_tipoventa = 2 " +
-                      "AND TIMEDIFF(DATE_FORMAT(c.fecharegreso, '%H:%i:%s'), DATE_FORMAT(c.fechaalta, '%H:%i:%s')) <= '" + txtTiempo.Text + "' " +
+                      "AND TIMEDIFF(c.fecharegreso, c.fechaalta) <= '" + txtTiempo.Text + "' " +
                       "GROUP BY c.id_ventatmp , t.id_sucursal , t.id_usuariorepartidor , t.id_usuariorepartidorsucursal " +
                       "ORDER BY s.nombre , t.id_usuariorepartidor , t.id_usuariorepartidorsucursal , c.fechaalta;"
                 tabla = cnx.DataTable(consulta)
@@ -115,7 +116,7 @@ Public Class FormReporteTiempoReparto
                      "WHERE DATE(c.fechaalta) BETWEEN '" + fechainicio + "' AND '" + fechafin + "' " +
                      "AND v.id_sucursalenvia in (" + sucursales + ") " +
                      "AND c.id_tipoventa = 2 " +
-                     "AND TIMEDIFF(DATE_FORMAT(c.fecharegreso, '%H:%i:%s'), DATE_FORMAT(c.fechaalta, '%H:%i:%s')) <= '" + txtTiempo.Text + "' " +
+                     "AND TIMEDIFF(c.fecharegreso, c.fechaalta) <= '" + txtTiempo.Text + "' " +
                      "GROUP BY  c.id_ventatmp,t.id_sucursal , t.id_usuariorepartidor , t.id_usuariorepartidorsucursal " +
                      "ORDER BY s.nombre , t.id_usuariorepartidor , t.id_usuariorepartidorsucursal,c.fechaalta;"
                 tabla = cnx.DataTable(consulta)
@@ -130,9 +131,10 @@ Public Class FormReporteTiempoReparto
                                 suma += 1
                             End If
                         Next
-                        ' Only the first row for each driver name is added to the grid. Later rows
+                        ' Only the first row for each driver ID is added to the grid. Later rows
                         ' for the same driver are counted but not added again.
-                        If funciones.BuscarTextoGrid(i.Item(2), "REPARTIDOR", DgvDatos) = False Then
+                        If Not vistos.Contains(i.Item(0).ToString()) Then
+                            vistos.Add(i.Item(0).ToString())
                             DgvDatos.Rows.Add(i.Item(1), i.Item(2), suma)
                         End If
                         ' Resets the counter before the next row; without it each count would
@@ -156,16 +158,18 @@ Public Class FormReporteTiempoReparto
                 End If
             Next
         Catch ex As Exception
-            ' Failures here are only logged, and the user sees no message.
+            ' Failures here are logged and reported to the user.
+            ShowMessage.ShowMsg("Se genero un error al generar el reporte", ShowMsgImage.Critical, "Error")
             cnx.Log(ex.Message, Me.Name, "TSGenerar_Click")
         End Try
     End Sub
 
     Private Sub TSExportar_Click(sender As System.Object, e As System.EventArgs) Handles TSExportar.Click
         Try
-            ' Only the summary grid is exported, and nothing happens when it has no rows.
-            If DgvDatos.Rows.Count > 0 Then
-                funciones.GuardarExcel(ProgressBarAreas, DgvDatos, lblPorcentaje, "", True, True)
+            ' The grid on display is exported, and nothing happens when it has no rows.
+            Dim grid As DataGridView = If(DgvDetallado.Visible, DgvDetallado, DgvDatos)
+            If grid.Rows.Count > 0 Then
+                funciones.GuardarExcel(ProgressBarAreas, grid, lblPorcentaje, "", True, True)
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSExportar_Click")
