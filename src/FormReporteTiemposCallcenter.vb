@@ -127,12 +127,12 @@ Public Class FormReporteTiemposCallcenter
             ' Elapsed time falls back to the latest stamp present: regreso, salida, bolsa,
             ' imprime, recibe, then alta. An order with alta 12:00 and bolsa 12:40 and no later
             ' stamps counts as 40 minutes. Only orders above minutos are listed. The group by on
-            ' c.id_ventatmp folds the detail lines into one row per order, and PRODUCTOS joins
+            ' c.id_ventatmp and c.id_ventatmpsucursal fold the detail lines into one row per order, and PRODUCTOS joins
             ' those lines. The DIF columns compare time of day only, because date_format drops the
             ' date.
             DataGridView1.DataSource = cnx.DataTable("select s.nombre as SUCURSAL,time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, timediff(date_format(c.fecharecibe,'%H:%i:%s'),date_format(c.fechaalta,'%H:%i:%s')) as 'DIF ALTA-RECIBE', time(c.fechaimprime) as IMPRIME, timediff(date_format(c.fechaimprime,'%H:%i:%s'),date_format(c.fecharecibe,'%H:%i:%s')) as 'DIF RECIBE-IMPRIME', time(c.fechabolsa) as BOLSA, timediff(date_format(c.fechabolsa,'%H:%i:%s'),date_format(c.fechaimprime,'%H:%i:%s')) as 'DIF IMPRIME-BOLSA', time(c.fechasalida) as SALIDA, timediff(date_format(c.fechasalida,'%H:%i:%s'),date_format(c.fechabolsa,'%H:%i:%s')) as 'DIF BOLSA-SALIDA', time(c.fecharegreso) as REGRESO, timediff(date_format(c.fecharegreso,'%H:%i:%s'),date_format(c.fechasalida,'%H:%i:%s')) as 'DIF SALIDA-REGRESO', timediff(date_format(c.fecharegreso,'%H:%i:%s'),date_format(c.fechaalta,'%H:%i:%s')) as 'DIF TOTAL', time(c.fechacancela) as CANCELA, c.id_ventatmp as FOLIOTMP, c.id_venta as FOLIOREAL, date(c.fechaalta) as FECHA, upper(co.nombre) AS COLONIA,CONCAT(u.nombre,' ',IFNULL(u.apellido,'')) as REPARTIDOR, (group_concat( truncate( vd.cantidad,0),' ' , case  when vd.id_promocion is null then a.nombre  else p.nombre end , ' ', ifnull(vd.observacion,''))) as PRODUCTOS" _
                 & " from callcenter_status_pedidos c inner join ventatmp v on v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal inner join ventatmpdetalle vd on  vd.id_venta=v.id_venta and vd.id_ventasucursal=v.id_sucursal inner join articulo a on a.id_articulo=vd.id_articulo left join promocion p on p.id_promocion=vd.id_promocion left join articulo a2 on a2.id_articulo = vd.ID_ARTICULOPROMO inner join venta v2 on v2.id_venta=c.id_venta and v2.id_sucursal=c.id_ventasucursal inner join tiempo t on t.id_venta=v2.id_venta and t.id_ventasucursal=v2.id_sucursal inner join sucursal s on s.id_sucursal=v.id_sucursalenvia left join relacionventacolonia r on r.id_venta=v2.id_venta and r.id_ventasucursal=v2.id_sucursal left join colonia co on co.id_colonia=r.id_colonia and co.id_sucursal=r.id_coloniasucursal left join usuario u on u.id_usuario=t.id_usuariorepartidor and u.id_sucursal=t.id_usuariorepartidorsucursal " _
-                & "where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & wher & "and (time_to_sec(timediff(ifnull(c.fecharegreso,ifnull(c.fechasalida,ifnull(c.fechabolsa,ifnull(c.fechaimprime,ifnull(c.fecharecibe,c.fechaalta))))),c.fechaalta)) / 60  ) > " & minutos & "  and c.id_tipoventa=2 group by c.id_ventatmp order by s.nombre,c.fechaalta;")
+                & "where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & wher & "and (time_to_sec(timediff(ifnull(c.fecharegreso,ifnull(c.fechasalida,ifnull(c.fechabolsa,ifnull(c.fechaimprime,ifnull(c.fecharecibe,c.fechaalta))))),c.fechaalta)) / 60  ) > " & minutos & "  and c.id_tipoventa=2 group by c.id_ventatmp, c.id_ventatmpsucursal order by s.nombre,c.fechaalta;")
             DataGridView1.Focus()
             With DataGridView1
                 Dim columnaItem As String = ""
@@ -210,13 +210,13 @@ Public Class FormReporteTiemposCallcenter
                 ' DESCRIPCION/CANTIDAD row of DataGridView2.
                 For Each Columna As DataColumn In tablaDetalle.Columns
                     For Each Fila As DataRow In tablaDetalle.Rows
-                        minutos = 0
+                        Dim cantidad As Decimal = 0
                         If Fila(Columna) Mod 1 > 0 Then
-                            minutos = Math.Round(Fila(Columna), 2)
+                            cantidad = Math.Round(CDec(Fila(Columna)), 2)
                         Else
-                            minutos = Fila(Columna)
+                            cantidad = Fila(Columna)
                         End If
-                        DataGridView2.Rows.Add(Columna.ColumnName, minutos)
+                        DataGridView2.Rows.Add(Columna.ColumnName, cantidad)
                     Next
                 Next
                 ' Inner joins drop orders without a colonia, and the >= 0 filter drops negative
@@ -457,6 +457,7 @@ Public Class FormReporteTiemposCallcenter
         consulta = ""
         filtroFinalizado = ""
         tiempo = 0
+        Dim operador As String = ">"
         Try
             If e.RowIndex = -1 Then Exit Sub
             where = ""
@@ -477,6 +478,7 @@ Public Class FormReporteTiemposCallcenter
                 If checkContiempo.Checked = False Then
                     filtroFinalizado = " and c.contiempo=0 "
                 End If
+                If DataGridView1.Item(1, e.RowIndex).Value.ToString.StartsWith("MENOR") Then operador = "<="
                 'para filtrar por sucursal
                 where = " and s.nombre='" & Replace(Replace(sucursal, "\", "\\"), "'", "''") & "' "
                 fecha1 = funciones.ConvertirFechaaMysql(dateFecha.Value)
@@ -484,25 +486,25 @@ Public Class FormReporteTiemposCallcenter
                 gridDetalles.DataSource = Nothing
                 Select Case columna
                     Case "DIF ALTA-RECIBE SUC"
-                        ' Each stage query lists orders whose stage is above the minutes in
+                        ' Each stage query lists orders whose stage is above (or, on the MENOR row, at or under) the minutes in
                         ' txtMinutos, read at click time rather than when the report was
                         ' generated. FOLIO and suc must stay as columns 0 and 1 for
                         ' gridDetalles_CellDoubleClick.
-                        consulta = "select c.id_ventatmp as FOLIO,c.id_ventatmpsucursal as suc, c.id_venta as TICKET,/*s.nombre as SUCURSAL,*/time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, timediff(date_format(c.fecharecibe,'%H:%i:%s'),date_format(c.fechaalta,'%H:%i:%s')) as 'DIF ALTA-RECIBE', time(c.fechacancela) as CANCELA,date(c.fechaalta) as FECHA from callcenter_status_pedidos c inner join ventatmp v on (v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal) inner join sucursal s on (s.id_sucursal=v.id_sucursalenvia) where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & where & "and (time_to_sec(timediff(c.fecharecibe,c.fechaalta))  /60 > '" & Val(Trim(txtMinutos.Text)) & "') " & filtroFinalizado & "order by c.fechaalta;"
+                        consulta = "select c.id_ventatmp as FOLIO,c.id_ventatmpsucursal as suc, c.id_venta as TICKET,/*s.nombre as SUCURSAL,*/time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, timediff(date_format(c.fecharecibe,'%H:%i:%s'),date_format(c.fechaalta,'%H:%i:%s')) as 'DIF ALTA-RECIBE', time(c.fechacancela) as CANCELA,date(c.fechaalta) as FECHA from callcenter_status_pedidos c inner join ventatmp v on (v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal) inner join sucursal s on (s.id_sucursal=v.id_sucursalenvia) where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & where & "and (time_to_sec(timediff(c.fecharecibe,c.fechaalta))  /60 " & operador & " '" & Val(Trim(txtMinutos.Text)) & "') " & filtroFinalizado & "order by c.fechaalta;"
                     Case "DIF RECIBE SUC-IMPRIME"
-                        consulta = "select c.id_ventatmp as FOLIO,c.id_ventatmpsucursal as suc, c.id_venta as TICKET,/*s.nombre as SUCURSAL,*/time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, time(c.fechaimprime) as IMPRIME, timediff(date_format(c.fechaimprime,'%H:%i:%s'),date_format(c.fecharecibe,'%H:%i:%s')) as 'DIF RECIBE-IMPRIME', time(c.fechacancela) as CANCELA,date(c.fechaalta) as FECHA from callcenter_status_pedidos c inner join ventatmp v on (v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal) inner join sucursal s on (s.id_sucursal=v.id_sucursalenvia) where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & where & "and (time_to_sec(timediff(c.fechaimprime,c.fecharecibe)) /60 > '" & Val(Trim(txtMinutos.Text)) & "') " & filtroFinalizado & "order by c.fechaalta;"
+                        consulta = "select c.id_ventatmp as FOLIO,c.id_ventatmpsucursal as suc, c.id_venta as TICKET,/*s.nombre as SUCURSAL,*/time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, time(c.fechaimprime) as IMPRIME, timediff(date_format(c.fechaimprime,'%H:%i:%s'),date_format(c.fecharecibe,'%H:%i:%s')) as 'DIF RECIBE-IMPRIME', time(c.fechacancela) as CANCELA,date(c.fechaalta) as FECHA from callcenter_status_pedidos c inner join ventatmp v on (v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal) inner join sucursal s on (s.id_sucursal=v.id_sucursalenvia) where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & where & "and (time_to_sec(timediff(c.fechaimprime,c.fecharecibe)) /60 " & operador & " '" & Val(Trim(txtMinutos.Text)) & "') " & filtroFinalizado & "order by c.fechaalta;"
                     Case "DIF IMPRIME-BOLSA"
-                        consulta = "select c.id_ventatmp as FOLIO,c.id_ventatmpsucursal as suc, c.id_venta as TICKET,/*s.nombre as SUCURSAL,*/time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, time(c.fechaimprime) as IMPRIME, time(c.fechabolsa) as BOLSA, timediff(date_format(c.fechabolsa,'%H:%i:%s'),date_format(c.fechaimprime,'%H:%i:%s')) as 'DIF IMPRIME-BOLSA', time(c.fechacancela) as CANCELA,date(c.fechaalta) as FECHA from callcenter_status_pedidos c inner join ventatmp v on (v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal) inner join sucursal s on (s.id_sucursal=v.id_sucursalenvia) where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & where & "and (time_to_sec(timediff(c.fechabolsa,c.fechaimprime)) /60 > '" & Val(Trim(txtMinutos.Text)) & "') " & filtroFinalizado & "order by c.fechaalta;"
+                        consulta = "select c.id_ventatmp as FOLIO,c.id_ventatmpsucursal as suc, c.id_venta as TICKET,/*s.nombre as SUCURSAL,*/time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, time(c.fechaimprime) as IMPRIME, time(c.fechabolsa) as BOLSA, timediff(date_format(c.fechabolsa,'%H:%i:%s'),date_format(c.fechaimprime,'%H:%i:%s')) as 'DIF IMPRIME-BOLSA', time(c.fechacancela) as CANCELA,date(c.fechaalta) as FECHA from callcenter_status_pedidos c inner join ventatmp v on (v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal) inner join sucursal s on (s.id_sucursal=v.id_sucursalenvia) where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & where & "and (time_to_sec(timediff(c.fechabolsa,c.fechaimprime)) /60 " & operador & " '" & Val(Trim(txtMinutos.Text)) & "') " & filtroFinalizado & "order by c.fechaalta;"
                     Case "DIF BOLSA-SALIDA"
-                        consulta = "select c.id_ventatmp as FOLIO,c.id_ventatmpsucursal as suc, c.id_venta as TICKET,/*s.nombre as SUCURSAL,*/time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, time(c.fechaimprime) as IMPRIME, time(c.fechabolsa) as BOLSA, time(c.fechasalida) as SALIDA, timediff(date_format(c.fechasalida,'%H:%i:%s'),date_format(c.fechabolsa,'%H:%i:%s')) as 'DIF BOLSA-SALIDA', time(c.fechacancela) as CANCELA,date(c.fechaalta) as FECHA from callcenter_status_pedidos c inner join ventatmp v on (v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal) inner join sucursal s on (s.id_sucursal=v.id_sucursalenvia) where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & where & "and (time_to_sec(timediff(c.fechasalida,c.fechabolsa)) /60 > '" & Val(Trim(txtMinutos.Text)) & "') " & filtroFinalizado & "order by c.fechaalta;"
+                        consulta = "select c.id_ventatmp as FOLIO,c.id_ventatmpsucursal as suc, c.id_venta as TICKET,/*s.nombre as SUCURSAL,*/time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, time(c.fechaimprime) as IMPRIME, time(c.fechabolsa) as BOLSA, time(c.fechasalida) as SALIDA, timediff(date_format(c.fechasalida,'%H:%i:%s'),date_format(c.fechabolsa,'%H:%i:%s')) as 'DIF BOLSA-SALIDA', time(c.fechacancela) as CANCELA,date(c.fechaalta) as FECHA from callcenter_status_pedidos c inner join ventatmp v on (v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal) inner join sucursal s on (s.id_sucursal=v.id_sucursalenvia) where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & where & "and (time_to_sec(timediff(c.fechasalida,c.fechabolsa)) /60 " & operador & " '" & Val(Trim(txtMinutos.Text)) & "') " & filtroFinalizado & "order by c.fechaalta;"
                     Case "DIF SALIDA-REGRESO"
-                        consulta = "select c.id_ventatmp as FOLIO,c.id_ventatmpsucursal as suc, c.id_venta as TICKET,/*s.nombre as SUCURSAL,*/time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, time(c.fechaimprime) as IMPRIME, time(c.fechabolsa) as BOLSA, time(c.fechasalida) as SALIDA, time(c.fecharegreso) as REGRESO, timediff(date_format(c.fecharegreso,'%H:%i:%s'),date_format(c.fechasalida,'%H:%i:%s')) as 'DIF SALIDA-REGRESO', time(c.fechacancela) as CANCELA,date(c.fechaalta) as FECHA from callcenter_status_pedidos c inner join ventatmp v on (v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal) inner join sucursal s on (s.id_sucursal=v.id_sucursalenvia) where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & where & "and (time_to_sec(timediff(c.fecharegreso,c.fechasalida)) /60 > '" & Val(Trim(txtMinutos.Text)) & "') " & filtroFinalizado & "order by c.fechaalta;"
+                        consulta = "select c.id_ventatmp as FOLIO,c.id_ventatmpsucursal as suc, c.id_venta as TICKET,/*s.nombre as SUCURSAL,*/time(c.fechaalta) as ALTA,time(c.fecharecibe) RECIBE, time(c.fechaimprime) as IMPRIME, time(c.fechabolsa) as BOLSA, time(c.fechasalida) as SALIDA, time(c.fecharegreso) as REGRESO, timediff(date_format(c.fecharegreso,'%H:%i:%s'),date_format(c.fechasalida,'%H:%i:%s')) as 'DIF SALIDA-REGRESO', time(c.fechacancela) as CANCELA,date(c.fechaalta) as FECHA from callcenter_status_pedidos c inner join ventatmp v on (v.id_venta=c.id_ventatmp and v.id_sucursal=c.id_ventatmpsucursal) inner join sucursal s on (s.id_sucursal=v.id_sucursalenvia) where date(c.fechaalta) between '" & fecha1 & "' and '" & fecha2 & "' " & where & "and (time_to_sec(timediff(c.fecharegreso,c.fechasalida)) /60 " & operador & " '" & Val(Trim(txtMinutos.Text)) & "') " & filtroFinalizado & "order by c.fechaalta;"
                     Case Else
                         consulta = ""
                         ShowMessage.ShowMsg("DOBLE CLICK SOBRE LA COLUMNA DE LA DIFERENCIA " & vbNewLine & "QUE REQUIERE VER SUS DETALLES.", ShowMsgImage.Info)
                 End Select
                 If Trim(consulta).Length > 0 Then
-                    lbMensaje.Text = "FOLIOS DE " & sucursal & " CON " & columna & ", MAYOR DE " & Trim(txtMinutos.Text) & " MINUTOS"
+                    lbMensaje.Text = "FOLIOS DE " & sucursal & " CON " & columna & ", " & If(operador = ">", "MAYOR DE ", "MENOR O IGUAL A ") & Trim(txtMinutos.Text) & " MINUTOS"
                     gridDetalles.DataSource = cnx.DataTable(consulta)
                     With gridDetalles
                         For Each column In gridDetalles.Columns
@@ -549,7 +551,7 @@ Public Class FormReporteTiemposCallcenter
     ''' </summary>
     Private Sub gridDetalles_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles gridDetalles.CellFormatting
         Dim indice As Integer = -1
-        Dim fuente As New Font("", 13)
+        Static fuente As New Font("", 13)
         If rbConcentrado.Checked Then
             indice = gridDetalles.Columns(e.ColumnIndex).Name.IndexOf("DIF")
             If indice >= 0 Then
