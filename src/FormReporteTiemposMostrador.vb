@@ -74,7 +74,7 @@ Public Class FormReporteTiemposMostrador
             If cmbSucursal.SelectedValue = 0 Then
                 d = cnx.DataTable("select id_sucursal,nombre from sucursal where venta= 1 and status = 1;")
             Else
-                d = cnx.DataTable("select id_sucursal,nombre from sucursal where venta= 1 and status = 1 and id_sucursal = '" & cmbSucursal.SelectedValue & "';")
+                d = cnx.DataTable("select id_sucursal,nombre from sucursal where venta= 1 and id_sucursal = '" & cmbSucursal.SelectedValue & "';")
                 where2 = "AND v.id_sucursal = " & cmbSucursal.SelectedValue
             End If
 
@@ -89,7 +89,8 @@ Public Class FormReporteTiemposMostrador
                 Exit Sub
             End If
             If ckHora.Checked = True Then
-                it = " AND TIME(t.horaventa) AND TIME(t.horapaquete) BETWEEN '" & funciones.ConvertirHoraaMysql(dtHoraInicio.Value) & "' AND '" & funciones.ConvertirHoraaMysql(dtHoraFin.Value) & "'"
+                it = " AND TIME(t.horaventa) BETWEEN '" & funciones.ConvertirHoraaMysql(dtHoraInicio.Value) & "' AND '" & funciones.ConvertirHoraaMysql(dtHoraFin.Value) & "'" &
+                     " AND TIME(t.horapaquete) BETWEEN '" & funciones.ConvertirHoraaMysql(dtHoraInicio.Value) & "' AND '" & funciones.ConvertirHoraaMysql(dtHoraFin.Value) & "'"
             End If
             dt.Columns.Add("SUCURSAL", Type.GetType("System.String"))
             dt.Columns.Add("HORAVENTA", Type.GetType("System.String"))
