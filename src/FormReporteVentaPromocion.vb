@@ -183,38 +183,38 @@ Public Class FormReporteVentaPromocion
                         " /*restar articulos promocion */ " & _
                         " if((select " & Suma & " " & _
                         " from ventadetalle vd2 where status=1 and vd2.id_articulo=vd.id_articulo " & _
-                        " and vd2.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day) " & _
+                        " and vd2.fechaalta >= date('" & FechaInicioStr & "') and vd2.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day) " & _
                         " and vd2.id_sucursal=" & Sucursal.Item(0) & " and id_promocion is not null) " & _
                         " is null, 0 , " & _
                         " (select " & Suma & " " & _
                         " from ventadetalle vd2 where status=1 and vd2.id_articulo=vd.id_articulo " & _
-                        " and vd2.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day) " & _
+                        " and vd2.fechaalta >= date('" & FechaInicioStr & "') and vd2.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day) " & _
                         " and vd2.id_sucursal=" & Sucursal.Item(0) & " and id_promocion is not null)) " & _
                         " /*  ******  */ " & _
                         " - " & _
                         " /*restar articulos promocion */ " & _
                         " if((select " & sumaPromoAcumul & " " & _
                         " from ventadetalle vd2 where status=1 and vd2.id_articulopromo=vd.id_articulo and vd2.id_articulopromo <> vd2.id_articulo " & _
-                        " and vd2.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day) " & _
+                        " and vd2.fechaalta >= date('" & FechaInicioStr & "') and vd2.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day) " & _
                         " and vd2.id_sucursal=" & Sucursal.Item(0) & " and id_promocion is not null) is null, 0 , " & _
                         " (select " & sumaPromoAcumul & " " & _
                         " from ventadetalle vd2 where status=1 and vd2.id_articulopromo=vd.id_articulo and vd2.id_articulopromo <> vd2.id_articulo " & _
-                        " and vd2.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day)  " & _
+                        " and vd2.fechaalta >= date('" & FechaInicioStr & "') and vd2.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day)  " & _
                         " and vd2.id_sucursal=" & Sucursal.Item(0) & " and id_promocion is not null)) " & _
                         " /* ****** */ " & _
                         " + " & _
                         " /*aumentar articulos promocion */  " & _
                         " if((select " & sumaPromoAcumul & "  " & _
                         " from ventadetalle vd2 inner join promocion p on (p.id_promocion=vd2.id_promocion) where vd2.status=1 and vd2.id_articulopromo=vd.id_articulo " & _
-                        " and vd2.id_articulopromo <> vd2.id_articulo  and vd2.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day)  " & _
+                        " and vd2.id_articulopromo <> vd2.id_articulo  and vd2.fechaalta >= date('" & FechaInicioStr & "') and vd2.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day)  " & _
                         " and vd2.id_sucursal=" & Sucursal.Item(0) & " and vd2.id_promocion is not null and ligadoarticulo=1) is null, 0 , " & _
                         " (select " & sumaPromoAcumul & " " & _
                         " from ventadetalle vd2 inner join promocion p on (p.id_promocion=vd2.id_promocion) where vd2.status=1 and vd2.id_articulopromo=vd.id_articulo " & _
-                        " and vd2.id_articulopromo <> vd2.id_articulo  and vd2.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day)  " & _
+                        " and vd2.id_articulopromo <> vd2.id_articulo  and vd2.fechaalta >= date('" & FechaInicioStr & "') and vd2.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day)  " & _
                         " and vd2.id_sucursal=" & Sucursal.Item(0) & " and vd2.id_promocion is not null and ligadoarticulo=1)) " & _
                         " /* ****** */ " & _
                         " from ventadetalle vd where status=1 and vd.id_articulo=a.id_articulo  " & _
-                        " and vd.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day) and id_sucursal=" & Sucursal.Item(0) & ") " & _
+                        " and vd.fechaalta >= date('" & FechaInicioStr & "') and vd.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day) and id_sucursal=" & Sucursal.Item(0) & ") " & _
                         " as " & Sucursal.Item(1) & " "
 
             ' The first branch gets no " + ", so the ACUMULADO expression never starts with an
@@ -285,7 +285,7 @@ Public Class FormReporteVentaPromocion
                         " and vd2.id_articulopromo = a.id_articulo " & _
                         " and vd2.status=1 " & _
                         " and vd2.ID_PROMOCION = p.id_promocion " & _
-                        " and  vd2.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day)) is null, 0,   " & _
+                        " and  vd2.fechaalta >= date('" & FechaInicioStr & "') and vd2.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day)) is null, 0,   " & _
                         " (select " & TipoDato & "( " & sumaPromoAcumul & " sum(cantidad)," & Lenght & ") " & _
                         " from ventadetalle vd2   " & _
                         " where vd2.id_sucursal = " & Sucursal.Item(0) & "" & _
@@ -293,7 +293,7 @@ Public Class FormReporteVentaPromocion
                         " and vd2.id_articulopromo = a.id_articulo " & _
                         " and vd2.status=1 " & _
                         " and  vd2.ID_PROMOCION = p.id_promocion and" & _
-                        " vd2.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day)))  " & _
+                        " vd2.fechaalta >= date('" & FechaInicioStr & "') and vd2.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day)))  " & _
                         " as " & Sucursal.Item(1) & " "
             '############ 
             If ConsultaAcumuladoUnidades.Length > 0 Then
@@ -313,8 +313,8 @@ Public Class FormReporteVentaPromocion
                                  " inner join promocion p on (pa.id_promocion = p.id_promocion) " &
                                  " inner join promociondetalle pd on (pd.id_promocion=p.id_promocion) " &
                                  " where ligadoarticulo=0 " &
-                                 " /*and a.id_tipomedidaarticulo = " & ComboMedida.SelectedValue & " " &
-                                 " and p.id_promocion = " & ComboPromocion.SelectedValue & "*/ " &
+                                 " /*and a.id_tipomedidaarticulo = " & ComboMedida.SelectedValue & "*/ " &
+                                 " and p.id_promocion = " & ComboPromocion.SelectedValue & " " &
                                  " and a.id_articulo in (" & ConsultaWhere & ")" &
                                  " and p.status=1; "
 
@@ -360,13 +360,13 @@ Public Class FormReporteVentaPromocion
                         " where vd2.id_sucursal = " & Sucursal.Item(0) & " " & _
                         " and vd2.id_articulo = pd.id_articulo    " & _
                         " and vd2.status=1 and vd2.id_promocion is not null " & _
-                        " and  vd2.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day) ) is null, 0,   " & _
+                        " and  vd2.fechaalta >= date('" & FechaInicioStr & "') and vd2.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day) ) is null, 0,   " & _
                         " (select " & sumaPromoDirectoAcumul & "   " & _
                         " from ventadetalle vd2    " & _
                         " where vd2.id_sucursal = " & Sucursal.Item(0) & "" & _
                         " and vd2.id_articulo = pd.id_articulo   " & _
                         " and vd2.status=1 and vd2.id_promocion is not null" & _
-                        " and  vd2.fechaalta between date('" & FechaInicioStr & "') and date_add(date('" & FechaFinStr & "'), interval 1 day)) )      " & _
+                        " and  vd2.fechaalta >= date('" & FechaInicioStr & "') and vd2.fechaalta < date_add(date('" & FechaFinStr & "'), interval 1 day)) )      " & _
                         " as " & Sucursal.Item(1) & " "
             '############ 
             If ConsultaAcumuladaAdicional.Length > 0 Then
@@ -512,6 +512,7 @@ Public Class FormReporteVentaPromocion
             ' Only MySQL errors are caught here. Other exceptions reach the caller, which logs
             ' them too.
             cnx.Log(ex.Message, Name, "LlenarGrid()")
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -708,6 +709,7 @@ Public Class FormReporteVentaPromocion
             Next
         Catch ex As MySqlException
             cnx.Log(ex.Message, Name, "MostrarReporte")
+            ShowMessage.ShowMsg("OCURRIÓ UN ERROR AL GENERAR EL REPORTE.", ShowMsgImage.Alert)
         Catch ex As Exception
             cnx.Log(ex.Message, Name, "MostrarReporte")
         End Try
