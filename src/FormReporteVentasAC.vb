@@ -125,9 +125,11 @@ Public Class FormReporteVentasAC
 
             gridPendientes.Focus()
         Catch ex As Exception
-            ' Errors are only logged, so the grid can be left holding part of the report.
+            ' Errors are logged, the partial report is cleared from the grid and the user is told.
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "consultaPendientes()")
+            gridPendientes.Rows.Clear()
+            ShowMessage.ShowMsg("Ocurrió un error al generar el reporte", ShowMsgImage.Alert)
         End Try
     End Sub
 
