@@ -155,7 +155,7 @@ Public Class FormReporteVentasDeSucursalPorPiezas
             Else
                 campoClavedia = " s.clave "
             End If
-            tabla = cnx.DataTable("select " & campoClavedia & ",imd.id_articulo, if(mod(sum(imd.cantidad),1) > 0,truncate(sum(imd.cantidad),3),truncate(sum(imd.cantidad),0)) as cantidad from inventariomovimiento im inner join inventariomovimientodetalle imd on (imd.id_inventariomovimiento=im.id_inventariomovimiento and imd.id_inventariomovimientosucursal=im.id_sucursal) inner join venta v on (im.id_tabla=v.id_venta and im.id_sucursal=v.id_sucursal)  inner join sucursal s on (s.id_sucursal=im.id_sucursal) where v.status=1 and im.id_tipomovimientoinventario=15 and date(v.fechaalta) between '" & fech1 & "' and '" & fech2 & "' " & whereTipoVenta & whereZOna & whereArticulo & whereDia & "group by im.id_sucursal, " & selectGroupdia & " imd.id_articulo;")
+            tabla = cnx.DataTable("select " & campoClavedia & ",imd.id_articulo, if(mod(sum(imd.cantidad),1) > 0,truncate(sum(imd.cantidad),3),truncate(sum(imd.cantidad),0)) as cantidad from inventariomovimiento im inner join inventariomovimientodetalle imd on (imd.id_inventariomovimiento=im.id_inventariomovimiento and imd.id_inventariomovimientosucursal=im.id_sucursal) inner join venta v on (im.id_tabla=v.id_venta and im.id_sucursal=v.id_sucursal)  inner join sucursal s on (s.id_sucursal=im.id_sucursal) where v.status=1 and s.status=1 and s.venta=1 and im.id_tipomovimientoinventario=15 and date(v.fechaalta) between '" & fech1 & "' and '" & fech2 & "' " & whereTipoVenta & whereZOna & whereArticulo & whereDia & "group by im.id_sucursal, " & selectGroupdia & " imd.id_articulo;")
             If tabla.Rows.Count <= 0 Then
                 ShowMessage.ShowMsg("NO HAY REGISTROS DE LA BÚSQUEDA ESPECIFICADA.", ShowMsgImage.Info)
                 Exit Sub
@@ -244,6 +244,8 @@ Public Class FormReporteVentasDeSucursalPorPiezas
             End With
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSGenerar_Click")
+            gridConcentrado.DataSource = Nothing
+            ShowMessage.ShowMsg("OCURRIÓ UN ERROR AL GENERAR EL REPORTE.", ShowMsgImage.Alert)
         End Try
     End Sub
     Private Sub FormReporteVentasDeSucursalPorPiezas_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
