@@ -68,6 +68,10 @@ Public Class FormReporteVentasExternas
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "ImprimirTicketVentaExterna")
+            If ticketVentaExterna IsNot Nothing Then
+                ticketVentaExterna.Dispose()
+            End If
+            DSTicketVentaExterna.Dispose()
             Return False
         End Try
     End Function
@@ -119,7 +123,7 @@ Public Class FormReporteVentasExternas
 
     Private Sub TSBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBuscar.Click
         Try
-            Dim total As Integer
+            Dim total As Decimal
             Dim sqlstring As String
             Label1.Focus()
             sqlstring = ""
