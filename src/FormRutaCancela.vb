@@ -23,11 +23,11 @@ Public Class FormRutaCancela
             ' 1; a route with no detail rows also passes, since both counts are 0.
             cmd = cnx.consulta(" select r.id_ruta, concat(nombre,' ',apellido) as repartidor, " & _
                                " (select group_concat(nombre) from sucursal s " & _
-                               " inner join rutadetalle rd on (rd.id_sucursal = s.id_sucursal) where ID_RUTA=r.ID_RUTA) as sucursales,  r.id_rutasucursal  " & _
+                               " inner join rutadetalle rd on (rd.id_sucursal = s.id_sucursal) where ID_RUTA=r.ID_RUTA and rd.id_rutasucursal=r.id_rutasucursal) as sucursales,  r.id_rutasucursal  " & _
                                " from ruta r inner join usuario u on (r.id_usuarioacepta = u.id_usuario and r.id_usuarioaceptasucursal = u.id_sucursal) " & _
                                " where  r.status=1 and  date(r.fechaalta)=date(now()) and " & _
-                               " (SELECT count(*) FROM rutadetalle where id_ruta=r.id_ruta and (status=1 or status=0)) =" & _
-                               " (SELECT count(*) FROM rutadetalle where id_ruta=r.id_ruta ) ; ")
+                               " (SELECT count(*) FROM rutadetalle where id_ruta=r.id_ruta and id_rutasucursal=r.id_rutasucursal and (status=1 or status=0)) =" & _
+                               " (SELECT count(*) FROM rutadetalle where id_ruta=r.id_ruta and id_rutasucursal=r.id_rutasucursal ) ; ")
 
             If cmd.HasRows Then
 
