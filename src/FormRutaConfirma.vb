@@ -76,7 +76,7 @@ Public Class FormRutaConfirma
                         If FORM = "FormRuta" Then
                             FormRuta.IDUSer = rd.GetValue(0)
                             FormRuta.IDUSerSuc = rd.GetValue(1)
-                            FormRuta.NombreUser = rd.GetValue(2)
+                            FormRuta.NombreUser = rd.GetValue(3)
                         End If
                         If FORM = "FormRegresoRuta" Then
                             FormRegresoRuta.IDUSer = rd.GetValue(0)
@@ -113,6 +113,7 @@ Public Class FormRutaConfirma
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "ComprobarUsuario")
+            ShowMessage.ShowMsg("Ocurrió un error al verificar el usuario.", ShowMsgImage.Alert)
         End Try
 
     End Sub
