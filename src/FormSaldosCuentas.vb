@@ -323,12 +323,12 @@ Public Class FormSaldosCuentas
                         Next
 
                         limpiar()
+
+                        ShowMessage.ShowMsg("Corte realizado con éxito", ShowMsgImage.Info)
+                        Me.Dispose()
+                        Me.Close()
                     End If
                 End If
-
-                ShowMessage.ShowMsg("Corte realizado con éxito", ShowMsgImage.Info)
-                Me.Dispose()
-                Me.Close()
             End If
 
 
