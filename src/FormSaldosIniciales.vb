@@ -31,8 +31,10 @@ Public Class FormSaldosIniciales
             cnx.Desconectar()
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "MostrarCuentas")
+            funciones.Mensaje("No se pudieron mostrar las cuentas: " & ex.Message, 1)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "MostrarCuentas")
+            funciones.Mensaje("No se pudieron mostrar las cuentas: " & ex.Message, 1)
         End Try
     End Sub
 
@@ -159,8 +161,10 @@ Public Class FormSaldosIniciales
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
             cnx.Log(ex.Message, Me.Name, "Guardar")
+            funciones.Mensaje("No se pudieron guardar los saldos iniciales: " & ex.Message, 1)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "Guardar")
+            funciones.Mensaje("No se pudieron guardar los saldos iniciales: " & ex.Message, 1)
         End Try
 
     End Sub
