@@ -105,7 +105,14 @@ Public Class FormSobrantes
             End If
 
             If Trim(txtIDSobrante.Text) <> "" And Trim(lbIDSobranteSuc.Text) <> "" Then
-                If Not CantidadSql(txtCantidad.Text, strCantidad) Then
+                Dim cmd = cnx.creadorSentencia("select cantidad from faltante where id_faltante=?id and id_sucursal=?sucursal;")
+                cmd.Parameters.AddWithValue("?id", Trim(txtIDSobrante.Text))
+                cmd.Parameters.AddWithValue("?sucursal", Trim(lbIDSobranteSuc.Text))
+                cnx.Conectar()
+                Dim strCantidadGuardada As String = Convert.ToString(cmd.ExecuteScalar(), Globalization.CultureInfo.InvariantCulture)
+                cnx.Desconectar()
+
+                If Not CantidadSql(strCantidadGuardada, strCantidad) Then
                     ShowMessage.ShowMsg("Especifique la cantidad del sobrante por favor", ShowMsgImage.Alert, "SOBRANTES DE CAJA")
                     txtCantidad.Focus()
                     Exit Sub
@@ -187,8 +194,8 @@ Public Class FormSobrantes
                         "fechafaltante='" & funciones.ConvertirFechaHoraaMysql(fechaSobrante.Value) & "', " &
                         "cobrado=1,fechaalta=now(),status=1,sobrante=1 " & strCadenaTarjeta & ";", True)
 
-                    _IDSuceso = cnx.DevolverCAMPO(Me.Name, "Select id_criterioaceptacion From tipo_suceso where id_tiposuceso = 20")
-                    cnx.GuardarSuceso(IDSucursal, "ADMINISTRATIVO", Me.Name, "ALTA DE SOBRANTE DE SUCURSAL", _IDSuceso, 34, "SOBRANTE DE SUCURSAL: " & cmbSucursal.Text & " POR: $" & txtCantidad.Text, IDUsuario, IDUsuarioSucursal)
+                    _IDSuceso = cnx.DevolverCAMPO(Me.Name, "Select id_criterioaceptacion From tipo_suceso where id_tiposuceso = " & SucesosID)
+                    cnx.GuardarSuceso(IDSucursal, "ADMINISTRATIVO", Me.Name, "ALTA DE SOBRANTE DE SUCURSAL", _IDSuceso, IDSucesosMotivo, "SOBRANTE DE SUCURSAL: " & cmbSucursal.Text & " POR: $" & txtCantidad.Text, IDUsuario, IDUsuarioSucursal)
                     cnx.manipuladorDatos("Update tesoreriasaldo set importe = importe + " & strCantidad & " " & "Where id_tesoreriacuenta = " & IDCuentaCorte & " and corte = 0 and status = 1", False)
                     limpiar()
                 End If
