@@ -1,5 +1,6 @@
 Public Class FormStockSucursal
     Dim cnx As New ClassConexion
+    Dim sucursalCargada As Object
     Private Sub FormStockSucursal_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Only active branches with venta = 1 are listed.
         cnx.LlenarCombo("Select id_sucursal,nombre from sucursal where venta = 1 and status = 1", ComboSucursal, "nombre", "id_sucursal")
@@ -13,6 +14,7 @@ Public Class FormStockSucursal
             Dim Tabla As DataTable
             ' Cleared first so a repeated search replaces the rows instead of appending to them.
             dgvInventario.Rows.Clear()
+            sucursalCargada = ComboSucursal.SelectedValue
             Dim recordar As Boolean = False
             Dim Consulta As String
 
@@ -68,6 +70,7 @@ Public Class FormStockSucursal
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "MostrarArticulos")
+            ShowMessage.ShowMsg(ex.Message, ShowMsgImage.Alert)
         End Try
     End Sub
     Private Sub btnBuscar_Click(sender As Object, e As EventArgs) Handles btnBuscar.Click
@@ -163,6 +166,11 @@ Public Class FormStockSucursal
         Try
             If dgvInventario.Rows.Count > 0 Then 'Si tiene articulos entra
                 For i = 0 To dgvInventario.Rows.Count - 1 Step +1
+                    ValorNumerico(dgvInventario.Rows(i).Cells("Minimo").Value)
+                    ValorNumerico(dgvInventario.Rows(i).Cells("Maximo").Value)
+                    ValorNumerico(dgvInventario.Rows(i).Cells("PORCENTAJE_EXTRA").Value)
+                Next
+                For i = 0 To dgvInventario.Rows.Count - 1 Step +1
                     producto = dgvInventario.Rows(i).Cells(1).Value 'Nombre del articulo de la lista
                     ' The flag may be Boolean (set on load) or 0/1 (set by CellContentClick), so
                     ' both forms are checked.
@@ -171,15 +179,14 @@ Public Class FormStockSucursal
                     Else
                         recordar = 0
                     End If
-                    ' One UPDATE per grid row. The branch is read from the combo at save time, so
-                    ' it must still be the branch the grid was loaded for.
+                    ' One UPDATE per grid row. The branch is the one the grid was loaded for.
                     cnx.manipuladorDatos("Update inventario set Minimo_Automatico = " & ValorNumerico(dgvInventario.Rows(i).Cells("Minimo").Value) & _
                                          ", Maximo_Automatico = " & ValorNumerico(dgvInventario.Rows(i).Cells("Maximo").Value) & _
                                          ", PORCENTAJE_EXTRA=" & ValorNumerico(dgvInventario.Rows(i).Cells("PORCENTAJE_EXTRA").Value) & _
                                          ", actualizacion = now(), recordar = " & recordar & _
                                          ",ID_SUCURSALACTUALIZA = " & ModuloVariablesGlobales.IDSucursal & _
                                          " Where id_articulo = " & dgvInventario.Rows(i).Cells("id_articulo").Value & _
-                                         " and id_sucursal = " & ComboSucursal.SelectedValue, False)
+                                         " and id_sucursal = " & sucursalCargada, False)
                 Next
                 ShowMessage.ShowMsg("Información guardado correctamente", ShowMsgImage.Info)
                 ' The grid is emptied after saving, so Buscar must be pressed again to see the
@@ -188,13 +195,14 @@ Public Class FormStockSucursal
             End If
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "TSGuardar_Click")
+            ShowMessage.ShowMsg(ex.Message, ShowMsgImage.Alert)
         End Try
     End Sub
     ''' <summary>
     ''' Converts a cell value to SQL number text in the invariant culture, so the decimal point is
     ''' always "." whatever the machine's locale. NumberStyles.Number also accepts thousands
     ''' separators, so "1,234.5" becomes "1234.5". An empty or null cell gives "" and Decimal.Parse
-    ''' throws; the caller's Catch then stops the save, and rows already updated stay saved.
+    ''' throws; the caller checks every row first, so the save stops before any row is updated.
     ''' </summary>
     Private Function ValorNumerico(ByVal valor As Object) As String
         Dim texto As String = Convert.ToString(valor, System.Globalization.CultureInfo.InvariantCulture)
