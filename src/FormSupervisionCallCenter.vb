@@ -128,9 +128,10 @@ Public Class FormSupervisionCallCenter
     End Sub
 
     Public Sub ControlBmpToFile(ByVal control As Control, ByVal file As String)
-        Dim bm As New Bitmap(control.Width, control.Height)
-        control.DrawToBitmap(bm, control.DisplayRectangle)
-        bm.Save(file, System.Drawing.Imaging.ImageFormat.Png)
+        Using bm As New Bitmap(control.Width, control.Height)
+            control.DrawToBitmap(bm, control.DisplayRectangle)
+            bm.Save(file, System.Drawing.Imaging.ImageFormat.Png)
+        End Using
     End Sub
 
     Public Sub tableVentas()
@@ -163,6 +164,9 @@ Public Class FormSupervisionCallCenter
                 txtTelefono.Text = ""
                 txtNombre.Text = ""
                 txtFolio.Text = ""
+                txtFolioTmp.Text = ""
+                chkAplicacion.Checked = False
+                chkRappi.Checked = False
                 checkPasoPorEl.Checked = False
                 checkTodoPagado.Checked = False
                 checkNoMostrar.Checked = False
@@ -341,8 +345,12 @@ Public Class FormSupervisionCallCenter
             dr.Close()
             For Each row As DataRow In dtVentas.Rows
                 If row(1) Is DBNull.Value Then
-                    Dim NombreRemoto As String = cnx.DevolverCAMPO(Me.Name, "select nombre from cliente_app where id_clienteremoto = " & row(9) & " and id_sucursal = 1")
-                    row(1) = NombreRemoto
+                    If row(9) Is DBNull.Value OrElse Trim(row(9).ToString()).Length = 0 Then
+                        row(1) = ""
+                    Else
+                        Dim NombreRemoto As String = cnx.DevolverCAMPO(Me.Name, "select nombre from cliente_app where id_clienteremoto = " & row(9) & " and id_sucursal = 1")
+                        row(1) = NombreRemoto
+                    End If
                 End If
             Next
 
@@ -433,6 +441,11 @@ Public Class FormSupervisionCallCenter
                 Next
             End If
             cnx.Desconectar()
+            LiberarBotones(PanelVentas1)
+            LiberarBotones(PanelVentas2)
+            LiberarBotones(PanelVentas3)
+            LiberarBotones(PanelVentas4)
+            LiberarBotones(PanelVentas5)
             PanelVentas1.Controls.Clear()
             PanelVentas2.Controls.Clear()
             PanelVentas3.Controls.Clear()
@@ -457,6 +470,15 @@ Public Class FormSupervisionCallCenter
             cnx.Log(ex2.Message, Me.Name, "CrearBotonesVentas()")
         End Try
     End Sub
+    Private Sub LiberarBotones(ByVal contenedor As Control)
+        For i As Integer = contenedor.Controls.Count - 1 To 0 Step -1
+            Dim ctl As Control = contenedor.Controls(i)
+            Dim fuente As Font = ctl.Font
+            ctl.Dispose()
+            If fuente IsNot contenedor.Font Then fuente.Dispose()
+        Next
+    End Sub
+
     Private Sub MostrarBotonesVentas(ByVal BotonIniciaList As Integer, ByVal arreglo(,) As String)
         Try
             Dim Glinea As Integer = 2
@@ -631,8 +653,7 @@ Public Class FormSupervisionCallCenter
                     BOTON.Width = 120
                     BOTON.Location = New Point(5 + numBotones * (120 + 4), Glinea)
                     BOTON.TextAlign = ContentAlignment.TopCenter
-                    BOTON.Font = New Font(New FontFamily("Arial"), 8)
-                    BOTON.Font = New Font(BOTON.Font, FontStyle.Bold)
+                    BOTON.Font = New Font("Arial", 8, FontStyle.Bold)
                     BOTON.Cursor = Cursors.Hand
                     Select Case arreglo(3, BotonIniciaList)
                         Case 1
