@@ -50,6 +50,8 @@ Public Class FormSupervisionRollos
 
             ' Both panels are emptied first so a refresh replaces the previous layout instead of
             ' stacking on it.
+            sbLiberarControles(pnlEtiquetas)
+            sbLiberarControles(pnlSucursales)
             pnlEtiquetas.Controls.Clear()
             pnlSucursales.Controls.Clear()
 
@@ -87,8 +89,8 @@ Public Class FormSupervisionRollos
                         ETIQUETATOTAL.Show()
                     End If
 
-                    ' Headers advance 300 px per column; button columns advance 310 px below.
-                    x = x + 300
+                    ' Headers advance 310 px per column, matching the button columns below.
+                    x = x + 310
                     For ii As Integer = 0 To dtDatos.Rows.Count - 1
                         BOTON = New System.Windows.Forms.Button
                         ' Name and Tag both carry the destination branch id.
@@ -187,6 +189,15 @@ Public Class FormSupervisionRollos
         End Try
         Return Consulta
     End Function
+
+    Private Sub sbLiberarControles(ByVal contenedor As Control)
+        Do While contenedor.Controls.Count > 0
+            Dim c As Control = contenedor.Controls(0)
+            Dim f As Font = c.Font
+            c.Dispose()
+            f.Dispose()
+        Loop
+    End Sub
 
     Private Sub ObtenerSucursales()
         Try
