@@ -48,10 +48,12 @@ Public Class FormSupervisorHorneados
             ' one there breaks it.
             Call formatoDvg()
         Catch ex As MySqlException
-            ' Errors are only logged; the user sees just the empty grid.
+            ' Errors are logged and shown to the user over the empty grid.
             cnx.Log(ex.Message, Name, "btnBuscar()")
+            ShowMessage.ShowMsg("Error al buscar: " & ex.Message, ShowMsgImage.Critical)
         Catch ex As Exception
             cnx.Log(ex.Message, Name, "btnBuscar()")
+            ShowMessage.ShowMsg("Error al buscar: " & ex.Message, ShowMsgImage.Critical)
         End Try
     End Sub
 
