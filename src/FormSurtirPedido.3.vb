@@ -150,7 +150,7 @@ Partial Public Class FormSurtirPedido
                                                 .dCANTIDAD = filtro(ifiltro).ItemArray(2)
                                                 .dCANTIDADTOTAL = filtro(ifiltro).ItemArray(4)
                                                 .dPRECIOUNITARIO = DGR.Cells("COSTO").Value
-                                                .dPRECIOTOTAL = DGR.Cells("TOTAL").Value * DGR.Cells("COSTO").Value
+                                                .dPRECIOTOTAL = filtro(ifiltro).ItemArray(4) * DGR.Cells("COSTO").Value
 
                                                 iResultado = .InsertarVentaInternaDetalle(False, 0, 0, 1, filtro(ifiltro).ItemArray(6), filtro(ifiltro).ItemArray(5))
 
@@ -215,6 +215,7 @@ Partial Public Class FormSurtirPedido
                             Else
                                 ShowMessage.ShowMsg("HUBO UN ERROR AL GUARDAR LA VENTA, " & vbNewLine & "FAVOR DE RE-INICIAR NUEVAMENTE EL SISTEMA SIA, " & vbNewLine & "Y CONTACTAR AL DEPARTAMENTO DE SISTEMAS.", ShowMsgImage.Critical)
                                 cnx.Log(strQuery, Me.Name, "GuardarVentaInterna(1)")
+                                TSGuardar.Enabled = True : TSSalir.Enabled = True
                                 Exit Sub ''No continuar por que hubo un error
                             End If
                             If ComboPedidoPara.SelectedValue = 17 Then
@@ -232,6 +233,7 @@ Partial Public Class FormSurtirPedido
                                                 "INTENTELO DE NUEVO POR FAVOR, ", ShowMsgImage.Critical)
 
                             cnx.Log(strQuery, Me.Name, "GuardarVentaInterna(2)")
+                            TSGuardar.Enabled = True : TSSalir.Enabled = True
                             Exit Sub ''No continuar por que hubo un error
                         End If
 
@@ -242,8 +244,12 @@ Partial Public Class FormSurtirPedido
             TSGuardar.Enabled = True : TSSalir.Enabled = True
         Catch myEx As MySqlException
             cnx.Log(myEx.Message, Me.Name, "GuardarVentaInterna")
+            ShowMessage.ShowMsg("HUBO UN ERROR AL GUARDAR LA VENTA, " & vbNewLine & "FAVOR DE CONTACTAR AL DEPARTAMENTO DE SISTEMAS.", ShowMsgImage.Critical)
+            TSGuardar.Enabled = True : TSSalir.Enabled = True
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "GuardarVentaInterna")
+            ShowMessage.ShowMsg("HUBO UN ERROR AL GUARDAR LA VENTA, " & vbNewLine & "FAVOR DE CONTACTAR AL DEPARTAMENTO DE SISTEMAS.", ShowMsgImage.Critical)
+            TSGuardar.Enabled = True : TSSalir.Enabled = True
         End Try
 
     End Sub
