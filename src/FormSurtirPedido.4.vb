@@ -114,7 +114,7 @@ Partial Public Class FormSurtirPedido
 
                     End If
 
-                    cnx.auditoriaSystem(Me.Name, "ADMINISTRATIVO", "ACTUALIZO PEDIDO COMO YA SURTIDO. FOLIO: " & .iID_PEDIDOSUCURSAL & " SUC. " & .iID_SUCURSALVENTA)
+                    cnx.auditoriaSystem(Me.Name, "ADMINISTRATIVO", "ACTUALIZO PEDIDO COMO YA SURTIDO. FOLIO: " & txtID.Text & " SUC. " & .iID_SUCURSALVENTA)
                     FormConsultaPedidoSucursal.MostrarPedidos()
                     Me.Close()
 
@@ -162,12 +162,26 @@ Partial Public Class FormSurtirPedido
                 Dim CountCantidad As Double
                 Dim Folio As String = ""
 
+                If txtCodigoBarra.Text.Length < 13 Then
+                    PlayBackgroundSoundResource()
+                    ShowMessage.ShowMsg("El código ingresado no existe.", ShowMsgImage.Alert)
+                    txtCodigoBarra.Clear()
+                    txtCodigoBarra.Focus()
+                    Exit Sub
+                End If
                 lote = txtCodigoBarra.Text.Substring(0, 7)
                 ArticulosxCodigo = cnx.DevolverCAMPO(Name, "Select id_lote from lote where num_lote like '%" & TextoSql(lote) & "%'")
                 Dim folioArticulo As Integer = txtCodigoBarra.Text.Substring(9, 4)
 
                 rango = cnx.DevolverCAMPO(Name, "Select rango from rangoetiqueta where id_articulo = " & folioArticulo & " and id_tipoetiqueta = 2 and status = 1")
                 CodigoBarra = MarcarRegistro(folioArticulo, "ID_ARTICULO")
+                If Not IsNumeric(CodigoBarra) Then
+                    PlayBackgroundSoundResource()
+                    ShowMessage.ShowMsg("No se encontro el Articulo para el código escaneado. FAVOR DE VERIFICAR", ShowMsgImage.Alert)
+                    txtCodigoBarra.Clear()
+                    txtCodigoBarra.Focus()
+                    Exit Sub
+                End If
                 CantidadCaja = DataGridSurtirPedido.Rows.Item(CInt(CodigoBarra)).Cells("CANTIDAD").Value
 
                 If ArticulosxCodigo <> "" Then
@@ -270,7 +284,7 @@ Partial Public Class FormSurtirPedido
                 For Each row As DataGridViewRow In DataGridSurtirPedido.Rows
                     For Each cell As DataGridViewCell In row.Cells
 
-                        If cell.Value IsNot Nothing Then
+                        If cell.Value IsNot Nothing AndAlso cell.OwningColumn.Name = Columna Then
                             If cell.Value.ToString() = Buscar And row.Visible = True Then
                                 row.Selected = True
                                 rowIndex = row.Index
