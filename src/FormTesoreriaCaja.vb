@@ -183,7 +183,7 @@ Public Class FormTesoreriaCaja
                 " Left Join faltantedetallepago fdp ON (f.id_faltante = fdp.id_faltante and f.id_sucursalfaltante = fdp.id_faltantesucursal " & _
                 " and date(f.fechafaltante) = date(fdp.fechacobro) and fdp.status = 1) where sobrante = 0 And f.status = 1 " & _
                 " and date(fechafaltante) = '" & Fecha & "' and id_sucursalfaltante = s.id_sucursal and (tipofaltante = 3 or tipofaltante = 4)) AS DEPOSITO, " & _
-                " @gasto := (select co.gasto from caja c " & _
+                " @gasto := (select sum(co.gasto) from caja c " & _
                 " inner join corte co on (co.id_caja = c.id_caja and co.id_sucursal=c.id_sucursal) " & _
                 " where c.status=1 and co.status=1 and c.corte=1 and date(c.fechaalta)='" & Fecha & "' " & _
                 " and c.id_sucursal=s.id_sucursal) as GASTOS, " & _
