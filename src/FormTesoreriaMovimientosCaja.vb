@@ -57,8 +57,8 @@ Public Class FormTesoreriaMovimientosCaja
                                                      "detalle='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(detalle) & "', " &
                                                      "importe='" & Trim(txtImporte.Text) & "'," &
                                                      "id_tesoreriatipomovimiento='" & cmbTipoMovimiento.SelectedValue & "';", False)
+                                limpiar()
                             End If
-                            limpiar()
                         Else
                             ShowMessage.ShowMsg("Ingrese un detalle u observación del movimiento por favor.", ShowMsgImage.Alert, "Puro Pollo")
                             txtDetalle.Focus()
