@@ -3,7 +3,7 @@ Public Class FormTiemposProduccion
     Dim funciones As New ClassFunciones
     Private Sub btnBuscarFolio_Click(sender As Object, e As EventArgs) Handles btnBuscarFolio.Click
         ClassBusquedas.MuestraInventario(cnx.DataTable("select tp.id_tiempoproduccion as FOLIO, tp.id_articulo as IDENTIFICADOR, a.nombre as ARTICULO, tp.tiempo_produccion as TIEMPO from tiempoproduccion tp inner join articulo a on tp.id_articulo = a.id_articulo where tp.status = 1;"), txtFolio, txtIDArticulo, 0, 1, Me, 2)
-        If txtFolio.Text <> "" Then
+        If txtFolio.Text <> "" AndAlso txtIDArticulo.Text <> "" Then
             txtArticulo.Text = cnx.DevolverCAMPO(Me.Name, "Select nombre from articulo where id_Articulo = " & txtIDArticulo.Text)
             MaskedTextBox1.Text = cnx.DevolverCAMPO(Me.Name, "Select tiempo_produccion from tiempoproduccion where id_tiempoproduccion = " & txtFolio.Text)
             txtArticulo.Enabled = False
@@ -64,7 +64,7 @@ Public Class FormTiemposProduccion
                 cnx.manipuladorDatos("Insert into tiempoproduccion set id_articulo=" & txtIDArticulo.Text & ",tiempo_produccion='" & MaskedTextBox1.Text & "',fechaalta=now(),id_usuarioalta=" & IDUsuario & ",id_usuarioaltasucursal=" & IDUsuarioSucursal & ",status=1", False)
                 mensaje = "Información guardada correctamente."
             Else
-                cnx.manipuladorDatos("update tiempoproduccion set id_articulo=" & txtIDArticulo.Text & ",tiempo_produccion='" & MaskedTextBox1.Text & "',fechaalta=now(),id_usuarioactualizacion=" & IDUsuario & ",id_usuariosucursalactualizacion=" & IDUsuarioSucursal & ",status=1 where id_tiempoproduccion=" & txtFolio.Text & " and id_articulo=" & txtIDArticulo.Text, False)
+                cnx.manipuladorDatos("update tiempoproduccion set id_articulo=" & txtIDArticulo.Text & ",tiempo_produccion='" & MaskedTextBox1.Text & "',id_usuarioactualizacion=" & IDUsuario & ",id_usuariosucursalactualizacion=" & IDUsuarioSucursal & ",status=1 where id_tiempoproduccion=" & txtFolio.Text, False)
                 mensaje = "Registro actualizado correctamente."
             End If
             ShowMessage.ShowMsg(mensaje, ShowMsgImage.Info)
