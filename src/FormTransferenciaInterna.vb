@@ -16,7 +16,7 @@ Public Class FormTransferenciaInterna
     Private Sub FormInventarioTransferencia_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         cnx.LlenarCombo("SELECT 'SELECCIONA AREA' AS nombre, 0 AS id_sucursal UNION SELECT nombre, id_sucursal FROM sucursal WHERE status = 1", cmbArea, "nombre", "id_sucursal")
         cnx.LlenarCombo("SELECT 'SELECCIONA AREA' AS nombre, 0 AS id_sucursal UNION SELECT nombre, id_sucursal FROM sucursal WHERE status = 1", cmbTransferencia, "nombre", "id_sucursal")
-        cmbArea.SelectedIndex = 16
+        cmbArea.SelectedValue = 16
 
         mClassArticulo = New BusquedaGrid
         With mClassArticulo
@@ -85,6 +85,11 @@ Public Class FormTransferenciaInterna
 
         Dim cant As String = cnx.DevolverCAMPO(Me.Name, "SELECT existencia FROM articuloinventariotransferencia WHERE id_articulo = '" & lblIdArticulo.Text & "' AND id_sucursal = '" & cmbArea.SelectedValue & "' AND status = 1")
 
+        If cant = "" Then
+            ShowMessage.ShowMsg("NO EXISTEN TANTOS ARTICULOS EN EL INVENTARIO")
+            Return
+        End If
+
         If CDec(txtCantidad.Text) > CDec(cant) Then
             ShowMessage.ShowMsg("NO EXISTEN TANTOS ARTICULOS EN EL INVENTARIO")
             Return
@@ -101,6 +106,11 @@ Public Class FormTransferenciaInterna
     Private Sub TSGuardar_Click(sender As Object, e As EventArgs) Handles TSGuardar.Click
         If gridArticulo.Rows.Count = 0 Then
             ShowMessage.ShowMsg("PORFAVOR, AGREGUE ARTICULOS ANTES DE GUARDAR")
+            Return
+        End If
+
+        If cmbTransferencia.SelectedValue = 0 Then
+            ShowMessage.ShowMsg("PORFAVOR ESCOJA LA SUCURSAL A LA QUE SE TRANSFIEREN LOS ARTICULOS")
             Return
         End If
 
@@ -154,7 +164,7 @@ Public Class FormTransferenciaInterna
             Dim getRows As Integer
 
             For Each row As DataGridViewRow In gridArticulo.Rows
-                exi = cnx.DevolverCAMPO(Me.Name, " SELECT existencia FROM articuloinventariotransferencia WHERE id_articulo = '" & row.Cells("id_articulo").Value & "'")
+                exi = cnx.DevolverCAMPO(Me.Name, " SELECT existencia FROM articuloinventariotransferencia WHERE id_articulo = '" & row.Cells("id_articulo").Value & "' AND id_sucursal = '" & cmbArea.SelectedValue & "'")
                 SQL = " INSERT INTO transferenciainternadetalle SET id_sucursal = '" & cmbArea.SelectedValue & "'" &
                       " ,id_transferenciainterna = '" & IDtransferencia & "'" &
                       " ,id_transferenciainternasucursal = '" & cmbArea.SelectedValue & "'" &
@@ -166,9 +176,9 @@ Public Class FormTransferenciaInterna
 
                 getRows = cnx.manipuladorDatos(SQL, True)
 
-                SQL = " UPDATE articuloinventariotransferencia INNER JOIN (SELECT existencia AS exi FROM articuloinventariotransferencia WHERE id_articulo = '" & row.Cells("id_articulo").Value & "') AS e" &
+                SQL = " UPDATE articuloinventariotransferencia INNER JOIN (SELECT existencia AS exi FROM articuloinventariotransferencia WHERE id_articulo = '" & row.Cells("id_articulo").Value & "' AND id_sucursal = '" & cmbArea.SelectedValue & "') AS e" &
                       " SET existencia = ( e.exi - '" & row.Cells("cantidad").Value & "'), actualizacion = NOW()" &
-                      " WHERE id_articulo = '" & row.Cells("id_articulo").Value & "'"
+                      " WHERE id_articulo = '" & row.Cells("id_articulo").Value & "' AND id_sucursal = '" & cmbArea.SelectedValue & "'"
 
                 cnx.manipuladorDatos(SQL, False)
             Next
@@ -239,13 +249,16 @@ Public Class FormTransferenciaInterna
     End Sub
 
     Private Function imprimirTicket(IDTransferencia As String, Optional sucursal As String = "", Optional reimpresion As Boolean = False) As Boolean
+        Dim DS As DSTransferenciasInternas = Nothing
+        Dim rpt As TicketTransferenciaInterna = Nothing
+        Dim rpt2 As TicketTransferenciaInterna = Nothing
         Try
             Dim getView As String = ""
-            Dim DS As New DSTransferenciasInternas
+            DS = New DSTransferenciasInternas
             Dim NombreImpresora As String = ""
             Dim SiguienteNumero As String = ""
-            Dim rpt As New TicketTransferenciaInterna
-            Dim rpt2 As New TicketTransferenciaInterna
+            rpt = New TicketTransferenciaInterna
+            rpt2 = New TicketTransferenciaInterna
             Dim txtCosto As New CrystalDecisions.Shared.ParameterDiscreteValue
 
             rpt.SetDataSource(llenarTicket(IDTransferencia, sucursal))
@@ -267,17 +280,22 @@ Public Class FormTransferenciaInterna
             End If
 
             rpt.Refresh()
-            rpt.Dispose()
             rpt2.Refresh()
-            rpt2.Dispose()
-            DS.Dispose()
-            rpt.Close()
-            rpt2.Close()
 
             Return True
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "imprimirTicket")
             Return False
+        Finally
+            If rpt IsNot Nothing Then
+                rpt.Close()
+                rpt.Dispose()
+            End If
+            If rpt2 IsNot Nothing Then
+                rpt2.Close()
+                rpt2.Dispose()
+            End If
+            If DS IsNot Nothing Then DS.Dispose()
         End Try
     End Function
 
@@ -342,7 +360,11 @@ Public Class FormTransferenciaInterna
 
             SQL = " SELECT id_sucursaltransferenciainterna, observaciones FROM transferenciainterna WHERE id_transferenciainterna = '" & lblTransferencia.Text & "' AND id_sucursal = '" & lblIDSucursal.Text & "'; "
             Dim DRC As MySqlDataReader = cnx.consulta(SQL)
-            DRC.Read()
+            If Not DRC.Read() Then
+                DRC.Close()
+                cnx.Desconectar()
+                Exit Sub
+            End If
 
             cmbTransferencia.SelectedValue = DRC.GetValue(0)
 
@@ -388,7 +410,6 @@ Public Class FormTransferenciaInterna
 
     Private Sub TSEliminar_Click(sender As Object, e As EventArgs) Handles TSEliminar.Click
         eliminar()
-        ShowMessage.ShowMsg("TRANSFERENCIA CANCELADA", ShowMsgImage.Info)
     End Sub
 
     Private Sub eliminar()
@@ -398,6 +419,7 @@ Public Class FormTransferenciaInterna
 
         eliminarTransferencia()
         eliminarTransferenciaDetalle()
+        ShowMessage.ShowMsg("TRANSFERENCIA CANCELADA", ShowMsgImage.Info)
     End Sub
 
     Private Sub eliminarTransferencia()
