@@ -164,13 +164,19 @@ Partial Public Class FormVentaAtencionClientes
     End Sub
 
 
+    Private Sub LimpiarPanelArticulos()
+        For k As Integer = PanelArticulos.Controls.Count - 1 To 0 Step -1
+            PanelArticulos.Controls(k).Dispose()
+        Next
+    End Sub
+
     Private Sub MostrarBotonesFamilia(BotonIniciaList As Integer)
 
         Dim cont As Integer                                     '' CONTADOR PARA RECORRER ARREGLO
         Dim y As Integer = 2                                    '' POSICION EN EJE Y DE LOS BOTONES
         Try
             lbTitulo.Text = "MENÚ PRINCIPAL"
-            PanelArticulos.Controls.Clear()
+            LimpiarPanelArticulos()
             If BotonFamilia Is Nothing Then : Exit Sub : End If
             ' cont is the last column index of the current row, from 0 to 2, so each row holds at
             ' most three buttons.
@@ -258,7 +264,12 @@ Partial Public Class FormVentaAtencionClientes
         End If
         Try
             promocion = promo
-            PanelArticulos.Controls.Clear()
+            LimpiarPanelArticulos()
+            If BotonImagen IsNot Nothing Then
+                For Each img As Image In BotonImagen
+                    If img IsNot Nothing Then img.Dispose()
+                Next
+            End If
             ' Clearing both arrays keeps an empty result from showing the previous family's
             ' articles.
             BotonArticulo = Nothing : BotonImagen = Nothing
@@ -341,7 +352,7 @@ Partial Public Class FormVentaAtencionClientes
         Dim y As Integer = 2            '' POSICION EN EJE Y DE LOS BOTONES
 
         Try
-            PanelArticulos.Controls.Clear()
+            LimpiarPanelArticulos()
             If BotonArticulo Is Nothing Then : Exit Sub : End If
             If BotonArticulo.GetLength(1) - 1 <= 2 Then : cont = BotonArticulo.GetLength(1) - 1
             Else : cont = 2
