@@ -263,7 +263,7 @@ Partial Public Class FormVentaAtencionClientes
                         & "compuesto, " _
                         & "if(lp.precioventa is null,0.00,lp.precioventa) as precio, " _
                         & "PUNTOS " _
-                        & "FROM articulo a inner join listadeprecios lp on a.id_articulo = lp.id_articulo " _
+                        & "FROM articulo a left join listadeprecios lp on a.id_articulo = lp.id_articulo " _
                         & "WHERE a.ID_ARTICULO = " & id_articulo & " AND a.status=1 LIMIT 0,1"
                 Else
                     sql = "SELECT a.ID_ARTICULO, " _
