@@ -129,7 +129,7 @@ Partial Public Class FormVentaAtencionClientes
             DataGridVenta.Enabled = True
             btnPendiente.Enabled = True
             txtTotalVenta.Text = "0.00"
-            PanelArticulos.Controls.Clear()
+            LimpiarPanelArticulos()
             Call CrearBotonesFamilia()
             PanelBotonesArribaAbajo.Enabled = True
             ArregloIdArticulo = "'0'"
@@ -175,6 +175,7 @@ Partial Public Class FormVentaAtencionClientes
             End If
 
         Catch ex As Exception
+            abortaValueChanged = False
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "Limpiar")
 
@@ -269,13 +270,11 @@ Partial Public Class FormVentaAtencionClientes
                                 DataGridVenta.Rows(fila_mover).Selected = True
                                 DataGridVenta.CurrentCell = DataGridVenta.Item(0, fila_mover)
                             Else
-                                For paso = fila_actual To ultima - 1
-                                    If DataGridVenta.Rows(fila_mover).Visible = True Or bandera = True Then
-                                        DataGridVenta.Rows(fila_mover + 1).Selected = True
-                                        DataGridVenta.CurrentCell = DataGridVenta.Item(0, fila_mover + 1)
-                                        bandera = False
-                                    Else
-                                        bandera = True
+                                For paso = fila_mover + 1 To ultima - 1
+                                    If DataGridVenta.Rows(paso).Visible = True Then
+                                        DataGridVenta.Rows(paso).Selected = True
+                                        DataGridVenta.CurrentCell = DataGridVenta.Item(0, paso)
+                                        Exit For
                                     End If
                                 Next
                             End If
