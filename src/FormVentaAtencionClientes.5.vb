@@ -55,7 +55,7 @@ Partial Public Class FormVentaAtencionClientes
                                 ' Adds up the quantities of the "padre" rows whose article appears
                                 ' in the promotion's APLICA list. The promotion row may only grow
                                 ' while its quantity is below that sum.
-                                If row.Cells("COMPUESTO").Value = "padre" And art_aplica_anterior.Contains(row.Cells("ID_ARTICULO").Value) Then
+                                If row.Cells("COMPUESTO").Value = "padre" And APLICA_arreglo.Contains(row.Cells("ID_ARTICULO").Value.ToString) Then
                                     existe_en_grid = existe_en_grid + row.Cells("CANTIDAD").Value
                                 End If
                             Next
