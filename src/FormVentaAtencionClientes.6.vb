@@ -14,7 +14,12 @@ Partial Public Class FormVentaAtencionClientes
             Dim img() As Byte
             Dim resultado As MySqlDataReader
             lbTitulo.Text = "ARTÍCULOS DE PROMOCIÓN"
-            PanelArticulos.Controls.Clear()
+            LimpiarPanelArticulos()
+            If BotonImagen IsNot Nothing Then
+                For Each imagen As Image In BotonImagen
+                    If imagen IsNot Nothing Then imagen.Dispose()
+                Next
+            End If
             ' Reset so a shorter result does not keep entries from the previous call; ReDim
             ' Preserve on Nothing starts a fresh array.
             BotonArticulo = Nothing
@@ -187,6 +192,7 @@ Partial Public Class FormVentaAtencionClientes
         Try
             ' Rows are walked from the end because matching rows are removed inside the loop.
             For i As Integer = DataGridVenta.Rows.Count - 1 To 0 Step -1
+                If i > DataGridVenta.Rows.Count - 1 Then Continue For
                 If Not DataGridVenta.Rows(i).Cells("id_promocion").Value.ToString = "" And DataGridVenta.Rows(i).Cells("promo").Value = 1 And Not DataGridVenta.Rows(i).Cells("cantidad").Value.ToString = "" And Not DataGridVenta.Rows(i).Cells("compraminima").Value.ToString = "" Then
                     If Not DataGridVenta.Rows(i).Cells("compraminima").Value.ToString = "" And Convert.ToDouble(DataGridVenta.Rows(i).Cells("compraminima").Value.ToString) > Convert.ToDouble(txtTotalVenta.Text) Then
                         id_promocionElimina = DataGridVenta.Rows(i).Cells("id_promocion").Value
@@ -288,11 +294,11 @@ Partial Public Class FormVentaAtencionClientes
                     lbIDCliente.Text = cnx.DevolverCAMPO(Me.Name, "select cli.id_cliente " & _
                                                         " from cliente cli  " & _
                                                         " inner join telefono t on (t.id_telefono=cli.id_telefono AND t.id_sucursal = cli.id_telefonosucursal)  " & _
-                                                        " WHERE t.TELEFONO = '" & MySqlHelper.EscapeString(Trim(busquedaTel)) & "' AND CLI.STATUS=1 limit 1;")
+                                                        " WHERE t.TELEFONO = '" & MySqlHelper.EscapeString(Trim(busquedaTel)) & "' AND CLI.STATUS=1 and (CLI.ID_CLIENTEREMOTO = 0 or CLI.ID_CLIENTEREMOTO IS NULL) limit 1;")
                     lbIDClienteSuc.Text = cnx.DevolverCAMPO(Me.Name, "select cli.id_sucursal " & _
                                                             " from cliente cli  " & _
                                                             " inner join telefono t on (t.id_telefono=cli.id_telefono AND t.id_sucursal = cli.id_telefonosucursal)  " & _
-                                                            " WHERE t.TELEFONO = '" & MySqlHelper.EscapeString(Trim(busquedaTel)) & "' AND CLI.STATUS=1 limit 1;")
+                                                            " WHERE t.TELEFONO = '" & MySqlHelper.EscapeString(Trim(busquedaTel)) & "' AND CLI.STATUS=1 and (CLI.ID_CLIENTEREMOTO = 0 or CLI.ID_CLIENTEREMOTO IS NULL) limit 1;")
                     buscarCliente(busquedaTel)
                 Else
                     ' busquedaGrid = True skips the pick list for one search; it is reset right
@@ -303,7 +309,7 @@ Partial Public Class FormVentaAtencionClientes
                                                         " from cliente cli  " & _
                                                         " inner join telefono t on (t.id_telefono=cli.id_telefono AND t.id_sucursal = cli.id_telefonosucursal)  " & _
                                                         " LEFT join colonia co on (cli.ID_COLONIA = CO.ID_COLONIA and cli.id_coloniasucursal = co.id_sucursal) " & _
-                                                        " WHERE t.TELEFONO = '" & MySqlHelper.EscapeString(Trim(busquedaTel)) & "' AND CLI.STATUS=1 and cli.id_clienteremoto = 0 limit 1000;"))
+                                                        " WHERE t.TELEFONO = '" & MySqlHelper.EscapeString(Trim(busquedaTel)) & "' AND CLI.STATUS=1 and (cli.id_clienteremoto = 0 or cli.id_clienteremoto IS NULL) limit 1000;"))
                             ' Columns 0 and 1 carry id_cliente and id_sucursal; they are hidden
                             ' but kept for selection.
                             .m_DataGridView.Columns(0).Visible = False
