@@ -152,7 +152,7 @@ AND id_cliente = " & id_cliente & " and (v.STATUS <> 0 AND v.status <> 3) LIMIT 
 
         For i = 0 To DataGridVenta.Rows.Count - 1
 
-            If consecuencias.Contains(DataGridVenta.Rows(i).Cells("id_articulo").Value) Then
+            If Array.IndexOf(System.Text.RegularExpressions.Regex.Split(consecuencias, "\D+"), Convert.ToString(DataGridVenta.Rows(i).Cells("id_articulo").Value).Trim()) >= 0 Then
                 If fhoy >= finicio And fhoy <= ffin Then
 
                     If lblPedidosMes.Text = "Promoción del Mes:" Then
