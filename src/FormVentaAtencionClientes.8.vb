@@ -24,7 +24,7 @@ Partial Public Class FormVentaAtencionClientes
             fechaactual1 = cnx.DevolverCAMPO(Name, "Select Valor From ConfiguracionesAuditoria Where id_configuracionesauditoria = 25")
             ' The setting must hold a start and an end separated by "/", for example "A/B".
             ' Without a "/", resultado(1) throws before the sale is saved, and the outer Catch
-            ' only logs it.
+            ' logs it and shows a message.
             resultado = fechaactual1.Split("/"c)
             fechaactual1 = resultado(0)
             fechafinal1 = resultado(1)
@@ -117,14 +117,15 @@ Partial Public Class FormVentaAtencionClientes
 
                     If aux = 0 Then
                         For j As Integer = 0 To DataGridVenta.Rows.Count - 1
-                            ' This is a substring test of the cell value against the configured
-                            ' text. The courtesy is added once for every matching row, because the
-                            ' loop does not stop at the first match.
-                            If articulosAplicar.Contains(DataGridVenta.Rows(j).Cells(2).Value) = True Then
+                            ' The cell value is matched against the ids in the configured
+                            ' text. The courtesy is added once per order; the loop stops at the
+                            ' first matching row.
+                            If Array.IndexOf(System.Text.RegularExpressions.Regex.Split(articulosAplicar, "\D+"), Convert.ToString(DataGridVenta.Rows(j).Cells(2).Value).Trim()) >= 0 Then
                                 'FECHA ENTRE FECHAS LIMITE
                                 If FechaActual >= fechaactual1 And FechaActual <= fechafinal1 Then
                                     AgregarCortesia(txtNombre.Text & " " & txtApellido.Text, 1, IDUsuario, IDUsuarioSucursal, IDArticulo50aniversario, idVenta)
                                 End If
+                                Exit For
                             End If
                         Next
                     End If
@@ -142,9 +143,11 @@ Partial Public Class FormVentaAtencionClientes
 
             End With
         Catch ex As Exception
-            ' Errors are only logged, so the operator sees no message for failures caught here.
+            ' Errors are logged and the operator is shown a message for failures caught here.
             cnx.Desconectar()
             cnx.Log(ex.Message, Name, "guardarVenta()")
+            ShowMessage.ShowMsg("SURGIÓ UN ERROR AL INTENTAR GUARDAR LA VENTA, " & vbNewLine & _
+            "CONTÁCTE A SISTEMAS POR FAVOR, EXT. 110", ShowMsgImage.Critical)
         End Try
     End Sub
 
