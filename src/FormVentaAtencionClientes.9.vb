@@ -381,8 +381,8 @@ salir:
             ' adds nothing back.
             If checkPasoporel.Checked Then
                 If DataGridVenta.RowCount > 0 Then
-                    For index = 0 To DataGridVenta.RowCount - 1 Step 1
-                        If DataGridVenta.Rows(index).Cells("ID_ARTICULO").Value = 1311 Then
+                    For index = DataGridVenta.RowCount - 1 To 0 Step -1
+                        If index < DataGridVenta.RowCount AndAlso DataGridVenta.Rows(index).Cells("ID_ARTICULO").Value = 1311 Then
                             EliminaProductoLista(CInt(DataGridVenta.Rows(index).Cells("ID_ARTICULO").Value), CInt(DataGridVenta.Rows(index).Cells("promo").Value), DataGridVenta.Rows(index).Cells("id_promocion").Value, DataGridVenta.Rows(index).Cells("id_depende").Value)
                             CalcularTotalVenta()
                         End If
