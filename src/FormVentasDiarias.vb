@@ -1,6 +1,7 @@
 Public Class FormVentasDiarias
     Dim cnx As New ClassConexion
     Dim funciones As New ClassFunciones
+    Dim idSucursalBuscada As Integer
 
     Private Sub FormVentasDiarias_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' When Servidor is 1, the combo lists every active branch with venta and administrativo at
@@ -42,6 +43,7 @@ Public Class FormVentasDiarias
 
             ' Old results are cleared before querying, so a failed query leaves an empty grid.
             limpiar()
+            idSucursalBuscada = CInt(ComboArea.SelectedValue)
 
             Dim rs As MySql.Data.MySqlClient.MySqlDataReader
             ' Values are added to the grid by position, so the select order must stay date, folio,
@@ -86,10 +88,10 @@ Public Class FormVentasDiarias
 
         Try
 
-            ' Column 1 holds the folio. It is paired with the combo's branch because the detail
-            ' join matches sales on both folio and branch.
+            ' Column 1 holds the folio. It is paired with the branch used in the last search because
+            ' the detail join matches sales on both folio and branch.
             Dim numFolio As Integer = DataGridVentas(1, DataGridVentas.CurrentRow.Index).Value
-            Dim idArea As Integer = ComboArea.SelectedValue
+            Dim idArea As Integer = idSucursalBuscada
 
             DataDetalles.Rows.Clear()
             lblDetalles.Text = ""
