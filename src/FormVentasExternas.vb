@@ -104,7 +104,7 @@ Public Class FormVentasExternas
 
     ''' <summary>
     ''' Importe is quantity times sale price, for example 3 × 12.50 = 37.50, shown as "37.50";
-    ''' 1234.5 shows as "1,234.50". It is only refreshed when leaving txtCantidad.
+    ''' 1234.5 shows as "1,234.50". It is refreshed when leaving txtCantidad and before a row is added.
     ''' </summary>
     Private Sub CalcularImporte()
         Try
@@ -165,7 +165,7 @@ Public Class FormVentasExternas
 
     ''' <summary>
     ''' Adds the row in grid column order: ID, name, unit price, sale price, quantity, total.
-    ''' PRECIOTOTAL comes from txtImporte, so CalcularImporte must have run for the current quantity
+    ''' PRECIOTOTAL comes from txtImporte, which CalcularImporte refreshes first for the current quantity
     ''' and price.
     ''' </summary>
     Private Sub AgregaArticuloRestriccion()
@@ -175,6 +175,7 @@ Public Class FormVentasExternas
         Try
             PrecioUnitario = 0
             PrecioVenta = 0
+            CalcularImporte()
             PrecioTotal = Me.txtImporte.Text
             PrecioVenta = Me.txtPrecioVenta.Text
             ' An article with no purchase price is stored with a unit price of 0.
@@ -355,6 +356,9 @@ Public Class FormVentasExternas
                 If idVenta > 0 Then
                     insertarVentaDetallePago(idVenta)
                     insertarVentaDetalle(idVenta)
+                Else
+                    ShowMessage.ShowMsg("OCURRIO UN ERROR AL GUARDAR LA VENTA")
+                    Exit Sub
                 End If
                 ShowMessage.ShowMsg("LA VENTA SE HA REALIZADO CORRECTAMENTE", ShowMsgImage.Info)
                 ImprimirTicketVentaExterna(idVenta)
@@ -394,10 +398,10 @@ Public Class FormVentasExternas
                 AUXObservacion & _
                 " ,id_tipoventa = 7" & _
                 " ,fechaalta = NOW()" & " ; "
-            cnx.manipuladorDatos(consulta, False)
-            ' The new ID is read back using the folio in txtID and the area. txtID must still hold
-            ' the folio buscarID predicted, or 0 is returned.
-            idVenta = cnx.DevolverCAMPO(Me.Name, "SELECT id_ventaexterna FROM ventaexterna WHERE id_ventaexterna =" & txtID.Text & " AND id_sucursal = '" & Me.cmbArea.SelectedValue & "' AND status = 1")
+            idVenta = cnx.manipuladorDatos(consulta, True)
+            ' The ID returned by the insert is confirmed against the area; 0 is returned when it
+            ' cannot be read back.
+            idVenta = cnx.DevolverCAMPO(Me.Name, "SELECT id_ventaexterna FROM ventaexterna WHERE id_ventaexterna =" & idVenta & " AND id_sucursal = '" & Me.cmbArea.SelectedValue & "' AND status = 1")
 
             With inventario
                 ' The movement header is built on the shared inventario object.
@@ -437,6 +441,7 @@ Public Class FormVentasExternas
             cnx.manipuladorDatos(consulta, False)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "insertarventadetallepago")
+            Throw
         End Try
     End Sub
 
@@ -592,6 +597,7 @@ Public Class FormVentasExternas
     ''' </summary>
     Public Function ImprimirTicketVentaExterna(idVenta As Integer) As Boolean
         Dim ds As New DSTicketVentaExterna
+        Dim rpt As TicketVentaExterna3 = Nothing
         Dim nombreImpresora As String = ""
         Dim consulta As String = ""
         Try
@@ -607,7 +613,7 @@ Public Class FormVentasExternas
             consulta = " SELECT vp.importereal AS importe, vp.importe AS pago, (vp.importe - vp.importereal) AS cambio FROM ventaexternadetallepago vp WHERE  vp.id_ventaexterna = '" & idVenta & "' AND vp.id_sucursal = '" & cmbArea.SelectedValue & "'"
             cnx.DataAdapter(consulta).Fill(ds, "PAGO")
 
-            Dim rpt As New TicketVentaExterna3
+            rpt = New TicketVentaExterna3
             rpt.SetDataSource(ds)
             FormReporte.CrystalReportViewer1.ReportSource = rpt
 
@@ -631,6 +637,10 @@ Public Class FormVentasExternas
 
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "ImprimirTicketVentaExterna")
+            If rpt IsNot Nothing Then
+                rpt.Dispose()
+            End If
+            ds.Dispose()
             Return False
         End Try
     End Function
@@ -777,7 +787,7 @@ Public Class FormVentasExternas
     End Sub
 
     ''' <summary>
-    ''' Loads a saved sale for viewing. The header is matched by ID alone, and the lines by ID and
+    ''' Loads a saved sale for viewing. The header is matched by ID and the area picked in the lookup, and the lines by ID and
     ''' the area taken from that header. The unit price column is filled with 0.
     ''' </summary>
     Private Sub buscarVenta()
@@ -785,10 +795,10 @@ Public Class FormVentasExternas
             Dim result As String = ""
             result = "SELECT v.id_ventaexterna,v.alias_cliente,t.id_tipopagoventa,s.id_sucursal,v.observacion ,vedp.importereal,vedp.importe ,IF((vedp.importe - vedp.importereal)<0,0,vedp.importe - vedp.importereal) AS cambio " & _
                 " FROM ventaexterna v" & _
-                " INNER JOIN ventaexternadetallepago vedp ON (vedp.id_ventaexterna = v.id_ventaexterna) " & _
+                " INNER JOIN ventaexternadetallepago vedp ON (vedp.id_ventaexterna = v.id_ventaexterna AND vedp.id_ventaexternasucursal = v.id_sucursal) " & _
                 " INNER JOIN tipopagoventa t ON (t.id_tipopagoventa = v.id_tipopagoventa) " & _
                 " INNER JOIN sucursal s ON (s.id_sucursal = v.id_sucursal) " & _
-                " WHERE v.id_ventaexterna = '" & txtID.Text & "'"
+                " WHERE v.id_ventaexterna = '" & txtID.Text & "' AND v.id_sucursal = '" & Me.lblIDSucursal.Text & "'"
             Dim dr As MySqlDataReader
             dr = cnx.consulta(result)
             If dr.HasRows Then
@@ -809,7 +819,7 @@ Public Class FormVentasExternas
             result = "SELECT ved.id_articulo,a.nombre,ved.costo,ved.cantidad,ved.costo * ved.cantidad AS total" & _
                     " FROM ventaexternadetalle  ved" & _
                     " INNER JOIN articulo a ON (a.id_articulo = ved.id_articulo)" & _
-                    " INNER JOIN ventaexterna v ON (v.id_ventaexterna = ved.id_ventaexterna)" & _
+                    " INNER JOIN ventaexterna v ON (v.id_ventaexterna = ved.id_ventaexterna AND v.id_sucursal = ved.id_sucursal)" & _
                     "  WHERE v.id_ventaexterna = '" & txtID.Text & "'" & _
                     " AND ved.id_sucursal = '" & cmbArea.SelectedValue & "';"
             dr = cnx.consulta(result)
@@ -866,7 +876,7 @@ Public Class FormVentasExternas
                 "    ON (imd.id_inventariomovimiento = i.id_inventariomovimiento AND imd.id_inventariomovimientosucursal = v.id_sucursal )" & _
                 " SET v.status = 0,vd.status = 0, vdp.status = 0,i.status = 0,imd.status = 0," & _
                 " v.actualizacion = now(),vd.actualizacion = NOW(), vdp.actualizacion = NOW(),i.actualizacion = NOW(),imd.actualizacion = NOW()" & _
-                " WHERE v.id_ventaexterna = '" & txtID.Text & "' AND v.status = 1 AND i.tabla = 'ventaexterna' AND imd.tabla = 'ventaexternadetalle';"
+                " WHERE v.id_ventaexterna = '" & txtID.Text & "' AND v.id_sucursal = '" & Me.lblIDSucursal.Text & "' AND v.status = 1 AND i.tabla = 'ventaexterna' AND imd.tabla = 'ventaexternadetalle';"
             cnx.manipuladorDatos(consulta, False)
             ShowMessage.ShowMsg("SE HA ELIMINADO LA VENTA", ShowMsgImage.Info)
             limpiar()
