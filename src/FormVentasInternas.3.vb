@@ -169,11 +169,10 @@ Partial Public Class FormVentasInternas
                                             ' rows, so an adjustment header is requested again for
                                             ' every such line.
                                             GuardarAjusteInventario(ID_VENTAINTERNA, 1)
-                                            ' Adds one adjustment detail for every grid row with
-                                            ' the same article ID as the current row, each using
-                                            ' the current row's quantities.
+                                            ' Adds one adjustment detail for the current row only,
+                                            ' using the current row's quantities.
                                             For Each art As DataGridViewRow In DataGridVentas.Rows
-                                                If row.Cells("ID_ARTICULO").Value = art.Cells("ID_ARTICULO").Value Then
+                                                If art Is row Then
                                                     .iID_ARTICULO = row.Cells("ID_ARTICULO").Value
                                                     .dCANTIDAD = row.Cells("CANTIDAD").Value
                                                     .dCANTIDADTOTAL = row.Cells("TOTAL").Value
@@ -258,8 +257,10 @@ Partial Public Class FormVentasInternas
             End If
         Catch ex As MySqlException
             cnx.Log(ex.Message, Me.Name, "GuardarVentaInterna")
+            ShowMessage.ShowMsg("Hubo un error al guardar la venta, " & vbNewLine & "favor de re-iniciar nuevamente el sistema SIA," & vbNewLine & "y contactar al departamento de sistemas.", ShowMsgImage.Critical)
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "GuardarVentaInterna")
+            ShowMessage.ShowMsg("Hubo un error al guardar la venta, " & vbNewLine & "favor de re-iniciar nuevamente el sistema SIA," & vbNewLine & "y contactar al departamento de sistemas.", ShowMsgImage.Critical)
         End Try
     End Sub
 
