@@ -262,13 +262,18 @@ Partial Public Class FormVentasInternas
         End If
     End Sub
 
+    Private fuenteEdicion As Font
+
     Private Sub DataGridVentas_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridVentas.EditingControlShowing
         ' Storing the editor hooks its KeyPress to cellTextBox_KeyPress. Any editor that is not a
         ' text box leaves this Nothing, so no filtering runs.
         cellTextBox = TryCast(e.Control, DataGridViewTextBoxEditingControl)
         With e.CellStyle
-            ' A new bold 10-point font is built each time a cell enters edit mode.
-            Dim cellFont As Font = New Font(.Font.FontFamily, 10, FontStyle.Bold)
+            ' A bold 10-point font is built the first time a cell enters edit mode and then reused.
+            If fuenteEdicion Is Nothing Then
+                fuenteEdicion = New Font(.Font.FontFamily, 10, FontStyle.Bold)
+            End If
+            Dim cellFont As Font = fuenteEdicion
             Dim backgroundColor As Color = Color.Beige
             .Font = cellFont
             .BackColor = backgroundColor
