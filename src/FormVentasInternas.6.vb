@@ -48,6 +48,7 @@ Partial Public Class FormVentasInternas
                     cnx.Log("El idMovimiento devuleto es: " & idMovimiento & " el id_tipomovimientoinventario devuelto es: " & idTipoMovimiento, Me.Name, "TSModificar_Click")
                     Exit Sub
                 End If
+                Dim pagoTotal As Decimal = CDec(Trim(txtTotal.Text))
                 For Each fila As DataGridViewRow In DataGridVentas.Rows
                     ' Rows with an id above 0 already exist in the database. Rows with id 0 were
                     ' added in this session and are inserted below.
@@ -93,10 +94,10 @@ Partial Public Class FormVentasInternas
                         End With
                     End If
                 Next
-                ' CDec throws if the total box is not numeric. By this point the line updates
-                ' above have already been sent.
+                ' The total was converted before the line updates, so a non-numeric total stops
+                ' the save before anything is sent.
                 cnx.manipuladorDatos("update ventainterna set ID_SUCURSALVENTA='" & ComboSucursal.SelectedValue & "', " &
-                                     "pagototal='" & CDec(Trim(txtTotal.Text)) & "', detalle='" & MySqlHelper.EscapeString(Trim(txtDetalles.Text)) & "', " &
+                                     "pagototal='" & pagoTotal & "', detalle='" & MySqlHelper.EscapeString(Trim(txtDetalles.Text)) & "', " &
                                      "actualizacion=now(), id_sucursalactualiza='" & IDSucursal & "' " &
                                      "where id_ventainterna='" & ValorSql(Trim(txtID.Text)) & "' " &
                                      "and id_sucursal='" & ValorSql(Trim(lblIDSucursal.Text)) & "'; ", False)
@@ -110,9 +111,10 @@ Partial Public Class FormVentasInternas
                 ShowMessage.ShowMsg("Se actualizó con éxito.", ShowMsgImage.Info)
             End If
         Catch ex As Exception
-            ' Any failure is only logged. The user gets no message, and statements already
+            ' Any failure is logged and reported to the user. Statements already
             ' executed stay applied.
             cnx.Log(ex.Message, Me.Name, "TSModificar_Click")
+            ShowMessage.ShowMsg("Algo salió mal al intentar actualizar la ventainterna, contácte a sistemas por favor.", ShowMsgImage.Critical)
         End Try
     End Sub
 #End Region
@@ -124,7 +126,7 @@ Partial Public Class FormVentasInternas
 
         End Select
         If UsaEscaner = 1 Then
-            If txtCantidad.Focus Then
+            If txtCantidad.Focused Then
                 txtNombreArticulo.Focus()
             End If
         End If
