@@ -24,8 +24,8 @@ Partial Public Class FormVentasInternas
                         ' The total equals the row quantity as read; Rango is not applied here.
                         .dCANTIDADTOTAL = .dCANTIDAD
                         .iPRODUCCION = 0
-                        .ActualizaDisminuyeInventario()
                         .iID_SUCURSAL = comboArea.SelectedValue
+                        .ActualizaDisminuyeInventario()
                         .AltaDetallesMovimientoInventario("ventainternadetalle", IDTabla, True, "ventainternadetalleprecio", "", 1, "", "")
 
                     Next
