@@ -425,11 +425,11 @@ Public Class FormVentasProcesos
                                     funciones.Mensaje("Hubo un error al guardar la venta, favor de re-iniciar nuevamente el sistema SIA, y contactar al departamento de sistemas.", 1)
                                 End If
                             Else
-
+                                ' InsertarVentaInterna has already shown the error; the entries stay.
+                                Return
                             End If
 
-                            ' Once the user has confirmed, the form is cleared whether or not the
-                            ' header was saved.
+                            ' Once the header was saved, the form is cleared.
                             Limpiar()
                         End With
 
@@ -824,7 +824,7 @@ Public Class FormVentasProcesos
                     For Each fila As DataGridViewRow In DataGridVentas.Rows 'cambiamos status de la venta interna detalle cancelado del articulo
                         .iID_VENTAINTERNADETALLE = fila.Cells("ID_VENTAINTERNADETALLE").Value
                         .iID_ARTICULO = fila.Cells("ID_ARTICULO").Value
-                        .dCANTIDADTOTAL = fila.Cells("CANTIDAD").Value
+                        .dCANTIDADTOTAL = fila.Cells("TOTAL").Value
                         .CancelarVentaDetalle()
                     Next
                     respuesta = funciones.MensajeRespuesta("¿Desea dar de alta una copia de la venta?")
@@ -872,7 +872,7 @@ Public Class FormVentasProcesos
                 LimpiarDataTable()
 
                 IDArticulo = Row.Cells("ID_ARTICULO").Value
-                cantidad = Row.Cells("CANTIDAD").Value
+                cantidad = Row.Cells("TOTAL").Value
                 Unidad = Row.Cells("UNIDAD").Value
                 Articulo = Row.Cells("NOMBRE").Value
 
@@ -885,7 +885,7 @@ Public Class FormVentasProcesos
                         ' Each layer's line total is computed on its own here; nothing is summed
                         ' across layers.
                         PrecioTotal = (Rowwww(2) * Rowwww(3))
-                        VentaCancelada.Rows.Add(Rowwww(0), Rowwww(1), Articulo, Rowwww(2), Unidad, Rowwww(3), Format(PrecioTotal, "##,####0.0000"), 0)
+                        VentaCancelada.Rows.Add(IDArticulo, Articulo, Rowwww(2), Unidad, Rowwww(3), Format(PrecioTotal, "##,####0.0000"))
                     Next
 
                     With mClassVentaCancelada
