@@ -322,6 +322,18 @@ Public Class FormVentasVsRetiros
                 ' after cont with the same driver id, and every row passed on the way is used up
                 ' and never revisited. This needs withdrawals and sale rows in the same driver
                 ' order, which both queries get by sorting on user name.
+                ' A withdrawal with no row of its driver left is skipped, so that it does not use up
+                ' the rows of the drivers after it.
+                Dim encontrado As Boolean = False
+                For j As Integer = cont To dgvRepartidor.Rows.Count - 1
+                    If dr(7) = dgvRepartidor.Rows(j).Cells("id_repartidor").Value Then
+                        encontrado = True
+                        Exit For
+                    End If
+                Next
+                If Not encontrado Then
+                    Continue For
+                End If
                 For i = cont To dgvRepartidor.Rows.Count - 1
                     If dr(7) = dgvRepartidor.Rows(i).Cells("id_repartidor").Value Then
                         dgvRepartidor.Rows(i).Cells("retiro").Value = dr(2)
