@@ -113,6 +113,7 @@ Public Class Form_CatalogoSucesos
                         ' This only selects an item if the criterion is still active, since the
                         ' combo is filled at Load with status = 1 rows only.
                         ComboCriterio.SelectedValue = r.Item(2)
+                        ComboSistema.Text = r.Item("sistema").ToString
                         Panel1.Enabled = False
                         GroupBox1.Enabled = True
                         txtSuceso.Focus()
@@ -141,6 +142,7 @@ Public Class Form_CatalogoSucesos
             criterio.Suceso = txtSuceso.Text
             criterio.Fecha = funciones.ConvertirFechaaMysql(Date.Now)
             criterio.Status = 0
+            criterio.IDCriterio = ComboCriterio.SelectedValue
 
             cnx.manipuladorDatos("Update tipo_suceso set clave = '" & MySqlHelper.EscapeString(criterio.Clave) & "', id_criterioaceptacion = '" & criterio.IDCriterio & "', descripcion = '" & _
                                   MySqlHelper.EscapeString(criterio.Suceso) & "', fechaalta = '" & criterio.Fecha & "', status = " & criterio.Status & _
