@@ -122,12 +122,16 @@ Namespace SuperGridDemo
                 Relacion = New DataRelation("2", New DataColumn() {_DataSet.Tables(1).Columns(0), _DataSet.Tables(1).Columns(1)}, New DataColumn() {_DataSet.Tables(2).Columns(1), _DataSet.Tables(2).Columns(0)})
                 _DataSet.Relations.Add(Relacion)
 
-                superGridControl1.PrimaryGrid.DataSource = _DataSet
-                superGridControl1.PrimaryGrid.DataMember = "Lote"
+                Me.Invoke(New System.Windows.Forms.MethodInvoker(Sub()
+                                                                     superGridControl1.PrimaryGrid.DataSource = _DataSet
+                                                                     superGridControl1.PrimaryGrid.DataMember = "Lote"
+                                                                 End Sub))
 
             Catch ex As Exception
                 ShowMessage.ShowMsg("Error al cargar el informe", ShowMsgImage.Critical)
                 cnx.Log(ex.Message, Me.Name, "BindCustomerData")
+                ' A window closed during the load has no handle left to run Progress on.
+                If Me.IsHandleCreated Then Me.Invoke(Firma, False)
             End Try
         End Sub
 
@@ -399,6 +403,7 @@ Namespace SuperGridDemo
             End If
         End Sub
         Private Sub TSGenerar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSGenerar.Click
+            If Hilo IsNot Nothing AndAlso Hilo.IsAlive Then Exit Sub
             If rbFecha.Checked = True Then
                 Limpiar()
                 If dtpInicio.Value > dtpFin.Value Then
@@ -456,8 +461,14 @@ Namespace SuperGridDemo
                 ' checked before the workbook is built.
                 If dlg.FileName.Length > 218 Then
                     ShowMessage.ShowMsg("LA RUTA DE ACCESO ES DEMASIADO LARGA, LIMITE MAXIMO DE CARACTERES :218")
+                    appExcel.Quit()
+                    NAR(appExcel)
                     Exit Sub
                 End If
+            Else
+                appExcel.Quit()
+                NAR(appExcel)
+                Exit Sub
             End If
 
             GC.Collect()
@@ -501,7 +512,7 @@ Namespace SuperGridDemo
                                     contRegistroDetalleEnMasterDetail += 1
                                     contFilas += 1
 
-                                    contFilas2 = contRegistroDetalleEnMasterDetail
+                                    contFilas2 = contRegistroDetalleEnMasterDetail - 1
                                     For Each Row4 As System.Data.DataRow In _DataSet.Tables(3).Rows
                                         ' Movement rows are matched to a code by their first
                                         ' column.
@@ -549,6 +560,11 @@ Namespace SuperGridDemo
 
             Catch ex As Exception
                 cnx.Log(ex.Message, Me.Name, "TSExcel_Click")
+                Me.CircularProgress.IsRunning = False
+                Me.PanelProgress.Visible = False
+                ShowMessage.ShowMsg("Error al exportar a Excel", ShowMsgImage.Critical)
+                appExcel.Quit()
+                NAR(appExcel)
             End Try
         End Sub
         ''' <summary>
