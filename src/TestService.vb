@@ -57,6 +57,10 @@ Public Class TestService
     End Sub
     Private Sub ListBoxPedidos_DoubleClick(sender As Object, e As EventArgs) Handles ListBoxPedidos.DoubleClick
         Dim Pedido As Object = ListBoxPedidos.SelectedItem
+        If Pedido Is Nothing Then
+            ShowMessage.ShowMsg("FAVOR DE SELECCIONAR UN PEDIDO", ShowMsgImage.Info)
+            Return
+        End If
         Dim PedidoWS As Object = WebService.ConsultaPedido(TipoConsulta.IDPedido, 0, Pedido, "")
         Dim Contador As Integer
         ' Each row overwrites the boxes, so if several rows come back, the last one is shown.
