@@ -95,7 +95,7 @@ Partial Public Class ClassInventario
 
     Public Sub CrearProveedorPrecioTable()
         Try
-            If IDProveedorTable.Columns.Contains("ID_COMPRAPRECIOARTICULO") = False Then
+            If IDProveedorTable.Columns.Contains("ID_PROVEEDOR") = False Then
                 With IDProveedorTable
                     .Columns.Add("ID_PROVEEDOR", Type.GetType("System.Int32"))
 
@@ -289,7 +289,7 @@ Partial Public Class ClassInventario
             sTabla = ""
             sID_Tabla = ""
 
-            If Not Tabla = "" Then sTabla = " tabla= '" & Tabla & " ', "
+            If Not Tabla = "" Then sTabla = " tabla= '" & Tabla & "', "
 
             If Not ID_Tabla = 0 Then sID_Tabla = " id_tabla = '" & ID_Tabla & "', "
 
@@ -424,7 +424,7 @@ Partial Public Class ClassInventario
         sTabla = ""
         sID_Tabla = ""
 
-        If Not Tabla = "" Then sTabla = " tabla= '" & Tabla & " ', "
+        If Not Tabla = "" Then sTabla = " tabla= '" & Tabla & "', "
 
         If Not ID_Tabla = 0 Then sID_Tabla = " id_tabla = '" & ID_Tabla & "', "
 
