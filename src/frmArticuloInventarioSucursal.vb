@@ -7,12 +7,14 @@ Public Class frmArticuloInventarioSucursal
     Dim funciones As New ClassFunciones
     Dim lector As MySqlDataReader
     Dim bandera As Boolean = False
+    Dim errorGuardar As Boolean = False
 
 #End Region
     Private Sub TSGuardar_Click(sender As Object, e As EventArgs) Handles TSGuardar.Click
         Dim cant As Integer = 0
         Try
             If dtgSucursal.RowCount > 0 Then
+                errorGuardar = False
                 For a As Integer = 0 To dtgSucursal.Rows.Count - 1
                     ' Only rows whose hidden editado flag was set to 1 by a cell click are saved.
                     ' Untouched rows are skipped.
@@ -29,12 +31,16 @@ Public Class frmArticuloInventarioSucursal
                                 cant = dtgSucursal.Rows(a).Cells(x).Value
                             End If
                             ' guardar catches and logs its own errors, so one failed item and
-                            ' branch pair does not stop the loop or the success message.
+                            ' branch pair does not stop the loop; it sets errorGuardar instead.
                             guardar(dtgSucursal.Rows(a).Cells(1).Value, dtgSucursal.Columns(x).HeaderText, cant)
                         Next
                     End If
                 Next
-                MsgBox("Se actualizarón los registros con éxito", vbInformation + vbOKOnly + vbDefaultButton1, "RELACION ARTICULO INVENTARIO SUCURSAL")
+                If errorGuardar Then
+                    MsgBox("No se pudieron actualizar todos los registros", vbExclamation + vbOKOnly + vbDefaultButton1, "RELACION ARTICULO INVENTARIO SUCURSAL")
+                Else
+                    MsgBox("Se actualizarón los registros con éxito", vbInformation + vbOKOnly + vbDefaultButton1, "RELACION ARTICULO INVENTARIO SUCURSAL")
+                End If
                 ' Reloading rebuilds every row with editado = 0, so a second save writes nothing
                 ' until cells are clicked again.
                 cargarArticulos()
@@ -200,12 +206,16 @@ Public Class frmArticuloInventarioSucursal
         Else
             bandera = False
         End If
-        ' bandera reflects whether the box held text before this key. Combo and checkbox changes
-        ' reload only while it is True.
+        ' bandera reflects whether the box held text before this key, and is also set by Enter on
+        ' an empty box. Combo and checkbox changes reload only while it is True.
         If (bandera And e.KeyCode = Keys.Enter) Then
             ' The name filter is kept in nombreArticulo and also applies to later reloads from the
             ' combo or checkbox.
             nombreArticulo = " and a.nombre LIKE'%" & MySqlHelper.EscapeString(txtArticulo.Text) & "%' "
+            cargarArticulos()
+        ElseIf e.KeyCode = Keys.Enter Then
+            nombreArticulo = ""
+            bandera = True
             cargarArticulos()
         End If
     End Sub
@@ -292,9 +302,11 @@ Public Class frmArticuloInventarioSucursal
                 End If
             End If
         Catch ex As MySqlException
+            errorGuardar = True
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "guardar()")
         Catch ex As Exception
+            errorGuardar = True
             cnx.Desconectar()
             cnx.Log(ex.Message, Me.Name, "guardar()")
         End Try
