@@ -87,18 +87,18 @@ Public Class frmControlInventarioAreas
 
     Private Sub TSExcel_Click(sender As Object, e As EventArgs) Handles TSExcel.Click
         Try
-            'Creamos el libro de Excel.
-            Dim oExcel As Microsoft.Office.Interop.Excel.Application = funciones.crearAppExcel
-            Dim oBooks As Microsoft.Office.Interop.Excel.Workbooks = funciones.crearLibrosExcel(oExcel)
-            Dim oBook As Microsoft.Office.Interop.Excel.Workbook = funciones.crearLibroExcel(oBooks)
-
-            Dim archivo As String = ""
             ' Every tab becomes a sheet named after its date, so with no tabs there is nothing to
             ' export.
             If Me.TabControl1.TabCount = 0 Then
                 ShowMessage.ShowMsg("No hay datos que envíar a Excel")
                 Exit Sub
             End If
+            'Creamos el libro de Excel.
+            Dim oExcel As Microsoft.Office.Interop.Excel.Application = funciones.crearAppExcel
+            Dim oBooks As Microsoft.Office.Interop.Excel.Workbooks = funciones.crearLibrosExcel(oExcel)
+            Dim oBook As Microsoft.Office.Interop.Excel.Workbook = funciones.crearLibroExcel(oBooks)
+
+            Dim archivo As String = ""
             With funciones
                 'Detecta cada TabPage del Tabcontrol1
                 For Each page As TabPage In Me.TabControl1.TabPages
