@@ -94,7 +94,7 @@ Public Class FormMinimosInventarios
     ''' save loop picks it up.
     ''' </summary>
     Private Sub gridArticulos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles gridArticulos.CellClick
-        If gridArticulos.CurrentCell.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
+        If e.RowIndex >= 0 AndAlso gridArticulos.CurrentCell.ColumnIndex = 0 Then
             Dim Modificado As DataGridViewCell = gridArticulos.Rows(e.RowIndex).Cells("Modificado")
             Modificado.Value = 1
 
