@@ -74,7 +74,7 @@ Public Class FormReporteVentasCallCenter
             While dr.Read
                 ' Each selling branch gets its own COUNT column, aliased with the branch name, so
                 ' the grid shows one column per branch.
-                IdSelectsDv += " COUNT(CASE WHEN vt.id_sucursalenvia = '" & dr.GetValue(0) & "' THEN 1 END) AS '" & dr.GetValue(1) & "',"
+                IdSelectsDv += " COUNT(CASE WHEN vt.id_sucursalenvia = '" & dr.GetValue(0) & "' THEN 1 END) AS '" & MySqlHelper.EscapeString(Convert.ToString(dr.GetValue(1))) & "',"
                 ' The blank-named first column only exists if at least one branch row is read.
                 If Not dt1.Columns.Contains(" ") Then dt1.Columns.Add(" ", Type.GetType("System.String"))
                 If Not dt1.Columns.Contains(dr.GetValue(1)) Then dt1.Columns.Add(dr.GetValue(1), Type.GetType("System.String"))
