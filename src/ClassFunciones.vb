@@ -1189,15 +1189,13 @@ Public Class ClassFunciones
         Return cadena
     End Function
     ''' <summary>
-    ''' Re-encodes any image as JPEG. GetBuffer returns the stream's whole internal buffer, which
-    ''' can be longer than the JPEG data. The extra bytes are zeros that follow the end of the
-    ''' image.
+    ''' Re-encodes any image as JPEG.
     ''' </summary>
     Public Function Imagen_Bytes(ByVal Imagen As Image) As Byte()
         If Imagen IsNot Nothing Then
             Dim Mstream As New System.IO.MemoryStream
             Imagen.Save(Mstream, System.Drawing.Imaging.ImageFormat.Jpeg)
-            Return Mstream.GetBuffer
+            Return Mstream.ToArray()
         Else
             Return Nothing
         End If
