@@ -145,6 +145,25 @@ Public Class DotNetBarTests
                       p.Close()
                   End Sub, DialogResult.Yes)
         Assert.Equal("12.0000 4.0000 6.0000 2.0000", Valor("select concat(proyeccion, ' ', p30, ' ', p50, ' ', p20) from proyeccionsucursal where id_articulo = 95107 and id_sucursal = 2 and date(fechaproyeccion) = @0", pronostico.ToString("yyyy-MM-dd")))
+        ' Sundays only, from a Wednesday in January to a Saturday in March: those two months hold no Sunday, so the
+        ' 20 units sold on two of February's 4 Sundays project 5 (the report run twice, as a user runs it again).
+        Dim domingos = Dato("insert into articulo set nombre = 'ALITA DOMINGOS', status = 1"), proyectado As Object = Nothing
+        For Each dia In {"2019-02-03 12:00:00", "2019-02-10 12:00:00"}
+            Dim mov = Dato("insert into inventariomovimiento set id_sucursal = 2, id_tipomovimientoinventario = 15, fechaalta = @0, status = 1", dia)
+            Dato("insert into inventariomovimientodetalle set id_sucursal = 2, id_inventariomovimiento = @0, id_inventariomovimientosucursal = 2, id_articulo = @1, cantidad = 10, status = 1", mov, domingos)
+        Next
+        Responder(Sub()
+                      Ventanas.FormPrincipal.tFormProyeccionArticulos.PerformClick()
+                      Dim p = Ventanas.FormProyeccionArticulos
+                      p.txtArticulo.Text = "ALITA DOMINGOS" : p.lbIDArticulo.Text = CStr(domingos)
+                      p.cmbSucursal.SelectedValue = 2 : p.ListBox1.SetSelected(p.ListBox1.FindStringExact("DOMINGO"), True)
+                      p.fecha1.Value = #1/30/2019# : p.fecha2.Value = #3/2/2019#
+                      p.TSReporte.PerformClick()
+                      p.TSReporte.PerformClick()
+                      proyectado = p.gridProyeccion.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("sucursal").Value) = "SUCURSAL 2").Cells("proyeccion").Value
+                      p.Close()
+                  End Sub)
+        Assert.Equal(5D, CDec(proyectado))
         ' The forecast report a week later compares with that day: branch 2's tab shows its sale and the article.
         Dato("insert into venta (id_venta, id_sucursal, id_tipoventa, pagototal, fechaalta, status) values (95107, 2, 1, 150, @0, 1)", primero.AddHours(12))
         Dato("insert into tiempo (id_tiempo, id_venta, id_ventasucursal, id_usuariorepartidor, status) values (95107, 95107, 2, 5, 1)")
