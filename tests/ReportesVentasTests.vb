@@ -86,6 +86,26 @@ Public Class ReportesVentasTests
                       f.Close()
                   End Sub)
         Assert.Equal({"0", "0", "2", "2"}, {fila.Cells(1).Value, fila.Cells(2).Value, fila.Cells(3).Value, fila.Cells(13).Value}.Select(Function(v) CStr(CDec(v))))
+        ' March alone lists both articles that sold 2 that month; all branches give the year per branch clave.
+        Dim otro = "ANUAL" & Now.Ticks
+        Venta(otro, 2, 1, , , "2017-03-02 10:00:00")
+        Dim marzo As List(Of String) = Nothing, sucursal2 As Object = Nothing
+        Responder(Sub()
+                      Dim f As New FormReporteAnual
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.ComboAnio.SelectedItem = "2017"
+                      f.RadioVentaDes.Checked = True
+                      f.CheckMes.Checked = True : f.ComboMes.SelectedItem = "MARZO"
+                      f.btnBuscar.PerformClick()
+                      marzo = f.DataMes.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToList()
+                      f.CheckMes.Checked = False : f.ckbTodas.Checked = True
+                      f.btnBuscar.PerformClick()
+                      sucursal2 = f.dtgSucursalAnual.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("articulo").Value) = nombre).Cells(CStr(Valor("select clave from sucursal where id_sucursal = 2"))).Value
+                      f.Close()
+                  End Sub)
+        Assert.Contains(nombre, marzo)
+        Assert.Contains(otro, marzo)
+        Assert.Equal(2D, CDec(sucursal2))
     End Sub
 
     <Fact>
