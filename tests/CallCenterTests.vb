@@ -138,6 +138,20 @@ Public Class CallCenterTests
                       f.Close()
                   End Sub)
         Assert.Equal("SUCURSAL 5|12.0000", fila)
+        ' Two people with the same user id at two branches each get their own column.
+        Dim id = Dato("insert into usuario set id_sucursal = 1, nombre = 'ROLLERO', apellido = 'UNO', status = 1")
+        Dato("insert into usuario set id_usuario = @0, id_sucursal = 2, nombre = 'ROLLERO', apellido = 'DOS', status = 1", id)
+        Dato("insert into historialenviorollos (id_sucursalenviar, id_usuario, id_usuariosucursal, cantidad, fechaalta, status) values (5, @0, 1, 3, '2020-07-08 10:00:00', 1), (5, @0, 2, 4, '2020-07-08 11:00:00', 1)", id)
+        Responder(Sub()
+                      Dim f As New FormQuienEntregoPedidosEspeciales
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.dtInicio.Value = #7/8/2020# : f.dtFinal.Value = #7/8/2020#
+                      f.btnBuscar.PerformClick()
+                      Dim r = f.gridInforme.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("SUCURSAL").Value) = "SUCURSAL 5")
+                      fila = r.Cells("ROLLERO UNO").Value & "|" & r.Cells("ROLLERO DOS").Value
+                      f.Close()
+                  End Sub)
+        Assert.Equal("3.0000|4.0000", fila)
     End Sub
 
     <Fact>
