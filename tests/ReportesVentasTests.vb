@@ -271,6 +271,19 @@ Public Class ReportesVentasTests
         Assert.Contains(CStr(folio), folios)
         Assert.Contains("DEBE ESPECIFICAR EL MOTIVO DE LA REIMPRESIÓN, POR FAVOR", textos)
         Assert.Equal("1", CStr(Valor("select count(*) from auditoria where movimiento like @0", "REIMPRIME TICKET: VENTA CON FOLIO: " & folio & " %EL CLIENTE LO PIDIO")))
+        ' The sale's detail: a line of 2 at 1,250.00 totals 2500.
+        Dim caro = Venta("REIMPRESO CARO" & Now.Ticks, 5, 1, 1, 2500)
+        Dim totalLinea As Object = Nothing
+        Responder(Sub()
+                      Dim f As New FormReimpresionDeTickets
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.cmbSucursal.SelectedValue = 5
+                      f.TSBuscar.PerformClick()
+                      Evento(f.DataGridView1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, Columna(f.DataGridView1, "FOLIO").IndexOf(CStr(caro))))
+                      totalLinea = f.DataGridView2.Rows(0).Cells("TOTAL").Value
+                      f.Close()
+                  End Sub)
+        Assert.Equal(2500D, CDec(totalLinea))
         ' A withdrawal of 10005 is reprinted with its amount in words.
         Dim retiro = Dato("insert into cajamovimiento set id_sucursal = 5, id_tipomovimientocaja = 1, id_tipoventa = 1, id_usuario = 5, id_usuariosucursal = 1, id_autoriza = 5, id_autorizasucursal = 1, cantidad = 10005, fechaalta = now(), status = 1")
         Dim spool = EnSpool(Sub() Responder(Sub()
