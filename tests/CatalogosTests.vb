@@ -292,6 +292,10 @@ Public Class CatalogosTests
             Sub(f)
                 Dim r As FormRangoArticulo = f
                 r.btnAgregar.PerformClick()
+                ' The picker closed without a choice leaves the screen as it was.
+                Responder(Sub() r.btnBuscarProveedor.PerformClick(), DialogResult.OK, Sub(d)
+                                                                                          Rejilla(d).ClearSelection() : d.Close()
+                                                                                      End Sub)
                 Elegir(Sub() r.btnBuscarProveedor.PerformClick(), id)
                 r.txtCantidadSalida.Text = "1" : r.txtRangoSalida.Text = "20"
                 r.ComboUnidadSalida.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = @0", id))
@@ -301,6 +305,21 @@ Public Class CatalogosTests
         Assert.StartsWith("Este campo es requerido", textos(0))
         Assert.Equal("¿Desea dar de alta los rangos de articulos?", textos.Last())
         Assert.Equal(20D, CDec(Valor("select rango from articulorango where status = 1 and id_articulo = @0", id)))
+        ' Answering no to the confirmation keeps the ranges listed in the grid, unsaved.
+        Dim ala = Articulo("ALA J027"), filas As Integer
+        textos = Menu(Ventanas.FormPrincipal.tFormRangoArticulo,
+            Sub(f)
+                Dim r As FormRangoArticulo = f
+                Elegir(Sub() r.btnBuscarProveedor.PerformClick(), ala)
+                r.txtCantidadSalida.Text = "1" : r.txtRangoSalida.Text = "3"
+                r.ComboUnidadSalida.SelectedValue = CInt(Valor("select id_unidad from articulo where id_articulo = @0", ala))
+                r.btnAgregar.PerformClick()
+                r.TSInsertar.PerformClick()
+                filas = r.DataGridUnidades.Rows.Count
+            End Sub, DialogResult.Cancel)
+        Assert.Equal({"¿Desea dar de alta los rangos de articulos?"}, textos)
+        Assert.Equal(1, filas)
+        Assert.Equal("0", CStr(Valor("select count(*) from articulorango where id_articulo = @0", ala)))
     End Sub
 
     <Fact>
