@@ -34,10 +34,9 @@ Public Class FormReporteTarjetaPuntos
         If CheckFecha.Checked = True Then
             FechaMin = funciones.ConvertirFechaaMysql(DateInicio.Text)
             FechaMax = funciones.ConvertirFechaaMysql(DateFin.Text)
-            ' The upper bound is moved one day forward so that movements at any time during the
-            ' end date fall inside the range, since fechaalta carries a time and BETWEEN includes
-            ' both ends.
-            Consulta = Consulta & "  and tp.fechaalta between date('" & FechaMin & "') and date_add(date('" & FechaMax & "'), interval 1 day) "
+            ' The upper bound is midnight after the end date, excluded, so that movements at any
+            ' time during the end date fall inside the range, since fechaalta carries a time.
+            Consulta = Consulta & "  and tp.fechaalta >= date('" & FechaMin & "') and tp.fechaalta < date_add(date('" & FechaMax & "'), interval 1 day) "
         End If
         If CheckSucursal.Checked = True Then
             Consulta = Consulta & " and tp.id_sucursal= " & ComboSucursal.SelectedValue & "  "
