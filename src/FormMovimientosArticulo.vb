@@ -94,7 +94,7 @@ Public Class FormMovimientosArticulo
 
                 ' The upper bound is midnight after DateFinal, so movements at any time on the end
                 ' date fall inside the range.
-                rango = " and im.fechaalta between date('" & fechaDesde & "') and date_add(date('" & fechaHasta & "'), interval 1 day)"
+                rango = " and im.fechaalta >= date('" & fechaDesde & "') and im.fechaalta < date_add(date('" & fechaHasta & "'), interval 1 day)"
 
                 ' Rows must come back sorted by fechaalta, because the running balance below is
                 ' built row by row in reader order. Column 3 is entries and column 4 is exits:
