@@ -63,10 +63,9 @@ Public Class FormContraRecibos
                 fechaFin = funciones.ConvertirFechaaMysql(DateIngresoFin.Text)
 
                 ' The end date is pushed forward one day so invoices stamped any time on the last
-                ' chosen day still match. For example, picking days 1 to 5 gives BETWEEN day 1
-                ' 00:00 and day 6 00:00. BETWEEN is inclusive, so a row stamped exactly at
-                ' midnight of day 6 also matches.
-                WHEREfechas = " and c.fechaalta between date('" & fechaInicio & "') and date_add(date('" & fechaFin & "'), interval 1 day)"
+                ' chosen day still match. For example, picking days 1 to 5 gives day 1 00:00 up to,
+                ' but not including, day 6 00:00.
+                WHEREfechas = " and c.fechaalta >= date('" & fechaInicio & "') and c.fechaalta < date_add(date('" & fechaFin & "'), interval 1 day)"
             End If
             ' With no supplier picked, the query filters on supplier id 0.
             Dim idProv As Integer
