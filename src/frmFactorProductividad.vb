@@ -166,7 +166,7 @@ Public Class frmFactorProductividad
                 " compra c ON (cd.id_compra = c.id_compra AND c.id_sucursal = cd.id_sucursal) inner join " &
                 " articulo a on (a.ID_ARTICULO = cd.ID_ARTICULO) WHERE c.status = 1 and  c.id_sucursal = '" & rowSucursales(0) & "' and " &
                 " cd.id_sucursal = '" & rowSucursales(0) & "' and a.STATUS = 1  AND a.id_tipoarticulo = 1 AND cd.ID_ARTICULO = a.id_articulo " &
-                " AND c.fechaalta BETWEEN DATE('" & fechaInicio & "') AND DATE_ADD(DATE('" & fechaFin & "'), INTERVAL 1 DAY))/*)*/,0) as COMPRASPRO, " &
+                " AND c.fechaalta >= DATE('" & fechaInicio & "') AND c.fechaalta < DATE_ADD(DATE('" & fechaFin & "'), INTERVAL 1 DAY))/*)*/,0) as COMPRASPRO, " &
                 " @comprainterna:=ifnull(TRUNCATE(IFNULL((SELECT SUM(cantidadtotal * IFNULL((SELECT PRECIOUNITARIO FROM compraprecioarticulo" &
                 " WHERE id_articulo = a.id_articulo AND DATE(fechaalta) <= '" & fechaFin &
                 "'AND status = 1 AND a.id_tipoarticulo = 1 ORDER BY fechaalta DESC LIMIT 1), 0)) " &
