@@ -103,8 +103,8 @@ Partial Public Class ClassInventario
                                         " @fisico := (select ifnull(sum(captura),0) " & _
                                         " from inventariofisico fi where fi.id_sucursal='" & id_area & "' " & _
                                         " and fi.status=1 and fi.id_articulo = a.id_articulo " & _
-                                        " and fi.fechaalta between date('" & fechaInventario & "') " & _
-                                        " and date_add(date('" & fechaInventario & "'), interval 1 day)) as fisico, " & _
+                                        " and fi.fechaalta >= date('" & fechaInventario & "') " & _
+                                        " and fi.fechaalta < date_add(date('" & fechaInventario & "'), interval 1 day)) as fisico, " & _
                                         " @diferencia :=  0.0 as diferencia " & _
                                         " from inventario i " & _
                                         " inner join articulo a on (a.id_articulo = i.id_articulo) " & _
@@ -127,8 +127,8 @@ Partial Public Class ClassInventario
                                         " @fisico := (select ifnull(sum(fisico),0) " & _
                                         " from inventariofisico fi where fi.id_sucursal='" & id_area & "' " & _
                                         " and fi.status=1 and fi.id_articulo = a.id_articulo " & _
-                                        " and fi.fechaalta between date('" & fechaInventario & "') " & _
-                                        " and date_add(date('" & fechaInventario & "'), interval 1 day)) as fisico, " & _
+                                        " and fi.fechaalta >= date('" & fechaInventario & "') " & _
+                                        " and fi.fechaalta < date_add(date('" & fechaInventario & "'), interval 1 day)) as fisico, " & _
                                         " @diferencia :=  0.0 as diferencia " & _
                                         " from inventario i " & _
                                         " inner join articulo a on (a.id_articulo = i.id_articulo) " & _
