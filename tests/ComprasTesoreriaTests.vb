@@ -100,6 +100,9 @@ Public Class ComprasTesoreriaTests
                 r.btnBuscar.PerformClick()
                 filas = r.DataGridMovimientos.Rows.Count
                 saldo = r.DataGridMovimientos.Rows(filas - 1).Cells(6).Value
+                ' Unchecking the account box empties the account list; a detail search then ends quietly, not on an empty account id.
+                r.CheckCuenta.Checked = True : r.CheckCuenta.Checked = False
+                r.btnBuscar.PerformClick()
             End Sub)
         Assert.Equal(3, filas)
         Assert.Equal(180D, CDec(saldo))
@@ -195,6 +198,26 @@ Public Class ComprasTesoreriaTests
     End Sub
 
     <Fact>
+    Public Sub J054_CuentasPagadasResumidasDelProveedorElegido()
+        Dim prov = Proveedor("PROV J054 PAGADA")
+        For Each p In {prov, Proveedor("PROV J054 OTRA")}
+            Dato("insert into cuentaporpagar set id_proveedor = @0, id_sucursal = 1, importe = 90, total = 90, status = 1, pagado = 1, fechapago = now()", p)
+        Next
+        Dim nombres As New List(Of String)
+        Menu(Ventanas.FormPrincipal.tFormReporteCuentasPagadas,
+            Sub(f)
+                Dim r As FormReporteCuentasPagadas = f
+                r.DateInicio.Value = Today : r.DateFin.Value = Today
+                ' The supplier id as the supplier search leaves it.
+                r.lblIDProveedor.Text = CStr(prov)
+                r.CheckResumido.Checked = True
+                r.btnBuscar.PerformClick()
+                nombres.AddRange(r.DataResumido.Rows.Cast(Of DataGridViewRow).Select(Function(g) CStr(g.Cells(0).Value)))
+            End Sub)
+        Assert.Equal({"PROV J054 PAGADA", "TOTALES: "}, nombres)
+    End Sub
+
+    <Fact>
     Public Sub J056_ListaDeProveedoresImpresa()
         Proveedor("PROV J056")
         Dim reporte = ""
@@ -223,6 +246,26 @@ Public Class ComprasTesoreriaTests
             End Sub)
         Assert.Equal("PROV J062", hallada.Cells(3).Value)
         Assert.Equal(116D, CDec(hallada.Cells(8).Value))
+    End Sub
+
+    <Fact>
+    Public Sub J062_GastosDeAcreedoresDelProveedorElegido()
+        Dim prov = Proveedor("PROV J062 ACREEDOR")
+        For Each p In {prov, Proveedor("PROV J062 OTRO")}
+            Dim gasto = Dato("insert into compragasto set id_proveedor = @0, id_sucursal = 1, total = 58, status = 1", p)
+            Dato("insert into compragastodetalle set id_compragasto = @0, id_compragastosucursal = 1, id_sucursal = 1, importe = 50, iva = 8, status = 1", gasto)
+        Next
+        Dim nombres As New List(Of String)
+        Menu(Ventanas.FormPrincipal.tFormReporteGastosAcreedores,
+            Sub(f)
+                Dim r As FormReporteGastosAcreedores = f
+                r.DateIngresoInicio.Value = Today : r.DateIngresoFin.Value = Today
+                ' The supplier id as the supplier search leaves it.
+                r.lblIDProveedor.Text = CStr(prov)
+                r.TSBuscar.PerformClick()
+                nombres.AddRange(r.DataGridCompras.Rows.Cast(Of DataGridViewRow).Select(Function(g) CStr(g.Cells(1).Value)))
+            End Sub)
+        Assert.Equal({"PROV J062 ACREEDOR"}, nombres)
     End Sub
 
     <Fact>

@@ -53,6 +53,12 @@ Public Class ReportesVentasTests
     Public Sub J147_ChecadorEncargadosEIncidencias_SeVenPorSucursal()
         Dato("insert into asistencias_encargadoop set id_sucursal = 5, id_usuario = 5, hora_entrada = '2026-01-01 08:05:00'")
         Dato("insert into incidencias_sucursal set id_sucursal = 5, id_usuario = 5, id_usuariosucursal = 1")
+        ' An employee with incidents yesterday, today and ten days ago: a report of yesterday and today marks both days and counts two.
+        Dato("insert into usuario set id_usuario = 91470, id_sucursal = 1, nombre = 'INCIDENCIAS J147', status = 1")
+        For Each dias In {0, 1, 10}
+            Dato("insert into incidencias_sucursal set id_sucursal = 5, id_usuario = 91470, id_usuariosucursal = 1, fechaalta = curdate() - interval @0 day + interval 9 hour", dias)
+        Next
+        Dim dosDias As List(Of String) = Nothing
         Dim entradas As List(Of String) = Nothing, incidencias As Object = Nothing
         Responder(Sub()
                       Dim f As New FormReporteChecadorEncargadosOP
@@ -65,10 +71,14 @@ Public Class ReportesVentasTests
                       i.Show() : System.Windows.Forms.Application.DoEvents()
                       i.TSGenerar.PerformClick()
                       incidencias = i.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("NOMBRE").Value) = "ADMINISTRADOR").Cells("ASISTENCIAS").Value
+                      i.date1.Value = Today.AddDays(-1)
+                      i.TSGenerar.PerformClick()
+                      dosDias = i.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("NOMBRE").Value) = "INCIDENCIAS J147").Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(c) Convert.ToString(c.Value)).ToList()
                       i.Close()
                   End Sub)
         Assert.Contains("08:05:00", entradas)
         Assert.True(CInt(incidencias) >= 1)
+        Assert.Equal({"1", "1", "2"}, dosDias)
     End Sub
 
     <Fact>
@@ -201,12 +211,16 @@ Public Class ReportesVentasTests
         Dim empresa = "EMPRESA " & Now.Ticks
         Dim art = Dato("insert into articulo set nombre = 'CORTESIA', status = 1")
         Dato("insert into cortesia set id_articulo = @0, id_sucursal = 1, cantidad = 3, empresa = @1, codigo = 'C1', canjeado = 0, status = 1", art, empresa)
-        Dim empresas As List(Of String) = Nothing, horas As String = Nothing
+        Dim empresas As List(Of String) = Nothing, horas As String = Nothing, pendientes As List(Of String) = Nothing
         Responder(EnMexico(Sub()
                       Dim f As New FormReporteCortesias
                       f.Show() : System.Windows.Forms.Application.DoEvents()
                       f.CheckNoCanjeado.Checked = True
                       empresas = Columna(f.DataGridCortesia, "empresa")
+                      ' With the branch filter checked first, the not-redeemed list still holds the voucher.
+                      f.CheckNoCanjeado.Checked = False : f.CheckSucursal.Checked = True
+                      f.CheckNoCanjeado.Checked = True
+                      pendientes = Columna(f.DataGridCortesia, "empresa")
                       f.Close()
                       Dim p As New FormConcentradoPaquetes
                       p.Show() : System.Windows.Forms.Application.DoEvents()
@@ -214,6 +228,7 @@ Public Class ReportesVentasTests
                       p.Close()
                   End Sub))
         Assert.Contains(empresa, empresas)
+        Assert.Contains(empresa, pendientes)
         Assert.Equal("08:00-21:00", horas)
         ' The same report on a day with two special promotions sold shows each one on its own row.
         For Each especial In {New Object() {"UNO", 2, 4}, New Object() {"DOS", 3, 6}}
