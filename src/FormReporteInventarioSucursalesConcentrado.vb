@@ -117,7 +117,7 @@ SELECT i.ID_SUCURSAL, i.ID_ARTICULO, i.FISICO
 FROM inventariofisico i
 INNER JOIN TMPSUCURSAL s ON s.ID_SUCURSAL = i.ID_SUCURSAL
 INNER JOIN articulo a on a.ID_ARTICULO = i.ID_ARTICULO
-WHERE DATE(i.fechaalta) = DATE_ADD(DATE('" & Fecha & "'), INTERVAL - 1 DAY) AND i.status = 1 AND a.ID_TIPOARTICULO = 1 " & filtro & "
+WHERE DATE(i.fechaalta) = DATE_ADD(DATE('" & Fecha & "'), INTERVAL - 1 DAY) AND i.status = 1 " & filtro & "
 );
 ALTER TABLE TMPINVENTARIOFISICOANT ADD INDEX (id_sucursal, id_articulo);
 
