@@ -130,6 +130,10 @@ Public Class InventarioReportesTests
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99520,26,12,curdate()-interval 7 day,1),(99520,26,12,curdate()-interval 6 day,1),(99520,26,7,curdate()-interval 5 day,1)")
         Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (99520,26,15,curdate()-interval 5 day,1)")
         Dato("insert into inventariomovimientodetalle (id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (26,99520,26,99520,4,1)")
+        ' An article of another type, counted 5 the day before and 4 on the day: shown with MOSTRAR TODO.
+        Dato("insert into articulo (id_articulo,nombre,id_tipoarticulo,status) values (99521,'BOLSA SUCURSAL',2,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,status) values (99521,26,1)")
+        Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99521,26,5,curdate()-interval 6 day,1),(99521,26,4,curdate()-interval 5 day,1)")
         Dim d As FormReporteInventarioSucursales = Nothing, c As FormReporteInventarioSucursalesConcentrado = Nothing
         EnPrograma(Sub()
                        d = Ventanas.FormReporteInventarioSucursales
@@ -153,6 +157,13 @@ Public Class InventarioReportesTests
         EnPrograma(Sub()
                        Dim fila = c.DataGridAnalisisVenta.Rows.Cast(Of DataGridViewRow).Single(Function(x) CInt(x.Cells("ID_ARTICULO").Value) = 99520)
                        Assert.Equal({8D, 7D, -1D}, {"FINAL26", "FISICO26", "DIFERENCIA26"}.Select(Function(n) CDec(fila.Cells(n).Value)))
+                       c.cmbArticulo.SelectedValue = 0
+                       c.btnBuscar.PerformClick()
+                   End Sub)
+        Espera()
+        EnPrograma(Sub()
+                       Dim fila = c.DataGridAnalisisVenta.Rows.Cast(Of DataGridViewRow).Single(Function(x) CInt(x.Cells("ID_ARTICULO").Value) = 99521)
+                       Assert.Equal({5D, 4D, -1D}, {"FINAL26", "FISICO26", "DIFERENCIA26"}.Select(Function(n) CDec(fila.Cells(n).Value)))
                        c.Close()
                    End Sub)
     End Sub
