@@ -73,6 +73,34 @@ Public Class PedidosInternasTests
     End Sub
 
     <Fact>
+    Public Sub J111_PedidoSurtidoConCodigosDeBarraCobraCadaCaja()
+        Articulo(9411, "CAJA J111", 16, 50)
+        ' Boxes of 2.5 (label type 2): the order asks for 2, and each box's code is scanned (lot, month, article, number).
+        Dato("insert into rangoetiqueta set id_articulo = 9411, id_tipoetiqueta = 2, rango = 2.5, status = 1")
+        Dato("insert into lote set id_lote = 9411, num_lote = 'L941101', status = 1")
+        Dato("insert into codigobarra set id_codigobarra = 94111, id_articulo = 9411, id_lote = 9411, id_tipoetiqueta = 1, codigo = 'L94110101941101', status = 1")
+        Dato("insert into codigobarra set id_codigobarra = 94112, id_articulo = 9411, id_lote = 9411, id_tipoetiqueta = 1, codigo = 'L94110101941102', status = 1")
+        Dato("insert into pedidosucursal set id_pedidosucursal = 94050, id_sucursal = 2, id_sucursalpedido = 16, id_usuario = 5, id_usuariosucursal = 1, enviado = 1, extra = 1, status = 1")
+        Dato("insert into pedidosucursaldetalle set id_pedidosucursal = 94050, id_pedidosucursalsucursal = 2, id_sucursal = 2, id_articulo = 9411, cantidad = 2, rango = 2.5, total = 5, enviado = 1, status = 1")
+        Dialogos(Of FormConsultaPedidoSucursal)(Sub() Ventanas.FormPrincipal.tFormConsultaPedidoSucursal.PerformClick(),
+            Sub(f)
+                f.DataGridPedidos.CurrentCell = f.DataGridPedidos.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 94050).Cells(2)
+                Dialogos(Of FormSurtirPedido)(Sub() f.TSGuardar.PerformClick(),
+                    Sub(p)
+                        Esperar(Function() p.Enabled AndAlso Not Ventanas.FormPrincipal.bgwEspera.IsBusy)
+                        p.chkCodigo.Checked = True
+                        For Each codigo In {"L94110101941101", "L94110101941102"}
+                            p.txtCodigoBarra.Text = codigo
+                            Evento(p.txtCodigoBarra, "KeyPress", New KeyPressEventArgs(ChrW(Keys.Enter)))
+                        Next
+                        p.TSGuardar.PerformClick()
+                    End Sub)
+            End Sub)
+        ' Each box's detail is priced at its own 2.5 x 10, not at the line's 5 x 10.
+        Assert.Equal("94111 25.0000 94112 25.0000", CStr(Valor("select group_concat(d.id_codigobarra, ' ', d.preciototal order by d.id_codigobarra separator ' ') from ventainterna v join ventainternadetalle d on d.id_ventainterna = v.id_ventainterna and d.id_ventainternasucursal = 16 where v.id_sucursal = 16 and v.foliopedido = 94050")))
+    End Sub
+
+    <Fact>
     Public Sub J114_VentaInternaDeUnAreaASucursalConTicket()
         Articulo(94010, "MUSLO J114", 20, 50, 12)
         Dato("update inventario set venta = 1 where id_articulo = 94010")
