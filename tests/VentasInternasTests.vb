@@ -315,6 +315,25 @@ Public Class VentasInternasTests
         Assert.Equal("1", CStr(Valor("select count(*) from aumentopedidopan_historico where id_sucursal = 26 and id_articulo = 309")))
     End Sub
 
+    <Fact>
+    Public Sub J113_PedidoDePanColchonDelSabadoPromediaCuatroSemanasCompletas()
+        ' The Saturday 2021-05-15 order averages the four Wednesdays before it, the last one (05-12) included.
+        For Each dia In {"2021-04-21", "2021-04-28", "2021-05-05", "2021-05-12"}
+            Dim mov = Dato("insert into inventariomovimiento set id_sucursal = 5, id_tipomovimientoinventario = 15, fechaalta = @0, status = 1", dia & " 12:00:00")
+            Dato("insert into inventariomovimientodetalle set id_sucursal = 5, id_inventariomovimiento = @0, id_inventariomovimientosucursal = 5, id_articulo = 217, cantidad = 120, status = 1", mov)
+        Next
+        Dim fila As String = Nothing
+        Abrir(Of FormReportePedidoPan)(Function(p) p.ReportePanColchonToolStripMenuItem,
+            Sub(f)
+                f.cmbProducto.SelectedItem = "PAN COLCHON" : f.dtpFecha.Value = #5/15/2021#
+                f.TSReporte.PerformClick()
+                Esperar(Function() Not Ventanas.FormPrincipal.bgwEspera.IsBusy AndAlso f.Enabled)
+                Dim r = f.dgvPedido.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "SUCURSAL 5")
+                fila = CStr(r.Cells(1).Value) & "|" & CStr(r.Cells(2).Value)
+            End Sub)
+        Assert.Equal("120|20", fila)
+    End Sub
+
     ''' <summary>An article of a line whose area the plant (16) supplies, with stock at that branch; returns its id.</summary>
     Private Shared Function ArticuloDePlanta(nombre As String, sucursal As Integer, existencia As Decimal) As Integer
         Dim linea = Dato("insert into linea set linea = @0, id_area = @1", "LINEA " & nombre, Dato("insert into area set id_sucursalproveedor = 16, area = @0", "AREA " & nombre))
