@@ -291,6 +291,18 @@ Public Class CajaInventarioTests
                                             End Sub)
         Assert.Contains("Reporte puntero de sucursales", reporte)
         Assert.Contains("SUCURSAL 5", reporte)
+        ' A date without counts after one with them: the grid keeps the last rows, and nothing is printed.
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormReportePuntero
+                                   f.Show()
+                                   f.dtpFecha.Value = Today.AddDays(-12)
+                                   f.TSReporte.PerformClick()
+                                   f.dtpFecha.Value = Today.AddDays(-400)
+                                   f.TSReporte.PerformClick()
+                                   f.TSImprimir.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.OK, Sub(v) v.Close())
+        Assert.Equal({"Información no encontrada.", "No hay información."}, textos)
     End Sub
 
     <Fact>
