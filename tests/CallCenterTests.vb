@@ -65,6 +65,19 @@ Public Class CallCenterTests
         Dim reporte = correos.Single(Function(c) c.Contains("Subject: Reporte de Quejas y/o Sugerencias Call Center."))
         Assert.Contains("Destinatarios: admin@localhost", reporte)
         Assert.Contains(">EL POLLO LLEGO FRIO</td>", reporte)
+        ' A range whose only complaint is inactive still gives the totals row per branch, of zeros.
+        Dato("insert into callcenterquejas set id_sucursalqueja = 2, sucursal = 'SUCURSAL 2', id_tipoqueja = 1, id_tipotiempo = 1, fechaalta = '2019-03-03 10:00:00', status = 0")
+        Dim totales As String = Nothing
+        textos = Responder(Sub()
+                               Dim r As New FormReporteQuejas
+                               r.Show() : System.Windows.Forms.Application.DoEvents()
+                               r.date1.Value = #3/3/2019# : r.date2.Value = #3/3/2019#
+                               r.TSGenerar.PerformClick()
+                               totales = r.gridQuejas.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(0).Value) & "|" & CStr(x.Cells(1).Value)).LastOrDefault()
+                               r.Close()
+                           End Sub)
+        Assert.Empty(textos)
+        Assert.Equal("TOTAL DE QUEJAS POR SUCURSAL|0", totales)
     End Sub
 
     <Fact>
