@@ -168,6 +168,22 @@ Public Class CallCenterTests
     End Sub
 
     <Fact>
+    Public Sub J134_ReportePedidosEspeciales_DaLoQueFaltaPorPagar()
+        Dim pedido = Dato("insert into pedidoespecial set id_cliente = @0, id_clientesucursal = 1, id_sucursal = 1, id_sucursalenviar = 5, fechaentrega = curdate() + interval 2 day, pagototal = 2500, status = 1", Cliente("34" & (Now.Ticks Mod 100000000)))
+        Dato("insert into pedidoespecialdetalle set id_pedidoespecial = @0, id_pedidoespecialsucursal = 1, id_sucursal = 1, id_articulo = @1, cantidad = 10, costo = 250, status = 1", pedido, Dato("insert into articulo set nombre = 'PIERNA J134', status = 1"))
+        Dato("insert into anticipos set id_pedidoespecial = @0, id_pedidoespecialsucursal = 1, id_sucursal = 1, anticipo = 1500, status = 1", pedido)
+        Dim fila As String = Nothing
+        Responder(Sub()
+                      Dim f As New FormReportePedidosEspeciales
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      Dim r = f.gridReporte.Rows.Cast(Of DataGridViewRow).Single(Function(x) CLng(x.Cells("id_pedidoespecial").Value) = pedido)
+                      fila = r.Cells("ANTICIPO").Value & "|" & r.Cells("FALTANTE").Value
+                      f.Close()
+                  End Sub)
+        Assert.Equal("1,500.00|1,000.00", fila)
+    End Sub
+
+    <Fact>
     Public Sub J135_SupervisionRollos_DaLosRollosPorSucursalYHorario()
         Dim pedido = Dato("insert into pedidoespecial set id_sucursal = 1, id_sucursalenviar = 26, fechaentrega = concat(curdate(), ' 14:00:00'), status = 1")
         Dato("insert into pedidoespecialdetalle set id_pedidoespecial = @0, id_pedidoespecialsucursal = 1, id_sucursal = 1, id_articulo = 598, cantidad = 3, costo = 150, status = 1", pedido)
