@@ -184,6 +184,31 @@ Public Class CallCenterTests
     End Sub
 
     <Fact>
+    Public Sub J134_AnticiposPorHorario_DaLosDelArticuloEscrito()
+        Dim articulos As New List(Of Long)
+        For Each a In {("ROLLO A J134", 100), ("ROLLO B J134", 250)}
+            Dim art = Dato("insert into articulo set nombre = @0, status = 1", a.Item1)
+            Dim pedido = Dato("insert into pedidoespecial set id_sucursal = 1, id_sucursalenviar = 5, fechaentrega = '2020-08-08 12:00:00', status = 1")
+            Dato("insert into pedidoespecialdetalle set id_pedidoespecial = @0, id_pedidoespecialsucursal = 1, id_sucursal = 1, id_articulo = @1, cantidad = 1, costo = 300, status = 1", pedido, art)
+            Dato("insert into anticipos set id_pedidoespecial = @0, id_pedidoespecialsucursal = 1, id_sucursal = 1, anticipo = @1, status = 1", pedido, a.Item2)
+            articulos.Add(art)
+        Next
+        Dim anticipo As Object = Nothing
+        Responder(Sub()
+                      Dim f As New FormReportePedidoEspecialAnticipos
+                      f.Show() : System.Windows.Forms.Application.DoEvents()
+                      f.cmbInicio.SelectedIndex = 4 : f.cmbFinal.SelectedIndex = 4
+                      ' The label keeps the article picked before (A); the name written now (B) is the one searched.
+                      f.lblIDArt.Text = CStr(articulos(0))
+                      f.BusquedaArt = True : f.txtArticulo.Text = "ROLLO B J134"
+                      f.TSBuscar.PerformClick()
+                      anticipo = f.gridEspecifico.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "SUCURSAL 5").Cells("12:00:00").Value
+                      f.Close()
+                  End Sub)
+        Assert.Equal(250D, CDec(anticipo))
+    End Sub
+
+    <Fact>
     Public Sub J135_SupervisionRollos_DaLosRollosPorSucursalYHorario()
         Dim pedido = Dato("insert into pedidoespecial set id_sucursal = 1, id_sucursalenviar = 26, fechaentrega = concat(curdate(), ' 14:00:00'), status = 1")
         Dato("insert into pedidoespecialdetalle set id_pedidoespecial = @0, id_pedidoespecialsucursal = 1, id_sucursal = 1, id_articulo = 598, cantidad = 3, costo = 150, status = 1", pedido)
