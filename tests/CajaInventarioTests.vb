@@ -249,6 +249,26 @@ Public Class CajaInventarioTests
                    Assert.Equal({900D, 880D}, {CDec(fila.Cells("ENTREGADOS EN SUC").Value), CDec(fila.Cells("RECIBIDO POR VALORES").Value)})
                    f.Close()
                End Sub)
+        ' Treasury saves only the amount it received for a withdrawal registered at another branch: the amount is stored.
+        Dato("insert into perfil (id_perfil,perfil,id_tipousuario,status) values (9080,'TESORERIA',1,1)")
+        Dato("insert into usuario (id_usuario,id_sucursal,usuario,password,nombre,apellido,id_perfil,id_tipousuario,status) values (9080,1,'tesorero',md5('tesoro'),'TESORERO','',9080,1,1)")
+        Dim retiro = Dato("insert into valoresretiros (id_sucursal,id_sucursalalta,id_usuario,id_usuariosucursal,fecharecoleccion,totalentregado,totalrecibido,status) values (5,1,5,1,curdate()-interval 11 day,700,700,1)")
+        Responder(Sub()
+                      Dim f = Ventanas.FormReporteRetirosdeValores
+                      f.Show()
+                      f.cmbSucursal.SelectedValue = 5
+                      f.cbFecha.Checked = True
+                      f.dtpFecha.Value = Today.AddDays(-11)
+                      f.TSGenerar.PerformClick()
+                      f.dgvRetirosValores.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("IDVALORES").Value) = retiro).Cells("RECIBIDO POR TESORERIA").Value = 700D
+                      f.TSGuardar.PerformClick()
+                      f.Close()
+                  End Sub, DialogResult.OK, Sub(d)
+                                                Dim a = CType(d, FormAutorizaciones)
+                                                a.txtUsuario.Text = "tesorero" : a.txtPassword.Text = "tesoro"
+                                                a.btnAceptar.PerformClick()
+                                            End Sub)
+        Assert.Equal("700.0000", Valor("select retirosrecibidos from valoresretiros where id_valoresretiros=@0", retiro))
         ' Sales against withdrawals: two counter sales (no customer alias, as the branches write them) before a withdrawal.
         Dim dia = Today.AddDays(-11).ToString("yyyy-MM-dd")
         Dim ventas = {ReportesVentasTests.Venta("ALITAS J080", 5, 1, 1, 50, dia & " 10:00:00"), ReportesVentasTests.Venta("MUSLOS J080", 5, 1, 1, 70, dia & " 11:00:00")}
