@@ -115,6 +115,12 @@ Public Class CallCenterTests
         Dim tmp = Dato("insert into ventatmp set id_sucursal = 1, id_sucursalenvia = 26, pagototal = 90, status = 1")
         Dato("insert into ventatmpdetalle set id_sucursal = 1, id_venta = @0, id_ventasucursal = 1, cantidad = 1", tmp)
         Dato("insert into callcenter_status_pedidos set id_tipoventa = 2, id_venta = @0, id_ventasucursal = 26, id_ventatmp = @1, id_ventatmpsucursal = 1, fechaalta = curdate() + interval 600 minute, fecharegreso = curdate() + interval 640 minute", hoy, tmp)
+        ' One back only the next day, its clock time 10 minutes after it left: late, so the delivery report leaves it out.
+        Dim tarde = ReportesVentasTests.Venta("DOMICILIO TARDE", 26, 1, 2, 90, Today.ToString("yyyy-MM-dd 11:00:00"))
+        Dato("insert into tiempo set id_sucursal = 26, id_venta = @0, id_ventasucursal = 26, id_usuariorepartidor = 5, id_usuariorepartidorsucursal = 1, horaventa = curdate() + interval 660 minute", tarde)
+        Dim tmpTarde = Dato("insert into ventatmp set id_sucursal = 1, id_sucursalenvia = 26, pagototal = 90, status = 1")
+        Dato("insert into ventatmpdetalle set id_sucursal = 1, id_venta = @0, id_ventasucursal = 1, cantidad = 1", tmpTarde)
+        Dato("insert into callcenter_status_pedidos set id_tipoventa = 2, id_venta = @0, id_ventasucursal = 26, id_ventatmp = @1, id_ventatmpsucursal = 1, fechaalta = curdate() + interval 660 minute, fecharegreso = curdate() + interval 1 day + interval 670 minute", tarde, tmpTarde)
         Dim fila As String = Nothing, totales As String = Nothing
         Dim textos = Responder(Sub()
                       Dim f As New FormReporteRepartidores
