@@ -10,7 +10,7 @@ Public Class FormConsultaRuta
         fecha = funciones.ConvertirFechaaMysql(DateFecha.Value)
         ' Any status other than 1 or 2 shows as CANCELADA. The inner join drops routes with no
         ' matching accepting user, and date() ignores the time part of fechaalta.
-        Dim reader As MySql.Data.MySqlClient.MySqlDataReader = cnx.consulta("select concat(nombre,' ',apellido) as repartidor,  (select group_concat(nombre) from sucursal s inner join rutadetalle rd on (rd.id_sucursal = s.id_sucursal) where ID_RUTA=r.ID_RUTA) as sucursales,  if(R.status=1,'EN RUTA',IF(R.STATUS=2,'FINALIZADA','CANCELADA')) AS estatus   from ruta r inner join usuario u on (r.id_usuarioacepta = u.id_usuario and r.id_usuarioaceptasucursal = u.id_sucursal) where date(r.fechaalta) = '" + fecha + "';")
+        Dim reader As MySql.Data.MySqlClient.MySqlDataReader = cnx.consulta("select concat(nombre,' ',apellido) as repartidor,  (select group_concat(nombre) from sucursal s inner join rutadetalle rd on (rd.id_sucursal = s.id_sucursal) where ID_RUTA=r.ID_RUTA and rd.id_rutasucursal=r.id_rutasucursal) as sucursales,  if(R.status=1,'EN RUTA',IF(R.STATUS=2,'FINALIZADA','CANCELADA')) AS estatus   from ruta r inner join usuario u on (r.id_usuarioacepta = u.id_usuario and r.id_usuarioaceptasucursal = u.id_sucursal) where date(r.fechaalta) = '" + fecha + "';")
 
         If reader.HasRows Then
             While reader.Read
