@@ -35,7 +35,7 @@ Public Class FormReporteReparto
         ' TOTAL is text, e.g. departure 08:00 and arrival 08:45 give "45 min."; a NULL arrival
         ' makes the whole CONCAT NULL, leaving the cell empty.
         Dim sdr As MySqlDataReader = cnx.consulta(" select R.ID_RUTA,U.ID_USUARIO,U.ID_SUCURSAL,concat(nombre,' ',apellido) as repartidor, " & _
-                                                  " (select group_concat(nombre) from sucursal s inner join rutadetalle rd on (rd.id_sucursal = s.id_sucursal) where ID_RUTA=r.ID_RUTA) as sucursales, " & _
+                                                  " (select group_concat(nombre) from sucursal s inner join rutadetalle rd on (rd.id_sucursal = s.id_sucursal) where ID_RUTA=r.ID_RUTA and rd.id_rutasucursal=r.id_rutasucursal) as sucursales, " & _
                                                   " R.FECHAALTA,R.FECHALLEGADA, CONCAT(/*round((*/TIMESTAMPDIFF(MINUTE,R.fechaalta,R.fechallegada)/*/60),2)*/,' ','min.') as diferencia " & _
                                                   " from ruta r inner join usuario u on (r.id_usuarioacepta = u.id_usuario and r.id_usuarioaceptasucursal = u.id_sucursal)  " & _
                                                   " where date(r.fechaalta) = '" & dia1 & "' /*AND R.STATUS=2*/;")
