@@ -1355,7 +1355,7 @@ Public Class ClassVentaAC
                                     "where sobrante = 0 And f.status = 1 " &
                                     " and date(fechafaltante) = '" & fecha & "' and id_sucursalfaltante = s.id_sucursal" &
                                     " and (tipofaltante = 3 or tipofaltante = 4)) AS DEPOSITO, " &
-                                    " @gasto := (select co.gasto from caja c " &
+                                    " @gasto := (select sum(co.gasto) from caja c " &
                                     " inner join corte co on (co.id_caja = c.id_caja and co.id_sucursal=c.id_sucursal) " &
                                     " where c.status=1 and co.status=1 and c.corte=1 and date(c.fechaalta)='" & fecha & "' " &
                                     " and c.id_sucursal=s.id_sucursal) as GASTOS, " &
