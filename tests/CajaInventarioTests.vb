@@ -210,6 +210,21 @@ Public Class CajaInventarioTests
                             End Sub)
         Assert.Equal("Información guardado correctamente", textos.Single())
         Assert.Equal("3 12", Valor("select concat(minimo_automatico,' ',maximo_automatico) from inventario where id_articulo=9096 and id_sucursal=5"))
+        ' Another branch picked in the combo after the search: the save still goes to the branch the grid was loaded for.
+        Dato("insert into inventario (id_articulo,id_sucursal,minimo_automatico,maximo_automatico,status) values (9096,2,1,2,1)")
+        Correr(Sub()
+                   Dim f = Ventanas.FormStockSucursal
+                   f.Show()
+                   f.ComboSucursal.SelectedValue = 5
+                   f.ComboArea.SelectedValue = 16
+                   f.btnBuscar.PerformClick()
+                   Dim fila = f.dgvInventario.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 9096)
+                   fila.Cells("Minimo").Value = 4 : fila.Cells("Maximo").Value = 15
+                   f.ComboSucursal.SelectedValue = 2
+                   f.TSGuardar.PerformClick()
+                   f.Close()
+               End Sub)
+        Assert.Equal({"4 15", "1 2"}, {Valor("select concat(minimo_automatico,' ',maximo_automatico) from inventario where id_articulo=9096 and id_sucursal=5"), Valor("select concat(minimo_automatico,' ',maximo_automatico) from inventario where id_articulo=9096 and id_sucursal=2")})
         ' The plant's minimum and maximum: all its articles listed on opening, one found by name and saved.
         Dato("insert into inventario (id_articulo,id_sucursal,status) values (9096,16,1)")
         Dato("insert into articulorango (id_articulo,id_unidad,rango,status) values (9096,9096,1,1)")
@@ -380,6 +395,26 @@ Public Class CajaInventarioTests
                                End Sub, DialogResult.Yes, Sub(d) CType(d, FormMotivoSucesos).btnAceptar.PerformClick())
         Assert.StartsWith("Se registrará un sobrante de SUCURSAL 5 por la cantidad $35.5", textos.Single())
         Assert.Equal("35.5000 BILLETE DE MAS", Valor("select concat(cantidad,' ',observacionfaltante) from faltante where id_sucursalfaltante=5 and sobrante=1"))
+        ' The incident is saved with the reason picked in the dialog.
+        Assert.Equal(Valor("select id_motivo from sucesos_motivos where id_tiposuceso = 28"), Valor("select id_motivo from sucesos where detalles = 'SOBRANTE DE SUCURSAL: SUCURSAL 5 POR: $35.5'"))
+        ' Found again and cancelled after its amount box was changed: the treasury balance gives back the 35.5 saved.
+        Dim saldo = "select importe from tesoreriasaldo where id_tesoreriacuenta = 1 and corte = 0 and status = 1"
+        Dim antes = CDec(Valor(saldo))
+        Responder(Sub()
+                      Dim f = Ventanas.FormSobrantes
+                      f.Show()
+                      f.fechaSobrante.Value = Today.AddDays(-13)
+                      f.cmbSucursal.SelectedValue = 5
+                      f.btnNombre.PerformClick()
+                      f.txtCantidad.Text = "50"
+                      f.TSCancelar.PerformClick()
+                      f.Close()
+                  End Sub, DialogResult.Yes, Sub(d)
+                                                 If TypeOf d Is FormMotivoSucesos Then CType(d, FormMotivoSucesos).btnAceptar.PerformClick() : Return
+                                                 CType(d, FormConsultaGeneral).gridBusqueda.Rows(0).Selected = True
+                                                 d.Close()
+                                             End Sub)
+        Assert.Equal(antes - 35.5D, CDec(Valor(saldo)))
     End Sub
 
     <Fact>
