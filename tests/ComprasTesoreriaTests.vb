@@ -85,6 +85,18 @@ Public Class ComprasTesoreriaTests
             End Sub, DialogResult.OK)
         Assert.Equal(750.5D, CDec(Valor("select importe from tesoreriamovimientocuenta where inicial = 1 and id_tesoreriatipomovimiento = 3 and id_tesoreriacuentamovimiento = @0", id)))
         Assert.Equal(750.5D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = @0", id)))
+        ' An account cut the user declines: nothing is said of a cut, and the window stays open.
+        Dim abierta As Boolean
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormSaldosCuentas,
+            Sub(f)
+                Dim s As FormSaldosCuentas = f
+                s.DateFecha.Value = Today.AddDays(-60)
+                s.btnBuscar.PerformClick()
+                s.TSCorte.PerformClick()
+                abierta = Not s.IsDisposed
+            End Sub, DialogResult.Cancel)
+        Assert.StartsWith("¿Desea guardar estos saldos como corte del ", textos.Single())
+        Assert.True(abierta)
     End Sub
 
     <Fact>
