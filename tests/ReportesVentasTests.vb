@@ -253,6 +253,8 @@ Public Class ReportesVentasTests
         Venta("PIEZA " & empresa, 2, 1)
         Dato("insert into promocionaplica set id_promocion = @0, id_articulo = (select id_articulo from articulo where nombre = @1)", promo, "PIEZA " & empresa)
         Dato("update articulo set id_tipomedidaarticulo = 1 where nombre = @0", "PIEZA " & empresa)
+        ' Two more sold at midnight after the report's last day (today): they belong to tomorrow's report.
+        Dato("insert into ventadetalle set id_sucursal = 2, id_ventasucursal = 2, id_articulo = (select id_articulo from articulo where nombre = @0), cantidad = 2, costo = 1, fechaalta = curdate() + interval 1 day", "PIEZA " & empresa)
         Dim fila As String() = Nothing
         Responder(Sub()
                       Dim f As New FormReporteVentaPromocion
@@ -338,6 +340,11 @@ Public Class ReportesVentasTests
         Dato("insert into inventario set id_articulo = @0, id_sucursal = 26, status = 1", art)
         Dim mov = Dato("insert into inventariomovimiento set id_sucursal = 26, id_tabla = @0, id_tipomovimientoinventario = 15, status = 1", folio)
         Dato("insert into inventariomovimientodetalle set id_sucursal = 26, id_inventariomovimiento = @0, id_inventariomovimientosucursal = 26, id_articulo = @1, cantidad = 2", mov, art)
+        ' One more sold the same day at a branch closed since: it has no column, and the report is still built.
+        Dato("insert into sucursal set id_sucursal = 96138, nombre = 'CERRADA J138', clave = 'CERRADA138', venta = 0, status = 0")
+        Dim cerrada = Dato("insert into venta set id_sucursal = 96138, id_tipoventa = 1, id_usuario = 5, id_usuariosucursal = 1, pagototal = 50, fechaalta = now(), status = 1")
+        Dim movCerrada = Dato("insert into inventariomovimiento set id_sucursal = 96138, id_tabla = @0, id_tipomovimientoinventario = 15, status = 1", cerrada)
+        Dato("insert into inventariomovimientodetalle set id_sucursal = 96138, id_inventariomovimiento = @0, id_inventariomovimientosucursal = 96138, id_articulo = @1, cantidad = 1", movCerrada, art)
         Responder(Sub()
                       Dim f As New FormReporteVentasDeSucursalPorPiezas
                       f.Show() : System.Windows.Forms.Application.DoEvents()
@@ -371,6 +378,19 @@ Public Class ReportesVentasTests
         Assert.Equal({"AGREGUE ARTICULOS PARA PODER REALIZAR UNA VENTA", "LA VENTA SE HA REALIZADO CORRECTAMENTE"}, textos)
         Assert.Equal("TIENDA LA ESQUINA|150.0000|3.0000|50.0000|200.0000", CStr(Valor("select concat(v.alias_cliente, '|', v.pagototal, '|', d.cantidad, '|', d.costo, '|', p.importe) from ventaexterna v inner join ventaexternadetalle d on d.id_ventaexterna = v.id_ventaexterna inner join ventaexternadetallepago p on p.id_ventaexterna = v.id_ventaexterna where d.id_articulo = @0", art)))
         Assert.Equal("3.0000", CStr(Valor("select d.cantidad from inventariomovimientodetalle d inner join inventariomovimiento m on m.id_inventariomovimiento = d.id_inventariomovimiento where m.tabla = 'VENTAEXTERNA' and d.id_articulo = @0", art)))
+        ' The report of the external sales: a payment with cents counts in full in the TOTAL row.
+        Dim centavos = Dato("insert into ventaexterna set id_sucursal = 17, alias_cliente = 'CENTAVOS J144', status = 1")
+        Dato("insert into ventaexternadetallepago set id_sucursal = 17, id_ventaexterna = @0, id_ventaexternasucursal = 17, importe = 10.75, importereal = 10.75, status = 1", centavos)
+        Dim ultima As Object() = Nothing
+        Responder(Sub()
+                      Dim r As New FormReporteVentasExternas
+                      r.Show() : System.Windows.Forms.Application.DoEvents()
+                      r.TSBuscar.PerformClick()
+                      Dim fila = r.gridReporte.Rows(r.gridReporte.Rows.Count - 1)
+                      ultima = {fila.Cells("CLIENTE").Value, CDec(fila.Cells("PAGADO").Value)}
+                      r.Close()
+                  End Sub)
+        Assert.Equal(New Object() {"TOTAL", CDec(Valor("select sum(vp.importe) from ventaexternadetallepago vp inner join ventaexterna v on v.id_ventaexterna = vp.id_ventaexterna where v.status = 1 and vp.id_ventaexternasucursal = 17 and v.id_sucursal = 17"))}, ultima)
     End Sub
 
     <Fact>
