@@ -378,6 +378,20 @@ Public Class CajaInventarioTests
         Assert.Equal({"LA INFORMACION HA SIDO GUARDAR", "IMPRESION EXITOSA"}, textos)
         Assert.Equal("17 5 20.0000", Valor("select concat(t.id_sucursaltransferenciainterna,' ',d.pidio,' ',i.existencia) from transferenciainterna t join transferenciainternadetalle d on d.id_transferenciainterna=t.id_transferenciainterna and d.id_transferenciainternasucursal=t.id_sucursal join articuloinventariotransferencia i on i.id_articulo=d.id_articulo where t.id_sucursal=16 and d.id_articulo=@0", id))
         Assert.Contains("SERVILLETA TRANSFER", String.Join("", IO.Directory.GetFiles(spool).Select(AddressOf IO.File.ReadAllText)))
+        ' Stocked in the warehouse too, a transfer from the plant lowers the plant's stock only.
+        Dato("insert into articuloinventariotransferencia set id_articulo = @0, id_sucursal = 17, existencia = 7, status = 1", id)
+        EnSpool(Sub() textos = Responder(Sub()
+                                             Dim f = Ventanas.FormTransferenciaInterna
+                                             f.Show()
+                                             f.cmbTransferencia.SelectedValue = 19
+                                             f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = CStr(id)
+                                             f.txtCantidad.Text = "5"
+                                             f.btnAgregar.PerformClick()
+                                             f.TSGuardar.PerformClick()
+                                             f.Close()
+                                         End Sub, DialogResult.OK, Sub(d) Impresora(d)))
+        Assert.Equal({"LA INFORMACION HA SIDO GUARDAR", "IMPRESION EXITOSA"}, textos)
+        Assert.Equal("15.0000 7.0000", CStr(Valor("select group_concat(existencia order by id_sucursal separator ' ') from articuloinventariotransferencia where id_articulo = @0", id)))
     End Sub
 
     <Fact>

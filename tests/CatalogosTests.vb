@@ -84,6 +84,16 @@ Public Class CatalogosTests
                                                                        End Sub)
         Assert.Equal({"Es necesario capturar el articulo.", "Información guardada correctamente."}, textos)
         Assert.Equal("01:30:00", Valor("select tiempo_produccion from tiempoproduccion where status = 1 and id_articulo = @0", id))
+        ' The saved folio, loaded again and given another article, is updated to that article.
+        Dim otro = Articulo("PIERNA J029")
+        textos = Menu(Ventanas.FormPrincipal.tFormTiemposProduccion, Sub(f)
+                                                                       Dim t As FormTiemposProduccion = f
+                                                                       Elegir(Sub() t.btnBuscarFolio.PerformClick(), "POLLO J029")
+                                                                       Elegir(Sub() t.btnBuscar.PerformClick(), otro)
+                                                                       t.TSGuardar.PerformClick()
+                                                                   End Sub)
+        Assert.Equal({"Registro actualizado correctamente."}, textos)
+        Assert.Equal(CStr(otro), CStr(Valor("select group_concat(id_articulo) from tiempoproduccion where id_articulo in (@0, @1)", id, otro)))
     End Sub
 
     <Fact>

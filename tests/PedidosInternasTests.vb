@@ -172,6 +172,8 @@ Public Class PedidosInternasTests
         Dato("insert into coloniaporsucursal set id_colonia = 94040, id_coloniasucursal = 1, id_sucursal = 26, status = 1")
         Dato("insert into telefono set id_telefono = 94040, id_sucursal = 1, telefono = '5559412', status = 1")
         Dato("insert into cliente set id_cliente = 94040, id_sucursal = 1, nombre = 'ANA', apellido = 'J121', calle = 'JUAREZ', numero = '10', id_colonia = 94040, id_coloniasucursal = 1, id_telefono = 94040, id_telefonosucursal = 1, status = 1")
+        ' A remote (app) customer with the same phone is not the one the search loads.
+        Dato("insert into cliente set id_cliente = 94039, id_sucursal = 1, id_clienteremoto = 7, nombre = 'REMOTO', apellido = 'J121', id_telefono = 94040, id_telefonosucursal = 1, status = 1")
         Dialogos(Of FormVentaAtencionClientes)(Sub() Ventanas.FormPrincipal.tFormVentaAtencionClientes.PerformClick(),
             Sub(f)
                 f.txtTelefono.Text = "5559412" : Teclear(f.txtTelefono, ChrW(13))

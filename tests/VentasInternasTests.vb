@@ -131,6 +131,11 @@ Public Class VentasInternasTests
                 Dim i = Celdas(f.DataGridVentas, 1).IndexOf(CStr(venta))
                 Assert.Equal("SUCURSAL 26", CStr(f.DataGridVentas(2, i).Value))
                 Assert.Equal("SURTIDA", CStr(f.DataGridVentas(4, i).Value))
+                ' Another area picked without searching again: the listed sale still shows its own lines.
+                f.ComboArea.SelectedValue = 17
+                f.DataGridVentas.CurrentCell = f.DataGridVentas(1, i)
+                Evento(f.DataGridVentas, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, i))
+                Assert.Contains("MUSLO J118", Celdas(f.DataDetalles, 0))
             End Sub)
         ' The report goes to the system's default printer, which this host lacks: the window skips printing and says so.
         Dim textos = Abrir(Of FormConcentradoVentasInternas)(Function(p) p.tFormConcentradoVentasInternas,
