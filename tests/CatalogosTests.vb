@@ -581,10 +581,12 @@ Public Class CatalogosTests
                     Application.DoEvents() : Threading.Thread.Sleep(50)
                 End While
                 codigos = DirectCast(grid.PrimaryGrid.DataSource, DataSet).Tables("codigos")
-                ' The Excel export, saved where the save dialog is pointed.
+                ' The Excel export, saved under the name typed in the save dialog and its Save button pressed.
                 Responder(Sub() d.TSExcel.PerformClick(), DialogResult.No, Sub(g)
-                                                                               CType(g.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(g), SaveFileDialog).FileName = ruta
-                                                                               g.DialogResult = DialogResult.OK
+                                                                               Dim dialogo = g.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(g)
+                                                                               Dim campo = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialogo)
+                                                                               CType(campo("fileNameComboBox"), Control).Text = ruta
+                                                                               CType(campo("openSaveButton"), Button).PerformClick()
                                                                            End Sub)
             End Sub)
         Dim fila = codigos.Rows.Cast(Of DataRow).Single()
@@ -592,7 +594,7 @@ Public Class CatalogosTests
         Using libro As New ClosedXML.Excel.XLWorkbook(ruta)
             Dim hoja = libro.Worksheet(1)
             Assert.Equal({"L041", "POLLO J041", "0410411", "PLANTA", "PLANTA", "ALMACEN", "TRASPASO ENTRADA"},
-                         {hoja.Cell(2, 1).GetString(), hoja.Cell(2, 2).GetString(), hoja.Cell(2, 3).GetString(), hoja.Cell(2, 4).GetString(), hoja.Cell(3, 5).GetString(), hoja.Cell(3, 6).GetString(), hoja.Cell(3, 9).GetString()})
+                         {hoja.Cell(2, 1).GetString(), hoja.Cell(2, 2).GetString(), hoja.Cell(2, 3).GetString(), hoja.Cell(2, 4).GetString(), hoja.Cell(2, 5).GetString(), hoja.Cell(2, 6).GetString(), hoja.Cell(2, 9).GetString()})
         End Using
     End Sub
 
