@@ -394,6 +394,52 @@ Public Class ReportesVentasTests
     End Sub
 
     <Fact>
+    Public Sub J144_VentaExternaAOtroPrecioSeGuardaYSeCancelaSoloEnSuArea()
+        Dim art = Dato("insert into articulo set nombre = @0, clave = 'EXT', precioventa = 50, ventaexterna = 1, status = 1", "CAJA ALITA EXT " & Now.Ticks)
+        Dato("insert into inventario set id_articulo = @0, id_sucursal = 17, id_tiposalida = 1, existencia = 10, status = 1", art)
+        ' A sale of the other area numbered above the folios of area 17: the next sale of area 17 gets another folio than the one the form works out.
+        Dato("insert into ventaexterna set id_ventaexterna = (select ifnull(max(id_ventaexterna), 0) + 100 from ventaexterna v), id_sucursal = 39, alias_cliente = 'OTRA AREA', pagototal = 10, id_tipoventa = 7, status = 1")
+        Dim picker = Sub(d As Form)
+                         Dim g = If(TypeOf d Is FormConsultaArticulos, CType(d, FormConsultaArticulos).DataGridProveedores, CType(d, FormConsultaGeneral).gridBusqueda)
+                         g.ClearSelection()
+                         g.Rows.Cast(Of DataGridViewRow).First(Function(r) If(TypeOf d Is FormConsultaArticulos, CStr(r.Cells(0).Value) = CStr(art), CStr(r.Cells(0).Value) = "17" AndAlso CStr(r.Cells(2).Value) = "TIENDA J144")).Selected = True
+                         d.Close()
+                     End Sub
+        ' The quantity is typed first, then the sale price is changed, and the article is added.
+        Dim textos = Responder(Sub()
+                                   Dim f = Ventanas.FormVentasExternas
+                                   f.Show() : System.Windows.Forms.Application.DoEvents()
+                                   f.btnBusquedaArticulo.PerformClick()
+                                   f.txtCantidad.Focus() : f.txtCantidad.Text = "3" : f.txtPrecioVenta.Focus()
+                                   f.txtPrecioVenta.Text = "60" : f.btnAgregar.Focus()
+                                   f.btnAgregar.PerformClick()
+                                   f.txtCliente.Text = "TIENDA J144" : f.txtPago.Text = "200"
+                                   f.TSGuardar.PerformClick()
+                                   f.Close()
+                               End Sub, DialogResult.OK, picker)
+        Assert.Equal({"LA VENTA SE HA REALIZADO CORRECTAMENTE"}, textos)
+        Assert.Equal("TIENDA J144|180.0000|3.0000|60.0000|200.0000", CStr(Valor("select concat(v.alias_cliente, '|', v.pagototal, '|', d.cantidad, '|', d.costo, '|', p.importe) from ventaexterna v inner join ventaexternadetalle d on d.id_ventaexterna = v.id_ventaexterna and d.id_sucursal = v.id_sucursal inner join ventaexternadetallepago p on p.id_ventaexterna = v.id_ventaexterna and p.id_sucursal = v.id_sucursal where d.id_articulo = @0", art)))
+        ' The other area has a sale with the same folio, with its line, payment and inventory movement.
+        Dim folio = Valor("select id_ventaexterna from ventaexterna where id_sucursal = 17 and alias_cliente = 'TIENDA J144' order by id_ventaexterna desc limit 1")
+        Dato("insert into ventaexterna set id_ventaexterna = @0, id_sucursal = 39, alias_cliente = 'MISMO FOLIO', pagototal = 10, id_tipoventa = 7, status = 1", folio)
+        Dato("insert into ventaexternadetalle set id_ventaexterna = @0, id_sucursal = 39, id_ventaexternasucursal = 39, id_articulo = @1, cantidad = 1, costo = 10, status = 1", folio, art)
+        Dato("insert into ventaexternadetallepago set id_ventaexterna = @0, id_sucursal = 39, id_ventaexternasucursal = 39, id_tipopagoventa = 1, importe = 10, importereal = 10, status = 1", folio)
+        Dim mov = Dato("insert into inventariomovimiento set id_sucursal = 39, tabla = 'VENTAEXTERNA', id_tabla = @0, status = 1", folio)
+        Dato("insert into inventariomovimientodetalle set id_sucursal = 39, id_inventariomovimiento = @0, id_inventariomovimientosucursal = 39, id_articulo = @1, cantidad = 1, tabla = 'ventaexternadetalle', status = 1", mov, art)
+        ' The sale of area 17 is looked up and cancelled.
+        textos = Responder(Sub()
+                               Dim f = Ventanas.FormVentasExternas
+                               f.Show() : System.Windows.Forms.Application.DoEvents()
+                               f.btnBuscarVenta.PerformClick()
+                               Assert.Equal({"TIENDA J144", "180.00"}, {f.txtCliente.Text, Format(CDec(f.txtTotal.Text), "0.00")})
+                               f.TSEliminar.PerformClick()
+                               f.Close()
+                           End Sub, DialogResult.Yes, picker)
+        Assert.Equal("SE HA ELIMINADO LA VENTA", textos.Last())
+        Assert.Equal("17:0 39:1", CStr(Valor("select group_concat(concat(id_sucursal, ':', status) order by id_sucursal separator ' ') from ventaexterna where id_ventaexterna = @0", folio)))
+    End Sub
+
+    <Fact>
     Public Sub J141_CancelarFolioVenta_CancelaLaVentaEnLaSucursal()
         Dim caja = Dato("insert into lannenex.caja set id_sucursal = 5, corte = 0, status = 1")
         Dim turno = Dato("insert into lannenex.cajaturno set id_caja = @0, id_cajasucursal = 5, id_sucursal = 5, finturno = 0, status = 1", caja)
