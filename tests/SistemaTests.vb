@@ -331,6 +331,30 @@ Public Class SistemaTests
     End Sub
 
     <Fact>
+    Public Sub J010_SucesoBuscadoSeGuardaYSeDaDeBajaConSuSistemaYSuCriterio()
+        Dim clave = "SUC" & Now.Ticks
+        Dim criterio = Dato("insert into criterios_aceptacion set id_sucursal = 1, color = @0, tipo_informe = 'DIARIO', status = 1", clave)
+        Dato("insert into tipo_suceso set clave = @0, id_criterioaceptacion = @1, descripcion = 'TIPO J010', sistema = 'SISTEMA PUNTO DE VENTA', status = 1", clave, criterio)
+        ' An event of the administrative system is added first; then the point-of-sale event is looked up, renamed and
+        ' saved, and looked up again and deactivated.
+        Dim textos = Menu(Function(p) p.tForm_CatalogoSucesos, Sub(f As Form_CatalogoSucesos)
+                                                                   f.txtID.Text = "N" & clave
+                                                                   Teclear(f.txtID, ChrW(13))
+                                                                   f.txtSuceso.Text = "NUEVO " & clave
+                                                                   f.ComboCriterio.SelectedValue = CInt(criterio)
+                                                                   f.ComboSistema.SelectedIndex = 0
+                                                                   f.TSInsertar.PerformClick()
+                                                                   f.btnBuscar.PerformClick()
+                                                                   f.txtSuceso.Text = "RENOMBRADO " & clave
+                                                                   f.TSInsertar.PerformClick()
+                                                                   f.btnBuscar.PerformClick()
+                                                                   f.TSEliminar.PerformClick()
+                                                               End Sub, consulta:=Sub(c) Elegir(c, clave))
+        Assert.Equal({"Información guardada con éxito", "Información guardada con éxito", "Información guardada con éxito"}, textos)
+        Assert.Equal("RENOMBRADO " & clave & "|SISTEMA PUNTO DE VENTA|" & criterio & "|0", CStr(Valor("select concat_ws('|', descripcion, sistema, id_criterioaceptacion, status) from tipo_suceso where clave = @0", clave)))
+    End Sub
+
+    <Fact>
     Public Sub J011_ReporteDeSucesosPorTipo()
         Dim clave = "SUC" & Now.Ticks
         Dim criterio = Dato("insert into criterios_aceptacion set id_sucursal = 1, color = @0, tipo_informe = 'DIARIO', status = 1", clave)
