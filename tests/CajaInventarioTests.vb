@@ -306,6 +306,37 @@ Public Class CajaInventarioTests
     End Sub
 
     <Fact>
+    Public Sub J080_VentasVsRetirosPorRepartidorConElRetiroDeUnCajero()
+        ' Two drivers of branch 14 with a delivery each, and the withdrawals of the day: the cashier's, then each driver's.
+        Dim dia = Today.AddDays(-14).ToString("yyyy-MM-dd")
+        Dato("insert ignore into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,id_tipousuario,status) values (903,14,'AARON J080','AARON J080','',5,2,1),(904,14,'ANA J080','ANA J080','',5,3,1),(905,14,'BETO J080','BETO J080','',5,3,1)")
+        For Each reparto In {New With {.usuario = 904, .total = 300D}, New With {.usuario = 905, .total = 200D}}
+            Dim v = ReportesVentasTests.Venta("REPARTO " & reparto.usuario, 14, 1, 2, reparto.total, dia & " 10:00:00")
+            Dato("update venta set id_tipopagoventa = 1 where id_venta = @0 and id_sucursal = 14", v)
+            Dato("insert into ventadetallepago (id_venta,id_ventasucursal,id_tipopagoventa,importereal,status) values (@0,14,1,@1,1)", v, reparto.total)
+            Dato("insert into tiempo (id_sucursal,id_usuariorepartidor,id_usuariorepartidorsucursal,id_venta,id_ventasucursal) values (14,@0,14,@1,14)", reparto.usuario, v)
+        Next
+        Dato("insert into cajamovimiento (id_sucursal,id_tipomovimientocaja,id_tipoventa,id_usuario,id_usuariosucursal,cantidad,fechaalta) values (14,1,2,903,14,50,@0),(14,1,2,904,14,250,@1),(14,1,2,905,14,180,@1)", dia & " 09:00:00", dia & " 12:00:00")
+        Dim cierres As New List(Of String)
+        Correr(Sub()
+                   Dim f = Ventanas.FormVentasVsRetiros
+                   f.Show()
+                   f.comboReporte.SelectedValue = 2
+                   f.cmbSucursal.SelectedIndex = f.cmbSucursal.FindStringExact("SUCURSAL 14") : f.cmbVenta.SelectedIndex = f.cmbVenta.FindStringExact("DOMICILIO")
+                   f.dateFecha.Value = Today.AddDays(-14)
+                   f.TSGenerar.PerformClick()
+                   ' Each driver's group closes on the row after his last sale: its withdrawals, and sales minus withdrawals.
+                   For Each repartidor In {904, 905}
+                       Dim ultima = f.dgvRepartidor.Rows.Cast(Of DataGridViewRow).Last(Function(r) CStr(r.Cells("id_repartidor").Value) = CStr(repartidor)).Index
+                       Dim cierre = f.dgvRepartidor.Rows(ultima + 1)
+                       cierres.Add(CDec(cierre.Cells("FECHARETIRO").Value) & " " & CDec(cierre.Cells(3).Value))
+                   Next
+                   f.Close()
+               End Sub)
+        Assert.Equal({"250 50", "180 20"}, cierres)
+    End Sub
+
+    <Fact>
     Public Sub J081_PunteroPorDenominacionEnPantallaYReporte()
         Dato("insert into puntero (id_puntero,id_sucursal,fecha,importe,status) values (9081,5,curdate()-interval 12 day,1000,1)")
         Dato("insert into punterodetalle (id_puntero,denominacion,cantidad,status) values (9081,500,1,1),(9081,200,2,1),(9081,50,3,1)")
