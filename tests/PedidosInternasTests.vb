@@ -124,6 +124,38 @@ Public Class PedidosInternasTests
     End Sub
 
     <Fact>
+    Public Sub J114_VentaInternaDeLaCocinaDescuentaLosComponentesEnLaCocina()
+        ' Area 19 works as the kitchen while this sale is made.
+        Dato("update sucursal set escocina = 1 where id_sucursal = 19")
+        Try
+            Articulo(94012, "COMBO J114", 19, 50, 12)
+            Dato("update inventario set venta = 1 where id_articulo = 94012")
+            Dato("insert into inventario set id_articulo = 94012, id_sucursal = 26, id_tiposalida = 1, compra = 1, status = 1")
+            Dato("insert into relacionventasucursal set id_relacionventasucursal = 94012, id_sucursal = 19, id_sucursalventa = 26, status = 1")
+            Dato("insert into articulorango set id_articulo = 94012, rango = 2, status = 1")
+            ' Its component, half a unit in each combo, stocked in the kitchen and in the session's branch 1.
+            Articulo(94013, "SALSA J114", 19, 100)
+            Dato("insert into inventario set id_articulo = 94013, id_sucursal = 1, id_tiposalida = 1, existencia = 100, status = 1")
+            Dato("insert into compuestodetalle set id_articulocompuesto = 94012, id_articulo = 94013, cantidad = 0.5, status = 1")
+            Dialogos(Of FormVentasInternas)(Sub() Ventanas.FormPrincipal.tFormVentasInternas.PerformClick(),
+                Sub(f)
+                    f.comboArea.SelectedValue = 19 : Evento(f.comboArea, "SelectionChangeCommitted")
+                    f.ComboSucursal.SelectedValue = 26 : Evento(f.ComboSucursal, "SelectionChangeCommitted")
+                    f.txtNombreArticulo.Text = "COMBO J114"
+                    Evento(f.DataGridBusquedaCodigo, "KeyDown", New KeyEventArgs(Keys.Enter))
+                    f.txtCantidad.Text = "3" : Evento(f.txtCantidad, "Leave")
+                    f.btnAgregar.PerformClick()
+                    Assert.Equal(6D, CDec(f.DataGridVentas.Rows(0).Cells("TOTAL").Value))
+                    f.TSGuardar.PerformClick()
+                End Sub)
+        Finally
+            Dato("update sucursal set escocina = 0 where id_sucursal = 19")
+        End Try
+        ' 3 packs of 2 make 6 combos: 3 units of the component leave the kitchen, none the branch.
+        Assert.Equal("97.0000 100.0000", CStr(Valor("select concat(k.existencia, ' ', b.existencia) from inventario k join inventario b on b.id_articulo = 94013 and b.id_sucursal = 1 where k.id_articulo = 94013 and k.id_sucursal = 19")))
+    End Sub
+
+    <Fact>
     Public Sub J115_CompraInternaConfirmadaEntraAlInventarioConTicket()
         Articulo(94020, "ALA J115", 16, 50)
         Dato("insert into ventainterna set id_ventainterna = 94020, id_sucursal = 16, id_sucursalventa = 5, pagototal = 30, detalle = 'J115', surtido = 0, traspaso = 0, status = 1")
