@@ -156,17 +156,8 @@ Public Class FormConfiguracionMediciones
 
     End Sub
     Private Sub InsertarServicio(id_sucursal As Int16, servicio As Integer, consumo As Decimal, holgura As Decimal, consumo2 As Decimal, holgura2 As Decimal, costo As Decimal)
-        Dim comando = cnx.creadorSentencia("insert into configuracionmediciones set id_sucursal = ?id_sucursal, servicio = ?servicio, consumo1 = ?consumo1, holgura1 = ?holgura1, consumo2 = ?consumo2, holgura2 = ?holgura2, costo = ?costo, fechaalta = now();")
-        comando.Parameters.AddWithValue("?id_sucursal", id_sucursal)
-        comando.Parameters.AddWithValue("?servicio", servicio)
-        comando.Parameters.AddWithValue("?consumo1", consumo)
-        comando.Parameters.AddWithValue("?holgura1", holgura)
-        comando.Parameters.AddWithValue("?consumo2", consumo2)
-        comando.Parameters.AddWithValue("?holgura2", holgura2)
-        comando.Parameters.AddWithValue("?costo", costo)
-        cnx.Conectar()
-        comando.ExecuteNonQuery()
-        cnx.Desconectar()
+        cnx.manipuladorParametros("insert into configuracionmediciones set id_sucursal = ?p0, servicio = ?p1, consumo1 = ?p2, holgura1 = ?p3, consumo2 = ?p4, holgura2 = ?p5, costo = ?p6, fechaalta = now();",
+                                  id_sucursal, servicio, consumo, holgura, consumo2, holgura2, costo)
     End Sub
     Private Sub ObtenerMedidasSucursal()
         Dim dt As DataTable

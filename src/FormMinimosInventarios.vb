@@ -165,14 +165,7 @@ Public Class FormMinimosInventarios
             ' article with no minimoarticulo row gets one from the insert below.
             Dim updateSelected As String = "UPDATE minimoarticulo SET seleccion = '" & Math.Abs(CInt(seleccion)) & "',rangominimo = '" & MySqlHelper.EscapeString(minimo) & "', rangomaximo = '" & MySqlHelper.EscapeString(maximo) & "' WHERE id_articulo = '" & MySqlHelper.EscapeString(idArticulo) & "'"
             If cnx.manipuladorDatos(updateSelected, False) = 0 Then
-                Dim insertMissing = cnx.creadorSentencia("INSERT INTO minimoarticulo SET id_articulo = ?id_articulo, seleccion = ?seleccion, rangominimo = ?rangominimo, rangomaximo = ?rangomaximo")
-                insertMissing.Parameters.AddWithValue("?id_articulo", idArticulo)
-                insertMissing.Parameters.AddWithValue("?seleccion", Math.Abs(CInt(seleccion)))
-                insertMissing.Parameters.AddWithValue("?rangominimo", minimo)
-                insertMissing.Parameters.AddWithValue("?rangomaximo", maximo)
-                cnx.Conectar()
-                insertMissing.ExecuteNonQuery()
-                cnx.Desconectar()
+                cnx.manipuladorParametros("INSERT INTO minimoarticulo SET id_articulo = ?p0, seleccion = ?p1, rangominimo = ?p2, rangomaximo = ?p3", idArticulo, Math.Abs(CInt(seleccion)), minimo, maximo)
             End If
             guardarArticulo = True
         Catch ex As Exception

@@ -408,12 +408,7 @@ Public Class FormPedidosDeSucursal
                         Catch erDetalle As Exception
                             cnx.Log(erDetalle.Message, Me.Name, "guardarPedido()")
                             funciones.Mensaje("No se guardó correctamente el pedido", 1)
-                            Dim cmdBaja = cnx.creadorSentencia("update pedidosucursal set status=0 where id_pedidosucursal=?id and id_sucursal=?sucursal;")
-                            cmdBaja.Parameters.AddWithValue("?id", idPedido)
-                            cmdBaja.Parameters.AddWithValue("?sucursal", cmbSucursal.SelectedValue)
-                            cnx.Conectar()
-                            cmdBaja.ExecuteNonQuery()
-                            cnx.Desconectar()
+                            cnx.manipuladorParametros("update pedidosucursal set status=0 where id_pedidosucursal=?p0 and id_sucursal=?p1;", idPedido, cmbSucursal.SelectedValue)
                             Exit Sub
                         End Try
                         limpiar()

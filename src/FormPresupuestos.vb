@@ -183,12 +183,7 @@ Public Class FormPresupuestos
                     id_sucursal = grdPresupuestos.Rows(i).Cells(1).Value
                     importe = grdPresupuestos.Rows(i).Cells(3).Value
                     If id_sucursal <> 0 Then
-                        Dim comando = cnx.creadorSentencia("SELECT id_presupuesto FROM presupuestos WHERE año = ?anio AND id_sucursal = ?id_sucursal;")
-                        comando.Parameters.AddWithValue("?anio", año)
-                        comando.Parameters.AddWithValue("?id_sucursal", id_sucursal)
-                        cnx.Conectar()
-                        existepresupuesto = Convert.ToString(comando.ExecuteScalar())
-                        cnx.Desconectar()
+                        existepresupuesto = cnx.DevolverCampoParametros("SELECT id_presupuesto FROM presupuestos WHERE año = ?p0 AND id_sucursal = ?p1;", año, id_sucursal)
                         cnx.manipuladorDatos("SET @numeromes = " & numeromes & ";" & vbNewLine & _
                                              "SET @id_sucursal = " & id_sucursal & ";" & vbNewLine & _
                                              "SET @anio = " & año & ";" & vbNewLine & _

@@ -499,12 +499,7 @@ Public Class FormProduccionCocina
                                             & " where tmi.produccion=1 and im.status=1 and imd.produccion=1 and im.id_sucursal = " & ComboSucursal.SelectedValue & fechafolio _
                                             & "  order by fechaalta desc ;"), txtID, txtNombre, txtCantidad, 0, 1, 2, Me, 5)
             If Trim(txtID.Text).Length > 0 Then
-                Dim comando = cnx.creadorSentencia("select imd.id_articulo from inventariomovimientodetalle imd where imd.id_inventariomovimiento = ?id_inventariomovimiento and imd.id_sucursal = ?id_sucursal and imd.produccion = 1 limit 1;")
-                comando.Parameters.AddWithValue("?id_inventariomovimiento", CInt(Trim(txtID.Text)))
-                comando.Parameters.AddWithValue("?id_sucursal", ComboSucursal.SelectedValue)
-                cnx.Conectar()
-                lblIDCompuesto.Text = Convert.ToString(comando.ExecuteScalar())
-                cnx.Desconectar()
+                lblIDCompuesto.Text = cnx.DevolverCampoParametros("select imd.id_articulo from inventariomovimientodetalle imd where imd.id_inventariomovimiento = ?p0 and imd.id_sucursal = ?p1 and imd.produccion = 1 limit 1;", CInt(Trim(txtID.Text)), ComboSucursal.SelectedValue)
                 MostrarProduccion()
             End If
         Catch ex As Exception

@@ -410,11 +410,7 @@ Public Class FormPromociones
     Catch ex As Exception
       cnx.Log(ex.Message, Me.Name, "Alta")
       If ultimoid > 0 Then
-        Dim baja = cnx.creadorSentencia("update promocion set status = 0, actualizacion = now() where id_promocion = ?id_promocion;")
-        baja.Parameters.AddWithValue("?id_promocion", ultimoid)
-        cnx.Conectar()
-        baja.ExecuteNonQuery()
-        cnx.Desconectar()
+        cnx.manipuladorParametros("update promocion set status = 0, actualizacion = now() where id_promocion = ?p0;", ultimoid)
       End If
       funciones.Mensaje("No fue posible guardar la promoción.", 2)
     End Try

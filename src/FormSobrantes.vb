@@ -105,12 +105,8 @@ Public Class FormSobrantes
             End If
 
             If Trim(txtIDSobrante.Text) <> "" And Trim(lbIDSobranteSuc.Text) <> "" Then
-                Dim cmd = cnx.creadorSentencia("select cantidad from faltante where id_faltante=?id and id_sucursal=?sucursal;")
-                cmd.Parameters.AddWithValue("?id", Trim(txtIDSobrante.Text))
-                cmd.Parameters.AddWithValue("?sucursal", Trim(lbIDSobranteSuc.Text))
-                cnx.Conectar()
-                Dim strCantidadGuardada As String = Convert.ToString(cmd.ExecuteScalar(), Globalization.CultureInfo.InvariantCulture)
-                cnx.Desconectar()
+                ' cast gives the stored amount as text with a point, whatever the machine's locale.
+                Dim strCantidadGuardada As String = cnx.DevolverCampoParametros("select cast(cantidad as char) from faltante where id_faltante=?p0 and id_sucursal=?p1;", Trim(txtIDSobrante.Text), Trim(lbIDSobranteSuc.Text))
 
                 If Not CantidadSql(strCantidadGuardada, strCantidad) Then
                     ShowMessage.ShowMsg("Especifique la cantidad del sobrante por favor", ShowMsgImage.Alert, "SOBRANTES DE CAJA")
