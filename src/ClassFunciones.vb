@@ -458,6 +458,19 @@ Public Class ClassFunciones
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Disposes every control of the container and the font each one was given. A font a control
+    ''' only inherits from the container is left alone.
+    ''' </summary>
+    Public Sub LiberarControles(ByVal contenedor As Control)
+        For i As Integer = contenedor.Controls.Count - 1 To 0 Step -1
+            Dim ctl As Control = contenedor.Controls(i)
+            Dim fuente As Font = ctl.Font
+            ctl.Dispose()
+            If fuente IsNot contenedor.Font Then fuente.Dispose()
+        Next
+    End Sub
+
     ' Quita el splash inmediatamente
     Public Sub quitarSplashEspera()
         ' Set to True before the worker and the splash are disposed; bgwEspera's DoWork sets it

@@ -68,11 +68,7 @@ Public Class FormProyeccionArticulos
             Dim paginas As List(Of TabPage) = TabControl1.TabPages.Cast(Of TabPage)().ToList()
             TabControl1.Controls.Clear()
             For Each pagina As TabPage In paginas
-                For Each ctl As Control In pagina.Controls.Cast(Of Control)().ToList()
-                    Dim fuente As Font = ctl.Font
-                    ctl.Dispose()
-                    fuente.Dispose()
-                Next
+                funciones.LiberarControles(pagina)
                 pagina.Dispose()
             Next
 

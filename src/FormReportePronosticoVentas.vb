@@ -75,14 +75,8 @@ Public Class FormReportePronosticoVentas
             Next
             Me.tbReporte.TabPages.Clear()
             For Each pagina As TabPage In paginasAnteriores
-                Dim fuentes As New List(Of Font)
-                For Each c As Control In pagina.Controls
-                    fuentes.Add(c.Font)
-                Next
+                funciones.LiberarControles(pagina)
                 pagina.Dispose()
-                For Each fuente As Font In fuentes
-                    fuente.Dispose()
-                Next
             Next
             tableGeneral.Clear()
             tableGeneral.Columns.Clear()

@@ -441,11 +441,11 @@ Public Class FormSupervisionCallCenter
                 Next
             End If
             cnx.Desconectar()
-            LiberarBotones(PanelVentas1)
-            LiberarBotones(PanelVentas2)
-            LiberarBotones(PanelVentas3)
-            LiberarBotones(PanelVentas4)
-            LiberarBotones(PanelVentas5)
+            funciones.LiberarControles(PanelVentas1)
+            funciones.LiberarControles(PanelVentas2)
+            funciones.LiberarControles(PanelVentas3)
+            funciones.LiberarControles(PanelVentas4)
+            funciones.LiberarControles(PanelVentas5)
             PanelVentas1.Controls.Clear()
             PanelVentas2.Controls.Clear()
             PanelVentas3.Controls.Clear()
@@ -469,14 +469,6 @@ Public Class FormSupervisionCallCenter
             cnx.Desconectar()
             cnx.Log(ex2.Message, Me.Name, "CrearBotonesVentas()")
         End Try
-    End Sub
-    Private Sub LiberarBotones(ByVal contenedor As Control)
-        For i As Integer = contenedor.Controls.Count - 1 To 0 Step -1
-            Dim ctl As Control = contenedor.Controls(i)
-            Dim fuente As Font = ctl.Font
-            ctl.Dispose()
-            If fuente IsNot contenedor.Font Then fuente.Dispose()
-        Next
     End Sub
 
     Private Sub MostrarBotonesVentas(ByVal BotonIniciaList As Integer, ByVal arreglo(,) As String)

@@ -50,8 +50,8 @@ Public Class FormSupervisionRollos
 
             ' Both panels are emptied first so a refresh replaces the previous layout instead of
             ' stacking on it.
-            sbLiberarControles(pnlEtiquetas)
-            sbLiberarControles(pnlSucursales)
+            funciones.LiberarControles(pnlEtiquetas)
+            funciones.LiberarControles(pnlSucursales)
             pnlEtiquetas.Controls.Clear()
             pnlSucursales.Controls.Clear()
 
@@ -189,15 +189,6 @@ Public Class FormSupervisionRollos
         End Try
         Return Consulta
     End Function
-
-    Private Sub sbLiberarControles(ByVal contenedor As Control)
-        Do While contenedor.Controls.Count > 0
-            Dim c As Control = contenedor.Controls(0)
-            Dim f As Font = c.Font
-            c.Dispose()
-            f.Dispose()
-        Loop
-    End Sub
 
     Private Sub ObtenerSucursales()
         Try

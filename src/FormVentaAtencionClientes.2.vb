@@ -170,6 +170,13 @@ Partial Public Class FormVentaAtencionClientes
         Next
     End Sub
 
+    Private Sub LiberarImagenesArticulos()
+        If BotonImagen Is Nothing Then Exit Sub
+        For Each img As Image In BotonImagen
+            If img IsNot Nothing Then img.Dispose()
+        Next
+    End Sub
+
     Private Sub MostrarBotonesFamilia(BotonIniciaList As Integer)
 
         Dim cont As Integer                                     '' CONTADOR PARA RECORRER ARREGLO
@@ -265,11 +272,7 @@ Partial Public Class FormVentaAtencionClientes
         Try
             promocion = promo
             LimpiarPanelArticulos()
-            If BotonImagen IsNot Nothing Then
-                For Each img As Image In BotonImagen
-                    If img IsNot Nothing Then img.Dispose()
-                Next
-            End If
+            LiberarImagenesArticulos()
             ' Clearing both arrays keeps an empty result from showing the previous family's
             ' articles.
             BotonArticulo = Nothing : BotonImagen = Nothing

@@ -15,11 +15,7 @@ Partial Public Class FormVentaAtencionClientes
             Dim resultado As MySqlDataReader
             lbTitulo.Text = "ARTÍCULOS DE PROMOCIÓN"
             LimpiarPanelArticulos()
-            If BotonImagen IsNot Nothing Then
-                For Each imagen As Image In BotonImagen
-                    If imagen IsNot Nothing Then imagen.Dispose()
-                Next
-            End If
+            LiberarImagenesArticulos()
             ' Reset so a shorter result does not keep entries from the previous call; ReDim
             ' Preserve on Nothing starts a fresh array.
             BotonArticulo = Nothing
