@@ -85,12 +85,7 @@ Public Class FormTransferenciaInterna
 
         Dim cant As String = cnx.DevolverCAMPO(Me.Name, "SELECT existencia FROM articuloinventariotransferencia WHERE id_articulo = '" & lblIdArticulo.Text & "' AND id_sucursal = '" & cmbArea.SelectedValue & "' AND status = 1")
 
-        If cant = "" Then
-            ShowMessage.ShowMsg("NO EXISTEN TANTOS ARTICULOS EN EL INVENTARIO")
-            Return
-        End If
-
-        If CDec(txtCantidad.Text) > CDec(cant) Then
+        If cant = "" OrElse CDec(txtCantidad.Text) > CDec(cant) Then
             ShowMessage.ShowMsg("NO EXISTEN TANTOS ARTICULOS EN EL INVENTARIO")
             Return
         End If
