@@ -97,9 +97,9 @@ Public Class frmFactorProductividad
             ' ComboPeriodo's SelectedValue is the end date of the period. Its start comes from the
             ' inventory before it, looked up next.
             fechaFin = funciones.ConvertirFechaaMysql(ComboPeriodo.SelectedValue)
-            ' The start is the day after the latest inventory before fechaFin. Unlike
-            ' MostrarFechas, this lookup does not filter on status.
-            fechaInicio = cnx.DevolverCAMPO(Me.Name, " select  /*ifnull((select date_add(date(Fechainventario), interval 1 day)  from inventariodiferencias  where date(Fechainventario) < date(ic.Fechainventario)  order by Fechainventario desc limit 1),  date(Fechainventario))*/  date_add(fechainventario, interval 1 day)  as FechaInicial   from inventariodiferencias ic where date(Fechainventario) < '" & fechaFin & "'  order by Fechainventario desc limit 1 ;  ")
+            ' The start is the day after the latest inventory before fechaFin. Like
+            ' MostrarFechas, this lookup only considers active inventories (status = 1).
+            fechaInicio = cnx.DevolverCAMPO(Me.Name, " select  /*ifnull((select date_add(date(Fechainventario), interval 1 day)  from inventariodiferencias  where date(Fechainventario) < date(ic.Fechainventario)  order by Fechainventario desc limit 1),  date(Fechainventario))*/  date_add(fechainventario, interval 1 day)  as FechaInicial   from inventariodiferencias ic where date(Fechainventario) < '" & fechaFin & "' and status = 1  order by Fechainventario desc limit 1 ;  ")
             If fechaInicio.Length > 0 Then
                 DateInicio.Value = fechaInicio
             Else
