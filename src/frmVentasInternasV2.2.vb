@@ -79,6 +79,7 @@ Partial Public Class frmVentasInternasV2
                                     " (SELECT venta FROM inventario WHERE venta = 1 AND id_articulo = tv.id_articulo AND status = 1 AND id_sucursal = " & comboArea.SelectedValue & "),1,0));")
 
 
+        Try
         If consulta.HasRows Then
             While consulta.Read()
                 ' Line value is quantity times unit price, e.g. 2.5 × 40.00 = 100.00.
@@ -117,8 +118,10 @@ Partial Public Class frmVentasInternasV2
         ' VENDER2 rows only. The two can differ.
         txtTotal.Text = Format(total, "#####0.00")
         ' The reader is closed before disconnecting.
-        consulta.Close()
-        cnx.Desconectar()
+        Finally
+            consulta.Close()
+            cnx.Desconectar()
+        End Try
     End Sub
 
     Private Sub comboArea_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles comboArea.SelectionChangeCommitted
@@ -266,7 +269,8 @@ Partial Public Class frmVentasInternasV2
             End If
 
         Catch ex As Exception
-
+            cnx.Log(ex.Message, Name, "DataGridVentas_CellEndEdit")
+            ShowMessage.ShowMsg("No se pudo calcular el importe de la venta:" & vbNewLine & ex.Message, ShowMsgImage.Alert)
         End Try
     End Sub
 
