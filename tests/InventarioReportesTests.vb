@@ -227,7 +227,7 @@ Public Class InventarioReportesTests
         Dato("insert into articulo (id_articulo,nombre,id_tipoarticulo,status) values (99540,'ALA PRODUCTIVA',1,1)")
         Dato("insert into compraprecioarticulo (id_articulo,id_sucursal,preciounitario,fechaalta,status) values (99540,1,20,curdate()-interval 310 day,1)")
         Dato("insert into inventario (id_articulo,id_sucursal,status) values (99540,36,1)")
-        Dato("insert into inventariodiferencias (id_articulo,id_sucursal,costo,diferencia,fechainventario,status) values (99540,36,20,0,curdate()-interval 300 day,1),(99540,36,20,0,curdate()-interval 290 day,1)")
+        Dato("insert into inventariodiferencias (id_articulo,id_sucursal,costo,diferencia,fechainventario,status) values (99540,36,20,0,curdate()-interval 300 day,1),(99540,36,20,0,curdate()-interval 290 day,1),(99540,36,20,0,curdate()-interval 295 day,0)")
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99540,36,10,curdate()-interval 300 day,1),(99540,36,6,curdate()-interval 290 day,1)")
         Dato("insert into compra (id_compra,id_sucursal,status,fechaalta) values (99540,36,1,curdate()-interval 295 day)")
         Dato("insert into compradetalle (id_compra,id_sucursal,id_articulo,importe,iva,status) values (99540,36,99540,100,0,1)")
@@ -246,6 +246,8 @@ Public Class InventarioReportesTests
                        Dim fila = f.dtgCostoArea.Rows(0)
                        Assert.Equal("AREA 36", fila.Cells(0).Value)
                        Assert.Equal({200D, 100D, 120D, 360D, 50D}, Enumerable.Range(1, 5).Select(Function(i) CDec(fila.Cells(i).Value)))
+                       ' A cancelled inventory inside the period does not start it.
+                       Assert.Equal(Today.AddDays(-299), f.DateInicio.Value.Date)
                        f.Close()
                    End Sub)
     End Sub
