@@ -23,7 +23,7 @@ Partial Public Class FormReportePedidoPan
     Private Sub Baguette2()
         Try
             Dim fecha As String = funciones.ConvertirFechaaMysql(dtpFecha.Value)
-            Dim dia As String = CType(dtpFecha.Value.DayOfWeek, DayOfWeek).ToString()
+            Dim dia As String = dtpFecha.Value.DayOfWeek.ToString()
             Dim diasConsulta As String() = Nothing
             Dim numerosDias As Integer() = Nothing
             Dim consulta As String
