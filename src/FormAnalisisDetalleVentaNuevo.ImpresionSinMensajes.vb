@@ -56,8 +56,8 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
 
                 ' The item report takes branch and date from the stored Sucursal and FechaA
                 ' fields. The ticket report reads them from the controls at print time.
-                Sucur.Value = CType(Sucursal, String)
-                Fecha.Value = CType(FechaA, String)
+                Sucur.Value = Sucursal
+                Fecha.Value = FechaA
 
 
                 CRAnalisisVenta.SetDataSource(DtsAnalisis)
@@ -106,7 +106,7 @@ Partial Public Class FormAnalisisDetalleVentaNuevo
                 CRAnalisisVentaTicket.Refresh()
                 ' The branch and date come from the combo and picker as they stand now, not from
                 ' Sucursal or FechaA.
-                Sucur.Value = CType(ComboSucursal.Text, String)
+                Sucur.Value = ComboSucursal.Text
                 Fecha.Value = funciones.ConvertirFechaaMysql(DateTimeFecha.Text)
 
                 CRAnalisisVentaTicket.SetDataSource(DtsAnalisisticket)
