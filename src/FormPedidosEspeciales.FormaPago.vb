@@ -172,7 +172,7 @@ Partial Public Class FormPedidosEspeciales
             txtEfectivo.Focus()
             ' The "$" prefix is dropped and the total is reformatted with thousands separators:
             ' 1234.5 becomes "1,234.50".
-            Me.txtTotalVenta.Text = Format((CDbl(Me.txtTotal.Text.ToString.TrimStart("$")) * 1), "##,##0.00")
+            Me.txtTotalVenta.Text = Format((CDbl(Me.txtTotal.Text.TrimStart("$")) * 1), "##,##0.00")
             ' A balance is shown only when an advance exists and is smaller than the total.
             If CDec(txtAnticipoDado.Text) > 0 Then
                 If CDec(txtAnticipoDado.Text) < CDec(txtTotal.Text) Then
@@ -234,14 +234,14 @@ Partial Public Class FormPedidosEspeciales
 
 
             funciones.Centrar(pnlTarjeta)
-            Me.txtTotalVenta.Text = Format((CDbl(Me.txtTotal.Text.ToString.TrimStart("$")) * 1), "##,##0.00")
-            Me.txtTotalRecibido.Text = Format((CDbl(Me.txtTotal.Text.ToString.TrimStart("$")) * 1), "##,##0.00")
+            Me.txtTotalVenta.Text = Format((CDbl(Me.txtTotal.Text.TrimStart("$")) * 1), "##,##0.00")
+            Me.txtTotalRecibido.Text = Format((CDbl(Me.txtTotal.Text.TrimStart("$")) * 1), "##,##0.00")
             ' With an advance, and cambioAnticipo not set, only the balance (total minus advance)
             ' goes on the card. Otherwise the full total does.
             If CDec(txtAnticipoDado.Text) > 0 And Not cambioAnticipo Then
-                Me.txtEfectivo.Text = Format((CDec(Me.txtTotal.Text.ToString.TrimStart("$")) - CDec(Me.txtAnticipoDado.Text.ToString.TrimStart("$"))), "##,##0.00")
+                Me.txtEfectivo.Text = Format((CDec(Me.txtTotal.Text.TrimStart("$")) - CDec(Me.txtAnticipoDado.Text.TrimStart("$"))), "##,##0.00")
             Else
-                Me.txtEfectivo.Text = Format((CDbl(Me.txtTotal.Text.ToString.TrimStart("$")) * 1), "##,##0.00")
+                Me.txtEfectivo.Text = Format((CDbl(Me.txtTotal.Text.TrimStart("$")) * 1), "##,##0.00")
 
             End If
 
@@ -291,7 +291,7 @@ Partial Public Class FormPedidosEspeciales
             pnlFormaPago.Visible = False
             funciones.Centrar(pnlTarjeta)
             lblFormaPago.Text = "PAGO EN EFECTIVO O TARJETA"
-            Me.txtTotalVenta.Text = Format((CDbl(Me.txtTotal.Text.ToString.TrimStart("$")) * 1), "##,##0.00")
+            Me.txtTotalVenta.Text = Format((CDbl(Me.txtTotal.Text.TrimStart("$")) * 1), "##,##0.00")
             If CDec(txtAnticipoDado.Text) > 0 Then
                 txtFaltante.Text = CDec(txtTotalVenta.Text) - CDec(txtAnticipoDado.Text)
             End If
