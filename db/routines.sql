@@ -202,7 +202,7 @@ BEGIN
 END$$
 
 -- Inventory value of every active branch on a day: stock (count plus later movements) times the last
--- purchase price up to that day (FormDeterminacionCosto.2: SUCURSAL, TOTAL).
+-- purchase price up to that day (FormDeterminacionCosto.InventarioOptimizado: SUCURSAL, TOTAL).
 CREATE PROCEDURE SPPCOSTOS(IN fecha DATE)
 BEGIN
   SELECT s.nombre AS SUCURSAL,
