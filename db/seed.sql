@@ -415,7 +415,7 @@ INSERT INTO tipofaltante (id_tipofaltante, tipo, status) VALUES (1,'CAJA',1), (2
 -- Articles the bread and tortilla orders name by id (FormAumentoPedidoPan, FormReportePedidoPan, FormSupervisorHorneados).
 INSERT INTO articulo (id_articulo, nombre, clave, status) VALUES (61,'TORTILLA','TORTILLA',1), (217,'PAN COLCHON','PAN COLCHON',1), (309,'PAN BAGUETTE','PAN BAGUETTE',1);
 
--- Issue 23 and 27.3: rows the jobs found missing.
+-- Rows the jobs found missing.
 -- The selling branches 2-15 that the per-branch reports name (FormAnalisisDetalleVentaNuevo: 2 SUCLO ... 15 SUCGA):
 -- with 26 and 30 they are the sixteen that FormReporteVentaPromocion maps to its sixteen columns, and with branches 1-16
 -- all present, index 16 of FormTransferenciaInterna's area list (SELECCIONA AREA, then the branches by id) is PLANTA,

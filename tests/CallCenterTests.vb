@@ -1,5 +1,5 @@
 ''' <summary>
-''' Call centre, special orders and events (issue 18, J127-J136): each job through its window, on rows the test
+''' Call centre, special orders and events (J127-J136): each job through its window, on rows the test
 ''' writes first.
 ''' </summary>
 Public Class CallCenterTests

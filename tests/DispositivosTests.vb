@@ -1,5 +1,5 @@
 ''' <summary>
-''' Devices and small outside libraries (issue 9): the fingerprint reader, the Excel export, the barcode image and
+''' Devices and small outside libraries: the fingerprint reader, the Excel export, the barcode image and
 ''' the label programs.
 ''' </summary>
 Public Class DispositivosTests

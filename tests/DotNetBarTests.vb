@@ -1,7 +1,7 @@
 Imports DevComponents.DotNetBar.SuperGrid
 
 ''' <summary>
-''' The windows built on the DotNetBar replacement (issue 8): the lot traceability grid, the forecast calendar (J107)
+''' The windows built on the DotNetBar replacement: the lot traceability grid, the forecast calendar (J107)
 ''' and the treasury cash box with its spinner (J068), each opened from its menu item.
 ''' </summary>
 Public Class DotNetBarTests

@@ -1,4 +1,4 @@
-''' <summary>J111-J126 (issue 18): filling branch orders, internal sales and purchases with their tickets, call centre.</summary>
+''' <summary>J111-J126: filling branch orders, internal sales and purchases with their tickets, call centre.</summary>
 Public Class PedidosInternasTests
 
     ''' <summary>The globals the login leaves: admin (5, profile 5) at branch 1.</summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Sales reports, external sales and operations (issue 18, J137-J147): each job through its window, on rows the
+''' Sales reports, external sales and operations (J137-J147): each job through its window, on rows the
 ''' test writes first.
 ''' </summary>
 Public Class ReportesVentasTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Security and shared dialogs (issue 15, J008, J012): the permissions window opened from its menu item, and the
+''' Security and shared dialogs (J008, J012): the permissions window opened from its menu item, and the
 ''' authorisation, reason and summary dialogs opened by their callers.
 ''' </summary>
 Public Class SeguridadTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Session, security, system, shared dialogs and the first catalogues (issue 15, J002-J020): each job opened from
+''' Session, security, system, shared dialogs and the first catalogues (J002-J020): each job opened from
 ''' its menu item in the main window, filled and saved, with its result read back.
 ''' </summary>
 Public Class SistemaTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Treasury accounts (issue 11) and inventory, physical counts, lots and labels (issue 12): each job
+''' Treasury accounts and inventory, physical counts, lots and labels: each job
 ''' through its window, against rows the test writes first.
 ''' </summary>
 Public Class TesoreriaInventarioTests

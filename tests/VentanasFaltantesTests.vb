@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Lookup dialogs of ClassBusquedas, call-centre payment, authorisations and the other windows that
-''' were missing (issues 10 and 13).
+''' were missing.
 ''' </summary>
 Public Class VentanasFaltantesTests
 
