@@ -304,8 +304,7 @@ Public Class CallCenterTests
                                    f.TSGuardar.PerformClick()
                                    f.Close()
                                End Sub, DialogResult.Yes, Sub(d)
-                                                               Dim g = CType(d, FormConsultaArticulos).DataGridProveedores
-                                                               g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(art)).Selected = True
+                                                               CType(d, FormConsultaArticulos).DataGridProveedores.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(art)).Selected = True
                                                                d.Close()
                                                            End Sub)
         ' Cash covering the total leaves nothing owed and gives the change.

@@ -78,8 +78,7 @@ Public Class DispositivosTests
                           Dim inicio As New ProcessStartInfo(IO.Path.Combine(aqui, programa)) With {.UseShellExecute = False}
                           inicio.EnvironmentVariables("PRINT_SPOOL") = carpeta
                           inicio.EnvironmentVariables("PRINTER") = "ETIQUETAS " & programa
-                          Dim proceso = Process.Start(inicio)
-                          proceso.WaitForExit()
+                          Process.Start(inicio).WaitForExit()
                           Return IO.File.ReadAllText(IO.Path.Combine(carpeta, "ETIQUETAS " & programa & ".txt")).Replace(vbCr, "")
                       End Function
         ' As FormReimpresionCodigos writes it: two labels a line, the last line padded.

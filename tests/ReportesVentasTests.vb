@@ -371,8 +371,7 @@ Public Class ReportesVentasTests
                                    f.TSGuardar.PerformClick()
                                    f.Close()
                                End Sub, DialogResult.OK, Sub(d)
-                                                             Dim g = CType(d, FormConsultaArticulos).DataGridProveedores
-                                                             g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(art)).Selected = True
+                                                             CType(d, FormConsultaArticulos).DataGridProveedores.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(art)).Selected = True
                                                              d.Close()
                                                          End Sub)
         Assert.Equal({"AGREGUE ARTICULOS PARA PODER REALIZAR UNA VENTA", "LA VENTA SE HA REALIZADO CORRECTAMENTE"}, textos)
