@@ -186,9 +186,9 @@ Public Class CatalogosTests
             Sub(f)
                 Dim m As FormCodigosMaster = f
                 m.TSGuardar.PerformClick()
-                m.txtMaster.Text = "M038" : Teclear(m.txtMaster, ChrW(13))
-                m.txtUnitario.Text = "U0381" : Teclear(m.txtUnitario, ChrW(13))
-                m.txtUnitario.Text = "U0382" : Teclear(m.txtUnitario, ChrW(13))
+                m.txtMaster.Text = "M038" : Teclear(m.txtMaster, ChrW(Keys.Enter))
+                m.txtUnitario.Text = "U0381" : Teclear(m.txtUnitario, ChrW(Keys.Enter))
+                m.txtUnitario.Text = "U0382" : Teclear(m.txtUnitario, ChrW(Keys.Enter))
                 m.TSGuardar.PerformClick()
             End Sub)
         Assert.Equal({"No se ha seleccionado ningún Master", "Información Guardada Correctamente"}, textos)
@@ -200,7 +200,7 @@ Public Class CatalogosTests
         textos = Menu(Ventanas.FormPrincipal.tFormCodigosMaster,
             Sub(f)
                 Dim m As FormCodigosMaster = f
-                m.txtMaster.Text = "M038" : Teclear(m.txtMaster, ChrW(13))
+                m.txtMaster.Text = "M038" : Teclear(m.txtMaster, ChrW(Keys.Enter))
                 m.TSGuardar.PerformClick()
             End Sub)
         Assert.Equal({"Información Guardada Correctamente"}, textos)

@@ -129,7 +129,7 @@ Public Class DotNetBarTests
                               c.DateNavigator1.Controls.OfType(Of Button)().Single(Function(b) b.Text = ">").PerformClick()
                               Assert.Equal(2 * (dias + Date.DaysInMonth(primero.AddMonths(1).Year, primero.AddMonths(1).Month)), citas.Count)
                           End Sub)
-        Assert.Equal({"Es necesario completar el número de dias para el pronostico para poder cambiar el dia", "AÚN NO SE COMPLETA LA SELECCIÓN."}, textos.Select(Function(t) t.Split(ChrW(10))(0).Trim()).ToArray())
+        Assert.Equal({"Es necesario completar el número de dias para el pronostico para poder cambiar el dia", "AÚN NO SE COMPLETA LA SELECCIÓN."}, textos.Select(Function(t) t.Split(ControlChars.Lf)(0).Trim()).ToArray())
         Assert.Equal(1, CInt(Valor("select count(*) from dias_pronostico where id_sucursal = 2 and diapronostico = @0 and diasincluye = @1", pronostico.ToString("yyyy-MM-dd"), primero.ToString("yyyy-MM-dd"))))
         ' The projection of the article over that day: branch 2 sold 12, split 30/50/20 %, saved for the forecast day.
         Responder(Sub()

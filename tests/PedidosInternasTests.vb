@@ -208,7 +208,7 @@ Public Class PedidosInternasTests
         Dato("insert into cliente set id_cliente = 94039, id_sucursal = 1, id_clienteremoto = 7, nombre = 'REMOTO', apellido = 'J121', id_telefono = 94040, id_telefonosucursal = 1, status = 1")
         Dialogos(Of FormVentaAtencionClientes)(Sub() Ventanas.FormPrincipal.tFormVentaAtencionClientes.PerformClick(),
             Sub(f)
-                f.txtTelefono.Text = "5559412" : Teclear(f.txtTelefono, ChrW(13))
+                f.txtTelefono.Text = "5559412" : Teclear(f.txtTelefono, ChrW(Keys.Enter))
                 Assert.Equal({"ANA", "COLONIA J121"}, {f.txtNombre.Text, f.txtColonia.Text})
                 CType(f.PanelArticulos.Controls("94040"), Button).PerformClick()
                 CType(f.PanelArticulos.Controls("94040"), Button).PerformClick()

@@ -448,8 +448,8 @@ Public Class ReportesVentasTests
                                    Dim f As New FormCancelarFolioVenta
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
                                    f.cmbSucursal.SelectedValue = 5
-                                   f.txtFolio.Text = "99999999" : Teclear(f.txtFolio, ChrW(13))
-                                   f.txtFolio.Text = CStr(folio) : Teclear(f.txtFolio, ChrW(13))
+                                   f.txtFolio.Text = "99999999" : Teclear(f.txtFolio, ChrW(Keys.Enter))
+                                   f.txtFolio.Text = CStr(folio) : Teclear(f.txtFolio, ChrW(Keys.Enter))
                                    Assert.Equal("120.0000|DOMICILIO|LUIS|EFECTIVO", String.Join("|", f.txtTotalVenta.Text, f.txtTipoVenta.Text, f.txtCliente.Text, f.txtFormaPago.Text))
                                    f.TSCancelar.PerformClick()
                                    f.Close()

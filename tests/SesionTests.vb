@@ -8,7 +8,7 @@ Public Class SesionTests
         Assert.Equal(1, CInt(login.SucursalCombobox.SelectedValue))
         login.UsernameTextBox.Text = "admin"
         login.PasswordTextBox.Text = clave
-        Teclear(login.PasswordTextBox, ChrW(13))
+        Teclear(login.PasswordTextBox, ChrW(Keys.Enter))
         login.btbaceptar.PerformClick()
     End Sub
 

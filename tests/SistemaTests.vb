@@ -308,12 +308,12 @@ Public Class SistemaTests
         Dim criterio = Valor("select id_criterioaceptacion from criterios_aceptacion where color = @0 and tipo_informe = 'DIARIO'", color)
         Dim textos = Menu(Function(p) p.tForm_CatalogoSucesos, Sub(f As Form_CatalogoSucesos)
                                                                    f.txtID.Text = color
-                                                                   Teclear(f.txtID, ChrW(13))
+                                                                   Teclear(f.txtID, ChrW(Keys.Enter))
                                                                    f.ComboCriterio.SelectedValue = CInt(criterio)
                                                                    f.ComboSistema.SelectedIndex = 0
                                                                    f.TSInsertar.PerformClick()
                                                                    f.txtID.Text = color
-                                                                   Teclear(f.txtID, ChrW(13))
+                                                                   Teclear(f.txtID, ChrW(Keys.Enter))
                                                                    f.txtSuceso.Text = "SUCESO " & color
                                                                    f.ComboCriterio.SelectedValue = CInt(criterio)
                                                                    f.ComboSistema.SelectedIndex = 0
@@ -339,7 +339,7 @@ Public Class SistemaTests
         ' saved, and looked up again and deactivated.
         Dim textos = Menu(Function(p) p.tForm_CatalogoSucesos, Sub(f As Form_CatalogoSucesos)
                                                                    f.txtID.Text = "N" & clave
-                                                                   Teclear(f.txtID, ChrW(13))
+                                                                   Teclear(f.txtID, ChrW(Keys.Enter))
                                                                    f.txtSuceso.Text = "NUEVO " & clave
                                                                    f.ComboCriterio.SelectedValue = CInt(criterio)
                                                                    f.ComboSistema.SelectedIndex = 0

@@ -281,7 +281,7 @@ Public Class TesoreriaInventarioTests
                       Dim m As New FormReporteMaster
                       m.Show()
                       m.txtMaster.Text = "M" & art
-                      Teclear(m.txtMaster, ChrW(13))
+                      Teclear(m.txtMaster, ChrW(Keys.Enter))
                       m.TSImprimir.PerformClick()
                       impresos.Add(IO.File.ReadAllText(archivo))
                       m.Close()
