@@ -96,7 +96,7 @@ Public Module Correo
                     If mecanismo(0).ToUpperInvariant() = "PLAIN" Then
                         Dim datos = If(mecanismo.Length > 1, mecanismo(1), Nothing)
                         If datos Is Nothing Then escribir("334 ") : datos = lector.ReadLine()
-                        usuario = Encoding.UTF8.GetString(Convert.FromBase64String(datos)).Split(ChrW(0))(1)
+                        usuario = Encoding.UTF8.GetString(Convert.FromBase64String(datos)).Split(ControlChars.NullChar)(1)
                     ElseIf mecanismo(0).ToUpperInvariant() = "LOGIN" Then
                         Dim nombre = If(mecanismo.Length > 1, mecanismo(1), Nothing)
                         If nombre Is Nothing Then escribir("334 VXNlcm5hbWU6") : nombre = lector.ReadLine()
@@ -160,7 +160,7 @@ Public Module Correo
         If tipo.ToLowerInvariant().StartsWith("multipart/") AndAlso limite.Success Then
             Dim partes = cuerpo.Split({"--" & limite.Groups(1).Value}, StringSplitOptions.None)
             For i = 1 To partes.Length - 2
-                partes(i) = vbCrLf & Decodificar(partes(i).Substring(partes(i).IndexOf(vbLf) + 1)).TrimEnd(ChrW(13), ChrW(10)) & vbCrLf
+                partes(i) = vbCrLf & Decodificar(partes(i).Substring(partes(i).IndexOf(vbLf) + 1)).TrimEnd(ControlChars.Cr, ControlChars.Lf) & vbCrLf
             Next
             cuerpo = String.Join("--" & limite.Groups(1).Value, partes)
         ElseIf (tipo = "" OrElse tipo.ToLowerInvariant().StartsWith("text/")) AndAlso Not campo("Content-Disposition").ToLowerInvariant().StartsWith("attachment") Then

@@ -38,7 +38,7 @@ Public Module Servicios
                                        Try
                                            Atender(c, carpeta)
                                        Catch ex As Exception
-                                           Responder(c, 500, "text/plain", ex.Message)
+                                           Responder(c, HttpStatusCode.InternalServerError, "text/plain", ex.Message)
                                        End Try
                                    End While
                                End Sub)
@@ -55,7 +55,7 @@ Public Module Servicios
             Dim archivo = Path.Combine(carpeta, "pedidos.json")
             Dim pedidos = JArray.Parse(If(File.Exists(archivo), File.ReadAllText(archivo), "[]"))
             Dim hallados As New JArray(pedidos.Where(Function(p) p(consulta.Name) IsNot Nothing AndAlso p(consulta.Name).ToString() = consulta.Value.ToString()))
-            Responder(c, 200, "application/json", hallados.ToString())
+            Responder(c, HttpStatusCode.OK, "application/json", hallados.ToString())
         ElseIf ruta = "/ws-ventas.wsdl" AndAlso c.Request.HttpMethod = "POST" Then
             Dim sobre As New Xml.XmlDocument
             sobre.LoadXml(cuerpo)
@@ -63,7 +63,7 @@ Public Module Servicios
             If save.Count = 0 Then Throw New InvalidDataException("no save in the envelope")
             Dim archivo = Path.Combine(carpeta, "ventas.txt")
             File.AppendAllText(archivo, sobre.OuterXml.Replace(vbCr, "").Replace(vbLf, " ") & vbLf)
-            Responder(c, 200, "text/xml", "<?xml version=""1.0"" encoding=""UTF-8""?><SOAP-ENV:Envelope xmlns:SOAP-ENV=""http://schemas.xmlsoap.org/soap/envelope/"" xmlns:ns1=""" & save(0).NamespaceURI & """><SOAP-ENV:Body><ns1:saveResponse><return>" & File.ReadAllLines(archivo).Length & "</return></ns1:saveResponse></SOAP-ENV:Body></SOAP-ENV:Envelope>")
+            Responder(c, HttpStatusCode.OK, "text/xml", "<?xml version=""1.0"" encoding=""UTF-8""?><SOAP-ENV:Envelope xmlns:SOAP-ENV=""http://schemas.xmlsoap.org/soap/envelope/"" xmlns:ns1=""" & save(0).NamespaceURI & """><SOAP-ENV:Body><ns1:saveResponse><return>" & File.ReadAllLines(archivo).Length & "</return></ns1:saveResponse></SOAP-ENV:Body></SOAP-ENV:Envelope>")
         ElseIf ruta.StartsWith("/limesurvey/index.php/") Then
             Dim campos = c.Request.QueryString
             If c.Request.HttpMethod = "POST" Then
@@ -84,9 +84,9 @@ Public Module Servicios
                 Next
                 html.Append("<button type=""submit"" name=""movesubmit"">Enviar</button></form>")
             End If
-            Responder(c, 200, "text/html; charset=utf-8", html.Append("</body></html>").ToString())
+            Responder(c, HttpStatusCode.OK, "text/html; charset=utf-8", html.Append("</body></html>").ToString())
         Else
-            Responder(c, 404, "text/plain", "no such service: " & ruta)
+            Responder(c, HttpStatusCode.NotFound, "text/plain", "no such service: " & ruta)
         End If
     End Sub
 
