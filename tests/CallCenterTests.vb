@@ -112,15 +112,15 @@ Public Class CallCenterTests
         ' Today's delivered call-centre order, for the delivery and counter time reports on their default range.
         Dim hoy = ReportesVentasTests.Venta("DOMICILIO HOY", 26, 1, 2, 90, Today.ToString("yyyy-MM-dd 10:00:00"))
         Dato("insert into tiempo set id_sucursal = 26, id_venta = @0, id_ventasucursal = 26, id_usuariorepartidor = 5, id_usuariorepartidorsucursal = 1, horaventa = curdate() + interval 600 minute, horapaquete = curdate() + interval 630 minute", hoy)
-        Dim tmp = Dato("insert into ventatmp set id_sucursal = 1, id_sucursalenvia = 26, pagototal = 90, status = 1")
-        Dato("insert into ventatmpdetalle set id_sucursal = 1, id_venta = @0, id_ventasucursal = 1, cantidad = 1", tmp)
-        Dato("insert into callcenter_status_pedidos set id_tipoventa = 2, id_venta = @0, id_ventasucursal = 26, id_ventatmp = @1, id_ventatmpsucursal = 1, fechaalta = curdate() + interval 600 minute, fecharegreso = curdate() + interval 640 minute", hoy, tmp)
+        Dim pedidoHoy = Dato("insert into ventatmp set id_sucursal = 1, id_sucursalenvia = 26, pagototal = 90, status = 1")
+        Dato("insert into ventatmpdetalle set id_sucursal = 1, id_venta = @0, id_ventasucursal = 1, cantidad = 1", pedidoHoy)
+        Dato("insert into callcenter_status_pedidos set id_tipoventa = 2, id_venta = @0, id_ventasucursal = 26, id_ventatmp = @1, id_ventatmpsucursal = 1, fechaalta = curdate() + interval 600 minute, fecharegreso = curdate() + interval 640 minute", hoy, pedidoHoy)
         ' One back only the next day, its clock time 10 minutes after it left: late, so the delivery report leaves it out.
         Dim tarde = ReportesVentasTests.Venta("DOMICILIO TARDE", 26, 1, 2, 90, Today.ToString("yyyy-MM-dd 11:00:00"))
         Dato("insert into tiempo set id_sucursal = 26, id_venta = @0, id_ventasucursal = 26, id_usuariorepartidor = 5, id_usuariorepartidorsucursal = 1, horaventa = curdate() + interval 660 minute", tarde)
-        Dim tmpTarde = Dato("insert into ventatmp set id_sucursal = 1, id_sucursalenvia = 26, pagototal = 90, status = 1")
-        Dato("insert into ventatmpdetalle set id_sucursal = 1, id_venta = @0, id_ventasucursal = 1, cantidad = 1", tmpTarde)
-        Dato("insert into callcenter_status_pedidos set id_tipoventa = 2, id_venta = @0, id_ventasucursal = 26, id_ventatmp = @1, id_ventatmpsucursal = 1, fechaalta = curdate() + interval 660 minute, fecharegreso = curdate() + interval 1 day + interval 670 minute", tarde, tmpTarde)
+        Dim pedidoTarde = Dato("insert into ventatmp set id_sucursal = 1, id_sucursalenvia = 26, pagototal = 90, status = 1")
+        Dato("insert into ventatmpdetalle set id_sucursal = 1, id_venta = @0, id_ventasucursal = 1, cantidad = 1", pedidoTarde)
+        Dato("insert into callcenter_status_pedidos set id_tipoventa = 2, id_venta = @0, id_ventasucursal = 26, id_ventatmp = @1, id_ventatmpsucursal = 1, fechaalta = curdate() + interval 660 minute, fecharegreso = curdate() + interval 1 day + interval 670 minute", tarde, pedidoTarde)
         Dim fila As String = Nothing, totales As String = Nothing
         Dim textos = Responder(Sub()
                       Dim f As New FormReporteRepartidores
