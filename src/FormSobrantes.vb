@@ -186,7 +186,7 @@ Public Class FormSobrantes
                     _RegistroGuardado = cnx.manipuladorDatos("insert into faltante set id_sucursal='" & IDSucursal & "', " &
                         "cantidad='" & strCantidad & "', " &
                         "id_sucursalfaltante='" & cmbSucursal.SelectedValue & "', " &
-                        "observacionfaltante='" & MySqlHelper.EscapeString(CStr(Trim(txtDetalle.Text).ToUpper())) & "'," &
+                        "observacionfaltante='" & MySqlHelper.EscapeString(Trim(txtDetalle.Text).ToUpper()) & "'," &
                         "fechafaltante='" & funciones.ConvertirFechaHoraaMysql(fechaSobrante.Value) & "', " &
                         "cobrado=1,fechaalta=now(),status=1,sobrante=1 " & strCadenaTarjeta & ";", True)
 
@@ -200,7 +200,7 @@ Public Class FormSobrantes
                     If ShowMessage.ShowMsg("Se actualizará el sobrante, ¿Deseas continuar?", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                         cnx.manipuladorDatos("update faltante set  " &
                                              "cantidad='" & strCantidad & "', " &
-                                             "observacionfaltante='" & MySqlHelper.EscapeString(CStr(Trim(txtDetalle.Text).ToUpper())) & "',tipofaltante=1, " &
+                                             "observacionfaltante='" & MySqlHelper.EscapeString(Trim(txtDetalle.Text).ToUpper()) & "',tipofaltante=1, " &
                                              "id_usuarioactualiza='" & IDUsuario & "', " &
                                              "id_usuarioactualizasucursal='" & IDUsuarioSucursal & "', " &
                                              "fechafaltante='" & funciones.ConvertirFechaHoraaMysql(fechaSobrante.Value) & "', " &
