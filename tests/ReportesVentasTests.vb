@@ -444,6 +444,11 @@ Public Class ReportesVentasTests
         Dim turno = Dato("insert into lannenex.cajaturno set id_caja = @0, id_cajasucursal = 5, id_sucursal = 5, finturno = 0, status = 1", caja)
         Dim folio = Dato("insert into lannenex.venta set id_sucursal = 5, id_tipoventa = 2, id_usuario = 5, id_usuariosucursal = 1, id_cajaturno = @0, pagototal = 120, alias_cliente = 'LUIS', status = 1", turno)
         Dato("insert into lannenex.ventadetallepago set id_sucursal = 5, id_venta = @0, id_ventasucursal = 5, id_tipopagoventa = 1, importereal = 120, status = 1", folio)
+        ' The sale moved two loyalty cards: one redeemed 30 points, the other earned 5.
+        Dim canje = Dato("insert into lannenex.tarjetapuntos set id_sucursal = 5, saldo = 100, movimientos = 1, status = 1")
+        Dim gana = Dato("insert into lannenex.tarjetapuntos set id_sucursal = 5, saldo = 50, movimientos = 1, status = 1")
+        Dato("insert into lannenex.tarjetapuntosmovimiento set id_sucursal = 5, id_tarjetapuntos = @0, id_tarjetapuntossucursal = 5, id_venta = @1, id_ventasucursal = 5, puntoscanjeados = 30, status = 1", canje, folio)
+        Dato("insert into lannenex.tarjetapuntosmovimiento set id_sucursal = 5, id_tarjetapuntos = @0, id_tarjetapuntossucursal = 5, id_venta = @1, id_ventasucursal = 5, puntosgenerados = 5, status = 1", gana, folio)
         Dim textos = Responder(Sub()
                                    Dim f As New FormCancelarFolioVenta
                                    f.Show() : System.Windows.Forms.Application.DoEvents()
@@ -458,6 +463,8 @@ Public Class ReportesVentasTests
         Assert.Equal("SE CANCELÓ CORRECTAMENTE", textos.Last())
         Assert.Equal("3", CStr(Valor("select status from lannenex.venta where id_sucursal = 5 and id_venta = @0", folio)))
         Assert.Equal("1", CStr(Valor("select count(*) from lannenex.sucesos where detalles like @0", "CANCELACION DE VENTA CON FOLIO: " & folio & "-%")))
+        ' Each card gets back only its own points.
+        Assert.Equal("130.0000 45.0000", CStr(Valor("select group_concat(saldo order by id_tarjetapuntos separator ' ') from lannenex.tarjetapuntos where id_sucursal = 5 and id_tarjetapuntos in (@0, @1)", canje, gana)))
     End Sub
 
     <Fact>
