@@ -58,7 +58,7 @@ Public Class ClassBusquedas
                     filtro += IIf(cbBoleanos.SelectedIndex = 0, Boolean.TrueString, Boolean.FalseString)
                     filtro += "'"
 
-                Case "System.Integer", "System.Int32", "System.Decimal"
+                Case "System.Integer", "System.Int16", "System.Int32", "System.Int64", "System.Decimal", "System.Double"
                     If IsNumeric(sBuscar) Then
                         ' The number is converted to text so LIKE can match digits anywhere. For
                         ' example, "25" matches 125 and 250.
