@@ -35,13 +35,13 @@ Public Class FormOpcionesImpresion
 
     Public ReadOnly Property PRINTTITLE As String
         Get
-            Return TXTTITLE2.Text
+            Return TXTTITLE1.Text
         End Get
     End Property
 
     Public ReadOnly Property PRINTTITLE2 As String
         Get
-            Return TXTTITLE1.Text
+            Return TXTTITLE2.Text
         End Get
     End Property
 
