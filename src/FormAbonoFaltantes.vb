@@ -483,7 +483,7 @@ Public Class FormAbonoFaltantes
         Dim row As Integer = DataGridAbonos.CurrentRow.Index
         Try
             If ShowMessage.ShowMsg("¿Desea cancelar el faltante seleccionado?. ", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
-                Dim msgGuardar As Boolean = cnx.devolverRegistro(Me.Name, "Select id_faltantedetalle From faltantedetallepago Where id_faltante  = " & DataGridAbonos.Rows(row).Cells(0).Value & " and status = 1")
+                Dim msgGuardar As Boolean = cnx.DevolverCampoParametros("Select id_faltantedetalle From faltantedetallepago Where id_faltante  = ?p0 and id_faltantesucursal = ?p1 and status = 1", DataGridAbonos.Rows(row).Cells(0).Value, DataGridAbonos.Rows(row).Cells(1).Value) <> ""
                 If msgGuardar Then
                     ShowMessage.ShowMsg("El faltante seleccionado tiene abonos realizados para realizar " & vbNewLine &
                                         "la cancelación es necesario que primero se cancelen los abonos", ShowMsgImage.Security)
