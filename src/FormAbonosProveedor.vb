@@ -218,7 +218,7 @@ Public Class FormAbonosProveedor
             ' row's update and insert run.
             For Each Fila In DataGridAbonos.Rows
                 If Fila.cells("APLICAR").value > 0 Then
-                    If importe < Fila.cells("DEUDA").value Then
+                    If importe < Fila.cells("APLICAR").value Then
                         ShowMessage.ShowMsg("No tiene saldo suficiente en la cuenta " & ComboCuenta.Text & " para realizar el pago", ShowMsgImage.Critical)
                         Exit Sub
                     End If
