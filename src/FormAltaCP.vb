@@ -314,6 +314,7 @@ Public Class FormAltaCP
         ' Rows whose first cell is empty are ignored.
         If DataGridCP(0, DataGridCP.CurrentRow.Index).Value IsNot Nothing AndAlso DataGridCP(0, DataGridCP.CurrentRow.Index).Value.ToString <> "" Then
             txtID.Text = DataGridCP(0, DataGridCP.CurrentRow.Index).Value.ToString
+            lbCPSucursal.Text = DataGridCP("id_sucursalalta", DataGridCP.CurrentRow.Index).Value.ToString
             BuscarCP()
         End If
     End Sub

@@ -364,7 +364,7 @@ Partial Public Class FormPrincipal
     End Sub
 
     Private Sub tFormAltaCP_Click(sender As Object, e As EventArgs) Handles tFormAltaCP.Click
-        FormAltaCP.DataGridCP.DataSource = cnx.DataTable("select c.id_cp as ID, c.CP, s.nombre as SUCURSAL, c.STATUS from cp c left join sucursal s on (s.id_sucursal = c.id_sucursal);")
+        FormAltaCP.DataGridCP.DataSource = cnx.DataTable("select c.id_cp as ID, c.CP, s.nombre as SUCURSAL, c.STATUS, c.id_sucursalalta from cp c left join sucursal s on (s.id_sucursal = c.id_sucursal);")
         FormAltaCP.ShowDialog()
     End Sub
 
