@@ -66,6 +66,29 @@ Public Class VentanasFaltantesTests
     End Sub
 
     <Fact>
+    Public Sub ConsultaGeneral_BuscaEnColumnasInt64YDouble()
+        Dim dt As New DataTable
+        dt.Columns.Add("folio", GetType(Long)) : dt.Columns.Add("precio", GetType(Double)) : dt.Columns.Add("NOMBRE")
+        dt.Rows.Add(125L, 12.5, "ANA") : dt.Rows.Add(300L, 30.0, "BETO")
+        Dim filas As New List(Of Integer)
+        Responder(Sub()
+                      Dim forma As New Form, tb As New TextBox
+                      forma.Controls.Add(tb)
+                      forma.Show()
+                      ClassBusquedas.Busqueda(dt, {tb}, {2}, forma)
+                      forma.Close()
+                  End Sub, ventana:=Sub(f)
+                                        Dim c As FormConsultaGeneral = f
+                                        c.comboCriterio.SelectedIndex = 0 : c.txtBuscar.Text = "25"
+                                        filas.Add(c.gridBusqueda.Rows.Count)
+                                        c.comboCriterio.SelectedIndex = 1 : c.txtBuscar.Text = "30"
+                                        filas.Add(c.gridBusqueda.Rows.Count)
+                                        f.Close()
+                                    End Sub)
+        Assert.Equal({1, 1}, filas)
+    End Sub
+
+    <Fact>
     Public Sub PagoVenta_TarjetaYEfectivo_QuedaVentaPendienteConSusPagos()
         Dim idVenta As String = "", aplicado As String = ""
         Dim avisos = Responder(Sub()
