@@ -452,6 +452,16 @@ Public Class SistemaTests
         Assert.Equal("SUCURSAL 5", sucursal)
         Assert.Contains(ciudad & " JALISCO ", Excel(Function(p) p.tFormAltaCiudad, Function(f As FormAltaCiudad) f.TSExcel))
         Assert.Contains(" " & cp & " ", Excel(Function(p) p.tFormAltaCP, Function(f As FormAltaCP) f.TSExcel))
+        ' Two branches registered a code under the same folio: a double click loads the row clicked.
+        Dato("insert into cp (id_cp,id_sucursal,id_sucursalalta,cp,id_ciudad,status) values (9017,1,1,'45017',1,1),(9017,2,2,'46017',1,1)")
+        Dim cargado As String = Nothing
+        Menu(Function(p) p.tFormAltaCP, Sub(f As FormAltaCP)
+                                Dim fila = f.DataGridCP.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("CP").Value) = "46017")
+                                f.DataGridCP.CurrentCell = fila.Cells(0)
+                                Evento(f.DataGridCP, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, fila.Index))
+                                cargado = f.txtCP.Text
+                            End Sub)
+        Assert.Equal("46017", cargado)
     End Sub
 
     <Fact>
