@@ -529,6 +529,21 @@ Public Class CajaInventarioTests
         Assert.Equal(14.5D, CDec(deuda))
         Assert.Equal("0", CStr(Valor("select count(*) from faltante where cobrado = 0 and id_usuario = 902")))
         Assert.Equal(saldo + 90D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta=1 and corte=0")))
+        ' A new shortage is cancelled, though a shortage of another branch with its folio has a payment.
+        Faltante(902, 25D, 1)
+        Dim folio = Valor("select max(id_faltante) from faltante where id_usuario = 902 and id_sucursal = 1")
+        Dato("insert into faltantedetallepago (id_faltante,id_faltantesucursal,cantidad,status) values (@0,7,10,1)", folio)
+        Correr(Sub()
+                   Dim f = Ventanas.FormAbonoFaltantes
+                   f.Show()
+                   f.BusquedaUsuario = True : f.txtUsuario.Text = "CARLA ABONO"
+                   f.lblIDUsuario.Text = "902" : f.lbIDUsuarioSuc.Text = "2"
+                   f.BuscarUsuario()
+                   f.DataGridAbonos.CurrentCell = f.DataGridAbonos.Rows(0).Cells("USUARIO")
+                   f.CancelarFaltanteToolStripMenuItem.PerformClick()
+                   f.Close()
+               End Sub, DialogResult.Yes)
+        Assert.Equal("0", CStr(Valor("select status from faltante where id_faltante = @0 and id_sucursal = 1", folio)))
     End Sub
 
 End Class
