@@ -197,6 +197,24 @@ Public Class ComprasPagosTests
         Assert.Equal(300D, CDec(Valor("select abono from cuentaporpagarabono where id_cuentaporpagar = 96050")))
         Assert.Equal(1, CInt(Valor("select pagado from cuentaporpagar where id_cuentaporpagar = 96050")))
         Assert.Equal(700D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
+        ' A part of an invoice larger than the account's balance: the account pays, and loses, only the part applied.
+        Dato("insert into compra set id_compra = 96150, id_proveedor = 96050, id_sucursal = 1, factura = 'F150', total = 900, status = 1")
+        Dato("insert into cuentaporpagar set id_cuentaporpagar = 96150, id_compra = 96150, id_proveedor = 96050, id_sucursal = 1, total = 900, status = 1, pagado = 0")
+        Menu(Ventanas.FormPrincipal.tFormAbonosProveedor,
+            Sub(f)
+                Dim a As FormAbonosProveedor = f
+                a.txtProveedor.Text = "PROV J050"
+                Elegir(a.DataGridBusquedaProveedor)
+                a.ComboCuenta.SelectedValue = 96050
+                a.txtAbono.Text = "100"
+                a.btnAplicar.PerformClick()
+                Dialogo(Of FormMotivoSucesos)(Sub() a.TSInsertar.PerformClick(), Sub(m)
+                                                                                    m.ComboTipoSuceso.SelectedValue = CInt(tipo)
+                                                                                    m.btnAceptar.PerformClick()
+                                                                                End Sub)
+            End Sub)
+        Assert.Equal("100.0000|0", CStr(Valor("select concat(a.abono, '|', c.pagado) from cuentaporpagarabono a inner join cuentaporpagar c on c.id_cuentaporpagar = a.id_cuentaporpagar where a.id_cuentaporpagar = 96150")))
+        Assert.Equal(600D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
     End Sub
 
     <Fact>
