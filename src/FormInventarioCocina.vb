@@ -20,7 +20,7 @@ Public Class FormInventarioCocina
     Private Sub MostrarInventario()
         ' Produced branch-19 articles with no inventario row in branch 21; the scalar subquery
         ' allows at most one such row per article.
-        Dim cn As MySqlDataReader = cnx.consulta(" select nombre,produccion  from inventario i inner join articulo a on (a.id_articulo = i.id_articulo)  where id_sucursal = 19 And produccion = 1  and (select id_articulo from inventario i2 where id_articulo = i.id_articulo and id_sucursal=21) is null")
+        Dim cn As MySqlDataReader = cnx.consulta(" select a.id_articulo,nombre,produccion  from inventario i inner join articulo a on (a.id_articulo = i.id_articulo)  where id_sucursal = 19 And produccion = 1  and (select id_articulo from inventario i2 where id_articulo = i.id_articulo and id_sucursal=21) is null")
 
         Try
         If cn.HasRows Then
