@@ -970,7 +970,7 @@ Public Class FormInventarioSucursalCompensa
                     strfiltro += drSelect.Item("id_articulo") & ","
                 Next
                 'se hace el filtro malabarista
-                drFiltro = dtInventario.Select("id_articulo IN (" & strfiltro & ")")
+                drFiltro = dtInventario.Select("id_articulo IN (" & strfiltro.TrimEnd(","c) & ")")
                 calcularCruzada_MismoDia(drFiltro)
             Next
         Catch ex As Exception
