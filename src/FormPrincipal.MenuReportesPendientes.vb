@@ -429,7 +429,7 @@ Partial Public Class FormPrincipal
         csa = cnx.DevolverCAMPO(Me.Name, query)
         ' The value is expected as "day offsets/hours", e.g. "0,1,3/2": remind about events today,
         ' tomorrow and in three days, and repeat every 2 hours. DIAS and the timer interval are
-        ' only set when a slash is present.
+        ' only set when a slash is present; without one there is nothing to remind.
         If csa.Contains("/") Then
             Dim vector() As String = Split(csa, "/")
             queryDIAS = vector(0)
@@ -440,6 +440,7 @@ Partial Public Class FormPrincipal
             ' 597 hours or more overflows, and 0 is rejected by Timer.Interval.
             timerEvento.Interval = hora(0) * 60 * 60 * 1000
         End If
+        If DIAS Is Nothing Then Exit Sub
 
         Dim wheredia As String = ""
         For Each d As String In DIAS
