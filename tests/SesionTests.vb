@@ -20,7 +20,14 @@ Public Class SesionTests
                        Assert.True(Ventanas.FormLogin.Visible)
                        Assert.DoesNotContain(Abiertas(), Function(f) TypeOf f Is FormPrincipal)
                    End Sub)
-        Responder(Sub() Entrar("admin"))
+        ' With the event reminder setting (configuration 16) empty the main window opens all the same.
+        Dim recordatorio = CStr(Valor("select valor from configuracionesauditoria where id_configuracionesauditoria = 16"))
+        Dato("update configuracionesauditoria set valor = '' where id_configuracionesauditoria = 16")
+        Try
+            Responder(Sub() Entrar("admin"))
+        Finally
+            Dato("update configuracionesauditoria set valor = @0 where id_configuracionesauditoria = 16", recordatorio)
+        End Try
         EnPrograma(Sub()
                        Assert.True(Ventanas.FormPrincipal.Visible)
                        Assert.False(Ventanas.FormLogin.Visible)
