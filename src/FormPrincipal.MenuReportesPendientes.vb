@@ -556,7 +556,7 @@ Partial Public Class FormPrincipal
                     gridPendientes.Rows.Add("HAY ARTICULOS QUE NO CUENTAN CON EXISTENCIA SUFICIENTE")
                 End If
 
-                If cnx.devolverRegistro(Me.Name, "SELECT * FROM inventario WHERE id_sucursal = " & IDSucursal & " AND Existencia > Minimo AND status = 1") = True Then
+                If cnx.devolverRegistro(Me.Name, "SELECT * FROM inventario WHERE id_sucursal = " & IDSucursal & " AND Existencia > Maximo AND status = 1") = True Then
                     gridPendientes.Rows.Add("HAY ARTICULOS QUE SUPERÁN LA EXISTENCIA MÁXIMA")
                 End If
             End If
