@@ -325,9 +325,12 @@ Public Class FormAumentoPedidos
                                "¿Desea Continuar?", "", _
                                MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Try
-                    ' The header is inserted first. The value returned here becomes id_festivo for
-                    ' each detail row.
-                    idrecp = cnx.manipuladorDatos("INSERT INTO aumentopedido " & _
+                    ' The header and its details are saved in one transaction, so a failing detail
+                    ' leaves nothing saved. The value returned here becomes id_festivo for each
+                    ' detail row.
+                    cnx.ConectarTransaccion()
+                    cnx.iniciarTransaccion()
+                    idrecp = cnx.manipuladorDatosConTransaccion("INSERT INTO aumentopedido " & _
                                                   "(id_sucursal,id_usuario,fecha_inicio,fecha_fin,id_area,fechaalta,status) " & _
                                                   "VALUES (" & comboZona.SelectedValue & "," & IDUsuario & _
                                                   ",'" & funciones.ConvertirFechaaMysql(dtpFecha_Inicio.Value.Date) & "', " & _
@@ -360,10 +363,14 @@ Public Class FormAumentoPedidos
                         Next
                     End If
 
+                    cnx.finalizarTransaccion()
+                    cnx.DesconectarTransaccion()
 
                     ShowMessage.ShowMsg("Información Guardada Correctamente", ShowMsgImage.Info)
                     Limpiar()
                 Catch ex As Exception
+                    cnx.deshacerTransaccion()
+                    cnx.DesconectarTransaccion()
                     MsgBox(ex.Message)
                 End Try
             End If
@@ -373,9 +380,8 @@ Public Class FormAumentoPedidos
     End Sub
 
     Private Sub GuardarDetalle(ByVal idrecp As Integer, ByVal idArticulo As Object, ByVal aumento As Object)
-        cnx.Conectar()
         Dim cmd As New MySqlCommand("INSERT INTO aumentopedido_detalle (id_festivo,id_sucursal,id_articulo,tipoaumento,aumento,status)" & _
-                                    " VALUES (@festivo,@sucursal,@articulo,@tipo,@aumento,1);", cnx.conexion)
+                                    " VALUES (@festivo,@sucursal,@articulo,@tipo,@aumento,1);", cnx.conexionTransaccion)
         cmd.Parameters.AddWithValue("@festivo", idrecp)
         cmd.Parameters.AddWithValue("@sucursal", comboZona.SelectedValue)
         cmd.Parameters.AddWithValue("@articulo", idArticulo)
