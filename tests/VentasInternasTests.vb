@@ -259,6 +259,28 @@ Public Class VentasInternasTests
     End Sub
 
     <Fact>
+    Public Sub J112_AumentoDePedidoFallidoNoDejaNadaGuardado()
+        Dim uno = ArticuloDePlanta("AUMENTO A J112", 26, 10)
+        Dim dos = ArticuloDePlanta("AUMENTO B J112", 26, 10)
+        Dim textos = Abrir(Of FormAumentoPedidos)(Function(p) p.tFormAumentoPedidos,
+            Sub(f)
+                f.ComboTipoArticulo.SelectedValue = 16 : f.comboZona.SelectedValue = 26
+                Evento(f.comboZona, "OnSelectionChangeCommitted", EventArgs.Empty)
+                f.dtpFecha_Inicio.Value = #3/3/2021# : f.dtpFecha_Fin.Value = #3/3/2021#
+                Dim filas = f.dgvArticulos.Rows.Cast(Of DataGridViewRow)
+                filas.Single(Function(r) CInt(r.Cells("id_articulo").Value) = uno).Cells("aumento_porcentaje").Value = 10
+                ' The second increase left emptied: the save fails after the first detail.
+                filas.Single(Function(r) CInt(r.Cells("id_articulo").Value) = dos).Cells("aumento_porcentaje").Value = ""
+                f.TSGuardar.PerformClick()
+                filas.Single(Function(r) CInt(r.Cells("id_articulo").Value) = dos).Cells("aumento_porcentaje").Value = 5
+                f.TSGuardar.PerformClick()
+            End Sub)
+        ' The retry is saved, once, with both details.
+        Assert.Equal("Información Guardada Correctamente", textos.Last())
+        Assert.Equal("1 2", CStr(Valor("select concat(count(distinct a.id_aumentopedido), ' ', count(d.id_aumentopedido_detalle)) from aumentopedido a left join aumentopedido_detalle d on d.id_festivo = a.id_aumentopedido where a.id_sucursal = 26 and a.fecha_inicio = '2021-03-03'")))
+    End Sub
+
+    <Fact>
     Public Sub J109_PedidoExtraDeSucursalGuardadoYEnElHistorico()
         Dim art = ArticuloDePlanta("BOLSA J109", 2, 10)
         Dim textos = Abrir(Of FormPedidosDeSucursal)(Function(p) p.tFormPedidosDeSucursal,
