@@ -123,11 +123,13 @@ Public Class FormConcentradoPedidoAreas
                 SQLAux = SQLAux & Opt & " ifnull(@" & sucursaltemp(1) & ", 0)"
 
             Next
-            ' TOTAL exists only when at least one branch was found, and quitarRegistros reads that
-            ' column by name.
+            ' quitarRegistros reads TOTAL by name, so it exists even when no branch was found; it is
+            ' then 0.
             If (SQLAux.Length > 0) Then
                 SQLAux = ", if(mod(" & SQLAux & ",1) > 0, truncate(" & SQLAux & ",2)," & _
                     "truncate(" & SQLAux & ",0)) as TOTAL "
+            Else
+                SQLAux = ", 0 as TOTAL "
             End If
             ' Unit example: range unit "kg", rango 2.5 and unit "caja" give "kg 2.500 caja".
             ' Without a range it is " caja".
