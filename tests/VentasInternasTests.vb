@@ -399,6 +399,26 @@ Public Class VentasInternasTests
     End Sub
 
     <Fact>
+    Public Sub J110_ConcentradoDeAreasSinOtraAreaQueLeHagaPedidos()
+        ArticuloDePlanta("HARINA J110", 16, 5)
+        ' While the plant is the only area, no area can order from it.
+        Dim areas = CStr(Valor("select group_concat(id_sucursal) from sucursal where venta = 0 and id_sucursal <> 16"))
+        Dato("update sucursal set venta = 1 where find_in_set(id_sucursal, @0)", areas)
+        Dim textos As List(Of String)
+        Try
+            textos = Abrir(Of FormConcentradoPedidoAreas)(Function(p) p.tFormConcentradoPedidoAreas,
+                Sub(f)
+                    f.cmbArea.SelectedValue = 16
+                    f.TSGenerar.PerformClick()
+                    Assert.Equal(0, f.DataGridConcentradoPedidos.Rows.Count)
+                End Sub)
+        Finally
+            Dato("update sucursal set venta = 0 where find_in_set(id_sucursal, @0)", areas)
+        End Try
+        Assert.Empty(textos)
+    End Sub
+
+    <Fact>
     Public Sub J123_TarjetaDeCortesiaDadaDeAltaYEnElReporteDePuntos()
         Dim numero As String = Nothing
         Dim textos = Abrir(Of FormAltaTarjetaCortesia)(Function(p) p.tFormAltaTarjetaCortesia,
