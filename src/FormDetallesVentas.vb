@@ -137,7 +137,9 @@ Public Class FormDetallesVentas
             ElseIf funciones.MensajeRespuesta("Se enviará la venta a la sucursal " & cmbSucursal.Text & ", ¿Desea continuar?") = MsgBoxResult.Ok Then
 
 
-                id_remoto = cnx.DevolverCAMPO(Me.Name, "Select id_remoto from ventatmp where id_venta = " & folioActualiza & " and id_sucursal = '" & SqlTexto(lbIdSucursal.Text) & "'")
+                ' Only an app order has an id_remoto other than 0; for any other order it stays "",
+                ' so the updates below keyed by id_remoto leave the details of other orders alone.
+                id_remoto = cnx.DevolverCAMPO(Me.Name, "Select id_remoto from ventatmp where id_venta = " & folioActualiza & " and id_sucursal = '" & SqlTexto(lbIdSucursal.Text) & "' and id_remoto <> 0")
                 ' Read id_ventasucursal here, before the update further down rewrites
                 ' ventatmpdetalle.id_ventasucursal to the new branch. The consultasql key built
                 ' from it must use the old value.
