@@ -247,6 +247,27 @@ Public Class VentasInternasTests
     End Sub
 
     <Fact>
+    Public Sub J124_VentaEnviadaAOtraSucursalSinMoverLasDeOtraVenta()
+        Dim venta = VentaCallCenter("CLIENTE J124 ENVIO", "5550224")
+        Dim otra = VentaCallCenter("CLIENTE J124 OTRA", "5550225")
+        ' Neither is an app order: their details carry the remote id 0.
+        Dato("update ventatmpdetalle set id_remoto = 0 where id_venta in (@0, @1)", venta, otra)
+        Abrir(Of FormBusquedaVentaCallCenter)(Function(p) p.tFormBusquedaVentaCallCenter,
+            Sub(f)
+                f.txtTelefono.Text = "5550224"
+                f.TSBuscar.PerformClick()
+                Dim boton As Button = f.PanelBotones.Controls.Cast(Of Control).Single(Function(b) b.Name = venta & "-1")
+                Dialogo(Of FormDetallesVentas)(Sub() boton.PerformClick(),
+                    Sub(d)
+                        d.cmbSucursal.SelectedValue = 2
+                        d.TSActualiza.PerformClick()
+                    End Sub)
+            End Sub, DialogResult.OK)
+        Assert.Equal("2", CStr(Valor("select id_sucursalenvia from ventatmp where id_venta = @0", venta)))
+        Assert.Equal("1", CStr(Valor("select id_ventasucursal from ventatmpdetalle where id_venta = @0", otra)))
+    End Sub
+
+    <Fact>
     Public Sub J112_DiasDeSurtidoDelPedidoAutomaticoGuardados()
         Dim textos = Abrir(Of FormSurtidoPedidoAutomatico)(Function(p) p.tFormSurtidoPedidoAutomatico,
             Sub(f)
