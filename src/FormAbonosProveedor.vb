@@ -215,16 +215,18 @@ Public Class FormAbonosProveedor
 
 
             ' importe is read once before the loop. Each row is checked against it before that
-            ' row's update and insert run.
+            ' row's update and insert run, and what the row takes from the account comes off it.
             For Each Fila In DataGridAbonos.Rows
                 If Fila.cells("APLICAR").value > 0 Then
                     If importe < Fila.cells("APLICAR").value Then
                         ShowMessage.ShowMsg("No tiene saldo suficiente en la cuenta " & ComboCuenta.Text & " para realizar el pago", ShowMsgImage.Critical)
+                        Buscar()
                         Exit Sub
                     End If
 
                     'Disminuimos el saldo de la cuenta 
                     cnx.manipuladorDatos("Update tesoreriasaldo Set importe = importe - " & Fila.cells("APLICAR").value & " Where id_tesoreriacuenta = " & ComboCuenta.SelectedValue & " And corte = 0", False)
+                    importe = importe - Fila.cells("APLICAR").value
 
                     cnx.manipuladorDatos(" INSERT INTO cuentaporpagarabono set " & _
                     " id_sucursal =" & Fila.cells("ID_SUCURSAL").value & ", " & _
