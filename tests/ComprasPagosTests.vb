@@ -215,6 +215,28 @@ Public Class ComprasPagosTests
             End Sub)
         Assert.Equal("100.0000|0", CStr(Valor("select concat(a.abono, '|', c.pagado) from cuentaporpagarabono a inner join cuentaporpagar c on c.id_cuentaporpagar = a.id_cuentaporpagar where a.id_cuentaporpagar = 96150")))
         Assert.Equal(600D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
+        ' Two invoices that each fit the account's balance but not together: the first is paid and the second refused,
+        ' and saving once more pays the first no second time.
+        Cuenta(96051, "CTA2 J050", 2000)
+        Dato("insert into compra set id_compra = 96250, id_proveedor = 96050, id_sucursal = 1, factura = 'F250', total = 1500, status = 1")
+        Dato("insert into cuentaporpagar set id_cuentaporpagar = 96250, id_compra = 96250, id_proveedor = 96050, id_sucursal = 1, total = 1500, status = 1, pagado = 0")
+        Menu(Ventanas.FormPrincipal.tFormAbonosProveedor,
+            Sub(f)
+                Dim a As FormAbonosProveedor = f
+                a.txtProveedor.Text = "PROV J050"
+                Elegir(a.DataGridBusquedaProveedor)
+                a.ComboCuenta.SelectedValue = 96051
+                a.txtAbono.Text = "2300"
+                a.btnAplicar.PerformClick()
+                For vez = 1 To 2
+                    Dialogo(Of FormMotivoSucesos)(Sub() a.TSInsertar.PerformClick(), Sub(m)
+                                                                                        m.ComboTipoSuceso.SelectedValue = CInt(tipo)
+                                                                                        m.btnAceptar.PerformClick()
+                                                                                    End Sub)
+                Next
+            End Sub)
+        Assert.Equal(1200D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96051")))
+        Assert.Equal(900D, CDec(Valor("select sum(abono) from cuentaporpagarabono where id_cuentaporpagar = 96150")))
     End Sub
 
     <Fact>
