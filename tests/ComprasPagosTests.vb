@@ -197,22 +197,28 @@ Public Class ComprasPagosTests
         Assert.Equal(300D, CDec(Valor("select abono from cuentaporpagarabono where id_cuentaporpagar = 96050")))
         Assert.Equal(1, CInt(Valor("select pagado from cuentaporpagar where id_cuentaporpagar = 96050")))
         Assert.Equal(700D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
+        ' Pays the amount from the account over the supplier's invoices, saving the given times.
+        Dim pagar = Sub(cuenta As Integer, abono As String, veces As Integer)
+                        Menu(Ventanas.FormPrincipal.tFormAbonosProveedor,
+                            Sub(f)
+                                Dim a As FormAbonosProveedor = f
+                                a.txtProveedor.Text = "PROV J050"
+                                Elegir(a.DataGridBusquedaProveedor)
+                                a.ComboCuenta.SelectedValue = cuenta
+                                a.txtAbono.Text = abono
+                                a.btnAplicar.PerformClick()
+                                For vez = 1 To veces
+                                    Dialogo(Of FormMotivoSucesos)(Sub() a.TSInsertar.PerformClick(), Sub(m)
+                                                                                                        m.ComboTipoSuceso.SelectedValue = CInt(tipo)
+                                                                                                        m.btnAceptar.PerformClick()
+                                                                                                    End Sub)
+                                Next
+                            End Sub)
+                    End Sub
         ' A part of an invoice larger than the account's balance: the account pays, and loses, only the part applied.
         Dato("insert into compra set id_compra = 96150, id_proveedor = 96050, id_sucursal = 1, factura = 'F150', total = 900, status = 1")
         Dato("insert into cuentaporpagar set id_cuentaporpagar = 96150, id_compra = 96150, id_proveedor = 96050, id_sucursal = 1, total = 900, status = 1, pagado = 0")
-        Menu(Ventanas.FormPrincipal.tFormAbonosProveedor,
-            Sub(f)
-                Dim a As FormAbonosProveedor = f
-                a.txtProveedor.Text = "PROV J050"
-                Elegir(a.DataGridBusquedaProveedor)
-                a.ComboCuenta.SelectedValue = 96050
-                a.txtAbono.Text = "100"
-                a.btnAplicar.PerformClick()
-                Dialogo(Of FormMotivoSucesos)(Sub() a.TSInsertar.PerformClick(), Sub(m)
-                                                                                    m.ComboTipoSuceso.SelectedValue = CInt(tipo)
-                                                                                    m.btnAceptar.PerformClick()
-                                                                                End Sub)
-            End Sub)
+        pagar(96050, "100", 1)
         Assert.Equal("100.0000|0", CStr(Valor("select concat(a.abono, '|', c.pagado) from cuentaporpagarabono a inner join cuentaporpagar c on c.id_cuentaporpagar = a.id_cuentaporpagar where a.id_cuentaporpagar = 96150")))
         Assert.Equal(600D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
         ' Two invoices that each fit the account's balance but not together: the first is paid and the second refused,
@@ -220,21 +226,7 @@ Public Class ComprasPagosTests
         Cuenta(96051, "CTA2 J050", 2000)
         Dato("insert into compra set id_compra = 96250, id_proveedor = 96050, id_sucursal = 1, factura = 'F250', total = 1500, status = 1")
         Dato("insert into cuentaporpagar set id_cuentaporpagar = 96250, id_compra = 96250, id_proveedor = 96050, id_sucursal = 1, total = 1500, status = 1, pagado = 0")
-        Menu(Ventanas.FormPrincipal.tFormAbonosProveedor,
-            Sub(f)
-                Dim a As FormAbonosProveedor = f
-                a.txtProveedor.Text = "PROV J050"
-                Elegir(a.DataGridBusquedaProveedor)
-                a.ComboCuenta.SelectedValue = 96051
-                a.txtAbono.Text = "2300"
-                a.btnAplicar.PerformClick()
-                For vez = 1 To 2
-                    Dialogo(Of FormMotivoSucesos)(Sub() a.TSInsertar.PerformClick(), Sub(m)
-                                                                                        m.ComboTipoSuceso.SelectedValue = CInt(tipo)
-                                                                                        m.btnAceptar.PerformClick()
-                                                                                    End Sub)
-                Next
-            End Sub)
+        pagar(96051, "2300", 2)
         Assert.Equal(1200D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96051")))
         Assert.Equal(900D, CDec(Valor("select sum(abono) from cuentaporpagarabono where id_cuentaporpagar = 96150")))
     End Sub
