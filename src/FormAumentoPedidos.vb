@@ -340,7 +340,6 @@ Public Class FormAumentoPedidos
                                                   ",1" & _
                                                   ");", True)
 
-                    cnx.Desconectar()
                     If dgvArticulos.Columns("aumento_porcentaje").Visible = True Then
                         For i = 0 To dgvArticulos.RowCount - 1
                             ' Rows whose increase is 0 are skipped, but the header is still saved
@@ -348,7 +347,6 @@ Public Class FormAumentoPedidos
                             If dgvArticulos.Rows(i).Cells("aumento_porcentaje").Value > 0 Then
                                 GuardarDetalle(idrecp, dgvArticulos.Rows(i).Cells("id_articulo").Value, _
                                     dgvArticulos.Rows(i).Cells("aumento_porcentaje").Value)
-                                cnx.Desconectar()
                             End If
 
                         Next
@@ -357,7 +355,6 @@ Public Class FormAumentoPedidos
                             If dgvArticulos.Rows(i).Cells("aumento_cantidad").Value > 0 Then
                                 GuardarDetalle(idrecp, dgvArticulos.Rows(i).Cells("id_articulo").Value, _
                                     dgvArticulos.Rows(i).Cells("aumento_cantidad").Value)
-                                cnx.Desconectar()
                             End If
 
                         Next
