@@ -66,10 +66,10 @@ DROP TEMPORARY TABLE IF EXISTS `TablaFaltanteCaja`;
 CREATE TEMPORARY TABLE TablaFaltanteCaja AS (
 SELECT IFNULL(SUM(f.cantidad), 0) - IFNULL(SUM(fp.cantidad), 0) faltante, IFNULL(f.id_sucursalfaltante,0) id_sucursal
 FROM faltante f
-LEFT JOIN faltantedetallepago fp ON f.id_faltante = fp.ID_FALTANTE
+LEFT JOIN (SELECT id_faltante, id_faltantesucursal, DATE(fechacobro) fechacobro, SUM(cantidad) cantidad FROM faltantedetallepago
+		WHERE status = 1 GROUP BY id_faltante, id_faltantesucursal, DATE(fechacobro)) fp ON f.id_faltante = fp.ID_FALTANTE
 		AND f.ID_SUCURSALFALTANTE = fp.id_faltantesucursal
-		AND DATE(f.fechafaltante) = DATE(fp.fechacobro)
-		AND fp.status = 1
+		AND DATE(f.fechafaltante) = fp.fechacobro
                WHERE sobrante = 0 And f.status = 1
 		AND DATE(fechafaltante) BETWEEN @Fechainicial AND @FechaFinal
 		AND tipofaltante = 1
@@ -80,10 +80,10 @@ DROP TEMPORARY TABLE IF EXISTS `TablaFaltanteInventario`;
 CREATE TEMPORARY TABLE TablaFaltanteInventario AS (
 SELECT IFNULL(SUM(f.cantidad), 0) - IFNULL(SUM(fp.cantidad), 0) faltante, IFNULL(f.id_sucursalfaltante,0) id_sucursal
 FROM faltante f
-LEFT JOIN faltantedetallepago fp ON f.id_faltante = fp.ID_FALTANTE
+LEFT JOIN (SELECT id_faltante, id_faltantesucursal, DATE(fechacobro) fechacobro, SUM(cantidad) cantidad FROM faltantedetallepago
+		WHERE status = 1 GROUP BY id_faltante, id_faltantesucursal, DATE(fechacobro)) fp ON f.id_faltante = fp.ID_FALTANTE
 		AND f.ID_SUCURSALFALTANTE = fp.id_faltantesucursal
-		AND DATE(f.fechafaltante) = DATE(fp.fechacobro)
-		AND fp.status = 1
+		AND DATE(f.fechafaltante) = fp.fechacobro
                 WHERE sobrante = 0 And f.status = 1
 		AND DATE(fechafaltante) BETWEEN @Fechainicial AND @FechaFinal
 		AND tipofaltante = 2
@@ -94,10 +94,10 @@ DROP TEMPORARY TABLE IF EXISTS `TablaFaltanteCaja2`;
 CREATE TEMPORARY TABLE TablaFaltanteCaja2 AS (
 SELECT IFNULL(SUM(f.cantidad), 0) - IFNULL(SUM(fp.cantidad), 0) faltante, IFNULL(f.id_sucursalfaltante,0) id_sucursal
 FROM faltante f
-LEFT JOIN faltantedetallepago fp ON f.id_faltante = fp.ID_FALTANTE
+LEFT JOIN (SELECT id_faltante, id_faltantesucursal, DATE(fechacobro) fechacobro, SUM(cantidad) cantidad FROM faltantedetallepago
+		WHERE status = 1 GROUP BY id_faltante, id_faltantesucursal, DATE(fechacobro)) fp ON f.id_faltante = fp.ID_FALTANTE
 		AND f.ID_SUCURSALFALTANTE = fp.id_faltantesucursal
-		AND DATE(f.fechafaltante) = DATE(fp.fechacobro)
-		AND fp.status = 1
+		AND DATE(f.fechafaltante) = fp.fechacobro
                WHERE sobrante = 0 And f.status = 1
 		AND DATE(fechafaltante) BETWEEN @Fechainicial AND @FechaFinal
 		AND tipofaltante = 1
@@ -108,10 +108,10 @@ DROP TEMPORARY TABLE IF EXISTS `TablaFaltanteInventario2`;
 CREATE TEMPORARY TABLE TablaFaltanteInventario2 AS (
 SELECT IFNULL(SUM(f.cantidad), 0) - IFNULL(SUM(fp.cantidad), 0) faltante, IFNULL(f.id_sucursalfaltante,0) id_sucursal
 FROM faltante f
-LEFT JOIN faltantedetallepago fp ON f.id_faltante = fp.ID_FALTANTE
+LEFT JOIN (SELECT id_faltante, id_faltantesucursal, DATE(fechacobro) fechacobro, SUM(cantidad) cantidad FROM faltantedetallepago
+		WHERE status = 1 GROUP BY id_faltante, id_faltantesucursal, DATE(fechacobro)) fp ON f.id_faltante = fp.ID_FALTANTE
 		AND f.ID_SUCURSALFALTANTE = fp.id_faltantesucursal
-		AND DATE(f.fechafaltante) = DATE(fp.fechacobro)
-		AND fp.status = 1
+		AND DATE(f.fechafaltante) = fp.fechacobro
                 WHERE sobrante = 0 And f.status = 1
 		AND DATE(fechafaltante) BETWEEN @Fechainicial AND @FechaFinal
 		AND tipofaltante = 2
