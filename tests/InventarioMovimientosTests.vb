@@ -49,6 +49,22 @@ Public Class InventarioMovimientosTests
                                                                                   End Sub)
             Espera()
         Next
+        ' A cash shortage of 50 paid 20 and 30 on its day leaves nothing pending in that week's payroll.
+        Dato("insert into faltante (id_sucursal,id_usuario,id_usuariosucursal,id_sucursalfaltante,cantidad,tipofaltante,fechafaltante,cobrado,status,sobrante) values (3,98072,26,3,50,1,'2020-06-10',1,1,0)")
+        Dato("insert into faltantedetallepago (id_faltante,id_faltantesucursal,cantidad,fechacobro,status) values (@0,3,20,'2020-06-10',1),(@0,3,30,'2020-06-10',1)", Valor("select id_faltante from faltante where id_sucursal=3 and fechafaltante='2020-06-10'"))
+        Dim nomina As New List(Of Decimal)
+        Responder(Sub() f.ToolStrip.Items("TSNominaSucursal").PerformClick(), DialogResult.OK, Sub(d)
+                                                                                                Dim n = CType(d, FormNominaSucursal)
+                                                                                                n.cmbAnio.SelectedIndex = Today.Year - 2020
+                                                                                                Dim semanas = CType(n.cmbSemanas.DataSource, DataTable)
+                                                                                                n.cmbSemanas.SelectedIndex = semanas.Rows.IndexOf(semanas.Select("numeroSemana = 24")(0))
+                                                                                                n.TSBuscar.PerformClick()
+                                                                                                Dim fila = n.grdNominaSucursales.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 3)
+                                                                                                nomina.AddRange({CDec(fila.Cells(3).Value), CDec(n.grdNominaSucursales.Rows(n.grdNominaSucursales.Rows.Count - 2).Cells(3).Value)})
+                                                                                                d.Close()
+                                                                                            End Sub)
+        Espera()
+        Assert.Equal({0D, 0D}, nomina)
         EnPrograma(Sub()
                        Assert.True(f.Enabled)
                        f.Close()
