@@ -72,6 +72,10 @@ Public Class FormCobroFaltantes
                                                   & vbCrLf & "Observación: " & Trim(txtDetalle.Text) _
                                                   & vbCrLf & "¿Es correcto?") = MsgBoxResult.Ok Then
 
+                        ' All ticked rows are saved in one transaction, so a failing row leaves
+                        ' nothing saved.
+                        cnx.ConectarTransaccion()
+                        cnx.iniciarTransaccion()
                         For Each row As DataGridViewRow In gridFaltantes.Rows
 
                             Dim check As DataGridViewCheckBoxCell
@@ -91,9 +95,8 @@ Public Class FormCobroFaltantes
                                 If Trim(row.Cells("id_faltante").Value.ToString).Length() > 0 And Trim(row.Cells("id_sucursal").Value.ToString).Length() > 0 Then
 
                                     ' Each ticked row writes a payment for the full amount shown
-                                    ' in the grid, then marks the shortfall collected. These are
-                                    ' two separate calls per row.
-                                    cnx.manipuladorDatos("INSERT INTO faltantedetallepago set id_faltantedetallesucursal='" & IDSucursal & "', " _
+                                    ' in the grid, then marks the shortfall collected.
+                                    cnx.manipuladorDatosConTransaccion("INSERT INTO faltantedetallepago set id_faltantedetallesucursal='" & IDSucursal & "', " _
                                                             & "id_faltante='" & row.Cells("id_faltante").Value & "', " _
                                                             & "id_faltantesucursal='" & row.Cells("id_sucursal").Value & "', " _
                                                             & "cantidad='" & row.Cells("faltante").Value & "', " _
@@ -108,7 +111,7 @@ Public Class FormCobroFaltantes
 
                                     ' Only active records (status=1) with the same id_faltante and
                                     ' id_sucursal are marked.
-                                    cnx.manipuladorDatos("update faltante set cobrado=1, " _
+                                    cnx.manipuladorDatosConTransaccion("update faltante set cobrado=1, " _
                                                          & "fechacobro='" & funciones.ConvertirFechaaMysql(fechaCobro.Value) & "', " _
                                                          & "actualizacion=now(), " _
                                                          & "observacioncobro='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Trim(txtDetalle.Text).ToUpper) & "', " _
@@ -124,6 +127,8 @@ Public Class FormCobroFaltantes
                             End If 'marcado
 
                         Next
+                        cnx.finalizarTransaccion()
+                        cnx.DesconectarTransaccion()
                         ' The reload filters on cobrado=0, so the rows just collected drop off the
                         ' list.
                         limpiar()
@@ -139,10 +144,13 @@ Public Class FormCobroFaltantes
             End If ' rows.count
 
         Catch ex As Exception
-            ' Errors are only logged. The user gets no message, and rows already written before
-            ' the error stay written.
+            ' Rows written before the error are rolled back, and the user is told nothing was
+            ' collected.
             cnx.Desconectar()
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "ActualizaCobrado()")
+            ShowMessage.ShowMsg("No se pudieron cobrar los faltantes; no se guardó ningún cobro.", ShowMsgImage.Alert)
 
         End Try
 
