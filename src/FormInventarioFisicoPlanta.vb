@@ -140,8 +140,12 @@ Public Class FormInventarioFisicoPlanta
             If ShowMsg("Verifique que los datos seas correctos, " &
                      vbCrLf & "¿Desea guardar el inventario físico de: '" & ComboArea.Text & "' ?", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                 If Not Autorizar("INVENTARIOFISICOPLANTA") Then Exit Sub
+                ' The movement, its details, the counts and the audit row are saved in one
+                ' transaction, so a failing row leaves nothing saved.
+                cnx.ConectarTransaccion()
+                cnx.iniciarTransaccion()
                 If Trim(id_movimiento.ToString.Length) > 0 Then
-                    idmi = cnx.manipuladorDatos("" &
+                    idmi = cnx.manipuladorDatosConTransaccion("" &
                     " insert into inventariomovimiento set  id_tipomovimientoinventario = " & id_movimiento & ", " &
                     " id_sucursal = " & ComboArea.SelectedValue & ", " &
                     " fechaalta = concat('" & fecha & "',' ',TIME(NOW())), " &
@@ -152,6 +156,8 @@ Public Class FormInventarioFisicoPlanta
                     " ;", True)
                 End If
                 If idmi = 0 Then
+                    cnx.deshacerTransaccion()
+                    cnx.DesconectarTransaccion()
                     ShowMsg("Error al insertar el movimiento de inventario, " &
                    vbCrLf & "comuniquese al Depto. de Sistemas por favor.", ShowMsgImage.Critical)
                     Exit Sub
@@ -177,7 +183,7 @@ Public Class FormInventarioFisicoPlanta
                             End If
                         End If
 
-                        cnx.manipuladorDatos("" &
+                        cnx.manipuladorDatosConTransaccion("" &
                                 " insert into inventariofisico set  id_sucursal = " & ComboArea.SelectedValue & ", " &
                                 " id_articulo = " & row.Cells("ID_ARTICULO").Value & ", " &
                                 " fisico = " & cantidad & ", " &
@@ -188,7 +194,7 @@ Public Class FormInventarioFisicoPlanta
                                 " status = 1" &
                                 " ;", False)
                         If id_movimiento.ToString.Length > 0 Then
-                            cnx.manipuladorDatos("" &
+                            cnx.manipuladorDatosConTransaccion("" &
                                 " insert into inventariomovimientodetalle set  id_inventariomovimiento  = " & idmi & ", " &
                                 " id_sucursal              = " & ComboArea.SelectedValue & ", " &
                                 " id_articulo              = " & row.Cells("ID_ARTICULO").Value & ", " &
@@ -198,23 +204,27 @@ Public Class FormInventarioFisicoPlanta
                                 " fechaalta                = concat('" & fecha & "',' ',TIME(NOW())), " &
                                 " status                   = 2" &
                                 " ;", False)
-                            cnx.manipuladorDatos("" &
+                            cnx.manipuladorDatosConTransaccion("" &
                                                 "update inventariofisico set enviado=1, actualizacion=now() where id_sucursal='" & ComboArea.SelectedValue & "' and date(fechaalta) = date('" & fecha & "') ;", False)
                         End If
 
                     End If
                 Next
-                cnx.manipuladorDatos("" &
+                cnx.manipuladorDatosConTransaccion("" &
                             " insert into auditoria set id_sucursal= " & ComboArea.SelectedValue & ", ventana = 'INVENTARIO FISICO PLANTA', " &
                             " id_usuario = " & IDUsuario & ", id_usuariosucursal= " & IDUsuarioSucursal & ", " &
                             " sistema = 'ADMINISTRATIVO', movimiento = 'AltaInventario()', fechaalta = now(), status = 1;", False)
-
+                cnx.finalizarTransaccion()
+                cnx.DesconectarTransaccion()
 
                 ShowMsg("Se guardó con éxito", ShowMsgImage.Info)
                 Call MostrarInventario()
             End If
         Catch ex As Exception
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "AltaInventario()")
+            ShowMsg("No se pudo guardar el inventario físico; no se guardó ningún cambio.", ShowMsgImage.Alert)
         End Try
     End Sub
 
@@ -259,6 +269,10 @@ Public Class FormInventarioFisicoPlanta
             If ShowMsg("Verifique que los datos seas correctos, " &
                      vbCrLf & "¿Desea actualizar el inventario físico de: '" & ComboArea.Text & "' ?", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                 If Not Autorizar("INVENTARIOFISICOPLANTA") Then Exit Sub
+                ' The changes below and the audit row are saved in one transaction, so a failing
+                ' row leaves nothing saved.
+                cnx.ConectarTransaccion()
+                cnx.iniciarTransaccion()
                 For Each row As Object In DataGridModificarCosto.Rows
                     If row.cells("ID_ARTICULO").value > 0 Then
                         If row.Cells("MODIFICADO").Value = 1 Then
@@ -277,7 +291,7 @@ Public Class FormInventarioFisicoPlanta
                                 If cnx.devolverRegistro(Me.Name, "select id_articulo from inventariomovimientodetalle where id_inventariomovimiento='" & id_inventariomovimiento & "' and id_sucursal='" & ComboArea.SelectedValue & "' and id_articulo='" & row.Cells("ID_ARTICULO").Value & "' " &
                                                         "limit 1;") = True Then
                                     'Si ya se encuentra en la tabla, entonces hay que actualizar el registro
-                                    Call cnx.manipuladorDatos("" &
+                                    Call cnx.manipuladorDatosConTransaccion("" &
                                                               " update inventariomovimientodetalle set  cantidad                 = " & cantidad & ", " &
                                                               " " &
                                                               " actualizacion = now() " &
@@ -289,7 +303,7 @@ Public Class FormInventarioFisicoPlanta
                                                               " ;", False)
                                 Else
                                     'sino se encuentra hay que insertarlo de nuevo
-                                    cnx.manipuladorDatos("" &
+                                    cnx.manipuladorDatosConTransaccion("" &
                               " insert into inventariomovimientodetalle set  cantidad                 = " & cantidad & ", " &
                               " actualizacion = now(),  " &
                               " id_sucursal = " & ComboArea.SelectedValue & ", " &
@@ -302,7 +316,7 @@ Public Class FormInventarioFisicoPlanta
 
                                 If cnx.devolverRegistro(Me.Name, "select id_articulo from inventariofisico where id_articulo='" & row.Cells("ID_ARTICULO").Value & "' " &
                                                             "and date(fechaalta)='" & fecha & "'  and id_sucursal='" & ComboArea.SelectedValue & "' and status=1 limit 1;") = True Then
-                                    cnx.manipuladorDatos("" &
+                                    cnx.manipuladorDatosConTransaccion("" &
                                                " update inventariofisico set  id_sucursal = " & ComboArea.SelectedValue & ", " &
                                                " id_articulo = " & row.Cells("ID_ARTICULO").Value & ", " &
                                                " fisico = " & cantidad & ", " &
@@ -317,7 +331,7 @@ Public Class FormInventarioFisicoPlanta
                                                " and date(fechaalta)='" & fecha & "'  and status=1;", False)
 
                                 Else
-                                    cnx.manipuladorDatos("" &
+                                    cnx.manipuladorDatosConTransaccion("" &
                                                 " insert into inventariofisico set  id_sucursal = " & ComboArea.SelectedValue & ", " &
                                                 " id_articulo = " & row.Cells("ID_ARTICULO").Value & ", " &
                                                 " fisico = " & cantidad & ", " &
@@ -329,23 +343,25 @@ Public Class FormInventarioFisicoPlanta
                                                 " ;", False)
                                 End If
                             End If
-                            cnx.manipuladorDatos("" &
+                            cnx.manipuladorDatosConTransaccion("" &
                                                  "update inventariofisico set enviado=1, actualizacion=now() where id_articulo='" & row.Cells("ID_ARTICULO").Value & "' " &
                                                  "and id_sucursal='" & ComboArea.SelectedValue & "' and date(fechaalta)='" & fecha & "';", False)
                         End If
                     End If
                 Next
                 dt.Rows.Clear()
-                dt = cnx.DataTable("" &
+                ' Read inside the transaction, so the rows just marked enviado=1 are left out.
+                Dim adaptador As New MySqlDataAdapter(cnx.creadorSentenciaTransaccion("" &
                                    "select id_articulo,fisico,costo,id_sucursal, id_inventariofisico from inventariofisico " &
                                    "where id_sucursal='" & ComboArea.SelectedValue & "' " &
-                                   "and status=1 and date(fechaalta)='" & fecha & "' and enviado=0;")
+                                   "and status=1 and date(fechaalta)='" & fecha & "' and enviado=0;"))
+                adaptador.Fill(dt)
 
                 For Each fila As DataRow In dt.Rows
                     If Trim(id_inventariomovimiento).Length > 0 Then
                         If cnx.devolverRegistro(Me.Name, "select id_articulo from inventariomovimientodetalle where id_sucursal='" & ComboArea.SelectedValue & "' and id_articulo='" & fila(0) & "' " &
                                 "and id_inventariomovimiento='" & id_inventariomovimiento & "' limit 1;") = True Then
-                            cnx.manipuladorDatos("" &
+                            cnx.manipuladorDatosConTransaccion("" &
                                                               " update inventariomovimientodetalle set  cantidad                 = " & fila(1) & ", " &
                                                               " actualizacion = now() " &
                                                               " where " &
@@ -355,7 +371,7 @@ Public Class FormInventarioFisicoPlanta
                                                               " and id_inventariomovimiento = " & id_inventariomovimiento & " " &
                                                               " ;", False)
                         Else
-                            cnx.manipuladorDatos("" &
+                            cnx.manipuladorDatosConTransaccion("" &
                                     " insert into inventariomovimientodetalle set  id_inventariomovimiento  = " & id_inventariomovimiento & ", " &
                                     " id_sucursal              = " & ComboArea.SelectedValue & ", " &
                                     " id_articulo              = " & fila(0) & ", " &
@@ -370,16 +386,17 @@ Public Class FormInventarioFisicoPlanta
 
                         End If
                     End If
-                    cnx.manipuladorDatos("" &
+                    cnx.manipuladorDatosConTransaccion("" &
        "update inventariofisico set enviado=1, actualizacion=now() where id_inventariofisico='" & fila(4) & "' ;", False)
 
                 Next
                 'Final de actualizacion
-                cnx.manipuladorDatos("" &
+                cnx.manipuladorDatosConTransaccion("" &
                              " insert into auditoria set id_sucursal= " & ComboArea.SelectedValue & ", ventana = 'INVENTARIO FISICO PLANTA', " &
                              " id_usuario = " & IDUsuario & ", id_usuariosucursal= " & IDUsuarioSucursal & ", " &
                              " sistema = 'ADMINISTRATIVO', movimiento = 'ActualizarInventario()', fechaalta = now(), status = 1;", False)
-
+                cnx.finalizarTransaccion()
+                cnx.DesconectarTransaccion()
 
                 If ShowMsg("Se actualizó con éxito el inventario." & vbCrLf &
                            "¿Desea recargar el inventario fisico de : '" & ComboArea.Text & "' ?", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
@@ -390,7 +407,10 @@ Public Class FormInventarioFisicoPlanta
                 End If
             End If
         Catch ex As Exception
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "ActualizarInventario()")
+            ShowMsg("No se pudo actualizar el inventario físico; no se guardó ningún cambio.", ShowMsgImage.Alert)
         End Try
     End Sub
 
