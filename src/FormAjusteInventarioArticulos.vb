@@ -265,11 +265,13 @@ Public Class FormAjusteInventarioArticulos
 
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
-            ' An exception is only logged. The success message and Limpiar are skipped, so the
-            ' grid keeps its rows.
+            ' An exception is logged and shown. The success message and Limpiar are skipped, so
+            ' the grid keeps its rows.
             cnx.Log(ex.Message, Name, "GuardarAjuste()")
+            ShowMessage.ShowMsg("ERROR AL GUARDAR EL AJUSTE, PUDO QUEDAR GUARDADO EN PARTE: " & ex.Message, ShowMsgImage.Alert)
         Catch ex As Exception
             cnx.Log(ex.Message, Name, "GuardarAjuste()")
+            ShowMessage.ShowMsg("ERROR AL GUARDAR EL AJUSTE, PUDO QUEDAR GUARDADO EN PARTE: " & ex.Message, ShowMsgImage.Alert)
         End Try
     End Sub
 
