@@ -94,8 +94,8 @@ Public Class FormCobroFaltantes
 
                                 If Trim(row.Cells("id_faltante").Value.ToString).Length() > 0 And Trim(row.Cells("id_sucursal").Value.ToString).Length() > 0 Then
 
-                                    ' Each ticked row writes a payment for the full amount shown
-                                    ' in the grid, then marks the shortfall collected.
+                                    ' Each ticked row writes a payment for the amount still owed
+                                    ' shown in the grid, then marks the shortfall collected.
                                     cnx.manipuladorDatosConTransaccion("INSERT INTO faltantedetallepago set id_faltantedetallesucursal='" & IDSucursal & "', " _
                                                             & "id_faltante='" & row.Cells("id_faltante").Value & "', " _
                                                             & "id_faltantesucursal='" & row.Cells("id_sucursal").Value & "', " _
@@ -199,9 +199,10 @@ Public Class FormCobroFaltantes
             gridFaltantes.Rows.Clear()
 
             If idSuc = 0 Then
-                ' Lists active, uncollected shortfalls that are not surpluses, oldest first. The
-                ' inner joins drop shortfalls with no matching user or branch.
-                sqlLee = cnx.consulta("select f.id_faltante,f.id_sucursal,f.CANTIDAD AS FALTANTE,concat(u.NOMBRE,' ',ifnull(u.APELLIDO,'')) as NOMBRE, " _
+                ' Lists active, uncollected shortfalls that are not surpluses, oldest first, each with
+                ' what its active payments leave owing. The inner joins drop shortfalls with no
+                ' matching user or branch.
+                sqlLee = cnx.consulta("select f.id_faltante,f.id_sucursal,f.CANTIDAD - ifnull((select sum(cantidad) from faltantedetallepago where id_faltante=f.id_faltante and id_faltantesucursal = f.id_sucursal and status=1),0) AS FALTANTE,concat(u.NOMBRE,' ',ifnull(u.APELLIDO,'')) as NOMBRE, " _
                                       & "s.NOMBRE AS SUCURSAL, " _
                                       & "case f.tipofaltante " _
                                       & "when 1 then 'CAJA' " _
@@ -216,7 +217,7 @@ Public Class FormCobroFaltantes
                                       & "inner join sucursal s on (s.id_sucursal=f.id_sucursalfaltante) " _
                                       & "where f.status=1 and f.cobrado=0 and f.sobrante=0 order by f.fechafaltante,f.id_sucursal asc;")
             Else
-                sqlLee = cnx.consulta("select f.id_faltante,f.id_sucursal,f.CANTIDAD AS FALTANTE,concat(u.NOMBRE,' ',ifnull(u.APELLIDO,'')) as NOMBRE, " _
+                sqlLee = cnx.consulta("select f.id_faltante,f.id_sucursal,f.CANTIDAD - ifnull((select sum(cantidad) from faltantedetallepago where id_faltante=f.id_faltante and id_faltantesucursal = f.id_sucursal and status=1),0) AS FALTANTE,concat(u.NOMBRE,' ',ifnull(u.APELLIDO,'')) as NOMBRE, " _
                                       & "s.NOMBRE AS SUCURSAL, " _
                                       & "case f.tipofaltante " _
                                       & "when 1 then 'CAJA' " _
