@@ -87,6 +87,8 @@ Public Class InventarioMovimientosTests
                                    f.cmbTipo.SelectedIndex = 0 : f.txtCantidad.Text = "120.5"
                                    f.TSGuardar.PerformClick()
                                End Sub, DialogResult.Yes, Sub(d) CType(d, FormMotivoSucesos).btnAceptar.PerformClick())
+        ' 20 already paid on account: the collection pays the 100.5 still owed.
+        Dato("insert into faltantedetallepago (id_faltante,id_faltantesucursal,cantidad,status) select id_faltante,id_sucursal,20,1 from faltante where id_usuario=98075")
         Responder(Sub()
                       Ventanas.FormFaltantes.TSCobrarFaltantes.PerformClick()
                       Ventanas.FormFaltantes.Close()
@@ -98,7 +100,7 @@ Public Class InventarioMovimientosTests
                                                 c.Close()
                                             End Sub)
         Assert.StartsWith("Se registrará un faltante de CAJA" & vbCrLf & "a DORA FALTANTE de sucursal SUCURSAL 2", textos.Single())
-        Assert.Equal("120.5000 1 1 120.5000", Valor("select concat(f.cantidad,' ',f.tipofaltante,' ',f.cobrado,' ',p.cantidad) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante and p.id_faltantesucursal=f.id_sucursal where f.id_usuario=98075"))
+        Assert.Equal("120.5000 1 1 120.5000", Valor("select concat(f.cantidad,' ',f.tipofaltante,' ',f.cobrado,' ',sum(p.cantidad)) from faltante f join faltantedetallepago p on p.id_faltante=f.id_faltante and p.id_faltantesucursal=f.id_sucursal where f.id_usuario=98075 group by f.id_faltante"))
         Assert.Equal("FormFaltantes", Valor("select forma from sucesos where detalles like '%DORA FALTANTE%'"))
     End Sub
 
