@@ -186,19 +186,19 @@ Public Class FormReporteTarjetaPuntos
 #End Region
 
     ''' <summary>
-    ''' This query joins movements to cards by id_tarjetapuntos alone and groups by that id only. A
-    ''' card's movements from every branch are therefore combined into a single row.
+    ''' This query joins movements to cards by card id and card branch and groups by both, so each
+    ''' card's movements from every branch are combined into a single row of that card.
     ''' </summary>
     Private Sub TarjetaMov(Optional Consulta As String = "")
         DataGridReporteTarjeta.DataSource = cnx.DataTable("" &
 " select concat(c.nombre, ' ' ,c.apellido) as cliente, t.numero as tarjeta,sum(tp.puntosgenerados) as generados, " &
 " sum(tp.puntoscanjeados) as canjeados,sum(tp.costo) as costo, saldo/*, /*a.nombre as articulo, */ " &
 " /*s.nombre as sucursal,tp.fechaalta as fecha*/ , if(t.status = 1,'A','C') as status from tarjetapuntos t  " &
-" inner join tarjetapuntosmovimiento tp on (t.id_tarjetapuntos = tp.id_tarjetapuntos) " &
-" inner join cliente c on ( c.id_cliente = t.id_cliente) " &
+" inner join tarjetapuntosmovimiento tp on (t.id_tarjetapuntos = tp.id_tarjetapuntos and t.id_sucursal = tp.id_tarjetapuntossucursal) " &
+" inner join cliente c on ( c.id_cliente = t.id_cliente and c.id_sucursal=t.id_clientesucursal) " &
 " /*left join articulo a on (a.id_articulo = tp.id_articulo)*/  " &
 " inner join sucursal s on (s.id_sucursal = tp.id_sucursal) " &
-" where tp.status = 1 " & Consulta & " group by tp.id_tarjetapuntos " &
+" where tp.status = 1 " & Consulta & " group by tp.id_tarjetapuntos, tp.id_tarjetapuntossucursal " &
 " order by tp.id_sucursal; ")
     End Sub
 
