@@ -461,6 +461,19 @@ Public Class VentasInternasTests
         ' Baja Tarjeta cancels the chosen card.
         Assert.Contains("la tarjeta '" & numero & "' del cliente 'CLIENTE J123'", textos.Last())
         Assert.Equal("0", Valor("select status from tarjetapuntos where id_tarjetapuntos = @0", tarjeta))
+        ' Two cards of one id, issued at branches 1 and 2 to two customers of one id: the summary keeps each card with its own customer and points.
+        Dim cli = Dato("insert into cliente set id_sucursal = 1, nombre = 'UNO', apellido = 'J123'")
+        Dato("insert into cliente set id_cliente = @0, id_sucursal = 2, nombre = 'DOS', apellido = 'J123'", cli)
+        Dim id = Dato("insert into tarjetapuntos set id_sucursal = 1, id_cliente = @0, id_clientesucursal = 1, numero = 'J123-1'", cli)
+        Dato("insert into tarjetapuntos set id_tarjetapuntos = @0, id_sucursal = 2, id_cliente = @1, id_clientesucursal = 2, numero = 'J123-2'", id, cli)
+        Dato("insert into tarjetapuntosmovimiento set id_sucursal = 1, id_tarjetapuntos = @0, id_tarjetapuntossucursal = 1, puntosgenerados = 5", id)
+        Dato("insert into tarjetapuntosmovimiento set id_sucursal = 2, id_tarjetapuntos = @0, id_tarjetapuntossucursal = 2, puntosgenerados = 7", id)
+        Abrir(Of FormReporteTarjetaPuntos)(Function(p) p.tFormReporteTarjetaPuntos,
+            Sub(f)
+                f.CheckResumido.Checked = True
+                Dim filas = f.DataGridReporteTarjeta.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", {"tarjeta", "cliente", "generados"}.Select(Function(c) Convert.ToString(r.Cells(c).Value))))
+                Assert.Equal({"J123-1 UNO J123 5.0000", "J123-2 DOS J123 7.0000"}, filas.Where(Function(t) t.StartsWith("J123-")).OrderBy(Function(t) t))
+            End Sub)
     End Sub
 
     <Fact>
