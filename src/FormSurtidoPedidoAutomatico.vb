@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Lists each active selling branch (venta = 1, status = 1) with one check column per weekday.
-''' Existe decides whether saving updates existing rows or inserts new ones.
+''' Existe decides whether saving updates existing rows or inserts new ones; while updating, a
+''' branch that has no row yet gets one inserted.
 ''' </summary>
 Public Class FormSurtidoPedidoAutomatico
     Dim cnx As New ClassConexion
@@ -10,10 +11,11 @@ Public Class FormSurtidoPedidoAutomatico
         Try
             dgvSurtido.Rows.Clear()
             Dim sqlVerificar As String = "select s.id_sucursal,s.nombre from surtido_pedidoautomatico sp inner join sucursal s on sp.id_sucursal = s.id_sucursal where s.venta = 1 and status = 1;"
-            ' When any saved row exists for an active selling branch, the saved days are loaded.
-            ' Otherwise every branch starts with all days at 0.
+            ' When any saved row exists for an active selling branch, the saved days are loaded,
+            ' and a branch without a saved row shows all days at 0. Otherwise every branch starts
+            ' with all days at 0.
             If cnx.devolverRegistro(Me.Name, sqlVerificar) Then
-                Dim sqlCargarInfo As String = "select s.id_sucursal,s.nombre,lunes,martes, miercoles,jueves,viernes,sabado,domingo from surtido_pedidoautomatico sp inner join sucursal s on sp.id_sucursal = s.id_sucursal where s.venta = 1 and status = 1;"
+                Dim sqlCargarInfo As String = "select s.id_sucursal,s.nombre,ifnull(lunes,0),ifnull(martes,0), ifnull(miercoles,0),ifnull(jueves,0),ifnull(viernes,0),ifnull(sabado,0),ifnull(domingo,0) from sucursal s left join surtido_pedidoautomatico sp on sp.id_sucursal = s.id_sucursal where s.venta = 1 and status = 1;"
                 Dim data As DataTable = cnx.DataTable(sqlCargarInfo)
                 For Each row As DataRow In data.Rows
                     ' Values go in column order: hidden id, name, then Monday to Sunday. The tenth
@@ -103,9 +105,12 @@ Public Class FormSurtidoPedidoAutomatico
                         Domingo = 0
                     End If
 
-                    ' The hidden id in column 0 is both set and used to pick the row to change.
+                    ' The hidden id in column 0 is both set and used to pick the row to change. A
+                    ' branch the update finds no row for gets its row inserted.
                     sqlQuery = "Update surtido_pedidoautomatico Set id_sucursal = " & dgvSurtido.Rows(i).Cells(0).Value & ",lunes = " & Lunes & ",Martes = " & Martes & ",Miercoles = " & Miercoles & ",Jueves = " & Jueves & ",Viernes = " & Viernes & ",Sabado = " & Sabado & ",Domingo = " & Domingo & " Where id_sucursal = " & dgvSurtido.Rows(i).Cells(0).Value
-                    cnx.manipuladorDatos(sqlQuery, False)
+                    If cnx.manipuladorDatos(sqlQuery, False) = 0 Then
+                        cnx.manipuladorParametros("Insert Into surtido_pedidoautomatico Set id_sucursal = ?p0,lunes = ?p1,Martes = ?p2,Miercoles = ?p3,Jueves = ?p4,Viernes = ?p5,Sabado = ?p6,Domingo = ?p7", dgvSurtido.Rows(i).Cells(0).Value, Lunes, Martes, Miercoles, Jueves, Viernes, Sabado, Domingo)
+                    End If
                 Next
             Else
                 For i As Integer = 0 To dgvSurtido.Rows.Count - 1
