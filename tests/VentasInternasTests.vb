@@ -277,6 +277,15 @@ Public Class VentasInternasTests
             End Sub)
         Assert.Equal({"Información Guardada Correctamente"}, textos)
         Assert.Equal("1 0 1", CStr(Valor("select concat(lunes, ' ', martes, ' ', jueves) from surtido_pedidoautomatico where id_sucursal = 26")))
+        ' A selling branch left without a saved row while the others have theirs is listed, and its days are saved.
+        Dato("delete from surtido_pedidoautomatico where id_sucursal = 30")
+        textos = Abrir(Of FormSurtidoPedidoAutomatico)(Function(p) p.tFormSurtidoPedidoAutomatico,
+            Sub(f)
+                f.dgvSurtido.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = 30).Cells("Martes").Value = True
+                f.TSGuardar.PerformClick()
+            End Sub)
+        Assert.Equal({"Información Guardada Correctamente"}, textos)
+        Assert.Equal("30:0 1 0 26:1 0 1", CStr(Valor("select group_concat(id_sucursal, ':', concat(lunes, ' ', martes, ' ', jueves) order by id_sucursal desc separator ' ') from surtido_pedidoautomatico where id_sucursal in (26, 30)")))
     End Sub
 
     <Fact>
