@@ -622,22 +622,17 @@ Public Class FormConcentradoVentasInternas
                     ' CopyToDataTable throws on an empty row set, which is why only categories
                     ' with matching rows reach this point.
                     Dim A = System.Data.DataTableExtensions.CopyToDataTable(dato)
-                    If cantidad_datos = 0 Then
-                        'crear la primera fila de la categoria
-                        Dim arriba As DataRow = A.NewRow
-                        A.Rows.InsertAt(arriba, 0)
-                        ' Column 0 here is still id_categoriaarticulo, so the title goes in column
-                        ' 1, the label column.
-                        A.Rows(0).Item(1) = dtCategoria.Rows(cantidad_datos).Item(1)
-                        cantidad_datos += 1
-                    End If
-                    If cantidad_datos < dtCategoria.Rows.Count Then
+                    'crear la primera fila de la categoria
+                    Dim arriba As DataRow = A.NewRow
+                    A.Rows.InsertAt(arriba, 0)
+                    ' Column 0 here is still id_categoriaarticulo, so the category's own title goes
+                    ' in column 1, the label column.
+                    A.Rows(0).Item(1) = m.Item(1)
+                    If cantidad_datos > 0 Then
                         'Dejar fila en blanco entre categorias
-                        A.Rows.Add()
-                        ' Nothing fills the id column, leaving the title in the label column.
-                        A.Rows.Add(Nothing, dtCategoria.Rows(cantidad_datos).Item(1))
-                        cantidad_datos += 1
+                        A.Rows.InsertAt(A.NewRow, 0)
                     End If
+                    cantidad_datos += 1
 
                     'Acopio en DataTable
                     concentradoCategorias.Merge(A)
