@@ -123,6 +123,8 @@ Public Class VentasInternasTests
     <Fact>
     Public Sub J118_VentasInternasEnMisVentasYEnElConcentrado()
         Dim art = Articulo("MUSLO J118"), venta = VentaInterna(art, 3)
+        ' A category with no sales, listed before the one sold: the sold one keeps its own title.
+        Dato("insert into categoriaarticulo set categoria = 'VACIA J118'")
         Dato("insert into categoriasarticulosdetalle set id_articulo = @0, id_categoriaarticulo = @1", art, Dato("insert into categoriaarticulo set categoria = 'POLLO J118'"))
         Abrir(Of FormVentasDiarias)(Function(p) p.tFormVentasDiarias,
             Sub(f)
@@ -146,7 +148,8 @@ Public Class VentasInternasTests
                 Dim fila = f.gridConcentrado.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ARTICULO").Value) = "MUSLO J118")
                 Assert.Equal("3.00", CStr(fila.Cells("SUC26").Value))
                 Assert.Equal(3D, CDec(fila.Cells("TOTAL").Value))
-                Assert.Contains("MUSLO J118", Celdas(f.gridCategoria, 0))
+                Dim etiquetas = Celdas(f.gridCategoria, 0)
+                Assert.Equal("POLLO J118", etiquetas(etiquetas.IndexOf("MUSLO J118") - 1))
                 Assert.Equal("POLLO J118", CStr(f.gridFinal(0, 0).Value))
                 f.TSImprimir.PerformClick()
             End Sub)
