@@ -230,12 +230,15 @@ Public Class FormReporteMovimientodeCuentas
 
         Dim i As Integer
         For i = 0 To DataGridMovimientos.Rows.Count - 1
-            ' Unlike the running SALDO column, this total never resets at a SALDO INICIAL row, so
-            ' it matches the last running balance only when that row comes first or is absent.
-            ' Example: entry 300, then SALDO INICIAL 1,000, then charge 100 gives a running 900
-            ' but a total of 1,200.
-            saldoTemp2 = saldoTemp2 + DataGridMovimientos.Rows(i).Cells(4).Value()
-            saldoTemp2 = saldoTemp2 - DataGridMovimientos.Rows(i).Cells(5).Value()
+            ' Like the running SALDO column, this total restarts at a SALDO INICIAL row from its
+            ' entry amount, so it ends on the last running balance. Example: entry 300, then
+            ' SALDO INICIAL 1,000, then charge 100 gives 900.
+            If Equals(DataGridMovimientos.Rows(i).Cells(7).Value, "SALDO INICIAL") Then
+                saldoTemp2 = DataGridMovimientos.Rows(i).Cells(4).Value()
+            Else
+                saldoTemp2 = saldoTemp2 + DataGridMovimientos.Rows(i).Cells(4).Value()
+                saldoTemp2 = saldoTemp2 - DataGridMovimientos.Rows(i).Cells(5).Value()
+            End If
         Next
 
         ' The closing row carries SALDO FINAL in OBSERVACION so that PintarGrid highlights it, so
