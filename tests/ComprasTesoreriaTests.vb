@@ -118,6 +118,20 @@ Public Class ComprasTesoreriaTests
             End Sub)
         Assert.Equal(3, filas)
         Assert.Equal(180D, CDec(saldo))
+        ' An entry before a later SALDO INICIAL: the closing SALDO FINAL restarts there as the running balance does.
+        Dim otra = Cuenta("CTA2 J066")
+        Dato("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 2, id_tesoreriacuentamovimiento = @0, importe = 300, status = 1, observacion = 'ENTRADA'", otra)
+        Dato("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 3, id_tesoreriacuentamovimiento = @0, importe = 1000, status = 1, observacion = 'SALDO INICIAL', inicial = 1", otra)
+        Dato("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 1, id_tesoreriacuentamovimiento = @0, importe = 100, status = 1, observacion = 'PAGO'", otra)
+        Dim saldos As New List(Of Decimal)
+        Menu(Ventanas.FormPrincipal.tFormReporteMovimientodeCuentas,
+            Sub(f)
+                Dim r As FormReporteMovimientodeCuentas = f
+                r.ComboCuenta.SelectedValue = otra : r.DateInicio.Value = Today : r.DateFin.Value = Today
+                r.btnBuscar.PerformClick()
+                saldos.AddRange(r.DataGridMovimientos.Rows.Cast(Of DataGridViewRow).Select(Function(g) CDec(g.Cells(6).Value)))
+            End Sub)
+        Assert.Equal({300D, 1000D, 900D, 900D}, saldos)
         ' An opening cancelled earlier stays cancelled through an account cut, and the Concentrado still lists the account
         ' (the cut is dated two days back: the other tests move money today, and a cut on or after a date closes it).
         Dato("insert into tesoreriamovimientocuenta set id_sucursal = 1, id_tesoreriatipomovimiento = 3, id_tesoreriacuentamovimiento = @0, importe = 999, status = 0, observacion = 'SALDO INICIAL', inicial = 1, fechaalta = now() - interval 3 day", id)
