@@ -62,8 +62,13 @@ Partial Public Class FormCompraProveedores
                             .iID_TIPODESCUENTO = Trim(row.Cells("TIPODESCUENTO").Value)
                             .dCANTIDADTOTAL = Trim(row.Cells("TOTAL").Value)
 
-                            ' A null or blank cell leaves the corresponding Compra property
-                            ' unchanged for this row.
+                            ' A null or blank cell leaves the corresponding Compra property at 0
+                            ' for this row, not at the previous row's value.
+                            .dCANTIDADART = 0
+                            .iID_UNIDAD = 0
+                            .iID_UNIDADPIEZAS = 0
+                            .dPIEZAS = 0
+                            .dRANGO = 0
                             If row.Cells("CANTIDAD").Value IsNot DBNull.Value Then
                                 If Trim(row.Cells("CANTIDAD").Value) <> "" Then .dCANTIDADART = row.Cells("CANTIDAD").Value
                             End If
