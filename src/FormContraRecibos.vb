@@ -736,6 +736,8 @@ Public Class FormContraRecibos
                         Exit Sub
                     End If
 
+                    cnx.ConectarTransaccion()
+                    cnx.iniciarTransaccion()
                     For Each row In DataGridFacturas.Rows
                         ' Every unpaid row of the loaded receipt is paid, whether or not its check
                         ' box is ticked. The checks only gate the validation above.
@@ -744,10 +746,9 @@ Public Class FormContraRecibos
                             sucFact = row.Cells("ID_CUENTAPORPAGARSUCURSAL").Value
 
                             ' Each row gets its own UPDATE, expense-date UPDATE and treasury
-                            ' INSERT, each sent as a separate statement. Nothing here groups them
-                            ' in one transaction, so an exception partway through leaves the rows
-                            ' already processed marked as paid.
-                            cnx.manipuladorDatos(" update cuentaporpagar set " &
+                            ' INSERT, all in one transaction with the other rows, so an exception
+                            ' partway through leaves no row marked as paid.
+                            cnx.manipuladorDatosConTransaccion(" update cuentaporpagar set " &
                             " pagado = 1, " &
                             " id_usuariopaga = " & IDUsuario & ", " &
                              " id_usuariopagasucursal = " & IDUsuarioSucursal & " , " &
@@ -755,7 +756,7 @@ Public Class FormContraRecibos
                             " where  id_cuentaporpagar = " & idFact & "  and id_sucursal='" & sucFact & "';", False)
 
                             'actualizamos la fecha pago de la cuentaporpagargasto
-                            cnx.manipuladorDatos("update cuentaporpagar cxp inner join compragasto c on (c.id_compragasto=cxp.id_compragasto and c.id_sucursal=cxp.id_compragastosucursal) set " &
+                            cnx.manipuladorDatosConTransaccion("update cuentaporpagar cxp inner join compragasto c on (c.id_compragasto=cxp.id_compragasto and c.id_sucursal=cxp.id_compragastosucursal) set " &
                                                 "c.fechapago=" & fechaPago & ",c.id_usuarioactualiza='" & IDUsuario & "',c.id_usuarioactualizasucursal='" &
                                                 IDUsuarioSucursal & "' where cxp.ID_CUENTAPORPAGAR='" & idFact & "' and cxp.ID_SUCURSAL='" & sucFact & "';", False)
 
@@ -763,7 +764,7 @@ Public Class FormContraRecibos
                             ' still marked paid but no treasury withdrawal is recorded.
                             If idTpoMovTesoreria.Length > 0 Then
                                 'registra el movimiento de Salida en Tesoreria
-                                cnx.manipuladorDatos(" insert into tesoreriamovimientocuenta set " &
+                                cnx.manipuladorDatosConTransaccion(" insert into tesoreriamovimientocuenta set " &
                                                     " id_sucursal = " & IDSucursal & ", " &
                                                     " id_tesoreriatipomovimiento = " & idTpoMovTesoreria & ", " &
                                                     " ID_USUARIO = " & IDUsuario & ", " &
@@ -781,6 +782,8 @@ Public Class FormContraRecibos
                         End If
 
                     Next
+                    cnx.finalizarTransaccion()
+                    cnx.DesconectarTransaccion()
                 Else
                     Exit Sub
                 End If
@@ -795,7 +798,10 @@ Public Class FormContraRecibos
             funciones.limpiarGrid(DataGridFacturas)
             CheckTodos.Checked = False
         Catch ex As MySqlException
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "Pagar")
+            ShowMessage.ShowMsg("No se pudo guardar el pago, no se pagó ninguna factura.", ShowMsgImage.Alert)
         End Try
     End Sub
 
