@@ -216,43 +216,57 @@ Public Class FormAbonosProveedor
 
             ' importe is read once before the loop. Each row is checked against it before that
             ' row's update and insert run, and what the row takes from the account comes off it.
-            For Each Fila In DataGridAbonos.Rows
-                If Fila.cells("APLICAR").value > 0 Then
-                    If importe < Fila.cells("APLICAR").value Then
-                        ShowMessage.ShowMsg("No tiene saldo suficiente en la cuenta " & ComboCuenta.Text & " para realizar el pago", ShowMsgImage.Critical)
-                        Buscar()
-                        Exit Sub
-                    End If
+            ' All rows are written in one transaction: a refused row or a failed write undoes the
+            ' rows before it, so nothing is paid unless every row is.
+            cnx.ConectarTransaccion()
+            cnx.iniciarTransaccion()
+            Try
+                For Each Fila In DataGridAbonos.Rows
+                    If Fila.cells("APLICAR").value > 0 Then
+                        If importe < Fila.cells("APLICAR").value Then
+                            ShowMessage.ShowMsg("No tiene saldo suficiente en la cuenta " & ComboCuenta.Text & " para realizar el pago", ShowMsgImage.Critical)
+                            cnx.deshacerTransaccion()
+                            cnx.DesconectarTransaccion()
+                            Buscar()
+                            Exit Sub
+                        End If
 
-                    'Disminuimos el saldo de la cuenta 
-                    cnx.manipuladorDatos("Update tesoreriasaldo Set importe = importe - " & Fila.cells("APLICAR").value & " Where id_tesoreriacuenta = " & ComboCuenta.SelectedValue & " And corte = 0", False)
-                    importe = importe - Fila.cells("APLICAR").value
+                        'Disminuimos el saldo de la cuenta 
+                        cnx.manipuladorDatosConTransaccion("Update tesoreriasaldo Set importe = importe - " & Fila.cells("APLICAR").value & " Where id_tesoreriacuenta = " & ComboCuenta.SelectedValue & " And corte = 0", False)
+                        importe = importe - Fila.cells("APLICAR").value
 
-                    cnx.manipuladorDatos(" INSERT INTO cuentaporpagarabono set " & _
-                    " id_sucursal =" & Fila.cells("ID_SUCURSAL").value & ", " & _
-                    " TOTAL = " & Fila.cells("DEUDA").value & ", " & _
-                    " ABONO = " & Fila.cells("APLICAR").value & "," & sql & _
-                    " ID_CUENTAPORPAGAR = " & Fila.cells("CXP").value & ", " & _
-                    " ID_CUENTAPORPAGARSUCURSAL = " & Fila.cells("ID_SUCURSAL").value & ",  " & _
-                    " ID_USUARIO = " & IDUsuario & ", " & _
-                    " ID_USUARIOSUCURSAL = " & IDUsuarioSucursal & ", " & _
-                    " STATUS = 1,   " & _
-                    " FECHAALTA = now()" & _
-                    " ;", False)
-                    If Fila.cells("PAGADO").value > 0 Then
-                        cnx.manipuladorDatos("UPDATE cuentaporpagar set " & _
-                        " PAGADO = 1, " & _
-                        " FECHAPAGO = NOW(), " & _
-                        " ID_USUARIOPAGA = " & IDUsuario & ", " & _
-                        " ID_USUARIOPAGASUCURSAL =" & IDUsuarioSucursal & ", " & _
-                        " ACTUALIZACION  = NOW()" & _
-                        " WHERE " & _
-                        " ID_CUENTAPORPAGAR = " & Fila.cells("CXP").value & " AND " & _
-                        " ID_SUCURSAL = " & Fila.cells("ID_SUCURSAL").value & "  " & _
+                        cnx.manipuladorDatosConTransaccion(" INSERT INTO cuentaporpagarabono set " & _
+                        " id_sucursal =" & Fila.cells("ID_SUCURSAL").value & ", " & _
+                        " TOTAL = " & Fila.cells("DEUDA").value & ", " & _
+                        " ABONO = " & Fila.cells("APLICAR").value & "," & sql & _
+                        " ID_CUENTAPORPAGAR = " & Fila.cells("CXP").value & ", " & _
+                        " ID_CUENTAPORPAGARSUCURSAL = " & Fila.cells("ID_SUCURSAL").value & ",  " & _
+                        " ID_USUARIO = " & IDUsuario & ", " & _
+                        " ID_USUARIOSUCURSAL = " & IDUsuarioSucursal & ", " & _
+                        " STATUS = 1,   " & _
+                        " FECHAALTA = now()" & _
                         " ;", False)
+                        If Fila.cells("PAGADO").value > 0 Then
+                            cnx.manipuladorDatosConTransaccion("UPDATE cuentaporpagar set " & _
+                            " PAGADO = 1, " & _
+                            " FECHAPAGO = NOW(), " & _
+                            " ID_USUARIOPAGA = " & IDUsuario & ", " & _
+                            " ID_USUARIOPAGASUCURSAL =" & IDUsuarioSucursal & ", " & _
+                            " ACTUALIZACION  = NOW()" & _
+                            " WHERE " & _
+                            " ID_CUENTAPORPAGAR = " & Fila.cells("CXP").value & " AND " & _
+                            " ID_SUCURSAL = " & Fila.cells("ID_SUCURSAL").value & "  " & _
+                            " ;", False)
+                        End If
                     End If
-                End If
-            Next
+                Next
+                cnx.finalizarTransaccion()
+                cnx.DesconectarTransaccion()
+            Catch ex As Exception
+                cnx.deshacerTransaccion()
+                cnx.DesconectarTransaccion()
+                Throw
+            End Try
 
             ' Reads the event's criterion from the event type chosen in the reason dialog before
             ' the log entry is written.
