@@ -221,14 +221,14 @@ Public Class ComprasPagosTests
         pagar(96050, "100", 1)
         Assert.Equal("100.0000|0", CStr(Valor("select concat(a.abono, '|', c.pagado) from cuentaporpagarabono a inner join cuentaporpagar c on c.id_cuentaporpagar = a.id_cuentaporpagar where a.id_cuentaporpagar = 96150")))
         Assert.Equal(600D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
-        ' Two invoices that each fit the account's balance but not together: the first is paid and the second refused,
-        ' and saving once more pays the first no second time.
+        ' Two invoices that each fit the account's balance but not together: the second is refused and the first is
+        ' undone with it, and saving once more pays nothing.
         Cuenta(96051, "CTA2 J050", 2000)
         Dato("insert into compra set id_compra = 96250, id_proveedor = 96050, id_sucursal = 1, factura = 'F250', total = 1500, status = 1")
         Dato("insert into cuentaporpagar set id_cuentaporpagar = 96250, id_compra = 96250, id_proveedor = 96050, id_sucursal = 1, total = 1500, status = 1, pagado = 0")
         pagar(96051, "2300", 2)
-        Assert.Equal(1200D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96051")))
-        Assert.Equal(900D, CDec(Valor("select sum(abono) from cuentaporpagarabono where id_cuentaporpagar = 96150")))
+        Assert.Equal(2000D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96051")))
+        Assert.Equal(100D, CDec(Valor("select sum(abono) from cuentaporpagarabono where id_cuentaporpagar in (96150, 96250)")))
     End Sub
 
     <Fact>
