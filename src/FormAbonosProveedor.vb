@@ -93,7 +93,8 @@ Public Class FormAbonosProveedor
         If abono <= txtTotalDeuda.Text Then
             ' Spreads the payment over rows in grid order, which is id_cuentaporpagar order,
             ' against each row's remaining balance. With balances 100 and 50 and a payment of 120,
-            ' the first row gets 100 with PAGADO 1, and the second gets 20 with PAGADO 0.
+            ' the first row gets 100 with PAGADO 1, and the second gets 20 with PAGADO 0. Rows the
+            ' payment does not reach are set back to 0, so an earlier, larger payment leaves nothing.
             For Each row In DataGridAbonos.Rows
                 If total > 0 Then
                     If total < row.Cells("TOTAL").Value Then
@@ -106,7 +107,8 @@ Public Class FormAbonosProveedor
                         row.Cells("PAGADO").Value = 1
                     End If
                 Else
-                    Exit For
+                    row.Cells("APLICAR").Value = 0
+                    row.Cells("PAGADO").Value = 0
                 End If
             Next
         Else
