@@ -197,7 +197,8 @@ Public Class ComprasPagosTests
         Assert.Equal(300D, CDec(Valor("select abono from cuentaporpagarabono where id_cuentaporpagar = 96050")))
         Assert.Equal(1, CInt(Valor("select pagado from cuentaporpagar where id_cuentaporpagar = 96050")))
         Assert.Equal(700D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96050")))
-        ' Pays the amount from the account over the supplier's invoices, saving the given times.
+        ' Pays the amount from the account over the supplier's invoices (the last of the comma-separated amounts applied
+        ' in turn), saving the given times.
         Dim pagar = Sub(cuenta As Integer, abono As String, veces As Integer)
                         Menu(Ventanas.FormPrincipal.tFormAbonosProveedor,
                             Sub(f)
@@ -205,8 +206,10 @@ Public Class ComprasPagosTests
                                 a.txtProveedor.Text = "PROV J050"
                                 Elegir(a.DataGridBusquedaProveedor)
                                 a.ComboCuenta.SelectedValue = cuenta
-                                a.txtAbono.Text = abono
-                                a.btnAplicar.PerformClick()
+                                For Each monto In abono.Split(","c)
+                                    a.txtAbono.Text = monto
+                                    a.btnAplicar.PerformClick()
+                                Next
                                 For vez = 1 To veces
                                     Dialogo(Of FormMotivoSucesos)(Sub() a.TSInsertar.PerformClick(), Sub(m)
                                                                                                         m.ComboTipoSuceso.SelectedValue = CInt(tipo)
@@ -229,6 +232,10 @@ Public Class ComprasPagosTests
         pagar(96051, "2300", 2)
         Assert.Equal(2000D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96051")))
         Assert.Equal(100D, CDec(Valor("select sum(abono) from cuentaporpagarabono where id_cuentaporpagar in (96150, 96250)")))
+        ' 2300 applied and then 300 instead: only the 300 is paid, none of the 2300 left on the second invoice.
+        pagar(96051, "2300,300", 1)
+        Assert.Equal(1700D, CDec(Valor("select importe from tesoreriasaldo where id_tesoreriacuenta = 96051")))
+        Assert.Equal(400D, CDec(Valor("select sum(abono) from cuentaporpagarabono where id_cuentaporpagar in (96150, 96250)")))
     End Sub
 
     <Fact>
