@@ -371,11 +371,11 @@ Public Class FormReporteFaltantes
     End Sub
 
     Private Sub fechaInicio_CloseUp(sender As Object, e As EventArgs) Handles fechaInicio.CloseUp
-        gridFaltantes.DataSource = ""
+        gridFaltantes.DataSource = Nothing
     End Sub
 
     Private Sub fechaFin_CloseUp(sender As Object, e As EventArgs) Handles fechaFin.CloseUp
-        gridFaltantes.DataSource = ""
+        gridFaltantes.DataSource = Nothing
     End Sub
 
     Private Sub TSExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSExcel.Click
