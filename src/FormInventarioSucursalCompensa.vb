@@ -284,7 +284,7 @@ Public Class FormInventarioSucursalCompensa
         Dim dblTotal As Double = 0
         Dim dblTotalCobro As Double = 0
         Try
-            Dim inicio As Date = inicioPeriodo.Value
+            Dim inicio As Date = inicioPeriodo.Value.Date
             Dim fin As Date = finPeriodo.Value
             ' Rows go up to RowCount - 2; the last row is the totals row. Date columns run from
             ' index 5 to ColumnCount - 3, and their names must parse as dates.
@@ -340,7 +340,7 @@ Public Class FormInventarioSucursalCompensa
     ''' </summary>
     Public Sub llenadoDeFaltantesAutomatico()
         'Metodo que se utiliza para el calculo de los faltantes en las celdas de "faltantes" "total" 
-        Dim inicio As Date = inicioPeriodo.Value
+        Dim inicio As Date = inicioPeriodo.Value.Date
         Dim fin As Date = finPeriodo.Value
         Dim dblTotal As Single = 0
         Try
