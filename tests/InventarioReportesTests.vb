@@ -82,8 +82,15 @@ Public Class InventarioReportesTests
                                                  f.btnBuscar.PerformClick()
                                              End Sub))
         Assert.Equal("Selecciona la sucursal que deseas consultar", aviso.Single())
+        ' A start picked with the time of day, as the picker keeps it, still counts its first day.
         EnMexico(Sub()
                      f.cmbSucursales.SelectedValue = 26
+                     f.inicioPeriodo.Value = Now.AddDays(-2) : f.finPeriodo.Value = Now.AddDays(-2)
+                     f.btnBuscar.PerformClick()
+                 End Sub)
+        Espera()
+        EnMexico(Sub() Assert.Equal(-2D, CDec(f.gridInventarios.Rows.Cast(Of DataGridViewRow).Single(Function(x) Convert.ToString(x.Cells("ID_ARTICULO").Value) = "99510").Cells("FALTANTES").Value)))
+        EnMexico(Sub()
                      f.inicioPeriodo.Value = Today.AddDays(-2) : f.finPeriodo.Value = Today.AddDays(-2)
                      f.btnBuscar.PerformClick()
                  End Sub)
