@@ -31,9 +31,9 @@ Public Class ClassBusquedas
         Next i
     End Sub
     ''' <summary>
-    ''' The combo's SelectedIndex is used as a column position in dt, so the combo items must be in
-    ''' the same order as dt.Columns. Apart from the unselected case, this always returns an empty
-    ''' string, and any exception is swallowed.
+    ''' The combo's SelectedIndex is used as a position among dt's columns other than byte-array
+    ''' ones, so the combo items must be in that order. Apart from the unselected case, this always
+    ''' returns an empty string, and any exception is swallowed.
     ''' </summary>
     Public Shared Function Buscar(cb As ComboBox, cbBoleanos As ComboBox, dt As DataTable, sBuscar As String, FechasdateTimePicker As DateTimePicker, bs As DataGridView, Optional Condicion As String = "") As String
         Try
@@ -43,9 +43,12 @@ Public Class ClassBusquedas
             Dim filtro As String
             Dim _bs As BindingSource = New BindingSource
             _bs.DataSource = dt
-            ' The brackets allow column names with spaces in the filter expression.
-            filtro = "[" & dt.Columns(cb.SelectedIndex).ColumnName & "] "
-            Dim sTipo As String = dt.Columns(cb.SelectedIndex).DataType.ToString()
+            ' The combo lists every column but the byte-array ones (CargarCriteriosDeBusqueda), so
+            ' its index counts only those columns. The brackets allow column names with spaces in
+            ' the filter expression.
+            Dim columna As DataColumn = dt.Columns.Cast(Of DataColumn).Where(Function(dc) Not dc.DataType.Equals(GetType(Byte()))).ElementAt(cb.SelectedIndex)
+            filtro = "[" & columna.ColumnName & "] "
+            Dim sTipo As String = columna.DataType.ToString()
             Select Case sTipo
                 Case "System.String"
                     ' Single quotes are doubled so the text stays inside the expression's string
@@ -188,7 +191,7 @@ Public Class ClassBusquedas
     ''' </summary>
     Public Shared Sub Cambio(cb As ComboBox, cbBoleanos As ComboBox, dt As DataTable, tb As TextBox, FechasdateTimePicker As DateTimePicker)
         Dim tipo As Type
-        tipo = dt.Columns(cb.SelectedIndex).DataType
+        tipo = dt.Columns.Cast(Of DataColumn).Where(Function(dc) Not dc.DataType.Equals(GetType(Byte()))).ElementAt(cb.SelectedIndex).DataType
         If tipo.Equals((New Boolean).GetType) Then
             cbBoleanos.Visible = True
             tb.Visible = False
@@ -352,8 +355,8 @@ Public Class ClassBusquedas
 
     ''' <summary>
     ''' Items are appended without clearing, so calling this twice lists every caption twice.
-    ''' Byte-array columns are skipped. If one comes before other columns, combo indexes no longer
-    ''' match column positions, and Buscar and Cambio will read the wrong column.
+    ''' Byte-array columns are skipped; Buscar and Cambio skip them too when they turn the combo
+    ''' index into a column.
     ''' </summary>
     Public Shared Sub CargarCriteriosDeBusqueda(dt As DataTable, cb As ComboBox)
         ' The array is used only for its Byte() type, to compare against each column's type.
