@@ -67,9 +67,10 @@ Public Class VentanasFaltantesTests
 
     <Fact>
     Public Sub ConsultaGeneral_BuscaEnColumnasInt64YDouble()
+        ' An image column first is left out of the criteria, and each criterion still searches its own column.
         Dim dt As New DataTable
-        dt.Columns.Add("folio", GetType(Long)) : dt.Columns.Add("precio", GetType(Double)) : dt.Columns.Add("NOMBRE")
-        dt.Rows.Add(125L, 12.5, "ANA") : dt.Rows.Add(300L, 30.0, "BETO")
+        dt.Columns.Add("img", GetType(Byte())) : dt.Columns.Add("folio", GetType(Long)) : dt.Columns.Add("precio", GetType(Double)) : dt.Columns.Add("NOMBRE")
+        dt.Rows.Add(New Byte() {1, 2}, 125L, 12.5, "ANA") : dt.Rows.Add(New Byte() {3}, 300L, 30.0, "BETO")
         Dim filas As New List(Of Integer)
         Responder(Sub()
                       Dim forma As New Form, tb As New TextBox
