@@ -58,15 +58,15 @@ Partial Public Class FormReporteAnual
         CheckTelefono.Checked = False
         ckbTodas.Checked = False
         ckbSucursal2.Checked = False
-        ' DataMes is cleared by unbinding its DataSource, while the other grids use Rows.Clear,
-        ' which throws if a grid is data-bound, so those grids must only ever receive rows added
-        ' directly.
+        ' DataMes and dtgSucursalAnual, which the reports bind, are cleared by unbinding their
+        ' DataSource, while the other grids use Rows.Clear, which throws if a grid is data-bound, so
+        ' those grids must only ever receive rows added directly.
         DataMes.DataSource = Nothing
 
         DataColonia.Rows.Clear()
         DataTicketPromedio.Rows.Clear()
         DataVentaDesplazamiento.Rows.Clear()
-        dtgSucursalAnual.Rows.Clear()
+        dtgSucursalAnual.DataSource = Nothing
 
         CheckMes.Checked = False
         ComboMes.Enabled = False
