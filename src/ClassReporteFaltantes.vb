@@ -147,15 +147,15 @@ inner join articulonomina on (articulonomina.id_articulo = nomina.id_articulo an
             If reader.HasRows Then
                 Do While reader.Read
                     '''Solo pintar los productos que si se minimizaron
-                    If reader.GetValue(2) > 0 Then
-                        tmpNombreArticulo = Convert.ToString(reader.GetValue(1))
+                    If reader.GetValue(1) > 0 Then
+                        tmpNombreArticulo = Convert.ToString(reader.GetValue(2))
 
                         'SI ESTA SELECCIONADO EL ESQUEMA DE RECETAS, AL ARTICULO SE LE ENVIA EL APENDICE DE LAS RECETAS
                         If FormReporteProductosFaltantes.chEsquemaRecetas.Checked Then
-                            tmpNombreArticulo += ObtenerRecetasArticulo(sucursal, Convert.ToString(reader.GetValue(1)), fechaFiltro)
+                            tmpNombreArticulo += ObtenerRecetasArticulo(sucursal, Convert.ToString(reader.GetValue(2)), fechaFiltro)
                         End If
 
-                        grid.Rows.Add(reader.GetValue(0), reader.GetValue(2), tmpNombreArticulo, "", reader.GetValue(7), cnx.DLookup(String.Format(tmpCosto, reader.GetValue(3)), "0"))
+                        grid.Rows.Add(reader.GetValue(0), reader.GetValue(1), tmpNombreArticulo, "", reader.GetValue(6), cnx.DLookup(String.Format(tmpCosto, reader.GetValue(3)), "0"))
                     End If
                 Loop
 
