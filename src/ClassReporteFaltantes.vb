@@ -240,11 +240,12 @@ inner join articulonomina on (articulonomina.id_articulo = nomina.id_articulo an
     ''' Returns " (a, b, c)" built from the brand name, plus any infoadic description, of the
     ''' branch's active daily-report items for that date whose recipe name equals the article name.
     ''' Grouping by idfaltante yields each daily item once. No matching rows gives "". Example: rows
-    ''' "X" and "Y 1kg" give " (X, Y 1kg)".
+    ''' "X" and "Y 1kg" give " (X, Y 1kg)". It reads on a connection of its own, because
+    ''' consultaFaltas calls it while its reader is open on cnx.
     ''' </summary>
     Private Function ObtenerRecetasArticulo(idSucursal As Integer, nombreArticulo As String, fechaFiltro As String) As String
 
-        Dim datatableProductos As DataTable = cnx.DataTable("SELECT drec.idfaltante,concat(marca.nombre,if(infoadic.descripcion is not null,concat(' ',infoadic.descripcion),'')) as nombre FROM sucursalreportedaily drec 
+        Dim datatableProductos As DataTable = New ClassConexion().DataTable("SELECT drec.idfaltante,concat(marca.nombre,if(infoadic.descripcion is not null,concat(' ',infoadic.descripcion),'')) as nombre FROM sucursalreportedaily drec 
 inner join marca on (drec.id_marca=marca.id_marca) 
 left join infoadic on (drec.id_infoadic=infoadic.id_infoadic) 
 inner join receta r on (r.id_articulo=drec.id_articulo) 
