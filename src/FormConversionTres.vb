@@ -218,7 +218,7 @@ Public Class FormConversionTres
                                 ' article, movement type, movement id and iPRODUCCION, which is
                                 ' why the movement id and article are set again before the entry
                                 ' detail below.
-                                CostoMerma = Producir(CInt(ROW.Cells("ID_ARTICULO").Value), CDec(ROW.Cells("CANTIDAD").Value), IDInventarioMovimiento, CInt(ROW.Cells("ID_ARTICULO1").Value), CInt(ROW.Cells("CANTIDAD1").Value))
+                                CostoMerma = Producir(CInt(ROW.Cells("ID_ARTICULO").Value), CDec(ROW.Cells("CANTIDAD").Value), IDInventarioMovimiento, CInt(ROW.Cells("ID_ARTICULO1").Value), CDec(ROW.Cells("CANTIDAD1").Value))
                                 If CostoMerma.Length = 0 Then
                                     CostoMerma = 0
                                 End If
@@ -451,7 +451,7 @@ Public Class FormConversionTres
     ''' components plus raw material. On any error it returns 0, and Alta then records a unit price
     ''' of 0.
     ''' </summary>
-    Public Function Producir(ByVal IdArticulo As Integer, ByVal Cantidad As Decimal, ByVal IDInventarioMovimiento As Integer, ByVal IDArtBase As Integer, ByVal CantidadArtBase As Integer) As Decimal
+    Public Function Producir(ByVal IdArticulo As Integer, ByVal Cantidad As Decimal, ByVal IDInventarioMovimiento As Integer, ByVal IDArtBase As Integer, ByVal CantidadArtBase As Decimal) As Decimal
         Dim IDArticuloBase As String = ""
         Dim IDProduccion As Integer
         Dim retorno As MySqlDataReader
@@ -470,8 +470,8 @@ Public Class FormConversionTres
                                                     "    and status = 1 AND preciounitario <> 0 order by fechaalta desc limit 1  ; ")
 
             End If
-            ' CantidadArtBase is an Integer. Alta passes CInt(CANTIDAD1), so 2.5 arrives as 2 and
-            ' 3.5 as 4, since CInt rounds halves to even.
+            ' Alta passes CANTIDAD1 as it was typed, so 2.5 units of raw material cost 2.5 times
+            ' its price.
             CostoPromedio = CostoPromedio * CantidadArtBase
             Dim TablaProduccion As New DataTable("ProduccionTable")
             If Not TablaProduccion.Columns.Contains("ID_ARTICULO") Then
