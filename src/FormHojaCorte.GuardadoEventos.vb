@@ -8,8 +8,12 @@ Partial Public Class FormHojaCorte
     ''' </summary>
     Private Sub Guardar()
         Try
+            ' The statements below are written in one transaction, so a failing one leaves none
+            ' of them saved.
+            cnx.ConectarTransaccion()
+            cnx.iniciarTransaccion()
             ' Each field is converted from text with the current culture. Blank or non-numeric
-            ' text throws here, before any database call, and the error is only logged.
+            ' text throws here, before any statement is written, and the user is told.
             Dim retiroefectivomostrador As Decimal = txtRetiroEfectivoMostrador.Text
             Dim recoleccionfinalmostrador As Decimal = txtRecoleccionFinal.Text
             Dim gasto1 As Decimal = txtGasto1.Text
@@ -31,7 +35,7 @@ Partial Public Class FormHojaCorte
                     ' other order logs values under the wrong names.
                     Dim fila As DataRow = dtDatosAnteriores.Rows.Item(0)
 
-                    cnx.manipuladorDatos(" INSERT INTO hojacortevirtual_historial SET " & vbCrLf &
+                    cnx.manipuladorDatosConTransaccion(" INSERT INTO hojacortevirtual_historial SET " & vbCrLf &
                                          " id_hojacortevirtual=" & id_hojacortevirtual & "," & vbCrLf &
                                          " id_sucursal=" & cmbSucursal.SelectedValue & "," & vbCrLf &
                                          " id_usuariotesorero=" & IDUsuarioTesoreria & "," & vbCrLf &
@@ -53,7 +57,7 @@ Partial Public Class FormHojaCorte
 
             ' This runs after the baseline insert, so the baseline records the values from before
             ' this update.
-            cnx.manipuladorDatos(" UPDATE hojacortevirtual SET " & vbCrLf &
+            cnx.manipuladorDatosConTransaccion(" UPDATE hojacortevirtual SET " & vbCrLf &
                                  " id_usuariomodificacion=" & IDUsuarioTesoreria & "," & vbCrLf &
                                  " fechamodificacion='" & funciones.ConvertirFechaaMysql(funciones.ConvertirFechaaMysql(Date.Now.ToString)) & "'," & vbCrLf &
                                  " retiroefectivomostrador=" & retiroefectivomostrador & "," & vbCrLf &
@@ -70,7 +74,7 @@ Partial Public Class FormHojaCorte
 
             ' Every save adds a history row with the new values and the note. The baseline row
             ' above has no note.
-            cnx.manipuladorDatos(" INSERT INTO hojacortevirtual_historial SET " & vbCrLf &
+            cnx.manipuladorDatosConTransaccion(" INSERT INTO hojacortevirtual_historial SET " & vbCrLf &
                                  " id_hojacortevirtual=" & id_hojacortevirtual & "," & vbCrLf &
                                  " id_sucursal=" & cmbSucursal.SelectedValue & "," & vbCrLf &
                                  " id_usuariotesorero=" & IDUsuarioTesoreria & "," & vbCrLf &
@@ -87,6 +91,8 @@ Partial Public Class FormHojaCorte
                                  " totalcortetelemarketing=" & totalcortetelemarketing & "," & vbCrLf &
                                  " Observaciones ='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtObservaciones.Text.ToUpper.Trim) & "'" & vbCrLf &
                                  " ;", True)
+            cnx.finalizarTransaccion()
+            cnx.DesconectarTransaccion()
 
             ' This message is shown only if all statements succeed. Any exception skips it.
             ShowMessage.ShowMsg("Se autorizó exitosamente el cambio a la hoja de corte virtual.", ShowMsgImage.Info)
@@ -98,9 +104,15 @@ Partial Public Class FormHojaCorte
                 TSImprimir.Visible = True
             End If
         Catch my As MySql.Data.MySqlClient.MySqlException
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(my.Message, Me.Name, "Guardar")
+            ShowMessage.ShowMsg("No se pudo guardar el cambio a la hoja de corte virtual: " & my.Message, ShowMsgImage.Alert)
         Catch ex As Exception
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "Guardar")
+            ShowMessage.ShowMsg("No se pudo guardar el cambio a la hoja de corte virtual: " & ex.Message, ShowMsgImage.Alert)
         End Try
 
     End Sub
