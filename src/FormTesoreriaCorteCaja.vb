@@ -69,7 +69,7 @@ Public Class FormTesoreriaCorteCaja
             faltantesCobrado = ventas.faltantesCobrados(fechaconv)
             entradasEfectivo = ventas.entradasEfectivo(fechaconv)
             ' Only shortages that are neither collected (cobrado=0) nor surpluses (sobrante=0).
-            faltante = cnx.DevolverCAMPO(Me.Name, "select sum(cantidad) from faltante where date(fechafaltante) = '" & fechaconv & "' and id_sucursal = 1 and cobrado = 0 and sobrante = 0 and status = 1;")
+            faltante = cnx.DevolverCAMPO(Me.Name, "select sum(cantidad) from faltante where date(fechafaltante) = '" & fechaconv & "' and id_sucursal = " & IDSucursal & " and cobrado = 0 and sobrante = 0 and status = 1;")
             txtGastos.Text = cnx.DevolverCAMPO(Me.Name, "select sum(ifnull(cd.importe,0)) as importe from compragastosucursal c inner join compragastosucursaldetalle cd on (c.id_compragastosucursal=cd.id_compragastosucursal and c.id_sucursal=cd.ID_COMPRAGASTOSUCURSALALTA) inner join gasto g on (g.id_gasto=cd.id_gasto) inner join gastoempresa ge on (ge.id_gastoempresa=cd.id_gastoempresa) where c.status=1 and cd.status=1 and date(c.fechaalta)='" & fechaconv & "';")
             ' A blank result becomes 0 so the CDec below can parse it. The same applies to surplus
             ' and shortage further down.
