@@ -88,7 +88,7 @@ Public Class FormTesoreriaCorteCaja
                                              "and date(f.fechafaltante) = '" & fechaconv & "' " & _
                                              "and f.id_sucursal = " & IDSucursal & _
                                              " and f.sobrante = 1 " & _
-                                             "group by f.id_faltante;")
+                                             "group by f.id_sucursal;")
 
             txtFaltante.Text = faltante
             If txtSobrante.Text = "" Then
