@@ -78,6 +78,34 @@ Public Class ServiciosWebTests
     End Sub
 
     <Fact>
+    Public Sub J074_HojaDeCorteConUnImporteEnBlancoAvisaQueNoSeGuardo()
+        Dato("insert into perfil (id_perfil,perfil,id_tipousuario,status) values (9074,'TESORERIA',1,1)")
+        Dato("insert into usuario (id_usuario,id_sucursal,usuario,password,nombre,apellido,id_perfil,id_tipousuario,status) values (9074,1,'tesorero74',md5('tesoro'),'TESORERO','',9074,1,1)")
+        Dim hoja = Dato("insert into hojacortevirtual (id_sucursal,fechaalta,retiroefectivomostrador,recoleccionfinalmostrador,gasto1,totalgastos,totalrecoleccionmostrador,retiroefectivotelemarketing,recoleccionfinaltelemarketing,totalcortetelemarketing) values (30,now(),100,200,10,10,290,50,60,110)")
+        Dim textos As New List(Of String)
+        ' The user empties an amount after confirming the change, then tries again with it filled.
+        For Each gasto In {"", "15"}
+            textos.AddRange(Responder(Sub()
+                                          Dim f = Ventanas.FormHojaCorte
+                                          f.Show()
+                                          f.cmbSucursal.SelectedValue = 30
+                                          f.TSMostrar.PerformClick()
+                                          f.TSGuardar.PerformClick()
+                                          f.txtGasto1.Text = gasto : f.txtObservaciones.Text = "ajuste"
+                                          f.btnAceptar.PerformClick()
+                                      End Sub, DialogResult.Yes, Sub(d)
+                                                                     Dim a = CType(d, FormAutorizaciones)
+                                                                     a.txtUsuario.Text = "tesorero74" : a.txtPassword.Text = "tesoro"
+                                                                     a.btnAceptar.PerformClick()
+                                                                 End Sub))
+        Next
+        EnPrograma(Sub() Ventanas.FormHojaCorte.Close())
+        Assert.StartsWith("No se pudo guardar", textos(1))
+        Assert.Equal("Se autorizó exitosamente el cambio a la hoja de corte virtual.", textos(3))
+        Assert.Equal("15.0000 10.0000 15.0000", Valor("select concat(h.gasto1,' ',group_concat(x.gasto1 order by x.id_hojacortevirtual_historial separator ' ')) from hojacortevirtual h join hojacortevirtual_historial x on x.id_hojacortevirtual=h.id_hojacortevirtual where h.id_hojacortevirtual=@0", hoja))
+    End Sub
+
+    <Fact>
     Public Sub J129_EncuestaDelClienteElegidoSeEnviaYFinalizadaLaRegistra()
         Dim cliente = New Random().Next(100000, 999999)
         EnPrograma(Sub()
