@@ -7,8 +7,8 @@ Imports DevComponents.DotNetBar.SuperGrid
 Public Class DotNetBarTests
 
     ''' <summary>Clicks the main menu item as the user does; the modal window it opens goes to ventana, then closes.</summary>
-    Private Shared Function Menu(item As Func(Of ToolStripItem), ventana As Action(Of Form)) As List(Of String)
-        IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = 1
+    Private Shared Function Menu(item As Func(Of ToolStripItem), ventana As Action(Of Form), Optional sucursal As Integer = 1) As List(Of String)
+        IDUsuario = 5 : IDUsuarioSucursal = 1 : IDPerfil = 5 : IDSucursal = sucursal
         Usuario = "admin" : Nombre = "ADMINISTRADOR" : NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Today
         Return Abrir(Of Form)(Sub() item().PerformClick(), ventana, DialogResult.Yes)
     End Function
@@ -80,6 +80,9 @@ Public Class DotNetBarTests
                  m.cmbTipoMovimiento.SelectedValue = 1 : m.txtImporte.Text = "50" : m.txtDetalle.Text = "pago"
                  m.TSGuardar.PerformClick()
              End Sub)
+        ' Seen from branch 2, its own shortage (50) and both its surpluses (10 and 20) enter the total.
+        Dato("insert into faltante (id_sucursal, id_sucursalfaltante, fechafaltante, cantidad, cobrado, sobrante, status) values (2, 2, @0, 50, 0, 0, 1), (2, 2, @0, 10, 0, 1, 1), (2, 2, @0, 20, 0, 1, 1)", dia)
+        Menu(Function() Ventanas.FormPrincipal.tFormTesoreriaCorteCaja, Sub(f) Assert.Equal(1130D, CDec(CType(f, FormTesoreriaCorteCaja).txtTotal.Text)), 2)
         textos = Menu(Function() Ventanas.FormPrincipal.tFormTesoreriaCorteCaja,
                       Sub(f)
                           Dim c As FormTesoreriaCorteCaja = f
