@@ -60,6 +60,19 @@ Public Class CajaInventarioTests
                        i.btnBuscar.PerformClick()
                        Assert.Equal({"BETO CAJA ", "45.0000", "INVENTARIO"}, {i.gridFaltantes(0, 0).Value, CStr(i.gridFaltantes(2, 0).Value), i.gridFaltantes(3, 0).Value})
                        i.Close()
+                       Dim r = Ventanas.FormReporteFaltantes
+                       r.Show()
+                       r.fechaInicio.Value = Today.AddDays(-2) : r.fechaFin.Value = Today
+                       r.btnBuscar.PerformClick()
+                   End Sub)
+        Espera()
+        Correr(Sub()
+                       Dim r = Ventanas.FormReporteFaltantes
+                       Assert.Equal(100D, CDec(r.gridFaltantes.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells("NOMBRE").Value) = "BETO CAJA ").Cells("TOTAL").Value))
+                       ' Closing a date picker empties the grid until the next search.
+                       Evento(r.fechaInicio, "OnCloseUp", EventArgs.Empty)
+                       Assert.Equal(0, r.gridFaltantes.RowCount)
+                       r.Close()
                    End Sub)
     End Sub
 

@@ -1,6 +1,6 @@
 Imports System.Threading
 
-''' <summary>J079 shortages report; J088-J098: inventory control, compensations, branch inventories, cost, productivity and area consumption.</summary>
+''' <summary>J088-J098: inventory control, compensations, branch inventories, cost, productivity and area consumption.</summary>
 Public Class InventarioReportesTests
 
     ''' <summary>Signs in as the login would: user admin (5) of branch 1, profile 5, on the main server.</summary>
@@ -9,28 +9,6 @@ Public Class InventarioReportesTests
                        IDUsuario = 5 : IDUsuarioSucursal = 1 : IDSucursal = 1 : IDPerfil = 5 : Usuario = "admin" : Nombre = "ADMINISTRADOR"
                        NombreSucursal = "PEDIDO NACIONAL" : fechaHora = Now : Servidor = 1
                    End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub J079_ReporteDeFaltantesPorEmpleadoYDiaSeVaciaAlCambiarLaFecha()
-        Dato("insert ignore into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,id_tipousuario,status) values (99540,2,'faltareporte','CARLA REPORTE','',5,2,1)")
-        Dato("insert into faltante (id_sucursal,id_usuario,id_usuariosucursal,id_sucursalfaltante,cantidad,tipofaltante,fechafaltante,cobrado,status,sobrante) values (1,99540,2,2,35,1,curdate()-interval 1 day,0,1,0)")
-        Dim f As FormReporteFaltantes = Nothing
-        EnMexico(Sub()
-                     f = Ventanas.FormReporteFaltantes
-                     f.Show()
-                     f.fechaInicio.Value = Today.AddDays(-2) : f.fechaFin.Value = Today
-                     f.btnBuscar.PerformClick()
-                 End Sub)
-        Espera()
-        EnMexico(Sub()
-                     Dim fila = f.gridFaltantes.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells("NOMBRE").Value) = "CARLA REPORTE ")
-                     Assert.Equal(35D, CDec(fila.Cells("TOTAL").Value))
-                     ' Closing a date picker empties the grid until the next search.
-                     Evento(f.fechaInicio, "OnCloseUp", EventArgs.Empty)
-                     Assert.Equal(0, f.gridFaltantes.RowCount)
-                     f.Close()
-                 End Sub)
     End Sub
 
     <Fact>
