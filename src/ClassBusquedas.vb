@@ -43,10 +43,8 @@ Public Class ClassBusquedas
             Dim filtro As String
             Dim _bs As BindingSource = New BindingSource
             _bs.DataSource = dt
-            ' The combo lists every column but the byte-array ones (CargarCriteriosDeBusqueda), so
-            ' its index counts only those columns. The brackets allow column names with spaces in
-            ' the filter expression.
-            Dim columna As DataColumn = dt.Columns.Cast(Of DataColumn).Where(Function(dc) Not dc.DataType.Equals(GetType(Byte()))).ElementAt(cb.SelectedIndex)
+            ' The brackets allow column names with spaces in the filter expression.
+            Dim columna As DataColumn = ColumnaDelCriterio(dt, cb)
             filtro = "[" & columna.ColumnName & "] "
             Dim sTipo As String = columna.DataType.ToString()
             Select Case sTipo
@@ -191,7 +189,7 @@ Public Class ClassBusquedas
     ''' </summary>
     Public Shared Sub Cambio(cb As ComboBox, cbBoleanos As ComboBox, dt As DataTable, tb As TextBox, FechasdateTimePicker As DateTimePicker)
         Dim tipo As Type
-        tipo = dt.Columns.Cast(Of DataColumn).Where(Function(dc) Not dc.DataType.Equals(GetType(Byte()))).ElementAt(cb.SelectedIndex).DataType
+        tipo = ColumnaDelCriterio(dt, cb).DataType
         If tipo.Equals((New Boolean).GetType) Then
             cbBoleanos.Visible = True
             tb.Visible = False
@@ -369,6 +367,14 @@ Public Class ClassBusquedas
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' The combo lists every column but the byte-array ones (CargarCriteriosDeBusqueda), so its
+    ''' SelectedIndex counts only those columns.
+    ''' </summary>
+    Private Shared Function ColumnaDelCriterio(dt As DataTable, cb As ComboBox) As DataColumn
+        Return dt.Columns.Cast(Of DataColumn).Where(Function(dc) Not dc.DataType.Equals(GetType(Byte()))).ElementAt(cb.SelectedIndex)
+    End Function
 
     ''' <summary>
     ''' sBuscar is the property (column) name, and the text box's text is the value searched for.
