@@ -113,6 +113,7 @@ Public Class FormInventarioSucursalCompensa
                 If cmbSucursales.SelectedValue <= 0 Then
                     ShowMsg("Selecciona la sucursal que deseas consultar", ShowMsgImage.Alert)
                     cmbSucursales.Focus()
+                    cnx.Desconectar()
                     Exit Sub
                 End If
                 formulario = Me
