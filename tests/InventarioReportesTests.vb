@@ -82,6 +82,8 @@ Public Class InventarioReportesTests
                                                  f.btnBuscar.PerformClick()
                                              End Sub))
         Assert.Equal("Selecciona la sucursal que deseas consultar", aviso.Single())
+        ' That search leaves no connection open.
+        EnPrograma(Sub() Assert.Equal(Data.ConnectionState.Closed, CType(GetType(FormInventarioSucursalCompensa).GetField("cnx", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), ClassConexion).conexion.State))
         ' A start picked with the time of day, as the picker keeps it, still counts its first day.
         EnMexico(Sub()
                      f.cmbSucursales.SelectedValue = 26
