@@ -181,7 +181,7 @@ Public Class FormInventarioSucursalCompensa
                         ' is stored as a positive number and the date column's name becomes
                         ' fechacompensacion.
                         For columna = 5 To gridInventarios.ColumnCount - 3
-                            If gridInventarios.Rows(fila).Cells(columna).Value < 0 Then
+                            If Not gridInventarios.Rows(fila).Cells(columna).Value Is DBNull.Value AndAlso gridInventarios.Rows(fila).Cells(columna).Value < 0 Then
                                 cnx.manipuladorDatos(" insert into compensaciondetalle set id_articulo='" & gridInventarios("ID_ARTICULO", fila).Value & "', " &
                                         " cantidad='" & gridInventarios.Rows(fila).Cells(columna).Value * (-1) & "', " &
                                         " costo='" & gridInventarios.Rows(fila).Cells("COSTO").Value & "', " &
@@ -356,7 +356,7 @@ Public Class FormInventarioSucursalCompensa
                     For Each Column As DataGridViewTextBoxColumn In gridInventarios.Columns
                         If IsDate(Column.HeaderText) Then
                             ' Surpluses are ignored here, unlike in llenadoDeFaltantes.
-                            If Convert.ToDateTime(Column.HeaderText) >= inicio And Convert.ToDateTime(Column.HeaderText) <= fin And CSng(fila.Cells(Column.Index).Value) < 0 Then
+                            If Convert.ToDateTime(Column.HeaderText) >= inicio And Convert.ToDateTime(Column.HeaderText) <= fin AndAlso Not fila.Cells(Column.Index).Value Is DBNull.Value AndAlso CSng(fila.Cells(Column.Index).Value) < 0 Then
                                 fila.Cells("FALTANTES").Value += Math.Round(fila.Cells(Column.Index).Value, 2)
                             End If
                         End If
@@ -993,8 +993,8 @@ Public Class FormInventarioSucursalCompensa
                         ' The loop variables x and y are locals that shadow the form fields x and
                         ' y, so the manual offset position is left untouched.
                         For x As Integer = 0 To dr(i).Table.Columns.Count - 1 'recorrer los datatables en busca de las columnas con fechas
-                            If IsDate(dr(i).Table.Columns(x).ColumnName) Then 'ver que la columna sea una fecha 
-                                ' A zero cell has nothing to offset.
+                            If IsDate(dr(i).Table.Columns(x).ColumnName) AndAlso Not dr(i)(x) Is DBNull.Value AndAlso Not dr(y)(x) Is DBNull.Value Then 'ver que la columna sea una fecha 
+                                ' A zero or empty cell has nothing to offset.
                                 If dr(i)(x) = 0 Then
                                 ElseIf dr(i)(x) < 0 And dr(y)(x) > 0 Then
                                     celdasPrimeraNegativaSegundaPositivaNCruzada_MismoDias(dr(i), dr(y), x)
