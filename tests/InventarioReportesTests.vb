@@ -74,6 +74,11 @@ Public Class InventarioReportesTests
         Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99510,26,10,curdate()-interval 3 day,1),(99510,26,8,curdate()-interval 2 day,1)")
         ' User 152 sees the Compensar button (J037 may have added that user already).
         Dato("insert ignore into usuario (id_usuario,id_sucursal,usuario,nombre,apellido,id_perfil,status) values (152,1,'compensa','COMPENSA','',5,1)")
+        ' A cross-offset group of two charged articles counted five and three days ago only, so their other days are empty.
+        Dato("insert into articulo (id_articulo,clave,nombre,cobro,status) values (99511,'99511','ALA CRUZADA',1,1),(99512,'99512','PIERNA CRUZADA',1,1)")
+        Dato("insert into inventario (id_articulo,id_sucursal,status) values (99511,26,1),(99512,26,1)")
+        Dato("insert into inventariofisico (id_articulo,id_sucursal,fisico,fechaalta,status) values (99511,26,5,curdate()-interval 5 day,1),(99511,26,3,curdate()-interval 3 day,1),(99512,26,5,curdate()-interval 5 day,1),(99512,26,6,curdate()-interval 3 day,1)")
+        Dato("update configuracionesauditoria set valor = concat(valor,'|99511,99512') where configuracion = 'ARTICULOS COMPENSACION CRUZADA'")
         Dim f As FormInventarioSucursalCompensa = Nothing
         Dim aviso = Responder(Sub() EnMexico(Sub()
                                                  IDUsuario = 152
@@ -126,10 +131,30 @@ Public Class InventarioReportesTests
                                                                              End If
                                                                              v.Close()
                                                                          End Sub)
-        Dato("delete from usuario where id_usuario = 152 and usuario = 'compensa'")
         Assert.Equal({"COMPENSACIÓN IMPRESA CORRECTAMENTE", "LA COMPENSACION HA SIDO GUARDADA EXITOSAMENTE"}, textos.Where(Function(t) Not t.StartsWith("SE GUARDARAN")))
         Assert.Contains("SIN COMPENSAR", reporte)
         Assert.Contains("ALA COMPENSA", reporte)
+        ' Over four and three days ago (the first day empty) the group's surplus of 1 offsets the shortage of 2, and the rest is saved for its day.
+        EnMexico(Sub()
+                     IDUsuario = 152
+                     f = Ventanas.FormInventarioSucursalCompensa
+                     f.Show()
+                     f.cmbSucursales.SelectedValue = 26
+                     f.inicioPeriodo.Value = Today.AddDays(-4) : f.finPeriodo.Value = Today.AddDays(-3)
+                     f.btnBuscar.PerformClick()
+                 End Sub)
+        Espera()
+        textos = Responder(Sub() EnMexico(Sub()
+                                              f.btnCompensar.PerformClick()
+                                              Assert.Equal(1D, CDec(f.gridInventarios.Rows.Cast(Of DataGridViewRow).Single(Function(x) Convert.ToString(x.Cells("ID_ARTICULO").Value) = "99511").Cells("FALTANTES").Value))
+                                              f.TSGuardar.PerformClick()
+                                              f.Close()
+                                              IDUsuario = 5
+                                          End Sub), DialogResult.Yes)
+        Dato("delete from usuario where id_usuario = 152 and usuario = 'compensa'")
+        Dato("update configuracionesauditoria set valor = replace(valor,'|99511,99512','') where configuracion = 'ARTICULOS COMPENSACION CRUZADA'")
+        Assert.Equal({"LA COMPENSACION HA SIDO GUARDADA EXITOSAMENTE"}, textos.Where(Function(t) Not t.StartsWith("SE GUARDARAN")))
+        Assert.Equal("1.0000 " & Format(Today.AddDays(-3), "yyyy-MM-dd"), Valor("select concat(cantidad,' ',date(fechacompensacion)) from compensaciondetalle where id_articulo = 99511 and cantidad <> 0"))
     End Sub
 
     <Fact>
