@@ -1046,7 +1046,7 @@ Public Class ClassFunciones
                                         exHoja.Cells(J + 2, I + 1) = ElGrid.Rows(J).Cells(I).Value.ToString
                                     End If
                                     If ElGrid.Rows(J).Cells(I).Style.BackColor.ToArgb <> 0 Then
-                                        exHoja.Cells(J + 2, I + 1).interior.color = ElGrid.Rows(J).Cells(I).Style.BackColor.ToArgb()
+                                        exHoja.Cells(J + 2, I + 1).interior.color = ColorTranslator.ToOle(ElGrid.Rows(J).Cells(I).Style.BackColor)
                                     End If
                                 End If
                             Else
@@ -1058,7 +1058,7 @@ Public Class ClassFunciones
                                     exHoja.Cells(J + 2, I + 1) = ElGrid.Rows(J).Cells(I).Value.ToString
                                 End If
                                 If ElGrid.Rows(J).Cells(I).Style.BackColor.ToArgb <> 0 Then
-                                    exHoja.Cells(J + 2, I + 1).interior.color = ElGrid.Rows(J).Cells(I).Style.BackColor.ToArgb()
+                                    exHoja.Cells(J + 2, I + 1).interior.color = ColorTranslator.ToOle(ElGrid.Rows(J).Cells(I).Style.BackColor)
                                 End If
 
                             End If
