@@ -125,6 +125,7 @@ Public Class DispositivosTests
                           Dim grid As New DataGridView With {.AllowUserToAddRows = False}
                           grid.Columns.Add("SUCURSAL", "Sucursal")
                           grid.Rows.Add(nombre)
+                          grid.Rows(0).Cells(0).Style.BackColor = Drawing.Color.Yellow
                           Assert.True(f.GridAExcelPestaña(grid, New ProgressBar, New Label, Nothing, libros, libro, nombre))
                       Next
                       libro.SaveAs(ruta)
@@ -133,6 +134,7 @@ Public Class DispositivosTests
             ' Each new sheet goes before the active one, as in Excel.
             Assert.Equal({"Detalle", "Totales", "Hoja1"}, libro.Worksheets.Select(Function(h) h.Name).ToArray())
             Assert.Equal("Totales", libro.Worksheet("Totales").Cell(2, 1).GetString())
+            Assert.Equal(Drawing.Color.Yellow.ToArgb(), libro.Worksheet("Totales").Cell(2, 1).Style.Fill.BackgroundColor.Color.ToArgb())
         End Using
     End Sub
 
