@@ -209,7 +209,7 @@ inner join articulonomina on (articulonomina.id_articulo = nomina.id_articulo an
                 grid.Rows(numFilaTotales).Cells(num).Style.BackColor = Color.Gray
             Next
             'fusionamos las celdas para la fila creada
-            Dim celdaFila As Integer = numFilaTotales + 1
+            Dim celdaFila As Integer = 0
             grid.Rows(numFilaTotales).Cells(celdaFila).Value = "T O T A L E S"
             grid.Rows(numFilaTotales).Cells(celdaFila).Style.BackColor = Color.Gray
             grid.Rows(numFilaTotales).Cells(celdaFila).Style.ForeColor = Color.Black
