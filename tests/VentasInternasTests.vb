@@ -202,18 +202,22 @@ Public Class VentasInternasTests
     <Fact>
     Public Sub J119_RutaAsignadaConLaVentaDelDiaYTerminada()
         Dim venta = VentaInterna(Articulo("ALITA J119"), 2)
+        ' Yesterday's sale left at status 2 is not routed yet: it is listed too, and the route sets it back to 1.
+        Dim ayer = Dato("insert into ventainterna set id_sucursal = 16, id_sucursalventa = 26, surtido = 1, status = 2, fechaalta = now() - interval 1 day")
         Dim textos = Abrir(Of FormRuta)(Function(p) p.tFormRuta,
             Sub(f)
                 f.TSInsertar.PerformClick()
                 Dim fila = f.DataGridRuta.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID_SUCURSAL").Value) = 26)
                 ' The day's other unrouted sales of the plant to branch 26 (J118's) are listed beside it.
                 Assert.Contains(CStr(venta), CStr(fila.Cells("FOLIOALMACEN").Value).Split(","c))
+                Assert.Contains(CStr(ayer), CStr(fila.Cells("FOLIOALMACEN").Value).Split(","c))
                 fila.Cells("ACEPTAR").Value = True
                 Responder(Sub() f.TSInsertar.PerformClick(), DialogResult.Yes, Sub(c) If TypeOf c Is FormRutaConfirma Then Confirmar(c))
             End Sub)
         Assert.Equal("Seleccione al menos una sucursal", textos(0))
         Dim ruta = Valor("select rd.id_ruta from rutadetalleventa v join rutadetalle rd using (id_rutadetalle) where v.id_ventainterna = @0", venta)
         Assert.Equal("1", CStr(Valor("select status from ruta where id_usuarioacepta = 5 and id_ruta = @0", ruta)))
+        Assert.Equal("1", CStr(Valor("select status from ventainterna where id_sucursal = 16 and id_ventainterna = @0", ayer)))
         Abrir(Of FormRutaConfirma)(Function(p) p.tFormRegresoRuta,
             Sub(c) Confirmar(c, Sub(r)
                                     If TypeOf r Is FormRegresoRuta Then CType(r, FormRegresoRuta).TSTerminar.PerformClick()
