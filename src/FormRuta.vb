@@ -185,14 +185,16 @@ Public Class FormRuta
                 ' The route header is inserted first because its returned value becomes ID_RUTA
                 ' for every detail row below. The owner comes from IDUsuario and
                 ' IDUsuarioSucursal, and the accepting user from IDUSer and IDUSerSuc.
-                Dim last As Integer = cnx.manipuladorDatos("insert into ruta set " & _
+                cnx.ConectarTransaccion()
+                cnx.iniciarTransaccion()
+                Dim last As Integer = cnx.manipuladorDatosConTransaccion("insert into ruta set " & _
                                        " ID_RUTASUCURSAL = 16, " & _
                                        " ID_USUARIO =  " & IDUsuario & ", " & _
                                        " ID_USUARIOSUCURSAL = " & IDUsuarioSucursal & ", " & _
                                        " FECHAALTA = NOW(), STATUS = 1, ID_USUARIOACEPTA = " & IDUSer & ", " & _
                                        " ID_USUARIOACEPTASUCURSAL = " & IDUSerSuc & " ;", True)
-                ' Each statement commits on its own. An exception partway through is only logged,
-                ' and the route and any rows inserted before it stay in place.
+                ' The route and all its rows are written in one transaction, so an exception
+                ' partway through leaves none of them saved, and the user is told.
                 For Each f As DataGridViewRow In DataGridRuta.Rows
                     Dim c As DataGridViewCheckBoxCell = TryCast(f.Cells("ACEPTAR"), DataGridViewCheckBoxCell)
                     If Convert.ToBoolean(c.Value) = True Then
@@ -202,7 +204,7 @@ Public Class FormRuta
                         Dim codigorutadetalle As String = funciones.GenerarCadena(9)
                         Dim ruta As String
                         Dim id_sucursal As Integer = f.Cells("ID_SUCURSAL").Value
-                        ruta = cnx.manipuladorDatos(" insert into rutadetalle set " & _
+                        ruta = cnx.manipuladorDatosConTransaccion(" insert into rutadetalle set " & _
                                                     " ID_RUTADETALLESUCURSAL = 16, " & _
                                                     " ID_RUTA = " & last & ", " & _
                                                     " ID_RUTASUCURSAL = 16, " & _
@@ -231,10 +233,9 @@ Public Class FormRuta
                                 End If
                                 ' status is a String, and the comparison with 2 below relies on VB
                                 ' converting it. An empty result raises a cast error that ends the
-                                ' save in the Catch block, after the link row for this sale is
-                                ' already inserted.
+                                ' save in the Catch block, which undoes the whole route.
                                 status = cnx.DevolverCAMPO(Me.Name, "select status from ventainterna where id_sucursal=" & idsuc & " and  ID_VENTAINTERNA = " & Trim(indi) & ";")
-                                cnx.manipuladorDatos("insert into rutadetalleventa set " & _
+                                cnx.manipuladorDatosConTransaccion("insert into rutadetalleventa set " & _
                                                       " ID_RUTADETALLEVENTASUCURSAL = 16, " & _
                                                       " ID_RUTADETALLE = " & ruta & ", " & _
                                                       " ID_RUTADETALLESUCURSAL = 16, " & _
@@ -246,7 +247,7 @@ Public Class FormRuta
                                 ' exists. The update also stamps the time and ID_SUCURSALACTUALIZA
                                 ' 16.
                                 If status = 2 Then
-                                    cnx.manipuladorDatos(" update ventainterna set " & _
+                                    cnx.manipuladorDatosConTransaccion(" update ventainterna set " & _
                                                      " actualizacion = now(), " & _
                                                    " ID_SUCURSALACTUALIZA = 16, " & _
                                                    " status = 1  where " & _
@@ -268,7 +269,7 @@ Public Class FormRuta
                                     idsuc = "16"
                                 End If
                                 status = cnx.DevolverCAMPO(Me.Name, "select status from ventainterna where id_sucursal=" & idsuc & " and  ID_VENTAINTERNA = " & Trim(indi) & ";")
-                                cnx.manipuladorDatos(" insert into rutadetalleventa set " & _
+                                cnx.manipuladorDatosConTransaccion(" insert into rutadetalleventa set " & _
                                                           " ID_RUTADETALLEVENTASUCURSAL = 16, " & _
                                                           " ID_RUTADETALLE = " & ruta & ", " & _
                                                           " ID_RUTADETALLESUCURSAL = 16, " & _
@@ -277,7 +278,7 @@ Public Class FormRuta
                                                         " STATUS = 1 , FECHAALTA = NOW(), " & _
                                                         " ID_SUCURSAL = " & id_sucursal & " ;", False)
                                 If status = 2 Then
-                                    cnx.manipuladorDatos(" update ventainterna set " & _
+                                    cnx.manipuladorDatosConTransaccion(" update ventainterna set " & _
                                                      " actualizacion = now(), " & _
                                                    " ID_SUCURSALACTUALIZA = 16, " & _
                                                    " status = 1  where " & _
@@ -299,7 +300,7 @@ Public Class FormRuta
                                     idsuc = "36"
                                 End If
                                 status = cnx.DevolverCAMPO(Me.Name, "select status from ventainterna where id_sucursal=" & idsuc & " and  ID_VENTAINTERNA = " & Trim(indi) & ";")
-                                cnx.manipuladorDatos("insert into rutadetalleventa set " & _
+                                cnx.manipuladorDatosConTransaccion("insert into rutadetalleventa set " & _
                                                    " ID_RUTADETALLEVENTASUCURSAL = 16, " & _
                                                    " ID_RUTADETALLE = " & ruta & ", " & _
                                                    " ID_RUTADETALLESUCURSAL = 16, " & _
@@ -308,7 +309,7 @@ Public Class FormRuta
                                                  " STATUS = 1 , FECHAALTA = NOW(), " & _
                                                  " ID_SUCURSAL = " & id_sucursal & " ;", False)
                                 If status = 2 Then
-                                    cnx.manipuladorDatos(" update ventainterna set " & _
+                                    cnx.manipuladorDatosConTransaccion(" update ventainterna set " & _
                                                      " actualizacion = now(), " & _
                                                    " ID_SUCURSALACTUALIZA = 16, " & _
                                                    " status = 1  where " & _
@@ -319,6 +320,8 @@ Public Class FormRuta
                         Next
                     End If
                 Next
+                cnx.finalizarTransaccion()
+                cnx.DesconectarTransaccion()
                 ' After a save the grid switches to the extra view whatever CheckExtra shows, so
                 ' branches still holding unrouted sales stay visible.
                 cantidadextra()
@@ -333,9 +336,15 @@ Public Class FormRuta
             ' This recounts on both answers so the caption matches the database after the attempt.
             cantidadextra()
         Catch ex As MySql.Data.MySqlClient.MySqlException
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "Guardar()")
+            ShowMessage.ShowMsg("No se pudo guardar la ruta, no se guardó ninguna venta en ella.", ShowMsgImage.Alert)
         Catch ex As Exception
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "Guardar()")
+            ShowMessage.ShowMsg("No se pudo guardar la ruta, no se guardó ninguna venta en ella.", ShowMsgImage.Alert)
         End Try
     End Sub
 
