@@ -323,6 +323,11 @@ Public Class FormReporteTarjetaPuntos
         End If
     End Sub
 
+    Private Sub txtNumMovDia_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNumMovDia.KeyPress
+        funciones.SoloNumeros(e)
+        funciones.SinPunto(e)
+    End Sub
+
     Private Sub FormReporteTarjetaPuntos_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim dtImagen As New DataTable
         dtImagen = cnx.DataTable("SELECT img FROM imagen WHERE status = 1")
