@@ -473,6 +473,14 @@ Public Class VentasInternasTests
                 Assert.Equal({"CLIENTE J123", "12.0000", "77"}, {CStr(fila.Cells("cliente").Value), CStr(fila.Cells("generados").Value), CStr(fila.Cells("folio").Value)})
                 f.DataGridReporteTarjeta.CurrentCell = fila.Cells("tarjeta")
                 f.TSEliminar.PerformClick()
+                ' A letter typed into the per-day count box is dropped, so the day filter runs on the digit.
+                For Each k In "x2"
+                    Dim tecla As New KeyPressEventArgs(k)
+                    Evento(f.txtNumMovDia, "OnKeyPress", tecla)
+                    If tecla.KeyChar <> ChrW(0) Then f.txtNumMovDia.AppendText(tecla.KeyChar)
+                Next
+                f.CheckNumMovDia.Checked = True
+                Assert.Equal("2", f.txtNumMovDia.Text)
             End Sub, DialogResult.OK)
         ' Baja Tarjeta cancels the chosen card.
         Assert.Contains("la tarjeta '" & numero & "' del cliente 'CLIENTE J123'", textos.Last())
