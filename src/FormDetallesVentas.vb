@@ -564,6 +564,8 @@ Public Class FormDetallesVentas
                 End If
             Catch ex As Exception
                 cnx.Log(ex.Message, Me.Name, "btnMapa_Click")
+                ShowMessage.ShowMsg("No hay información de rastreo vigente para esta venta", ShowMsgImage.Alert)
+                Exit Sub
             End Try
 
             ' The text is "lat ,lng", so splitting on the comma gives latitude with a trailing
