@@ -15,7 +15,8 @@ Public Class ServiciosWebTests
         Directory.CreateDirectory(carpeta)
         File.WriteAllText(Path.Combine(carpeta, "pedidos.json"), "[{""orden"": ""101"", ""sucursal"": 2, ""direccion"": ""JUAREZ 10"", ""salio"": ""86400"", ""telefono"": ""5551234"", ""lat"": ""19.43"", ""lng"": ""-99.13""}," &
                           "{""orden"": ""102"", ""sucursal"": 2, ""direccion"": ""REFORMA 3"", ""salio"": """", ""telefono"": ""5559876"", ""lat"": ""19.40"", ""lng"": ""-99.10""}," &
-                          "{""orden"": ""501"", ""sucursal"": 5, ""direccion"": ""HIDALGO 7"", ""salio"": """", ""telefono"": ""5551234"", ""lat"": ""19.42"", ""lng"": ""-99.16""}]")
+                          "{""orden"": ""501"", ""sucursal"": 5, ""direccion"": ""HIDALGO 7"", ""salio"": """", ""telefono"": ""5551234"", ""lat"": ""19.42"", ""lng"": ""-99.16""}," &
+                          "{""orden"": ""502"", ""sucursal"": 5, ""direccion"": ""HIDALGO 9"", ""salio"": """", ""telefono"": ""5550502""}]")
         Dim libre As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         libre.Start()
         Dim puerto = CType(libre.LocalEndpoint, Net.IPEndPoint).Port
@@ -60,6 +61,14 @@ Public Class ServiciosWebTests
                       Ventanas.FormDetallesVentas.Close()
                   End Sub, ventana:=Sub(v) v.Close())
         Assert.Equal("19.42 ,-99.16", posicion)
+        ' An order the service gives no position for is told as such, and no map opens.
+        Dim textos = Responder(Sub()
+                                   Ventanas.FormDetallesVentas.Show()
+                                   Ventanas.FormDetallesVentas.txtFolioConfirmacion.Text = "502"
+                                   Ventanas.FormDetallesVentas.btnMapa.PerformClick()
+                                   Ventanas.FormDetallesVentas.Close()
+                               End Sub)
+        Assert.Equal({"No hay información de rastreo vigente para esta venta"}, textos)
     End Sub
 
     <Fact>
