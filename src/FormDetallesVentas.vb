@@ -88,7 +88,7 @@ Public Class FormDetallesVentas
                 If Val(ID_VentaWeb) <> 0 Then
                     datosVenta(id_venta, id_suc, , ID_VentaWeb)
                 Else
-                    datosVenta(id_venta, id_suc)
+                    datosVenta(id_venta, id_suc, , "0")
                 End If
             End If
         Catch ex As Exception
