@@ -228,6 +228,8 @@ Public Class VentasInternasTests
     <Fact>
     Public Sub J124_VentaBuscadaPorTelefonoYCanceladaConSuMotivo()
         Dim venta = VentaCallCenter("CLIENTE J124", "5550124")
+        ' A home delivery paid in cash, of a local customer: the detail screen reads the customer from the local tables.
+        Dato("update ventatmp set id_tipoventa = 2, id_tipopagoventa = 1 where id_venta = @0", venta)
         ' An incident type of the window that is told at once (criterion 3, INMEDIATO): its mail goes out on the cancellation.
         Dim tipo = Dato("insert into tipo_suceso set clave = 'FormDetallesVentas', id_criterioaceptacion = 3, descripcion = 'CANCELACION J124', status = 1")
         Dim correos = Enviados(Sub() Abrir(Of FormBusquedaVentaCallCenter)(Function(p) p.tFormBusquedaVentaCallCenter,
@@ -241,6 +243,7 @@ Public Class VentasInternasTests
                     Sub(d)
                         Assert.Equal(CStr(venta), d.txtFolio.Text)
                         Assert.Equal("SUCURSAL 26", d.cmbSucursal.Text)
+                        Assert.Equal("5550124", d.txtTelefono.Text)
                         Dialogo(Of FormMotivoSucesos)(Sub() d.TSCancelar.PerformClick(), Sub(m)
                                                                                             m.ComboTipoSuceso.SelectedValue = CInt(tipo)
                                                                                             m.btnAceptar.PerformClick()
