@@ -307,8 +307,12 @@ Public Class FormPedidos
 
             ' Only an Ok answer saves anything.
             If funciones.MensajeRespuesta("¿Desea dar de alta el pedido. (Todos aquellos articulos que no tengan un proveedor NO seran guardados)?") = MsgBoxResult.Ok Then
+                ' The header and its lines are saved in one transaction, so a failing line leaves
+                ' nothing of the order saved.
+                cnx.ConectarTransaccion()
+                cnx.iniciarTransaccion()
                 'inserta en la tabla pedidoproveedor para obtener el idpedidoproveedor
-                Dim idPedidoProveedor As Integer = cnx.manipuladorDatos(" insert into pedidoproveedor set " & _
+                Dim idPedidoProveedor As Integer = cnx.manipuladorDatosConTransaccion(" insert into pedidoproveedor set " & _
                                                               " fechaalta=now(), id_usuario = " & IDUsuario & ", " & _
                                                               " status = 1 ;", True)
                 'ahora inserta en la tabla pedidoproveedordetalle obteniendo el arreglo de articulos
@@ -322,7 +326,7 @@ Public Class FormPedidos
                         If row.Cells("TIPOARTICULO").Value IsNot DBNull.Value Then
                             vTipoArticulo = row.Cells("TIPOARTICULO").Value
                         End If
-                        cnx.manipuladorDatos(" insert into pedidoproveedordetalle set " & _
+                        cnx.manipuladorDatosConTransaccion(" insert into pedidoproveedordetalle set " & _
                                             " id_pedidoproveedor = " & idPedidoProveedor & ", " & _
                                           " id_proveedor = " & row.Cells("id_proveedor").Value & ", " & _
                                           " id_articulo = " & row.Cells("id_articulo").Value & " ," & _
@@ -334,15 +338,23 @@ Public Class FormPedidos
                                           " ; ", False)
                     End If
                 Next
+                cnx.finalizarTransaccion()
+                cnx.DesconectarTransaccion()
                 ' The saved articles now have open detail lines, so the reload drops them from the
                 ' proposal.
                 limpiar()
 
             End If
         Catch ex As MySqlException
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "GuardarPedido")
+            funciones.Mensaje("No se pudo guardar el pedido, no se guardó ninguno de sus artículos: " & ex.Message, 1)
         Catch ex As Exception
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "GuardarPedido")
+            funciones.Mensaje("No se pudo guardar el pedido, no se guardó ninguno de sus artículos: " & ex.Message, 1)
         End Try
 
     End Sub
