@@ -366,16 +366,30 @@ Public Class FormPedidos
     Private Sub ModificarPedido()
 
         If funciones.MensajeRespuesta("¿Desea modificar el pedido?") = MsgBoxResult.Ok Then
-            For Each row As System.Windows.Forms.DataGridViewRow In DataGridPedido.Rows()
-                If row.Cells("MODIFICADO").Value = 1 Then
-                    cnx.manipuladorDatos(" update pedidoproveedordetalle set" & _
-                                       " cantidad = '" & MySqlHelper.EscapeString(Convert.ToString(row.Cells("pedido").Value)) & "', " & _
-                                       " id_proveedor = " & row.Cells("id_proveedor").Value & ", " & _
-                                       " actualizacion = now() " & _
-                                       " where id_pedidoproveedor = " & lblFolio.Text & "  and id_articulo=" & row.Cells("id_articulo").Value & " ; ", False)
-                End If
+            Try
+                ' The lines are updated in one transaction, so a failing line leaves none of them
+                ' changed and the edits stay on screen.
+                cnx.ConectarTransaccion()
+                cnx.iniciarTransaccion()
+                For Each row As System.Windows.Forms.DataGridViewRow In DataGridPedido.Rows()
+                    If row.Cells("MODIFICADO").Value = 1 Then
+                        cnx.manipuladorDatosConTransaccion(" update pedidoproveedordetalle set" & _
+                                           " cantidad = '" & MySqlHelper.EscapeString(Convert.ToString(row.Cells("pedido").Value)) & "', " & _
+                                           " id_proveedor = " & row.Cells("id_proveedor").Value & ", " & _
+                                           " actualizacion = now() " & _
+                                           " where id_pedidoproveedor = " & lblFolio.Text & "  and id_articulo=" & row.Cells("id_articulo").Value & " ; ", False)
+                    End If
 
-            Next
+                Next
+                cnx.finalizarTransaccion()
+                cnx.DesconectarTransaccion()
+            Catch ex As Exception
+                cnx.deshacerTransaccion()
+                cnx.DesconectarTransaccion()
+                cnx.Log(ex.Message, Me.Name, "ModificarPedido")
+                funciones.Mensaje("No se pudo modificar el pedido, no se guardó ninguno de sus cambios: " & ex.Message, 1)
+                Exit Sub
+            End Try
 
         End If
         ' This runs whatever the answer, so unsaved edits are discarded when the user declines.
