@@ -273,7 +273,7 @@ Public Class ComprasPagosTests
         Dato("insert into articuloproveedor set id_articuloproveedor = 96044, id_articulo = 96044, id_proveedor = 96044, status = 1")
         Dato("insert into inventario set id_inventario = 96044, id_articulo = 96044, id_sucursal = 1, existencia = 2, reorden = 10, status = 1")
         Dim pedido As Object = Nothing
-        Menu(Ventanas.FormPrincipal.tFormPedidos,
+        Dim avisos = Menu(Ventanas.FormPrincipal.tFormPedidos,
             Sub(f)
                 Dim p As FormPedidos = f
                 p.txtBusqueda.Text = "PROV J044"
@@ -282,10 +282,34 @@ Public Class ComprasPagosTests
                 p.CheckBusquedaPedido.Checked = True
                 p.ComboFolio.SelectedIndex = p.ComboFolio.Items.Count - 1
                 p.btnBuscarPedido.PerformClick()
-                pedido = Fila(p.DataGridPedido, "ID_ARTICULO", "96044").Cells("PEDIDO").Value
+                Dim r = Fila(p.DataGridPedido, "ID_ARTICULO", "96044")
+                pedido = r.Cells("PEDIDO").Value
+                ' The loaded line changed to 9 with its supplier choice left empty: it keeps its 8, and the user is told.
+                r.Cells("PEDIDO").Value = "9" : r.Cells("MODIFICADO").Value = 1
+                p.DataGridPedido.CurrentCell = r.Cells("PROVEEDORCAMBIO")
+                Evento(p.DataGridPedido, "OnCurrentCellDirtyStateChanged", EventArgs.Empty)
+                p.TSGuardar.PerformClick()
             End Sub)
         Assert.Equal(8D, CDec(pedido))
+        Assert.StartsWith("No se pudo modificar el pedido", avisos.Last())
         Assert.Equal(8D, CDec(Valor("select cantidad from pedidoproveedordetalle where id_articulo = 96044 and id_proveedor = 96044 and status = 1")))
+        ' Two more articles of the supplier, the last row's supplier choice left empty: nothing of the order is saved, and the user is told.
+        For Each a In {96144, 96244}
+            Dato("insert into articulo set id_articulo = @0, nombre = @1, clave = @1, status = 1", a, "ACEITE " & a)
+            Dato("insert into articuloproveedor set id_articuloproveedor = @0, id_articulo = @0, id_proveedor = 96044, status = 1", a)
+            Dato("insert into inventario set id_inventario = @0, id_articulo = @0, id_sucursal = 1, existencia = 2, reorden = 10, status = 1", a)
+        Next
+        Dim textos = Menu(Ventanas.FormPrincipal.tFormPedidos,
+            Sub(f)
+                Dim p As FormPedidos = f
+                p.txtBusqueda.Text = "PROV J044"
+                Elegir(p.DataGridBusquedaCodigo)
+                p.DataGridPedido.CurrentCell = p.DataGridPedido.Rows(p.DataGridPedido.Rows.Count - 1).Cells("PROVEEDORCAMBIO")
+                Evento(p.DataGridPedido, "OnCurrentCellDirtyStateChanged", EventArgs.Empty)
+                p.TSInsertar.PerformClick()
+            End Sub)
+        Assert.Equal("0", CStr(Valor("select count(*) from pedidoproveedordetalle where id_articulo in (96144, 96244)")))
+        Assert.StartsWith("No se pudo guardar el pedido", textos.Last())
     End Sub
 
     <Fact>
