@@ -241,9 +241,13 @@ Public Class FormSaldosCuentas
                     If funciones.MensajeRespuesta("¿Desea guardar estos saldos como corte del " & DateFecha.Value & "?") = vbOK Then
                         'realizar el corte
                         Dim id_corte As Integer
+                        ' The close and all its updates and inserts below are written in one
+                        ' transaction, so a failing statement leaves nothing of the close saved.
+                        cnx.ConectarTransaccion()
+                        cnx.iniciarTransaccion()
                         ' The result is used as the close id that tags the movements and balances
                         ' below.
-                        id_corte = cnx.manipuladorDatos(" insert into tesoreriacorte set " & _
+                        id_corte = cnx.manipuladorDatosConTransaccion(" insert into tesoreriacorte set " & _
                                 " id_sucursal = " & IDSucursal & ", " & _
                                 " id_usuario = " & IDUsuario & ", " & _
                                 " id_usuariosucursal = " & IDUsuarioSucursal & ", " & _
@@ -251,7 +255,7 @@ Public Class FormSaldosCuentas
                                 " status = 1 ;", True)
 
                         'actualizar movimientos y colocarle el corte correspondiente
-                        cnx.manipuladorDatos(" Update tesoreriamovimientocuenta set " & _
+                        cnx.manipuladorDatosConTransaccion(" Update tesoreriamovimientocuenta set " & _
                                 " id_corte = " & id_corte & ", " & _
                                 " id_usuario = " & IDUsuario & ", " & _
                                 " id_usuariosucursal = " & IDUsuarioSucursal & ", " & _
@@ -271,7 +275,7 @@ Public Class FormSaldosCuentas
 
                             ' saldoActual was read before this update because afterwards the row
                             ' no longer has corte = 0.
-                            cnx.manipuladorDatos(" update tesoreriasaldo set " & _
+                            cnx.manipuladorDatosConTransaccion(" update tesoreriasaldo set " & _
                                         " importe  = " & row.cells("SALDO").value & ", " & _
                                         " id_usuario = " & IDUsuario & ", " & _
                                         " id_usuariosucursal = " & IDUsuarioSucursal & ", " & _
@@ -293,7 +297,7 @@ Public Class FormSaldosCuentas
                             If Trim(row.cells("CORTECUENTA").value) = "" Then
                                 ' Left without id_corte so the next MostrarSaldos reads it as
                                 ' importeInicial.
-                                cnx.manipuladorDatos(" insert into tesoreriamovimientocuenta set " & _
+                                cnx.manipuladorDatosConTransaccion(" insert into tesoreriamovimientocuenta set " & _
                                         " id_sucursal = " & IDSucursal & ", " & _
                                         " id_tesoreriatipomovimiento = 3, " & _
                                         " id_usuario = " & IDUsuario & ", " & _
@@ -307,7 +311,7 @@ Public Class FormSaldosCuentas
                                         " ;", False)
                                 ' Opens a new corte = 0 row so the account is listed again by
                                 ' MostrarSaldos; its importe is the value read before the close.
-                                cnx.manipuladorDatos(" insert into tesoreriasaldo set " & _
+                                cnx.manipuladorDatosConTransaccion(" insert into tesoreriasaldo set " & _
                                         " id_sucursal = " & IDSucursal & ", " & _
                                         " id_tesoreriacuenta = " & row.cells("id_tesoreriacuenta").value & ", " & _
                                         " importe = " & saldoActual & ", " & _
@@ -321,6 +325,8 @@ Public Class FormSaldosCuentas
                                         " ;", False)
                             End If
                         Next
+                        cnx.finalizarTransaccion()
+                        cnx.DesconectarTransaccion()
 
                         limpiar()
 
@@ -333,9 +339,15 @@ Public Class FormSaldosCuentas
 
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "Corte")
+            ShowMessage.ShowMsg("No se pudo realizar el corte, no se guardó nada de él: " & ex.Message, ShowMsgImage.Alert)
         Catch ex As Exception
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "Corte")
+            ShowMessage.ShowMsg("No se pudo realizar el corte, no se guardó nada de él: " & ex.Message, ShowMsgImage.Alert)
         End Try
 
 
