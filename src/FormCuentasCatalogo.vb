@@ -115,9 +115,13 @@ Public Class FormCuentasCatalogo
                         ' Alta click replaces "" and "." with "0.00".
                         Dim saldoInicial As Decimal = Decimal.Parse(Trim(txtSaldoInicial.Text), Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture)
 
+                        ' The account and its balance row are written in one transaction, so a
+                        ' failing balance insert leaves no account behind.
+                        cnx.ConectarTransaccion()
+                        cnx.iniciarTransaccion()
                         ' The result is stored as id_tesoreriacuenta of the balance row, so it
                         ' must be the new account's key.
-                        id_cuentas = cnx.manipuladorDatos(" insert into tesoreriacuenta set " &
+                        id_cuentas = cnx.manipuladorDatosConTransaccion(" insert into tesoreriacuenta set " &
                                                         " CUENTA = '" & MySqlHelper.EscapeString(Trim(txtCuenta.Text)) & "', " &
                                                         " DESCRIPCION = '" & MySqlHelper.EscapeString(Trim(txtDescripcion.Text)) & "', " &
                                                         " FECHAALTA = now(), " &
@@ -125,9 +129,9 @@ Public Class FormCuentasCatalogo
                                                         " PRINCIPAL = " & principal & ", " &
                                                         " STATUS = 1 " &
                                                         " ; ", True)
-                        ' If this insert fails, the account row above remains and the error is
-                        ' only logged.
-                        cnx.manipuladorDatos(" insert into tesoreriasaldo set  id_sucursal = " & IDSucursal & ",  id_tesoreriacuenta = " & id_cuentas & ",  importe = " & saldoInicial.ToString(Globalization.CultureInfo.InvariantCulture) & ",  diferencia = 0 , status = 1 ,  fechaalta = now(),  fechareal = now(), corte = 0,  id_usuario = " & IDUsuario & ",  id_usuariosucursal = " & IDUsuarioSucursal & "  ;", False)
+                        cnx.manipuladorDatosConTransaccion(" insert into tesoreriasaldo set  id_sucursal = " & IDSucursal & ",  id_tesoreriacuenta = " & id_cuentas & ",  importe = " & saldoInicial.ToString(Globalization.CultureInfo.InvariantCulture) & ",  diferencia = 0 , status = 1 ,  fechaalta = now(),  fechareal = now(), corte = 0,  id_usuario = " & IDUsuario & ",  id_usuariosucursal = " & IDUsuarioSucursal & "  ;", False)
+                        cnx.finalizarTransaccion()
+                        cnx.DesconectarTransaccion()
                     Else
                         ShowMessage.ShowMsg("Favor de seleccionar un banco para guardar la cuenta.", ShowMsgImage.Alert)
                         Exit Sub
@@ -144,11 +148,15 @@ Public Class FormCuentasCatalogo
 
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
-
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "Guardar")
+            ShowMessage.ShowMsg("No se pudo guardar la cuenta: " & ex.Message, ShowMsgImage.Alert)
         Catch ex As Exception
-
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "Guardar")
+            ShowMessage.ShowMsg("No se pudo guardar la cuenta: " & ex.Message, ShowMsgImage.Alert)
         End Try
     End Sub
 
