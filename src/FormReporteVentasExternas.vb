@@ -293,9 +293,9 @@ Public Class FormReporteVentasExternas
     End Sub
 
     Private Sub gridReporte_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles gridReporte.CellEnter
-        ' The last row is treated as the total row, so reprint is hidden there. When only one sale
-        ' is found, that sale is the last row and cannot be reprinted.
-        If gridReporte.CurrentCell.RowIndex < gridReporte.Rows.Count - 1 Then
+        ' The last row is treated as the total row, so reprint is hidden there. A single result
+        ' gets no total row, so that one row can be reprinted.
+        If gridReporte.CurrentCell.RowIndex < gridReporte.Rows.Count - 1 Or gridReporte.Rows.Count = 1 Then
             btnReimprimir.Visible = True
         Else
             btnReimprimir.Visible = False
