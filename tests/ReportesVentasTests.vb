@@ -380,16 +380,21 @@ Public Class ReportesVentasTests
         ' The report of the external sales: a payment with cents counts in full in the TOTAL row.
         Dim centavos = Dato("insert into ventaexterna set id_sucursal = 17, alias_cliente = 'CENTAVOS J144', status = 1")
         Dato("insert into ventaexternadetallepago set id_sucursal = 17, id_ventaexterna = @0, id_ventaexternasucursal = 17, importe = 10.75, importereal = 10.75, status = 1", centavos)
-        Dim ultima As Object() = Nothing
+        Dim ultima As Object() = Nothing, unica As String = Nothing
         Responder(Sub()
                       Dim r As New FormReporteVentasExternas
                       r.Show() : System.Windows.Forms.Application.DoEvents()
                       r.TSBuscar.PerformClick()
                       Dim fila = r.gridReporte.Rows(r.gridReporte.Rows.Count - 1)
                       ultima = {fila.Cells("CLIENTE").Value, CDec(fila.Cells("PAGADO").Value)}
+                      ' Searched by its folio, the one sale found has no TOTAL row after it and can be reprinted.
+                      r.chkFolio.Checked = True : r.txtFolio.Text = CStr(centavos) : r.TSBuscar.PerformClick()
+                      r.gridReporte.CurrentCell = r.gridReporte.Rows(0).Cells("CLIENTE")
+                      unica = r.gridReporte.Rows.Count & "|" & CStr(r.gridReporte.CurrentCell.Value) & "|" & r.btnReimprimir.Visible
                       r.Close()
                   End Sub)
         Assert.Equal(New Object() {"TOTAL", CDec(Valor("select sum(vp.importe) from ventaexternadetallepago vp inner join ventaexterna v on v.id_ventaexterna = vp.id_ventaexterna where v.status = 1 and vp.id_ventaexternasucursal = 17 and v.id_sucursal = 17"))}, ultima)
+        Assert.Equal("1|CENTAVOS J144|True", unica)
     End Sub
 
     <Fact>
