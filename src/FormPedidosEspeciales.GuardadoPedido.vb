@@ -298,8 +298,13 @@ Partial Public Class FormPedidosEspeciales
         End If
 
         ' Detail rows and the deposit are keyed by the new order ID and the current branch, so
-        ' they must follow the insert.
+        ' they must follow the insert. A failed detail save stops before the deposit.
+        errorActualizarPedido = False
         guardarArticulo(existeId, "")
+        If errorActualizarPedido Then
+            ShowMessage.ShowMsg("HA OCURRIDO UN PROBLEMA AL GUARDAR LOS ARTICULOS DEL PEDIDO,COMUNIQUESE CON EL DEPARTAMENTO DE SISTEMAS.")
+            Exit Sub
+        End If
         guardarAnticipo(existeId, txtAnticipoDado.Text, IDSucursal, True)
 
         ShowMessage.ShowMsg("EL PEDIDO HA SIDO REGISTRADO", ShowMsgImage.Alert)
@@ -345,7 +350,9 @@ Partial Public Class FormPedidosEspeciales
 
     ''' <summary>
     ''' Only rows marked "1" are inserted, so rows already saved are not duplicated when modifying.
-    ''' An empty branch falls back to the current branch and fills both branch columns.
+    ''' An empty branch falls back to the current branch and fills both branch columns. The rows and
+    ''' the stock reduction are saved in one transaction; a failure saves none of them and sets
+    ''' errorActualizarPedido for the caller.
     ''' </summary>
     Private Sub guardarArticulo(ByVal ID As Integer, Optional ByVal sucursal As String = "")
         Dim Display As String
@@ -359,6 +366,8 @@ Partial Public Class FormPedidosEspeciales
                 sucursal = IDSucursal
             End If
 
+            cnx.ConectarTransaccion()
+            cnx.iniciarTransaccion()
             For Each row As DataGridViewRow In gridProducto.Rows
                 If row.Cells("modificado").Value = "1" Then 'si fue una producto nuevo
 
@@ -369,7 +378,7 @@ Partial Public Class FormPedidosEspeciales
                      " ,cantidad = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Convert.ToString(row.Cells("cantidad").Value)) & "'" & _
                      " ,costo = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Convert.ToString(row.Cells("precio").Value)) & "'" & _
                " ,fechaalta = NOW()"
-                    i = cnx.manipuladorDatos(Display, True)
+                    i = cnx.manipuladorDatosConTransaccion(Display, True)
                     ' Article 598 quantities go through CInt, so a fractional quantity is rounded
                     ' before stock is reduced.
                     If row.Cells("id_articulo").Value = 598 Then
@@ -381,11 +390,16 @@ Partial Public Class FormPedidosEspeciales
                 End If
             Next
             ' Stock is reduced once, after the loop, and also when the count is 0. An exception
-            ' mid-loop leaves earlier rows inserted and skips the reduction.
+            ' mid-loop rolls back the earlier rows and skips the reduction.
             ReducirExistenciaRollos(articulos)
+            cnx.finalizarTransaccion()
+            cnx.DesconectarTransaccion()
 
         Catch ex As Exception
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "guardarArticulo")
+            errorActualizarPedido = True
 
         End Try
 
@@ -394,7 +408,7 @@ Partial Public Class FormPedidosEspeciales
     Private Sub ReducirExistenciaRollos(ByVal cantidad As String)
         ' Every configuration row matching the pattern is decremented. The acting branch is
         ' recorded with the change.
-        cnx.manipuladorDatos("UPDATE variablessistemaglobales SET valor = valor - " & cantidad & ", id_sucursalactualiza = '" & ModuloVariablesGlobales.IDSucursal & "' WHERE configuracion LIKE '%ROLLOS PARA VENTA%'", False)
+        cnx.manipuladorDatosConTransaccion("UPDATE variablessistemaglobales SET valor = valor - " & cantidad & ", id_sucursalactualiza = '" & ModuloVariablesGlobales.IDSucursal & "' WHERE configuracion LIKE '%ROLLOS PARA VENTA%'", False)
     End Sub
 
     ''' <summary>
