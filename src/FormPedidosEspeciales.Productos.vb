@@ -4,6 +4,10 @@ Partial Public Class FormPedidosEspeciales
 
     Private Sub accionSQL(Optional ByVal accion As String = "", Optional ByVal IDPedido As String = "")
         Try
+            ' The order lines are written in one transaction, so a failing statement leaves none of
+            ' them saved and sets errorActualizarPedido for the caller.
+            cnx.ConectarTransaccion()
+            cnx.iniciarTransaccion()
 
             Dim sSQL As String = ""
             Dim sSQLModificacion As String = ""
@@ -30,21 +34,26 @@ Partial Public Class FormPedidosEspeciales
                     ' The stored price may carry a leading "$", which is stripped so the cost
                     ' column receives a bare number.
                     sSQLModificacion = "UPDATE pedidoespecialdetalle SET cantidad = '" & ValorSQL(FilaGrid.Cells("cantidad").Value) & "', costo = '" & ValorSQL((FilaGrid.Cells("precio").Value.ToString()).TrimStart("$")) & "', actualizacion = NOW()" & " ,id_sucursalactualiza = '" & ModuloVariablesGlobales.IDSucursal & "'" & " ,id_usuarioactualiza = '" & ModuloVariablesGlobales.IDUsuario & "',id_usuariosucursalactualiza = '" & ModuloVariablesGlobales.IDUsuarioSucursal & "'" & " WHERE id_pedidoespecial = '" & ValorSQL(lblIdOrden.Text) & "' AND id_articulo = '" & ValorSQL(FilaGrid.Cells("id_articulo").Value) & "' AND id_pedidoespecialsucursal = '" & ValorSQL(txtIdOrdenSucursal.Text) & "'"
-                    cnx.manipuladorDatos(sSQLModificacion, False)
+                    cnx.manipuladorDatosConTransaccion(sSQLModificacion, False)
                 ElseIf variable = 2 Then
                     ' id_sucursal is always the current branch. id_pedidoespecialsucursal is the
                     ' branch that owns the order.
                     sSQLModificacion = "INSERT INTO pedidoespecialdetalle SET id_sucursal = '" & ModuloVariablesGlobales.IDSucursal & "'" & sSQL & ", id_pedidoespecialsucursal = '" & ValorSQL(scadena) & "'," & " id_articulo = '" & ValorSQL(FilaGrid.Cells("id_articulo").Value) & "', cantidad = '" & ValorSQL(FilaGrid.Cells("cantidad").Value) & "' ," & " costo = '" & ValorSQL((FilaGrid.Cells("precio").Value.ToString()).TrimStart("$")) & "'" & ",fechaalta = NOW() "
-                    cnx.manipuladorDatos(sSQLModificacion, False)
+                    cnx.manipuladorDatosConTransaccion(sSQLModificacion, False)
                 ElseIf variable = 3 Then
                     sSQLModificacion = "UPDATE pedidoespecialdetalle SET cantidad = '" & ValorSQL(FilaGrid.Cells("cantidad").Value) & "', costo = '" & ValorSQL((FilaGrid.Cells("precio").Value.ToString()).TrimStart("$")) & "', actualizacion = NOW()" & " ,id_sucursalactualiza = '" & ModuloVariablesGlobales.IDSucursal & "', status = 0" & " ,id_usuarioactualiza = '" & ModuloVariablesGlobales.IDUsuario & "',id_usuariosucursalactualiza = '" & ModuloVariablesGlobales.IDUsuarioSucursal & "'" & " WHERE id_pedidoespecial = '" & ValorSQL(lblIdOrden.Text) & "' AND id_articulo = '" & ValorSQL(FilaGrid.Cells("id_articulo").Value) & "' AND id_pedidoespecialsucursal = '" & ValorSQL(txtIdOrdenSucursal.Text) & "'"
-                    cnx.manipuladorDatos(sSQLModificacion, False)
+                    cnx.manipuladorDatosConTransaccion(sSQLModificacion, False)
                 End If
 
             Next
+            cnx.finalizarTransaccion()
+            cnx.DesconectarTransaccion()
 
         Catch ex As Exception
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "accionSQL")
+            errorActualizarPedido = True
         End Try
     End Sub
 
