@@ -36,6 +36,11 @@ Partial Public Class frmVentasInternasV2
             Next
 
             If ShowMessage.ShowMsg("Verifique que los datos sean correctos. " & vbCrLf & "¿Desea continuar con la venta?", "", ShowMsgButtons.YesNo, ShowMsgDefaultButton.Button1) = DialogResult.Yes Then
+                ' The pending-stock updates below are written in one transaction, so a failing one
+                ' leaves none of them saved. The header and details are saved by ClassVenta on its
+                ' own connection, outside this transaction.
+                cnx.ConectarTransaccion()
+                cnx.iniciarTransaccion()
                 ' The venta object is a form field reused across sales, so every field is cleared
                 ' first. Otherwise values from the previous sale would carry over.
                 With venta
@@ -100,7 +105,7 @@ Partial Public Class frmVentasInternasV2
                             ' are left alone.
                             For Each row As DataGridViewRow In DataGridVentas.Rows
                                 If row.Cells("CANTIDAD").Value = row.Cells("VENDER").Value And Convert.ToInt32(row.Cells("VENDER2").Value) = 1 Then
-                                    cnx.manipuladorDatos("UPDATE temporalventa SET CANTIDAD = 0.00, STATUS = 0, " & _
+                                    cnx.manipuladorDatosConTransaccion("UPDATE temporalventa SET CANTIDAD = 0.00, STATUS = 0, " & _
                                                          "ID_USUARIOACTUALIZA = " & IDUsuario & ",  " & _
                                                          " ID_USUARIOACTUALIZASUCURSAL = " & IDUsuarioSucursal & ", " & _
                                                          " fechaactualiza = now(), " & _
@@ -115,7 +120,7 @@ Partial Public Class frmVentasInternasV2
                                     ' VENDER 4 leave 6 in temporalventa. The old quantity is
                                     ' appended to justificacion so the change can be traced.
                                     resta = row.Cells("CANTIDAD").Value - row.Cells("VENDER").Value
-                                    cnx.manipuladorDatos("UPDATE temporalventa SET CANTIDAD = " & resta & " , ID_USUARIOACTUALIZA = " & ModuloVariablesGlobales.IDUsuario & ",  " & _
+                                    cnx.manipuladorDatosConTransaccion("UPDATE temporalventa SET CANTIDAD = " & resta & " , ID_USUARIOACTUALIZA = " & ModuloVariablesGlobales.IDUsuario & ",  " & _
                                                          " ID_USUARIOACTUALIZASUCURSAL = " & IDUsuarioSucursal & ", " & _
                                                          " ID_SUCURSALACTUALIZA = " & ModuloVariablesGlobales.IDSucursal & ", " & _
                                                          " fechaactualiza = now(),  " & _
@@ -127,6 +132,8 @@ Partial Public Class frmVentasInternasV2
                             ShowMessage.ShowMsg("Hubo un error al guardar la venta, " & vbCrLf & "favor de re-iniciar nuevamente el sistema SIA, " & vbCrLf & "y contactar al departamento de sistemas.", ShowMsgImage.Critical)
                         End If
                     End If
+                    cnx.finalizarTransaccion()
+                    cnx.DesconectarTransaccion()
                     ' The combos are reloaded and the form is cleared after any confirmed attempt,
                     ' even when the header insert returned no ID.
                     LlenaComboSucursal()
@@ -136,9 +143,15 @@ Partial Public Class frmVentasInternasV2
                 Exit Sub
             End If
         Catch ex As MySqlException
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "GuardarVentaInterna")
+            ShowMessage.ShowMsg("Hubo un error al guardar la venta, pudo quedar guardada en parte: " & ex.Message, ShowMsgImage.Critical)
         Catch ex As Exception
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "GuardarVentaInterna")
+            ShowMessage.ShowMsg("Hubo un error al guardar la venta, pudo quedar guardada en parte: " & ex.Message, ShowMsgImage.Critical)
         End Try
     End Sub
 
