@@ -422,8 +422,8 @@ Public Class FormConversionGral
                                     If Trim(dgvRow.Cells("MERMA").Value) > 0 Then
                                         Try 'De la tabla de conversiones tomaré los datos para hacer  
                                             .iID_ARTICULO = dgvRow.Cells("ID_ARTICULOCONVERTIR").Value
-                                            .dCANTIDAD = dgvRow.Cells("CANTIDAD2").Value
-                                            .dCANTIDADTOTAL = dgvRow.Cells("CANTIDAD2").Value
+                                            .dCANTIDAD = dgvRow.Cells("MERMA").Value
+                                            .dCANTIDADTOTAL = dgvRow.Cells("MERMA").Value
                                             .AltaDetallesMovimientoInventario("", 0, False, "", "", 1, "", "")
                                         Catch ex As Exception
                                             ShowMsg("Error en el row " & CStr(dgvRow.Index))
