@@ -111,11 +111,16 @@ Public Class FormTransferenciaInterna
 
         Dim IDTransferencia As Integer = guardarTransferencia()
 
-        If IDTransferencia = Nothing Then
+        ' The header and its rows are saved in one transaction, begun by guardarTransferencia: a
+        ' failing row leaves nothing saved.
+        If IDTransferencia = Nothing OrElse Not guardarTransferenciaDetalle(IDTransferencia) Then
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             ShowMessage.ShowMsg("HUBO UN ERROR AL MOMENTO DE GUARDAR LA INFORMACION")
             Exit Sub
         Else
-            guardarTransferenciaDetalle(IDTransferencia)
+            cnx.finalizarTransaccion()
+            cnx.DesconectarTransaccion()
             ShowMessage.ShowMsg("LA INFORMACION HA SIDO GUARDAR")
 
             If imprimirTicket(IDTransferencia, cmbArea.SelectedValue, True) Then
@@ -139,7 +144,9 @@ Public Class FormTransferenciaInterna
                   " ,id_usuariosucursal_transferenciainterna = '" & IDUsuarioSucursal & "'" &
                   " ,fechaalta = NOW()" & SQLOb
 
-            Dim getIDTransferencia As String = cnx.manipuladorDatos(SQL, True)
+            cnx.ConectarTransaccion()
+            cnx.iniciarTransaccion()
+            Dim getIDTransferencia As String = cnx.manipuladorDatosConTransaccion(SQL, True)
 
             If getIDTransferencia = "" Then
                 Return 0
@@ -152,7 +159,7 @@ Public Class FormTransferenciaInterna
         End Try
     End Function
 
-    Private Function guardarTransferenciaDetalle(IDtransferencia As String)
+    Private Function guardarTransferenciaDetalle(IDtransferencia As String) As Boolean
         Try
             Dim SQL As String = ""
             Dim exi As String
@@ -169,19 +176,19 @@ Public Class FormTransferenciaInterna
                       " ,tiene = '" & CDec(exi) - CDec(row.Cells("cantidad").Value) & "'" &
                       " ,fechaalta = NOW()"
 
-                getRows = cnx.manipuladorDatos(SQL, True)
+                getRows = cnx.manipuladorDatosConTransaccion(SQL, True)
 
                 SQL = " UPDATE articuloinventariotransferencia INNER JOIN (SELECT existencia AS exi FROM articuloinventariotransferencia WHERE id_articulo = '" & row.Cells("id_articulo").Value & "' AND id_sucursal = '" & cmbArea.SelectedValue & "') AS e" &
                       " SET existencia = ( e.exi - '" & row.Cells("cantidad").Value & "'), actualizacion = NOW()" &
                       " WHERE id_articulo = '" & row.Cells("id_articulo").Value & "' AND id_sucursal = '" & cmbArea.SelectedValue & "'"
 
-                cnx.manipuladorDatos(SQL, False)
+                cnx.manipuladorDatosConTransaccion(SQL, False)
             Next
         Catch ex As Exception
             cnx.Log(ex.Message, Me.Name, "guardarTransferenciaDetalle")
-            Return 0
+            Return False
         End Try
-        Return Nothing
+        Return True
     End Function
 
     Private Sub txtCantidad_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCantidad.KeyDown
