@@ -436,6 +436,20 @@ Public Class CajaInventarioTests
                                          End Sub, DialogResult.OK, Sub(d) Impresora(d)))
         Assert.Equal({"LA INFORMACION HA SIDO GUARDAR", "IMPRESION EXITOSA"}, textos)
         Assert.Equal("15.0000 7.0000", CStr(Valor("select group_concat(existencia order by id_sucursal separator ' ') from articuloinventariotransferencia where id_articulo = @0", id)))
+        ' Added from the plant, then sent from an area that does not stock it: nothing is saved and the user is told.
+        textos = Correr(Sub()
+                            Dim f = Ventanas.FormTransferenciaInterna
+                            f.Show()
+                            f.cmbTransferencia.SelectedValue = 17
+                            f.BusquedaArt = True : f.txtArticulo.Text = "SERVILLETA TRANSFER" : f.lblIdArticulo.Text = CStr(id)
+                            f.txtCantidad.Text = "5"
+                            f.btnAgregar.PerformClick()
+                            f.cmbArea.SelectedValue = 19
+                            f.TSGuardar.PerformClick()
+                            f.Close()
+                        End Sub)
+        Assert.Equal({"HUBO UN ERROR AL MOMENTO DE GUARDAR LA INFORMACION"}, textos)
+        Assert.Equal("0", CStr(Valor("select count(*) from transferenciainterna where id_sucursal = 19")))
     End Sub
 
     <Fact>
