@@ -253,6 +253,9 @@ Public Class FormAbonoFaltantes
                         fechacobro = " fechacobro = now(), "
                     End If
 
+                    ' All payments are saved in one transaction, so a failing row leaves nothing saved.
+                    cnx.ConectarTransaccion()
+                    cnx.iniciarTransaccion()
                     For Each row In DataGridAbonos.Rows
                         'si el usuario tiene un abono'
                         If row.cells("APLICAR").value > 0 Then
@@ -265,7 +268,7 @@ Public Class FormAbonoFaltantes
                                     observacion = Trim(txtObservacion.Text)
                                 End If
                                 'Registrar detalle del faltante si es abono o pago'
-                                cnx.manipuladorDatos(" INSERT INTO faltantedetallepago set id_faltantedetallesucursal='" & IDSucursal & "', " &
+                                cnx.manipuladorDatosConTransaccion(" INSERT INTO faltantedetallepago set id_faltantedetallesucursal='" & IDSucursal & "', " &
                                                      "id_faltante='" & row.cells("ID_FALTANTE").value & "', " &
                                                      "id_faltantesucursal='" & row.cells("ID_SUCURSAL").Value & "', " &
                                                      "cantidad='" & row.cells("APLICAR").value & "', " & fechacobro &
@@ -275,12 +278,14 @@ Public Class FormAbonoFaltantes
                                                      "fechaalta= now(), " &
                                                      "observacion='" & observacion.ToUpper().Replace("\", "\\").Replace("'", "''") & "', " &
                                                      "status=1, area= 0" & " ;", False)
-                                cnx.manipuladorDatos("Update tesoreriasaldo set importe = importe + " & row.cells("APLICAR").value & " " &
+                                cnx.manipuladorDatosConTransaccion("Update tesoreriasaldo set importe = importe + " & row.cells("APLICAR").value & " " &
                                                     "Where id_tesoreriacuenta = " & IDCuentaCorte & " and corte = 0 and status = 1", False)
 
 
                                 abono = abono + row.cells("APLICAR").value
                             Else
+                                cnx.deshacerTransaccion()
+                                cnx.DesconectarTransaccion()
                                 ShowMessage.ShowMsg("Debe especificar que tipo de pago se realizó.", ShowMsgImage.Alert)
                                 If busqueda = 0 Then
                                     BuscarUsuario()
@@ -291,7 +296,7 @@ Public Class FormAbonoFaltantes
                             End If
 
                             If row.cells("PAGADO").value = 1 Then
-                                cnx.manipuladorDatos("UPDATE faltante set " & _
+                                cnx.manipuladorDatosConTransaccion("UPDATE faltante set " & _
                                                      " cobrado = 1, " & _
                                                      fechacobro & _
                                                      " ID_USUARIOCOBRA = " & IDUsuario & ", " & _
@@ -306,6 +311,8 @@ Public Class FormAbonoFaltantes
                             End If
                         End If
                     Next
+                    cnx.finalizarTransaccion()
+                    cnx.DesconectarTransaccion()
                     If busqueda = 0 Then
                         BuscarUsuario()
                     Else
@@ -316,7 +323,10 @@ Public Class FormAbonoFaltantes
                 ShowMessage.ShowMsg("No ha aplicado ningun cobro.", ShowMsgImage.Alert)
             End If
         Catch ex As Exception
+            cnx.deshacerTransaccion()
+            cnx.DesconectarTransaccion()
             cnx.Log(ex.Message, Me.Name, "Guardar()")
+            ShowMessage.ShowMsg("No se pudieron guardar los abonos; no se guardó ningún abono.", ShowMsgImage.Alert, "ABONOS A FALTANTES")
         End Try
     End Sub
     Private Sub FormAbonoFaltantes_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
