@@ -291,6 +291,24 @@ Public Class FormMermaACocina
                 .iID_TIPOMOVIMIENTOINVENTARIO = cnx.DevolverCAMPO(Me.Name, "Select id_tipomovimientoinventario from tipomovimientoinventario where status = 1 and tipooperacion = 1 and ajuste = 1 and tipo = 'AJUSTE SUMA'")
                 If dgvMerma.Rows.Count > 0 Then
 
+                    ' A row linked to another target article stops the whole save before anything is
+                    ' written, since the writes below run through ClassInventario and cannot be undone.
+                    For Each fila As DataGridViewRow In dgvMerma.Rows
+                        If Not fila.Cells(0).Value Is Nothing And Not fila.Cells(0).Value Is DBNull.Value Then
+                            separador = (fila.Cells(0).Value.ToString).Split("-")
+                            Dim ligado As New MySqlCommand("select id_articulo from inventariomovimientodetalle where id_inventariomovimientodetalle = @detalle and id_sucursal = @sucursal", cnx.conexion)
+                            ligado.Parameters.AddWithValue("@detalle", separador(0))
+                            ligado.Parameters.AddWithValue("@sucursal", separador(1))
+                            cnx.Conectar()
+                            articuloID = Convert.ToString(ligado.ExecuteScalar())
+                            cnx.Desconectar()
+                            If articuloID <> lbl_IDArticuloSuma.Text Then
+                                ShowMessage.ShowMsg("El registro ya se encuentra ligado a otro articulo. FAVOR DE VERIFICAR", ShowMsgImage.Alert)
+                                Return
+                            End If
+                        End If
+                    Next
+
                     For i = 0 To dgvMerma.Rows.Count - 1
                         ' tabla is empty for waste not yet converted and holds
                         ' "detailId-locationId" once converted.
@@ -299,8 +317,8 @@ Public Class FormMermaACocina
 
                             articuloID = cnx.DevolverCAMPO(Me.Name, "select id_articulo from inventariomovimientodetalle where id_inventariomovimientodetalle = " & EnteroSql(separador(0)) & " and id_sucursal = " & EnteroSql(separador(1)) & ";")
                             ' If a linked detail now holds a different article than the chosen
-                            ' target, the whole save stops. Rows handled before this one stay
-                            ' written, since nothing here is rolled back.
+                            ' target, the whole save stops; the check above has already stopped it
+                            ' before any row was written.
                             If articuloID <> lbl_IDArticuloSuma.Text Then
                                 ShowMessage.ShowMsg("El registro ya se encuentra ligado a otro articulo. FAVOR DE VERIFICAR", ShowMsgImage.Alert)
                                 Return
