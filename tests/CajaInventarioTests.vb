@@ -512,6 +512,24 @@ Public Class CajaInventarioTests
         Dim ligado = CStr(Valor("select tabla from inventariomovimientodetalle where id_inventariomovimientodetalle=9099 and id_sucursal=5")).Split("-"c)
         Assert.Equal("16", ligado(1))
         Assert.Equal("9098 1.5000", Valor("select concat(id_articulo,' ',cantidad) from inventariomovimientodetalle where id_inventariomovimientodetalle=@0 and id_sucursal=16", ligado(0)))
+        ' Branch 2's waste of that day, listed before the converted one, is edited for another target: nothing is saved.
+        Dato("insert into articulo (id_articulo,nombre,status) values (9097,'CHICHARRON OTRO',1)")
+        Dato("insert into inventariomovimiento (id_inventariomovimiento,id_sucursal,id_tipomovimientoinventario,fechaalta,status) values (9097,2,10,curdate()-interval 14 day,1)")
+        Dato("insert into inventariomovimientodetalle (id_inventariomovimientodetalle,id_sucursal,id_inventariomovimiento,id_inventariomovimientosucursal,id_articulo,cantidad,status) values (9097,2,9097,2,9099,3,1)")
+        textos = Correr(Sub()
+                            Dim f = Ventanas.FormMermaACocina
+                            f.Show()
+                            f.dtpFecha.Value = Today.AddDays(-14)
+                            f.BusquedaArt = True : f.txtArticuloMerma.Text = "PIEL MERMA" : f.lbl_IDArticuloMerma.Text = "9099"
+                            f.BusquedaArtSuma = True : f.txtArticuloSuma.Text = "CHICHARRON OTRO" : f.lbl_IDArticuloSuma.Text = "9097"
+                            f.btnBuscar.PerformClick()
+                            f.dgvMerma(6, 0).Value = 2 : f.dgvMerma(7, 0).Value = 1
+                            f.comboArea.SelectedValue = 16
+                            f.TSGuardar.PerformClick()
+                            f.Close()
+                        End Sub)
+        Assert.Equal("El registro ya se encuentra ligado a otro articulo. FAVOR DE VERIFICAR", textos.Single())
+        Assert.Equal("0", CStr(Valor("select count(*) from inventariomovimientodetalle where id_articulo = 9097")))
     End Sub
 
     <Fact>
