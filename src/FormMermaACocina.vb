@@ -296,13 +296,7 @@ Public Class FormMermaACocina
                     For Each fila As DataGridViewRow In dgvMerma.Rows
                         If Not fila.Cells(0).Value Is Nothing And Not fila.Cells(0).Value Is DBNull.Value Then
                             separador = (fila.Cells(0).Value.ToString).Split("-")
-                            Dim ligado As New MySqlCommand("select id_articulo from inventariomovimientodetalle where id_inventariomovimientodetalle = @detalle and id_sucursal = @sucursal", cnx.conexion)
-                            ligado.Parameters.AddWithValue("@detalle", separador(0))
-                            ligado.Parameters.AddWithValue("@sucursal", separador(1))
-                            cnx.Conectar()
-                            articuloID = Convert.ToString(ligado.ExecuteScalar())
-                            cnx.Desconectar()
-                            If articuloID <> lbl_IDArticuloSuma.Text Then
+                            If cnx.DevolverCampoParametros("select id_articulo from inventariomovimientodetalle where id_inventariomovimientodetalle = ?p0 and id_sucursal = ?p1", separador(0), separador(1)) <> lbl_IDArticuloSuma.Text Then
                                 ShowMessage.ShowMsg("El registro ya se encuentra ligado a otro articulo. FAVOR DE VERIFICAR", ShowMsgImage.Alert)
                                 Return
                             End If
