@@ -1784,7 +1784,8 @@ Public Class ClassFunciones
 
             gr.CopyFromScreen(0, 0, 0, 0, ss)
 
-            If Not System.IO.Directory.Exists(ruta) Then System.IO.Directory.CreateDirectory(ruta)
+            Dim carpeta As String = System.IO.Path.GetDirectoryName(System.IO.Path.GetFullPath(ruta))
+            If Not System.IO.Directory.Exists(carpeta) Then System.IO.Directory.CreateDirectory(carpeta)
 
             bm.Save(ruta)
         Catch ex As Exception
