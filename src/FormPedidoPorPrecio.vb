@@ -556,8 +556,8 @@ Public Class FormPedidoPorPrecio
                             .ActualizarPedidoDetalle(0)
                         Next
                         guardado = True
-                        TSEnviar.Visible = False
-                        TSGuardar.Visible = False
+                        TSEnviar.Visible = Not Enviado
+                        TSGuardar.Visible = Not Enviado
 
                     End With
 
