@@ -514,6 +514,8 @@ Public Class FormPedidoPorPrecio
                                 .AltaPedidoDetalle(id_pedidosucursal)
                             Next
                             guardado = True
+                            TSEnviar.Visible = Not Enviado
+                            TSGuardar.Visible = Not Enviado
                         Else
                             ShowMessage.ShowMsg("SURGIÓ UN ERROR: NO SE GUARDÓ EL PEDIDO", ShowMsgImage.Critical)
                         End If
